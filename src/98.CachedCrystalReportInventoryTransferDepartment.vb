@@ -1,0 +1,117 @@
+Imports System.ComponentModel
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+
+''' --------------------------------------------------------------------------------
+''' <summary>
+''' This class is used for defining settings for caching for instances of a report.
+''' </summary>
+''' --------------------------------------------------------------------------------
+<ToolboxBitmap(GetType(ExportOptions), "report.bmp")> _
+ Public Class CachedCrystalReportInventoryTransferDepartment
+   Inherits Component
+   Implements ICachedReport
+
+#Region "Constructors..."
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Public constructor used for instantiating report caching objects.
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+   Public Sub New()
+  End Sub
+#End Region
+
+#Region "Public Properties..."
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Specifies if the report is cacheable.
+   ''' Used by the CrystalReportViewer.
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+  <Browsable(False)> _
+  Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+    Get
+      ' Returns True regardless of assignment. To stop caching, a subclass must override this
+      ' getter.
+      Return True
+   End Get
+    Set(value As Boolean)
+
+    End Set
+  End Property
+
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Specifies if the dbinfo can be shared between two reports
+   ''' Used by the CrystalReportSource.
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+  <Browsable(False)> _
+  Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+    Get
+      ' Fixed at False, so this report never shares database logon details. Setting the property
+      ' has no effect.
+      Return False
+   End Get
+    Set(value As Boolean)
+
+    End Set
+  End Property
+
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Specifies the length of time in minutes the server should cache the report.
+   ''' Used by the CrystalReportSource.
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+   <Browsable(False)> _
+  Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+    Get
+      ' Every one of these cached report classes returns this same constant, so editing it changes
+      ' them all. The setter drops whatever is assigned.
+      Return CachedReportConstants.DEFAULT_TIMEOUT
+    End Get
+    Set
+      'no-ops
+    End Set
+  End Property
+
+#End Region
+
+#Region "Public Methods..."
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Creates an instance of the ReportDocument class of a particular report
+   ''' for the purpose of being cached.
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+  Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+    ' A new report object is made on each call, and nothing is reused.
+    Dim rpt As New CrystalReportInventoryTransferDepartment()
+    ' Passing on this component's Site places the report in the same container, with access to its
+    ' services.
+    rpt.Site = Site
+    Return rpt
+  End Function
+
+   ''' --------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Override to return an alternative cache key (the default implementation
+   ''' uses the ReportDocument.PrintOptions.DelimitedText property)
+   ''' </summary>
+   ''' --------------------------------------------------------------------------------
+  Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+    Dim key As String
+    'Default implmentation- the type name of the CachedReport object is used as the key
+
+    key = Nothing
+
+    ' No custom key is returned, so the caller's own key rule applies. The request parameter is
+    ' not read, so all requests are treated alike.
+    Return key
+  End Function
+
+#End Region
+End Class

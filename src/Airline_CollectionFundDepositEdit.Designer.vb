@@ -1,0 +1,758 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Airline_CollectionFundDepositEdit
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.LabelDateTo = New System.Windows.Forms.Label()
+        Me.DataGridViewPendingRequest = New System.Windows.Forms.DataGridView()
+        Me.ButtonCancel = New System.Windows.Forms.Button()
+        Me.LabelDateFrom = New System.Windows.Forms.Label()
+        Me.ButtonVoid = New System.Windows.Forms.Button()
+        Me.TextBoxSearchValue = New System.Windows.Forms.TextBox()
+        Me.GroupBoxSearch = New System.Windows.Forms.GroupBox()
+        Me.LabelRemarks = New System.Windows.Forms.Label()
+        Me.TextBoxParcelStatusUpdateFor = New System.Windows.Forms.TextBox()
+        Me.LabelReceiveDate = New System.Windows.Forms.Label()
+        Me.TextBoxParelDate = New System.Windows.Forms.TextBox()
+        Me.LabelParcelID = New System.Windows.Forms.Label()
+        Me.TextBoxParcelID = New System.Windows.Forms.TextBox()
+        Me.DTPTo = New System.Windows.Forms.DateTimePicker()
+        Me.DTPFrom = New System.Windows.Forms.DateTimePicker()
+        Me.ButtonShow = New System.Windows.Forms.Button()
+        Me.ButtonVOIDReport = New System.Windows.Forms.Button()
+        Me.GroupBoxSendEmailSetting = New System.Windows.Forms.GroupBox()
+        Me.ButtonEmailSave = New System.Windows.Forms.Button()
+        Me.ButtonSendEmail = New System.Windows.Forms.Button()
+        Me.LabelEmailTo = New System.Windows.Forms.Label()
+        Me.TextBoxEmailTo = New System.Windows.Forms.TextBox()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn9 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn15 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn16 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn17 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn18 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn19 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn20 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn21 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.RequestFor = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.RequestBy = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CalendarColumn1 = New AlnoLia.CalendarColumn()
+        Me.dgvDepositID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositType = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvBranch = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvLocation = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvCurrency = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvPaymentMethod = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositBy = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositAmount = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositByDesignation = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositByDepartment = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositBankName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositBankAccount = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositRefNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvRemarks = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvEntryBy = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvEntryOn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgvDepositStatus = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.StatusUpdateBy = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StatusUpdateFor = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StatusUpdateOn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.DataGridViewPendingRequest, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxSearch.SuspendLayout()
+        Me.GroupBoxSendEmailSetting.SuspendLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelDateTo
+        '
+        Me.LabelDateTo.AutoSize = True
+        Me.LabelDateTo.BackColor = System.Drawing.Color.Transparent
+        Me.LabelDateTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelDateTo.Location = New System.Drawing.Point(204, 29)
+        Me.LabelDateTo.Name = "LabelDateTo"
+        Me.LabelDateTo.Size = New System.Drawing.Size(63, 17)
+        Me.LabelDateTo.TabIndex = 902
+        Me.LabelDateTo.Text = "Date To:"
+        '
+        'DataGridViewPendingRequest
+        '
+        Me.DataGridViewPendingRequest.AllowUserToAddRows = False
+        Me.DataGridViewPendingRequest.AllowUserToDeleteRows = False
+        Me.DataGridViewPendingRequest.AllowUserToOrderColumns = True
+        Me.DataGridViewPendingRequest.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DataGridViewPendingRequest.BackgroundColor = System.Drawing.Color.White
+        Me.DataGridViewPendingRequest.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridViewPendingRequest.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.RequestFor, Me.RequestBy})
+        Me.DataGridViewPendingRequest.Location = New System.Drawing.Point(9, 59)
+        Me.DataGridViewPendingRequest.Name = "DataGridViewPendingRequest"
+        Me.DataGridViewPendingRequest.RowHeadersVisible = False
+        Me.DataGridViewPendingRequest.Size = New System.Drawing.Size(266, 317)
+        Me.DataGridViewPendingRequest.TabIndex = 910
+        '
+        'ButtonCancel
+        '
+        Me.ButtonCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.ButtonCancel.Location = New System.Drawing.Point(113, 382)
+        Me.ButtonCancel.Name = "ButtonCancel"
+        Me.ButtonCancel.Size = New System.Drawing.Size(162, 49)
+        Me.ButtonCancel.TabIndex = 912
+        Me.ButtonCancel.Text = "&Cancel Request"
+        Me.ButtonCancel.UseVisualStyleBackColor = True
+        '
+        'LabelDateFrom
+        '
+        Me.LabelDateFrom.AutoSize = True
+        Me.LabelDateFrom.BackColor = System.Drawing.Color.Transparent
+        Me.LabelDateFrom.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelDateFrom.Location = New System.Drawing.Point(8, 29)
+        Me.LabelDateFrom.Name = "LabelDateFrom"
+        Me.LabelDateFrom.Size = New System.Drawing.Size(78, 17)
+        Me.LabelDateFrom.TabIndex = 901
+        Me.LabelDateFrom.Text = "Date From:"
+        '
+        'ButtonVoid
+        '
+        Me.ButtonVoid.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonVoid.Location = New System.Drawing.Point(847, 441)
+        Me.ButtonVoid.Name = "ButtonVoid"
+        Me.ButtonVoid.Size = New System.Drawing.Size(162, 42)
+        Me.ButtonVoid.TabIndex = 907
+        Me.ButtonVoid.Text = "&Void"
+        Me.ButtonVoid.UseVisualStyleBackColor = True
+        '
+        'TextBoxSearchValue
+        '
+        Me.TextBoxSearchValue.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxSearchValue.BackColor = System.Drawing.Color.AliceBlue
+        Me.TextBoxSearchValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxSearchValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!)
+        Me.TextBoxSearchValue.ForeColor = System.Drawing.Color.Black
+        Me.TextBoxSearchValue.Location = New System.Drawing.Point(4, 14)
+        Me.TextBoxSearchValue.Margin = New System.Windows.Forms.Padding(0)
+        Me.TextBoxSearchValue.Name = "TextBoxSearchValue"
+        Me.TextBoxSearchValue.Size = New System.Drawing.Size(176, 24)
+        Me.TextBoxSearchValue.TabIndex = 242
+        '
+        'GroupBoxSearch
+        '
+        Me.GroupBoxSearch.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBoxSearch.BackColor = System.Drawing.Color.Transparent
+        Me.GroupBoxSearch.Controls.Add(Me.TextBoxSearchValue)
+        Me.GroupBoxSearch.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBoxSearch.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.GroupBoxSearch.Location = New System.Drawing.Point(818, 10)
+        Me.GroupBoxSearch.Name = "GroupBoxSearch"
+        Me.GroupBoxSearch.Size = New System.Drawing.Size(186, 43)
+        Me.GroupBoxSearch.TabIndex = 906
+        Me.GroupBoxSearch.TabStop = False
+        Me.GroupBoxSearch.Text = "Search"
+        '
+        'LabelRemarks
+        '
+        Me.LabelRemarks.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelRemarks.AutoSize = True
+        Me.LabelRemarks.BackColor = System.Drawing.Color.Transparent
+        Me.LabelRemarks.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelRemarks.Location = New System.Drawing.Point(276, 410)
+        Me.LabelRemarks.Name = "LabelRemarks"
+        Me.LabelRemarks.Size = New System.Drawing.Size(33, 17)
+        Me.LabelRemarks.TabIndex = 905
+        Me.LabelRemarks.Text = "For:"
+        '
+        'TextBoxParcelStatusUpdateFor
+        '
+        Me.TextBoxParcelStatusUpdateFor.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxParcelStatusUpdateFor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxParcelStatusUpdateFor.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBoxParcelStatusUpdateFor.Location = New System.Drawing.Point(310, 407)
+        Me.TextBoxParcelStatusUpdateFor.MaxLength = 100
+        Me.TextBoxParcelStatusUpdateFor.Name = "TextBoxParcelStatusUpdateFor"
+        Me.TextBoxParcelStatusUpdateFor.Size = New System.Drawing.Size(330, 23)
+        Me.TextBoxParcelStatusUpdateFor.TabIndex = 900
+        '
+        'LabelReceiveDate
+        '
+        Me.LabelReceiveDate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelReceiveDate.AutoSize = True
+        Me.LabelReceiveDate.BackColor = System.Drawing.Color.Transparent
+        Me.LabelReceiveDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelReceiveDate.Location = New System.Drawing.Point(437, 385)
+        Me.LabelReceiveDate.Name = "LabelReceiveDate"
+        Me.LabelReceiveDate.Size = New System.Drawing.Size(42, 17)
+        Me.LabelReceiveDate.TabIndex = 904
+        Me.LabelReceiveDate.Text = "Date:"
+        '
+        'TextBoxParelDate
+        '
+        Me.TextBoxParelDate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxParelDate.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxParelDate.Enabled = False
+        Me.TextBoxParelDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBoxParelDate.Location = New System.Drawing.Point(482, 382)
+        Me.TextBoxParelDate.MaxLength = 100
+        Me.TextBoxParelDate.Name = "TextBoxParelDate"
+        Me.TextBoxParelDate.Size = New System.Drawing.Size(158, 23)
+        Me.TextBoxParelDate.TabIndex = 899
+        '
+        'LabelParcelID
+        '
+        Me.LabelParcelID.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelParcelID.AutoSize = True
+        Me.LabelParcelID.BackColor = System.Drawing.Color.Transparent
+        Me.LabelParcelID.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelParcelID.Location = New System.Drawing.Point(276, 385)
+        Me.LabelParcelID.Name = "LabelParcelID"
+        Me.LabelParcelID.Size = New System.Drawing.Size(25, 17)
+        Me.LabelParcelID.TabIndex = 903
+        Me.LabelParcelID.Text = "ID:"
+        '
+        'TextBoxParcelID
+        '
+        Me.TextBoxParcelID.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxParcelID.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxParcelID.Enabled = False
+        Me.TextBoxParcelID.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBoxParcelID.Location = New System.Drawing.Point(310, 382)
+        Me.TextBoxParcelID.MaxLength = 100
+        Me.TextBoxParcelID.Name = "TextBoxParcelID"
+        Me.TextBoxParcelID.Size = New System.Drawing.Size(125, 23)
+        Me.TextBoxParcelID.TabIndex = 898
+        '
+        'DTPTo
+        '
+        Me.DTPTo.CustomFormat = "dd/MM/yyyy"
+        Me.DTPTo.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTPTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DTPTo.Location = New System.Drawing.Point(271, 26)
+        Me.DTPTo.Name = "DTPTo"
+        Me.DTPTo.Size = New System.Drawing.Size(122, 23)
+        Me.DTPTo.TabIndex = 897
+        '
+        'DTPFrom
+        '
+        Me.DTPFrom.CustomFormat = "dd/MM/yyyy"
+        Me.DTPFrom.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTPFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DTPFrom.Location = New System.Drawing.Point(89, 26)
+        Me.DTPFrom.Name = "DTPFrom"
+        Me.DTPFrom.Size = New System.Drawing.Size(110, 23)
+        Me.DTPFrom.TabIndex = 896
+        '
+        'ButtonShow
+        '
+        Me.ButtonShow.Location = New System.Drawing.Point(398, 26)
+        Me.ButtonShow.Name = "ButtonShow"
+        Me.ButtonShow.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonShow.TabIndex = 908
+        Me.ButtonShow.Text = "Show"
+        Me.ButtonShow.UseVisualStyleBackColor = True
+        '
+        'ButtonVOIDReport
+        '
+        Me.ButtonVOIDReport.Location = New System.Drawing.Point(475, 26)
+        Me.ButtonVOIDReport.Name = "ButtonVOIDReport"
+        Me.ButtonVOIDReport.Size = New System.Drawing.Size(88, 23)
+        Me.ButtonVOIDReport.TabIndex = 911
+        Me.ButtonVOIDReport.Text = "VOID Report"
+        Me.ButtonVOIDReport.UseVisualStyleBackColor = True
+        '
+        'GroupBoxSendEmailSetting
+        '
+        Me.GroupBoxSendEmailSetting.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBoxSendEmailSetting.BackColor = System.Drawing.Color.LightBlue
+        Me.GroupBoxSendEmailSetting.Controls.Add(Me.ButtonEmailSave)
+        Me.GroupBoxSendEmailSetting.Controls.Add(Me.ButtonSendEmail)
+        Me.GroupBoxSendEmailSetting.Controls.Add(Me.LabelEmailTo)
+        Me.GroupBoxSendEmailSetting.Controls.Add(Me.TextBoxEmailTo)
+        Me.GroupBoxSendEmailSetting.Location = New System.Drawing.Point(643, 383)
+        Me.GroupBoxSendEmailSetting.Name = "GroupBoxSendEmailSetting"
+        Me.GroupBoxSendEmailSetting.Size = New System.Drawing.Size(365, 47)
+        Me.GroupBoxSendEmailSetting.TabIndex = 909
+        Me.GroupBoxSendEmailSetting.TabStop = False
+        '
+        'ButtonEmailSave
+        '
+        Me.ButtonEmailSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonEmailSave.Location = New System.Drawing.Point(208, 14)
+        Me.ButtonEmailSave.Name = "ButtonEmailSave"
+        Me.ButtonEmailSave.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonEmailSave.TabIndex = 282
+        Me.ButtonEmailSave.Text = "Save"
+        '
+        'ButtonSendEmail
+        '
+        Me.ButtonSendEmail.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonSendEmail.Location = New System.Drawing.Point(284, 14)
+        Me.ButtonSendEmail.Name = "ButtonSendEmail"
+        Me.ButtonSendEmail.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonSendEmail.TabIndex = 277
+        Me.ButtonSendEmail.Text = "Send"
+        '
+        'LabelEmailTo
+        '
+        Me.LabelEmailTo.AutoSize = True
+        Me.LabelEmailTo.Location = New System.Drawing.Point(10, 19)
+        Me.LabelEmailTo.Name = "LabelEmailTo"
+        Me.LabelEmailTo.Size = New System.Drawing.Size(48, 13)
+        Me.LabelEmailTo.TabIndex = 276
+        Me.LabelEmailTo.Text = "Email To"
+        '
+        'TextBoxEmailTo
+        '
+        Me.TextBoxEmailTo.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxEmailTo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TextBoxEmailTo.Location = New System.Drawing.Point(61, 15)
+        Me.TextBoxEmailTo.Name = "TextBoxEmailTo"
+        Me.TextBoxEmailTo.Size = New System.Drawing.Size(143, 20)
+        Me.TextBoxEmailTo.TabIndex = 275
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvDepositID, Me.dgvDepositType, Me.dgvBranch, Me.dgvLocation, Me.dgvCurrency, Me.dgvPaymentMethod, Me.dgvDepositBy, Me.dgvDepositAmount, Me.dgvDepositByDesignation, Me.dgvDepositByDepartment, Me.dgvDepositBankName, Me.dgvDepositBankAccount, Me.dgvDepositRefNo, Me.dgvDepositDate, Me.dgvRemarks, Me.dgvEntryBy, Me.dgvEntryOn, Me.dgvDepositStatus, Me.StatusUpdateBy, Me.StatusUpdateFor, Me.StatusUpdateOn})
+        Me.DataGridView1.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.DataGridView1.Location = New System.Drawing.Point(279, 61)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.Size = New System.Drawing.Size(730, 315)
+        Me.DataGridView1.TabIndex = 913
+        '
+        'DataGridViewTextBoxColumn1
+        '
+        Me.DataGridViewTextBoxColumn1.HeaderText = "Receipt No."
+        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn2
+        '
+        DataGridViewCellStyle3.Format = "dd/MM/yyyy"
+        Me.DataGridViewTextBoxColumn2.DefaultCellStyle = DataGridViewCellStyle3
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Receive Date"
+        Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.ReadOnly = True
+        Me.DataGridViewTextBoxColumn2.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.DataGridViewTextBoxColumn2.Width = 200
+        '
+        'DataGridViewTextBoxColumn3
+        '
+        Me.DataGridViewTextBoxColumn3.HeaderText = "Received From"
+        Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.ReadOnly = True
+        Me.DataGridViewTextBoxColumn3.Width = 80
+        '
+        'DataGridViewTextBoxColumn4
+        '
+        Me.DataGridViewTextBoxColumn4.HeaderText = "Name"
+        Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn5
+        '
+        Me.DataGridViewTextBoxColumn5.HeaderText = "Currency"
+        Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.ReadOnly = True
+        Me.DataGridViewTextBoxColumn5.Width = 60
+        '
+        'DataGridViewTextBoxColumn6
+        '
+        Me.DataGridViewTextBoxColumn6.HeaderText = "Amount"
+        Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.ReadOnly = True
+        Me.DataGridViewTextBoxColumn6.Width = 80
+        '
+        'DataGridViewTextBoxColumn7
+        '
+        Me.DataGridViewTextBoxColumn7.HeaderText = "Method"
+        Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn8
+        '
+        Me.DataGridViewTextBoxColumn8.HeaderText = "Details"
+        Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn9
+        '
+        Me.DataGridViewTextBoxColumn9.HeaderText = "Note"
+        Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn10
+        '
+        DataGridViewCellStyle4.Format = "dd/MM/yyyy HH:mm:ss.fff"
+        Me.DataGridViewTextBoxColumn10.DefaultCellStyle = DataGridViewCellStyle4
+        Me.DataGridViewTextBoxColumn10.HeaderText = "EntryBy"
+        Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.ReadOnly = True
+        Me.DataGridViewTextBoxColumn10.Visible = False
+        '
+        'DataGridViewTextBoxColumn11
+        '
+        DataGridViewCellStyle5.Format = "dd/MM/yyyy HH:mm:ss.fff"
+        Me.DataGridViewTextBoxColumn11.DefaultCellStyle = DataGridViewCellStyle5
+        Me.DataGridViewTextBoxColumn11.HeaderText = "EntryOn"
+        Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.ReadOnly = True
+        Me.DataGridViewTextBoxColumn11.Visible = False
+        '
+        'DataGridViewTextBoxColumn12
+        '
+        Me.DataGridViewTextBoxColumn12.HeaderText = "Invoice Number"
+        Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn13
+        '
+        Me.DataGridViewTextBoxColumn13.HeaderText = "PNR"
+        Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn14
+        '
+        Me.DataGridViewTextBoxColumn14.HeaderText = "Flight Number"
+        Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn15
+        '
+        Me.DataGridViewTextBoxColumn15.HeaderText = "Status"
+        Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn16
+        '
+        Me.DataGridViewTextBoxColumn16.HeaderText = "Update By"
+        Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn17
+        '
+        Me.DataGridViewTextBoxColumn17.HeaderText = "Update For"
+        Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn18
+        '
+        Me.DataGridViewTextBoxColumn18.HeaderText = "Update On"
+        Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn19
+        '
+        Me.DataGridViewTextBoxColumn19.HeaderText = "Update By"
+        Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
+        '
+        'DataGridViewTextBoxColumn20
+        '
+        Me.DataGridViewTextBoxColumn20.HeaderText = "Update For"
+        Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.Width = 200
+        '
+        'DataGridViewTextBoxColumn21
+        '
+        Me.DataGridViewTextBoxColumn21.HeaderText = "Update On"
+        Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
+        '
+        'ID
+        '
+        Me.ID.HeaderText = "ID"
+        Me.ID.Name = "ID"
+        '
+        'RequestFor
+        '
+        Me.RequestFor.HeaderText = "Request For"
+        Me.RequestFor.Name = "RequestFor"
+        Me.RequestFor.Width = 200
+        '
+        'RequestBy
+        '
+        Me.RequestBy.HeaderText = "Request By"
+        Me.RequestBy.Name = "RequestBy"
+        '
+        'CalendarColumn1
+        '
+        Me.CalendarColumn1.HeaderText = "Receive Date"
+        Me.CalendarColumn1.Name = "CalendarColumn1"
+        Me.CalendarColumn1.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.CalendarColumn1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        '
+        'dgvDepositID
+        '
+        Me.dgvDepositID.HeaderText = "DepositID"
+        Me.dgvDepositID.Name = "dgvDepositID"
+        Me.dgvDepositID.ReadOnly = True
+        '
+        'dgvDepositType
+        '
+        Me.dgvDepositType.HeaderText = "Type"
+        Me.dgvDepositType.Name = "dgvDepositType"
+        Me.dgvDepositType.ReadOnly = True
+        Me.dgvDepositType.Width = 60
+        '
+        'dgvBranch
+        '
+        Me.dgvBranch.HeaderText = "Branch"
+        Me.dgvBranch.Name = "dgvBranch"
+        Me.dgvBranch.ReadOnly = True
+        '
+        'dgvLocation
+        '
+        Me.dgvLocation.HeaderText = "Location"
+        Me.dgvLocation.Name = "dgvLocation"
+        Me.dgvLocation.ReadOnly = True
+        '
+        'dgvCurrency
+        '
+        Me.dgvCurrency.HeaderText = "Currency"
+        Me.dgvCurrency.Name = "dgvCurrency"
+        Me.dgvCurrency.ReadOnly = True
+        Me.dgvCurrency.Width = 80
+        '
+        'dgvPaymentMethod
+        '
+        Me.dgvPaymentMethod.HeaderText = "Method"
+        Me.dgvPaymentMethod.Name = "dgvPaymentMethod"
+        Me.dgvPaymentMethod.ReadOnly = True
+        '
+        'dgvDepositBy
+        '
+        Me.dgvDepositBy.HeaderText = "Deposit By"
+        Me.dgvDepositBy.Name = "dgvDepositBy"
+        Me.dgvDepositBy.ReadOnly = True
+        '
+        'dgvDepositAmount
+        '
+        Me.dgvDepositAmount.HeaderText = "Amount"
+        Me.dgvDepositAmount.Name = "dgvDepositAmount"
+        Me.dgvDepositAmount.ReadOnly = True
+        '
+        'dgvDepositByDesignation
+        '
+        Me.dgvDepositByDesignation.HeaderText = "Deposit By Designation"
+        Me.dgvDepositByDesignation.Name = "dgvDepositByDesignation"
+        Me.dgvDepositByDesignation.ReadOnly = True
+        '
+        'dgvDepositByDepartment
+        '
+        Me.dgvDepositByDepartment.HeaderText = "Deposit By Department"
+        Me.dgvDepositByDepartment.Name = "dgvDepositByDepartment"
+        Me.dgvDepositByDepartment.ReadOnly = True
+        '
+        'dgvDepositBankName
+        '
+        Me.dgvDepositBankName.HeaderText = "Bank Name"
+        Me.dgvDepositBankName.Name = "dgvDepositBankName"
+        Me.dgvDepositBankName.ReadOnly = True
+        '
+        'dgvDepositBankAccount
+        '
+        Me.dgvDepositBankAccount.HeaderText = "Bank Account"
+        Me.dgvDepositBankAccount.Name = "dgvDepositBankAccount"
+        Me.dgvDepositBankAccount.ReadOnly = True
+        '
+        'dgvDepositRefNo
+        '
+        Me.dgvDepositRefNo.HeaderText = "Ref. No."
+        Me.dgvDepositRefNo.Name = "dgvDepositRefNo"
+        Me.dgvDepositRefNo.ReadOnly = True
+        '
+        'dgvDepositDate
+        '
+        Me.dgvDepositDate.HeaderText = "Deposit Date"
+        Me.dgvDepositDate.Name = "dgvDepositDate"
+        Me.dgvDepositDate.ReadOnly = True
+        '
+        'dgvRemarks
+        '
+        Me.dgvRemarks.HeaderText = "Remarks"
+        Me.dgvRemarks.Name = "dgvRemarks"
+        Me.dgvRemarks.ReadOnly = True
+        '
+        'dgvEntryBy
+        '
+        Me.dgvEntryBy.HeaderText = "EntryBy"
+        Me.dgvEntryBy.Name = "dgvEntryBy"
+        Me.dgvEntryBy.ReadOnly = True
+        '
+        'dgvEntryOn
+        '
+        Me.dgvEntryOn.HeaderText = "EntryOn"
+        Me.dgvEntryOn.Name = "dgvEntryOn"
+        Me.dgvEntryOn.ReadOnly = True
+        '
+        'dgvDepositStatus
+        '
+        Me.dgvDepositStatus.HeaderText = "Status"
+        Me.dgvDepositStatus.Name = "dgvDepositStatus"
+        Me.dgvDepositStatus.ReadOnly = True
+        '
+        'StatusUpdateBy
+        '
+        Me.StatusUpdateBy.HeaderText = "Update By"
+        Me.StatusUpdateBy.Name = "StatusUpdateBy"
+        Me.StatusUpdateBy.ReadOnly = True
+        '
+        'StatusUpdateFor
+        '
+        Me.StatusUpdateFor.HeaderText = "Update For"
+        Me.StatusUpdateFor.Name = "StatusUpdateFor"
+        Me.StatusUpdateFor.ReadOnly = True
+        '
+        'StatusUpdateOn
+        '
+        Me.StatusUpdateOn.HeaderText = "Update On"
+        Me.StatusUpdateOn.Name = "StatusUpdateOn"
+        Me.StatusUpdateOn.ReadOnly = True
+        '
+        'Airline_CollectionFundDepositEdit
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1016, 492)
+        Me.Controls.Add(Me.LabelDateTo)
+        Me.Controls.Add(Me.DataGridViewPendingRequest)
+        Me.Controls.Add(Me.ButtonCancel)
+        Me.Controls.Add(Me.LabelDateFrom)
+        Me.Controls.Add(Me.ButtonVoid)
+        Me.Controls.Add(Me.GroupBoxSearch)
+        Me.Controls.Add(Me.LabelRemarks)
+        Me.Controls.Add(Me.TextBoxParcelStatusUpdateFor)
+        Me.Controls.Add(Me.LabelReceiveDate)
+        Me.Controls.Add(Me.TextBoxParelDate)
+        Me.Controls.Add(Me.LabelParcelID)
+        Me.Controls.Add(Me.TextBoxParcelID)
+        Me.Controls.Add(Me.DTPTo)
+        Me.Controls.Add(Me.DTPFrom)
+        Me.Controls.Add(Me.ButtonShow)
+        Me.Controls.Add(Me.ButtonVOIDReport)
+        Me.Controls.Add(Me.GroupBoxSendEmailSetting)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Name = "Airline_CollectionFundDepositEdit"
+        Me.Text = "Airline_CollectionFundDepositEdit"
+        CType(Me.DataGridViewPendingRequest, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxSearch.ResumeLayout(False)
+        Me.GroupBoxSearch.PerformLayout()
+        Me.GroupBoxSendEmailSetting.ResumeLayout(False)
+        Me.GroupBoxSendEmailSetting.PerformLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelDateTo As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewPendingRequest As System.Windows.Forms.DataGridView
+    Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RequestFor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RequestBy As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonCancel As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LabelDateFrom As System.Windows.Forms.Label
+    Friend WithEvents ButtonVoid As System.Windows.Forms.Button
+    Friend WithEvents TextBoxSearchValue As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelRemarks As System.Windows.Forms.Label
+    Friend WithEvents TextBoxParcelStatusUpdateFor As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReceiveDate As System.Windows.Forms.Label
+    Friend WithEvents TextBoxParelDate As System.Windows.Forms.TextBox
+    Friend WithEvents LabelParcelID As System.Windows.Forms.Label
+    Friend WithEvents TextBoxParcelID As System.Windows.Forms.TextBox
+    Friend WithEvents DTPTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DTPFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ButtonShow As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CalendarColumn1 As AlnoLia.CalendarColumn
+    Friend WithEvents ButtonVOIDReport As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxSendEmailSetting As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonEmailSave As System.Windows.Forms.Button
+    Friend WithEvents ButtonSendEmail As System.Windows.Forms.Button
+    Friend WithEvents LabelEmailTo As System.Windows.Forms.Label
+    Friend WithEvents TextBoxEmailTo As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvBranch As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvLocation As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvCurrency As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvPaymentMethod As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositBy As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositByDesignation As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositByDepartment As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositBankName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositBankAccount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositRefNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvRemarks As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvEntryBy As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvEntryOn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDepositStatus As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents StatusUpdateBy As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StatusUpdateFor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StatusUpdateOn As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,4 @@
+Partial Class Airline_CreateInvoice
+    Inherits System.Windows.Forms.Form
+
+End Class

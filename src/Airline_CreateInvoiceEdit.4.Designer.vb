@@ -1,0 +1,4 @@
+Partial Class Airline_CreateInvoiceEdit
+    Inherits System.Windows.Forms.Form
+
+End Class

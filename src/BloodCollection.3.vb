@@ -1,0 +1,43 @@
+Imports System.Data.OleDb
+Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
+
+Partial Public Class BloodCollection
+    Inherits System.Windows.Forms.Form
+
+    Private Sub BloodCollection_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.WindowState = FormWindowState.Maximized
+        ' The search label follows the header of column 0, so reordering the grid columns changes
+        ' what the label names.
+        GroupBoxSearch.Text = "Search by - " + DataGridView1.Columns(0).HeaderText
+        ' The union adds one row with empty code and name, so the list offers a blank choice.
+        ' UNION also drops duplicate doctor rows. Only active doctors are listed, and rows named
+        ' VOID are left out.
+        SqlText = "select '' as Doctor_Code, '' as Doctor_Name union select Doctor_Code, Doctor_Name from DoctorSetup Where DoctorActive=1 and DOCTOR_NAME<>'VOID'  "
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        ' Fill appends to an existing table, so the old rows are cleared first; otherwise a reload
+        ' would list each doctor twice.
+        If Not datasetBloodCollection.Tables("AdmissionUnderAdmit") Is Nothing Then datasetBloodCollection.Tables("AdmissionUnderAdmit").Clear()
+        da.Fill(datasetBloodCollection, "AdmissionUnderAdmit")
+        ' When the query succeeds, the union always returns at least the blank row, so this check
+        ' only skips filling when nothing came back.
+        If datasetBloodCollection.Tables("AdmissionUnderAdmit").Rows.Count > 0 Then
+            PopulateComboV2(ComboBoxAdmitUnder, datasetBloodCollection.Tables("AdmissionUnderAdmit"), "Doctor_Name", "Doctor_Name")
+        End If
+        ' Together with the next line, this makes the default search cover the whole day, so no
+        ' time of day is filtered out.
+        DateTimePickerTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerTimeTo.Text = "11:59:59 PM"
+    End Sub
+
+    ''' <summary>
+    ''' This handler is bound through Handles Me.FormClosed, so its name does not need to match the
+    ''' form.
+    ''' </summary>
+    Private Sub PMS_FundInPatient_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ds.Tables.Clear()
+        datasetBloodCollection.Tables.Clear()
+        ' The data set is disposed here and is not used after the form closes.
+        datasetBloodCollection.Dispose()
+    End Sub
+End Class

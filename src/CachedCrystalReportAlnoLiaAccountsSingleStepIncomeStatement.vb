@@ -1,0 +1,75 @@
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCrystalReportAlnoLiaAccountsSingleStepIncomeStatement
+    Inherits Global.System.ComponentModel.Component
+
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+
+        Get
+            ' Always True. The empty setter means assignments cannot disable caching; only this
+            ' getter can.
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+
+            ' Do nothing
+        End Set
+
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+
+        Get
+            ' Cached reports never share database logon info, since the setter drops any value.
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+
+            ' Do nothing
+        End Set
+
+    End Property
+
+    Public Overridable Property CacheTimeOut() As Global.System.TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+
+        Get
+            ' Fixed at the Crystal Reports default. The setter discards what it is given.
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As Global.System.TimeSpan)
+
+            ' Do nothing
+        End Set
+
+    End Property
+
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+
+        Dim report As New CrystalReportAlnoLiaAccountsSingleStepIncomeStatement
+
+        ' The report receives this component's Site, which is Nothing unless the component was
+        ' added to a container.
+        report.Site = Me.Site
+
+        Return report
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.Shared.RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+
+        ' This stays Nothing for any request, so no part of the request is folded into the key
+        ' here.
+        Dim key As String = Nothing
+
+        '*** If key is Nothing, the key used for Caching will be generate by the CR, otherwise the
+        '*** key returned will be used. 
+        '*** Example: if the report can be customized through the URL with a parameter like CustomerID='ALFKI', 
+        '*** the return value should be "CustomerID='ALFKI'" 
+
+        Return key
+    End Function
+End Class

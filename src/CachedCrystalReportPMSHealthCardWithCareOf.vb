@@ -1,0 +1,52 @@
+''' <summary>
+''' Cacheable wrapper through which report viewers get the health card report. The toolbox icon is
+''' read from the Crystal Reports assembly that defines ExportOptions.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmap(GetType(Global.CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCrystalReportPMSHealthCardWithCareOf
+    Inherits Global.System.ComponentModel.Component
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            ' The setters of these three properties are empty, so any value assigned is dropped.
+            Return true
+        End Get
+        Set
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            ' Cached copies never share database logon information.
+            Return false
+        End Get
+        Set
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As Global.System.TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+        End Set
+    End Property
+
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rpt As CrystalReportPMSHealthCardWithCareOf = New CrystalReportPMSHealthCardWithCareOf
+        ' The new report takes this component's Site, so it joins the same container.
+        rpt.Site = Me.Site
+        Return rpt
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.Shared.RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' No request data goes into this key.
+        Dim key As String = Nothing
+        Return key
+    End Function
+End Class

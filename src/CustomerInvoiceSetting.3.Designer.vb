@@ -1,0 +1,57 @@
+Partial Class CustomerInvoiceSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonShowInvoice As System.Windows.Forms.Button
+    Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonCreateInvoice As System.Windows.Forms.Button
+    Friend WithEvents ButtonCreateInvoiceAll As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxSendMail As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelDateFrom As System.Windows.Forms.Label
+    Friend WithEvents DTPFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelDateTo As System.Windows.Forms.Label
+    Friend WithEvents DTPTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ButtonShow As System.Windows.Forms.Button
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerInvoiceDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePickerInvoiceTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ButtonSendMail As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxInvoiceItemDetails As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxInvoiceNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceForCustomer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CustomerName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceSubject As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceToEmail As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceActive As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonMonthTagSubject As System.Windows.Forms.Button
+    Friend WithEvents ButtonMonthTagHeader As System.Windows.Forms.Button
+    Friend WithEvents ButtonMonthTagBody As System.Windows.Forms.Button
+    Friend WithEvents InvoiceItemNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItemQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItemQtyUnit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItemUnitPrice As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItemTotalPrice As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceItemDetails As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceNumber As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InvoiceDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvInvoiceType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvInvoiceForCustomer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvCustomerName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EntryBy As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As DataGridViewTextBoxColumn
+End Class

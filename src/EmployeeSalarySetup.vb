@@ -1,0 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class EmployeeSalarySetup
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' This class is marked DesignerGenerated, so the Windows Forms designer writes these
+    ''' declarations. Renaming or retyping a control by hand must stay in step with what the
+    ''' designer will write next time. This container holds the form's non-visual components and
+    ''' stays Nothing until code assigns it.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' Dim at class level declares Private instance fields, so each open form has its own copies.
+    ''' col and FormShown start at 0 and DSEmployeeSetup starts as Nothing, so any code reading them
+    ''' before assigning them gets those defaults.
+    ''' </summary>
+    Dim col As Integer
+    Dim DSEmployeeSetup As DataSet
+    Dim FormShown As Integer
+End Class

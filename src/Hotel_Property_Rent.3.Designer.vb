@@ -1,0 +1,4 @@
+Partial Class Hotel_Property_Rent
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Hotel_Reservation
+    Inherits System.Windows.Forms.Form
+
+End Class

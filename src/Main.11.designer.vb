@@ -1,0 +1,57 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem101 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangePasswordToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem102 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem100 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemEditAppointment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem103 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingStudentSubjects As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem108 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStudentMarks As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem109 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingStudentAcademicRegistration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem110 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStudentReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem112 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainMenuAccommodationAndOther As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorPMS2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientInformation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemClinicalHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemHospitalRegistration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemServices As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MembershipToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MembersPaymentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReportsToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingCharges As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem45 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingPMSDepartments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem72 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingAccommodation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAddService As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingB2BSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem117 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LabelSystemWorning As System.Windows.Forms.Label
+    Friend WithEvents MenuItemAppointmentSlip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemMoneyReceipt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UpdateSoftwareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem88 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainMenuPatientDiagnosis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorPMS3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPMSTestReportDelivery As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainMenuUnits As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorPMS12 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,56 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuItemSettingPMSForms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemEmployeeJobAssign As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem124 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingDepartments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem125 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UpdateSoftwareToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainMenuAdmittedPatient As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorPMS4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CompanyFundInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem106 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientProgress As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientObservation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientDischarge As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSampleCollection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemLabTestEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTestReportGenerationAuto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTestReportGenerationWord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemUnpreparedTestReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPrintDocuments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AutoTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DataToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuImportAttendanceRecords As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem123 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem136 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientOperationAgreement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientOperation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureBoxOfficeManagement As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxStudentManagement As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem152 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingPMSDoctor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem153 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingPMSCareOf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem154 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NursesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem155 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TherapistsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem156 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssistantsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem157 As System.Windows.Forms.ToolStripSeparator
+End Class

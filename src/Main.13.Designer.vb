@@ -1,0 +1,56 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PathologistsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem158 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PharmacistsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem159 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem41 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem145 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingHealthCardFacility As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BarCodePrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TagPrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTestReportGeneationAnyID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS111 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripStatusLabelMessage As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ServeByToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TrackingMonitoringToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem62 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LISAssayListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem83 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem105 As ToolStripSeparator
+    Friend WithEvents ServicesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem107 As ToolStripSeparator
+    Friend WithEvents PackageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem111 As ToolStripSeparator
+    Friend WithEvents MenuItemLabSampleCollection As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS71 As ToolStripSeparator
+    Friend WithEvents LabSampleCollectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem71 As ToolStripSeparator
+    Friend WithEvents MenuItemRequisition As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem114 As ToolStripSeparator
+    Friend WithEvents MenuItemReportCollection As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMSRC As ToolStripSeparator
+    Friend WithEvents MenuItemReportDelivery As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMSRD As ToolStripSeparator
+    Friend WithEvents InstallReportViewerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DoctorConsultancyFeesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem115 As ToolStripSeparator
+    Friend WithEvents MenuItemUserWiseNetIncome As ToolStripMenuItem
+    Friend WithEvents StudentBillParticularsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem118 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemLock As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem119 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem120 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemLanguage As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem121 As ToolStripSeparator
+    Friend WithEvents BanglaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem122 As ToolStripSeparator
+End Class

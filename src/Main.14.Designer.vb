@@ -1,0 +1,56 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem126 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainMenuLaboratoryReagentManagement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem140 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReAgentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem141 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReAgentReceiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem142 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReAgentUseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem143 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem139 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReAgentAdjustmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem144 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemUserDiscountLimit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemUserDiscountLimitLine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintBarcodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserReportFooterAccessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem150 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ServicePreparationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem151 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupportingItemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem160 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemHotelManagementSetup As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHotelManagementSetupLine As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemHotelManagement As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHotelManagementAdmin As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHotelManagementAdminLine As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem91 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RoomsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem161 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem162 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReservationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem163 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingPMSDefaultSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem164 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureBoxHotelManagement As PictureBox
+    Friend WithEvents MenuItemSettingStudentDefaultSetting As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem165 As ToolStripSeparator
+    Friend WithEvents MenuItemSettingInventoryDefaultSetting As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem149 As ToolStripSeparator
+    Friend WithEvents MenuItemSettingHRMDefaultSetting As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem166 As ToolStripSeparator
+    Friend WithEvents MenuItemSettingHotelDefaultSetting As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem167 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemHotelReports As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem168 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem169 As ToolStripSeparator
+    Friend WithEvents EditReservationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem170 As ToolStripSeparator
+    Friend WithEvents RestaurantFoodIngredienceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem171 As ToolStripSeparator
+    Friend WithEvents RestaurantFoodsToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem172 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RestaurantDiscountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem173 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RestaurantTokenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem174 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RestaurantFoodSaleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem175 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EditRestaurantFoodSaleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem181 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTestReportGenerationAuto2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorSubPMS82 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LabTestAdjustmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem183 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemDeleteCareofRFPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem184 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DataBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem185 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemBackup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBoxCompanyLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelCompany As System.Windows.Forms.Label
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents TreeView2 As System.Windows.Forms.TreeView
+    Friend WithEvents PropertyReservationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem186 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem188 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DeletePropertyRentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem189 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PropertyChargesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem190 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AntibioticAndBacteriaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem191 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTestReportPublish As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem192 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SampleManagementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem194 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SampleCollectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem195 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem193 As ToolStripSeparator
+    Friend WithEvents MedicineToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem196 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem182 As ToolStripSeparator
+    Friend WithEvents MenuItemEditStudentBillPayment As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem197 As ToolStripSeparator
+    Friend WithEvents StudentBillingReportsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem198 As ToolStripSeparator
+    Friend WithEvents MarketingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem200 As ToolStripSeparator
+    Friend WithEvents StudentBillContractToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem201 As ToolStripSeparator
+    Friend WithEvents PictureBoxAirLineManagement As PictureBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FormsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InventoryPackagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CustomerMailParcelRateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EBTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem130 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_EBTPaymentCollection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem199 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem128 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MailParcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem267 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_MailParcelSendMailParcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem268 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_MailParcelCreateCreditInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem269 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_MailParcelDueCollection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem270 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem129 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PassengerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FlightRouteSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem127 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InvoiceCollectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem211 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_InvoiceCollectionCreateInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem212 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem208 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KidneyDialysisRoasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem272 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImportRegistrationDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem273 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReportsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem274 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TimerUserScheduleCheck As System.Windows.Forms.Timer
+    Friend WithEvents LabelUserSchedule As System.Windows.Forms.Label
+    Friend WithEvents MenuItemAirline_MailParcelEditCreditInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem275 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem277 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_CollectionEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem278 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_BankDeposit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem279 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_BankReconciliation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem280 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem276 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BranchBankAccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem281 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EditCollectionEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem282 As System.Windows.Forms.ToolStripSeparator
+End Class

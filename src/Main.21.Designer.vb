@@ -1,0 +1,57 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem359 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSendRegistrationSMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem354 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StyleMakingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem371 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem355 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProductionPlanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem356 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemPatientManagementUploadFileForDoctorFeedback As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem372 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemAccountsManagement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem373 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsSupplierPaymentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem374 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsExpensesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem375 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureBoxAccountsManagement As System.Windows.Forms.PictureBox
+    Friend WithEvents AccountsCashTransferMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem377 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsReportsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem378 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CustomerPaymentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem376 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem379 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EditPaymentCollectionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem380 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EBTToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem381 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MRToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem382 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem383 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AdjustmentEntryToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem210 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAirline_MRTransactionTicker As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem309 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HospitalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem301 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PaymentCollectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem384 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AdjustmentEntryToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem385 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ICToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem386 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem388 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AgencyToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem389 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem387 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InvoiceSettlementMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem390 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SendSMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem391 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,55 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ManagementAuthorizationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem490 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ManagementApprovalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem491 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem488 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CustomerInvoiceSettingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomerInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem493 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProductionToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem494 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents QualityControlQCToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem418 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DistributionToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem419 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DefectRecordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem420 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents QCTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem339 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DefectTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem340 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReceiveFromDistributionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem421 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TransferToStoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem495 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAccountsSCM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem341 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAccountsInventory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem498 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemOutdoorTicket As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem116 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem113 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OwnersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem291 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemDueReceive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem492 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExpenseHeadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem499 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VoidInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem500 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExpenseHeadToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem501 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExpenseHeadToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem502 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsHeadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem503 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsHeadToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem504 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsHeadToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem505 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AccountsHeadToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem506 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,60 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ExpensesToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem537 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem534 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemAccountsHotel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem538 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SalesContractToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem176 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CommercialInvoicePackingListToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem178 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem177 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReceiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem179 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VerifyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem180 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApproveToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem187 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WorksheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem397 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OperationListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem398 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem399 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EmployeeOTSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem539 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem542 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem540 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApprovalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem541 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BudgetManagementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem544 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BudgetReceiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem545 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BillReceiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem546 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BillGenerateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem547 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem543 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BudgetHeadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem548 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupplierSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem550 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrepareToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem551 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApproveToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem552 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem549 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupplierPartyPaymentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem553 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem555 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LCOpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem556 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem554 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReqruitmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem558 As System.Windows.Forms.ToolStripSeparator
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RequirementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem559 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem557 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RecruitmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem560 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents JobToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem561 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem85 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem567 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem562 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem563 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem564 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem565 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AssetsToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem566 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem568 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem569 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem570 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem571 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem572 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem573 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LiabilitiesToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem574 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EmployeeNoWorkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem575 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LossTimeOTHourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem577 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImportProductionAmountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem576 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProductionBonusChartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem578 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PatientCaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem579 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NoticeBoardEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem580 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PatientCaseTranferToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem581 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PatientCaseReceiveForwardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,63 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemCompanySetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemCompanySetupLine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemPatientManagement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemAdministration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemEditUser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemUsersEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForTechnicalSupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainMenuDoctorPrescription As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemInventoryManagementLine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparatorPMS6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemInventoryManagementSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemPatientManagementSetupLine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingInventoryProduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingInventorySaleOffer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSettingInventoryIngredience As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem46 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemInventoryManagement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockIn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem48 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem49 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemInventoryReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem50 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem51 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockInProductReceive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem52 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockInSaleReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem53 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockInPrdouctLoan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockInLoanReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem55 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem56 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockOutPartyReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem58 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockOutProductLoan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem59 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockOutLoanReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem60 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemStockOutProductConsume As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem61 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemInventoryManagementAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem65 As System.Windows.Forms.ToolStripSeparator
+
+End Class

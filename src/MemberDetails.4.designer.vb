@@ -1,0 +1,4 @@
+Partial Class MemberDetails
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class MemberDetails
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class PMS_AppointmentSinglePage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboBoxPatientAgeYear As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxSex As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBoxLastEntryTrackNumberBarcode As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelReferredBy As System.Windows.Forms.Label
+    Friend WithEvents LabelCareOf As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRoomNumber As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxHealthCard As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonDuePayment As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxShowReport As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelTotalCharge As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxHealhCardValid As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonRemoveJob As System.Windows.Forms.Button
+    Friend WithEvents ButtonService As System.Windows.Forms.Button
+    Friend WithEvents LabelConsultency As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ButtonMoneyReceipt As System.Windows.Forms.Button
+    Friend WithEvents ButtonAddService As System.Windows.Forms.Button
+    Friend WithEvents ButtonSticker As System.Windows.Forms.Button
+    Friend WithEvents ButtonPatientDetails As System.Windows.Forms.Button
+    Friend WithEvents ButtonAppointmentSlip As System.Windows.Forms.Button
+    Friend WithEvents ButtonSearchTrackNumber As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelUserSale As Label
+    Friend WithEvents ComboBoxDistrict As ComboBox
+    Friend WithEvents LabelUserReceipt As Label
+    Friend WithEvents TextBoxDiscountPercent As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents ButtonAddForm As Button
+    Friend WithEvents Button1 As Button
+    Friend WithEvents ButtonDoctorAppointment As Button
+    Friend WithEvents ButtonPatientBasicInfo As Button
+    Friend WithEvents ComboBoxCopies As ComboBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents LabelCabin As Label
+    Friend WithEvents TextBoxCabin As TextBox
+    Friend WithEvents ComboBoxPoliceStation As ComboBox
+    Friend WithEvents LabelPoliceStation As Label
+    Friend WithEvents CheckBoxPad As CheckBox
+    Friend WithEvents ButtonPrePrescription As Button
+    Friend WithEvents TextBoxSpouse As TextBox
+    Friend WithEvents LabelSpouse As Label
+    Friend WithEvents TextBoxFather As TextBox
+    Friend WithEvents LabelFather As Label
+    Friend WithEvents CheckBoxHideReferby As CheckBox
+    Friend WithEvents CheckBoxBarCodeAuto As CheckBox
+    Friend WithEvents LabelHealthCardType As Label
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents CheckBoxDoubleReceipt As CheckBox
+    Friend WithEvents ComboBoxConsultancyTypeWithFee As ComboBox
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents LabelDuration As Label
+End Class

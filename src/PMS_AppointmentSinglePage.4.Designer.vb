@@ -1,0 +1,57 @@
+Partial Class PMS_AppointmentSinglePage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelEmail As System.Windows.Forms.Label
+    Friend WithEvents TextBoxMarketingByCode As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxMarketingBy As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelMarketing As System.Windows.Forms.Label
+    Friend WithEvents ButtonSearchService As System.Windows.Forms.Button
+    Friend WithEvents ButtonSearchReferBy As System.Windows.Forms.Button
+    Friend WithEvents ButtonSearchConsultancy As System.Windows.Forms.Button
+    Friend WithEvents ButtonSearchCareOf As System.Windows.Forms.Button
+    Friend WithEvents ButtonSearchMarketing As System.Windows.Forms.Button
+    Friend WithEvents ButtonPackage As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LabelLastEntryTime As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPatientBloodGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelBloodGroup As System.Windows.Forms.Label
+    Friend WithEvents ButtonMobile As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxB2B As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxB2BOrganization As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxPatientUnion As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelUnion As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxDepartment As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelDepartment As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPatientType As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelPatientType As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxCareOf As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxConsultency As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxTests As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxRefferedBy As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxPrePrescription As System.Windows.Forms.CheckBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPaymentDetails As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxPaymentType As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBoxTransactionID As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents LabelUserNoFreePatient As System.Windows.Forms.Label
+    Friend WithEvents LabelDOB As System.Windows.Forms.Label
+    Friend WithEvents ListBoxTestDescription As System.Windows.Forms.ListBox
+    Private WithEvents TextBoxPatientName As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxPatientCategory As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelCategory As System.Windows.Forms.Label
+    Friend WithEvents LabelLastRoomNo As System.Windows.Forms.Label
+    Friend WithEvents TextBoxEFTChargeParcent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEFTCharge As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxFinalBillWithEFT As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxNID As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ButtonAppsConsultancyRequests As System.Windows.Forms.Button
+    Friend WithEvents ButtonAppsDiagRequests As System.Windows.Forms.Button
+    Friend WithEvents TextBoxAppsRequestNo As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonUpdatePatient As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxLoadAppService As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonDoctorPad As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class PMS_AppointmentSinglePage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelPatientName As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPatientAddress As System.Windows.Forms.TextBox
+    Friend WithEvents LabelPatientAddress As System.Windows.Forms.Label
+    Friend WithEvents LabelDistrict As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTrackNumber As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalRegistrationCharge As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxMobile As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePickerAppointment As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelAppointmentDate As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPatientId As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonNewPatient As System.Windows.Forms.Button
+    Friend WithEvents DateTimePickerAppointTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBoxPrintOnAddNew As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBoxAmount As System.Windows.Forms.TextBox
+    Friend WithEvents LabelTestDays As System.Windows.Forms.Label
+    Friend WithEvents LabelMaxTestPerDay As System.Windows.Forms.Label
+    Friend WithEvents ButtonAddNew As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewItemBill As System.Windows.Forms.DataGridView
+    Friend WithEvents LabelTrackNo As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLastTrackNumber As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAge As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CalendarColumn1 As CalendarColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CalendarColumn2 As CalendarColumn
+    Friend WithEvents CheckBoxReportDelivery As System.Windows.Forms.CheckBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxDiscountAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxChangeAmount As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReturn As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxReceivedAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalBill As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents CheckBoxMoneyReceiptPrint As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxPOSPrint As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelBed As System.Windows.Forms.Label
+    Friend WithEvents TextBoxBed As System.Windows.Forms.TextBox
+    Friend WithEvents LabelWard As System.Windows.Forms.Label
+    Friend WithEvents TextBoxWard As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxPatientAgeDay As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxPatientAgeMonth As System.Windows.Forms.ComboBox
+End Class

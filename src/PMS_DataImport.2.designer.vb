@@ -1,0 +1,73 @@
+Partial Class PMS_DataImport
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents ButtonSave As System.Windows.Forms.Button
+    Friend WithEvents DateTimePickerTimeTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePickerTimeFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ButtonMicrosoftAccessFile As System.Windows.Forms.Button
+    Friend WithEvents TextBoxAccessFile As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAccessFileUserName As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAccessFilePassword As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ButtonShowData As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxAccessFile As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxTextFile As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonTextFile As System.Windows.Forms.Button
+    Friend WithEvents TextBoxTextFile As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonMicrosoftAccessFile As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonTextFile As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBoxAccessFileTableName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAccessFileSearchField As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAccessFileSearchExt As System.Windows.Forms.TextBox
+
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxTestFileMachineName As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxTestFileTestName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonAbbottMachineFile As System.Windows.Forms.Button
+    Friend WithEvents TextBoxImageFile As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonAbbottFile As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonExcelFile As System.Windows.Forms.Button
+    Friend WithEvents TextBoxExcelFile As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonExcelFile As System.Windows.Forms.RadioButton
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxExcelSheetNo As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxExcelResultColumnNo As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxExcelTestColumnNo As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxExcelTrackColumnNo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAccessPort As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAccessIP As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTextFilePort As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTextFileIP As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAbbottMachinePort As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAbbottMachineIP As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxExcelFilePort As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxExcelFileIP As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+End Class

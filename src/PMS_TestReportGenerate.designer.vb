@@ -1,0 +1,56 @@
+Partial Class PMS_TestReportGenerate
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonGenerateReport As System.Windows.Forms.Button
+    Friend WithEvents TextBoxTrackNumber As System.Windows.Forms.TextBox
+    Friend WithEvents LabelFindings As System.Windows.Forms.Label
+    Friend WithEvents LabelComments As System.Windows.Forms.Label
+    Friend WithEvents LabelStudyName1 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxDose2 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePickerReportTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePickerReportDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxTrackNumberBarcode As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelDose1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonSearch As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxBoldText As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonBold As System.Windows.Forms.Button
+    Friend WithEvents ButtonItalic As System.Windows.Forms.Button
+    Friend WithEvents ButtonUnderLine As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontSizePlus As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontSizeMinus As System.Windows.Forms.Button
+    Friend WithEvents ButtonRegular As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents RichTextBoxClinicalHistory As System.Windows.Forms.RichTextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBoxPatientAgeDay As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxPatientAgeMonth As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxPatientAgeYear As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxRefferedBy As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxSex As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxMobile As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPatientAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPatientCity As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPatientName As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPatientId As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonDoctors As System.Windows.Forms.Button
+    Friend WithEvents ButtonSymbol As System.Windows.Forms.Button
+    Friend WithEvents RichTextBoxFindings As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxStudyName1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxDose1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxComments As System.Windows.Forms.RichTextBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

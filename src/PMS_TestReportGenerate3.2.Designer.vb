@@ -1,0 +1,62 @@
+Partial Class PMS_TestReportGenerate3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelSelectAllImage As System.Windows.Forms.Label
+    Friend WithEvents LabelUnselectAllImage As System.Windows.Forms.Label
+    Friend WithEvents RichTextBoxReportFooter As System.Windows.Forms.RichTextBox
+    Friend WithEvents ButtonPending As System.Windows.Forms.Button
+    Friend WithEvents ButtonTransferred As System.Windows.Forms.Button
+    Friend WithEvents ButtonRejected As System.Windows.Forms.Button
+    Friend WithEvents ButtonRefreshPendingList As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxAuto As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonRemoveNotGenerateReason As System.Windows.Forms.Button
+    Friend WithEvents ButtonAddNotGenerateReason As System.Windows.Forms.Button
+    Friend WithEvents ComboBoxNotGenerateReason As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelServiceCode As System.Windows.Forms.Label
+    Friend WithEvents ButtonNonPrepareReason As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePickerDateFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxDepartment As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonPendingReports As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxCheckNormal As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxReportByDoctor As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents ButtonDiagnosticReportsPanel As System.Windows.Forms.Button
+    Friend WithEvents DataGridView4 As System.Windows.Forms.DataGridView
+    Friend WithEvents ComboBoxTestComments As System.Windows.Forms.ComboBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GroupBoxCulture As System.Windows.Forms.GroupBox
+    Friend WithEvents RichTextBoxColonyCountBacteriaC As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxColonyCountBacteriaB As System.Windows.Forms.RichTextBox
+    Friend WithEvents ComboBoxBatceriaGrowthC As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxBatceriaGrowthB As System.Windows.Forms.ComboBox
+    Friend WithEvents RichTextBoxCultureAtBacteriaC As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxCultureAtBacteriaB As System.Windows.Forms.RichTextBox
+    Friend WithEvents ComboBoxBatceriaGrowthA As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents RichTextBoxColonyCountBacteriaA As System.Windows.Forms.RichTextBox
+    Friend WithEvents RichTextBoxCultureAtBacteriaA As System.Windows.Forms.RichTextBox
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents Antibiotics As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MICA As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents A As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents B As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents C As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents ComboBoxBacteriaC As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxBacteriaB As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxBacteriaA As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LabelSelectAll As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ComboBoxGeneratedReportFooter As System.Windows.Forms.ComboBox
+    Friend WithEvents RichTextBoxStudyName2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents ComboBoxTestResults As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,58 @@
+Imports ClassLibraryMicrosoftVisualStudio
+
+Partial Public Class PMS_TestSetup
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Branches_Load(sender As Object, e As EventArgs)
+
+        WindowState = FormWindowState.Maximized
+
+
+
+        ' Coalesce gives each nullable column a fixed default so no cell gets a DBNull: empty text
+        ' for ranges and names, 1 for ResultMultiplyBy, 0 for the SingleTo2Digit and ShowComma
+        ' flags, and "1" for NumberofSpace. Each alias keeps its source column name.
+        RegisterMicrosoftVisualStudio.SqlText = "SELECT [TEST_CODE], [TEST_TITLE],[TEST_TITLE_DISPLAY],[TEST_NAME], [TEST_TYPE], [TEST_FEE], [TEST_DESCRIPTION], [TEST_NORMAL_RANGE], TEST_AVAILALE_DAYS, TEST_MAX_LIMIT_PER_DAY,TEST_REPORTS, TEST_SUNDAY_MAX,TEST_MONDAY_MAX,TEST_TUESDAY_MAX,TEST_WEDNESDAY_MAX, TEST_THURSDAY_MAX, TEST_FRIDAY_MAX, TEST_SATURDAY_MAX,TEST_MACHINE_1_EN, TestDisplayOrder, TEST_UNIT, TEST_DEPARTMENTS,TestResultRoundTo,TEST_NAME_SEQUENCE, coalesce(TEST_FINDINGS,'') as TEST_FINDINGS, coalesce(TEST_MAX_VALUE,'') as TEST_MAX_VALUE, coalesce(TEST_MIN_VALUE,'') as TEST_MIN_VALUE, coalesce(TEST_MIN_VALUE_FEMALE,'') as TEST_MIN_VALUE_FEMALE, coalesce(TEST_MAX_VALUE_FEMALE,'') as TEST_MAX_VALUE_FEMALE, coalesce(TEST_MIN_VALUE_CHILD,'') as TEST_MIN_VALUE_CHILD, coalesce(TEST_MAX_VALUE_CHILD,'') as TEST_MAX_VALUE_CHILD, coalesce(ResultMultiplyBy,1) as ResultMultiplyBy, coalesce(SingleTo2Digit,0) as SingleTo2Digit,coalesce(ShowComma,0) as ShowComma, coalesce(ReportFormatFileName,'') as ReportFormatFileName, coalesce(NumberofSpace,'1') NumberofSpace, coalesce(Methodology,'') Methodology  FROM TestSetup"
+        LoadDataP(RegisterMicrosoftVisualStudio.SqlText)
+
+        ' The alias TestType is the column name PopulateCombo reads, so the two must stay the
+        ' same.
+        RegisterMicrosoftVisualStudio.SqlText = "Select distinct TEST_TYPE TestType From TestSetup"
+        RegisterMicrosoftVisualStudio.cmd = New OleDb.OleDbCommand(RegisterMicrosoftVisualStudio.SqlText, RegisterMicrosoftVisualStudio.Conn)
+        ' The shared adapter still holds the previous query's command, so this line is what points
+        ' it at the type list.
+        RegisterMicrosoftVisualStudio.da.SelectCommand = RegisterMicrosoftVisualStudio.cmd
+
+        ' Fill adds rows to an existing table, so without this clear, opening the screen again
+        ' would list every type twice.
+        If RegisterMicrosoftVisualStudio.ds.Tables("TestType") IsNot Nothing Then
+            RegisterMicrosoftVisualStudio.ds.Tables("TestType").Clear()
+        End If
+
+        RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, "TestType")
+
+        ' With no tests saved, the combo is left as it was rather than filled from an empty table.
+        If RegisterMicrosoftVisualStudio.ds.Tables("TestType").Rows.Count > 0 Then
+            RegisterMicrosoftVisualStudio.PopulateCombo(ComboBoxTestType, RegisterMicrosoftVisualStudio.ds, "TestType", "TestType")
+        End If
+
+        RegisterMicrosoftVisualStudio.SqlText = "select Code, Name, PreparationDescription from preparation"
+        LoadDataPreparation(RegisterMicrosoftVisualStudio.SqlText)
+
+        ' Same default as the NumberofSpace fallback in the grid query.
+        ComboBoxNumberofSpace.Text = "1"
+        LoadDataTestReports()
+        LoadDataDepartments()
+        TextBoxCode.Focus()
+        ' The box is cleared on every load, so a code from an earlier opening never carries over.
+        TextBoxCode.Text = ""
+
+        ' Checker = 2 opens the screen on a chosen test, so pTestCode is written only after the
+        ' clear above.
+        If Checker = 2 Then
+            TextBoxCode.Text = pTestCode
+        End If
+
+    End Sub
+
+End Class

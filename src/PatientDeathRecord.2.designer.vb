@@ -1,0 +1,4 @@
+Partial Class PatientDeathRecord
+    Inherits System.Windows.Forms.Form
+
+End Class

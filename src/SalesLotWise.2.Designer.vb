@@ -1,0 +1,56 @@
+Partial Class SalesLotWise
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelRemarks As System.Windows.Forms.Label
+    Friend WithEvents LabelCustomerName As System.Windows.Forms.Label
+    Friend WithEvents LabelCustomer As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxCustomerAddress As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCustomerName As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCustomerAddress As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxPOSPrint As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxCustomer As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBoxItemCode As System.Windows.Forms.TextBox
+    Friend WithEvents LabelServeBy As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxCopies As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelTotalDue As System.Windows.Forms.Label
+    Friend WithEvents TextBoxChallanNumber As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxPrintChallan As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonCancelReturn As System.Windows.Forms.Button
+    Friend WithEvents TextBoxRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxReturnAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxServiceChargePercent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVATPercent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCustomerDiscountPercent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxDiscountPercent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCustomerDiscountAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalDiscount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalServiceCharge As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalVAT As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCheckDetails As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCardDetails As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCheckAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxBankCardAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCashAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalDue As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalAmount As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAmountGiven As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxChange As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxReturnAmountDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCustomerDiscountDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalDiscountDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalServiceChargeDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalVATDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCustomerDiscountPercentS As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LabelMessage As System.Windows.Forms.Label
+    Friend WithEvents ButtonProductReturn As System.Windows.Forms.Button
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents LabelQty As System.Windows.Forms.Label
+    Friend WithEvents ButtonSalePrint As System.Windows.Forms.Button
+    Friend WithEvents ButtonPrintLastSale As System.Windows.Forms.Button
+    Friend WithEvents LabelItem As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxAutoPrint As System.Windows.Forms.CheckBox
+End Class

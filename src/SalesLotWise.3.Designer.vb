@@ -1,0 +1,66 @@
+Partial Class SalesLotWise
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents LabelCopies As System.Windows.Forms.Label
+    Friend WithEvents LabelCardAmount As System.Windows.Forms.Label
+    Friend WithEvents LabelCreditAmount As System.Windows.Forms.Label
+    Friend WithEvents LabelVAT As System.Windows.Forms.Label
+    Friend WithEvents LabelCashAmount As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents LabelCharges As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LabelCustomerDiscount As System.Windows.Forms.Label
+    Friend WithEvents LabelDiscount As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalVatDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelExtraChargeDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelDiscountDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalReturnDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalDueDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelAmountGivenDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelChageDisplay As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalAmount As System.Windows.Forms.Label
+    Friend WithEvents LabelCustomerDiscDisplay As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalQuantity As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelOfferMessage As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPreQuantity As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxProductDetails As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonInventoryHotItems As System.Windows.Forms.Button
+    Friend WithEvents LabelProductQuantity1 As System.Windows.Forms.Label
+    Friend WithEvents LabelProductPrice1 As System.Windows.Forms.Label
+    Friend WithEvents LabelProductQuantity2 As System.Windows.Forms.Label
+    Friend WithEvents LabelProductPrice2 As System.Windows.Forms.Label
+    Friend WithEvents LabelProductQuantity3 As System.Windows.Forms.Label
+    Friend WithEvents LabelProductPrice3 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxQuotationNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class StockInProductReceiveMulty
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelOrderDate As System.Windows.Forms.Label
+    Friend WithEvents TextBoxOrderNo As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxInvoiceNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LabelSupplier As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxSupplier As System.Windows.Forms.ComboBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ComboBoxProductName As System.Windows.Forms.ComboBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextBoxVATPercent As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPassword As TextBox
+    Friend WithEvents LabelPassword As Label
+    Friend WithEvents TextBoxUserName As TextBox
+    Friend WithEvents LabelUserName As Label
+    Friend WithEvents ButtonAddNewProduct As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxAccessVerification As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxPreviousOutstandingAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LabelPreviousOutstanding As System.Windows.Forms.Label
+    Friend WithEvents TextBoxAdjustmentAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents LabelAdjustAmount As System.Windows.Forms.Label
+    Friend WithEvents TextBoxNetInvoiceAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents LabelNetInvoiceAmount As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalOutstandingAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalOutstanding As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLessDiscountAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LabelLessDiscount As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalVAT As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalVAT As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalTradePrice As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents LabelTotalTradePrice As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents LabelReceiveDate As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerDeliveryDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBoxRounding As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonSave As System.Windows.Forms.Button
+    Friend WithEvents TextBoxReceivedBy As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReceivedBy As System.Windows.Forms.Label
+    Friend WithEvents TextBoxRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents LabelRemarks As System.Windows.Forms.Label
+    Friend WithEvents ButtonInvoiceNumber As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextBoxTotalVATModified As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAlternateVAT As System.Windows.Forms.Label
+
+End Class

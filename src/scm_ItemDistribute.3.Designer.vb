@@ -1,0 +1,67 @@
+Partial Class scm_ItemDistribute
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents REF_NUMBER As DataGridViewTextBoxColumn
+    Friend WithEvents TRANSFER_DATE As DataGridViewTextBoxColumn
+    Friend WithEvents TRANSFER_TO As DataGridViewTextBoxColumn
+    Friend WithEvents RequisitionNo As DataGridViewTextBoxColumn
+    Friend WithEvents CHALLAN_NUMBER As DataGridViewTextBoxColumn
+    Friend WithEvents CheckBoxRounding As CheckBox
+    Friend WithEvents TextBoxVATPercent As TextBox
+    Friend WithEvents ComboBoxProductName As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents CheckBoxPadPrint As CheckBox
+    Friend WithEvents DataGridViewMaterialReceive As DataGridView
+
+    Friend WithEvents LabelChallanNo As Label
+    Friend WithEvents TextBoxChallanNo As TextBox
+    Friend WithEvents ComboBoxTransferTo As ComboBox
+    Friend WithEvents ButtonPrintBill As Button
+    Friend WithEvents LabelTransferTo As Label
+    Friend WithEvents LabelTransferBy As Label
+    Friend WithEvents TextBoxTransferBy As TextBox
+    Friend WithEvents TextBoxRemarks As TextBox
+    Friend WithEvents ButtonShow As Button
+    Friend WithEvents DTPTo As DateTimePicker
+    Friend WithEvents LabelDateTo As Label
+    Friend WithEvents DTPFrom As DateTimePicker
+    Friend WithEvents LabelDateFrom As Label
+    Friend WithEvents TextBoxRequisitionNo As TextBox
+    Friend WithEvents DateTimePickerTransferTime As DateTimePicker
+    Friend WithEvents CheckBoxRequisitionNo As CheckBox
+    Friend WithEvents DateTimePickerTransferDate As DateTimePicker
+    Friend WithEvents LabelDeliveryOn As Label
+    Friend WithEvents LabelRemarks As Label
+    Friend WithEvents btnSave As Button
+    Friend WithEvents Label5 As Label
+    Friend WithEvents DataGridView2 As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn29 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn32 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn33 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn34 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn35 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn36 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn37 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn38 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn39 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn41 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn42 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn43 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn44 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn45 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn46 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn49 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn50 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn53 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn54 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn55 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn56 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn57 As DataGridViewTextBoxColumn
+End Class

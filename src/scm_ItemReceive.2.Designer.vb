@@ -1,0 +1,56 @@
+Partial Class scm_ItemReceive
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelItem As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CalendarColumn1 As AlnoLia.CalendarColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonPrintPreview As System.Windows.Forms.Button
+    Friend WithEvents TextBoxGRN As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxAlternateVat As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBoxNetInvoiceAmountModified As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAlternateNetAmount As System.Windows.Forms.Label
+    Friend WithEvents LabelAlternateVAT As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotalVATModified As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonInvoiceNumber As System.Windows.Forms.Button
+    Friend WithEvents TextBoxRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents LabelRemarks As System.Windows.Forms.Label
+    Friend WithEvents TextBoxReceivedBy As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReceivedBy As System.Windows.Forms.Label
+    Friend WithEvents ButtonSave As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextBoxItemCodeS As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxAutoVatP As System.Windows.Forms.CheckBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents LabelSaveAs As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ButtonSaveDraft As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LabelRemoveItem As System.Windows.Forms.Label
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckBoxIncludeDefaultVAT As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAutoBatch As System.Windows.Forms.CheckBox
+    Friend WithEvents DateTimePickerDeliveryTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LabelDueDate As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxInvoiceType As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBoxTotalSalePrice As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DateTimePickerDueDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CheckBoxRounding As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBoxVATPercent As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxProductName As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxSupplier As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelSupplier As System.Windows.Forms.Label
+    Friend WithEvents TextBoxInvoiceNumber As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxOrderNo As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePickerDeliveryDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelReceiveDate As System.Windows.Forms.Label
+End Class

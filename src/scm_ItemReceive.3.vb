@@ -1,0 +1,283 @@
+Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
+
+Partial Public Class scm_ItemReceive
+    Inherits System.Windows.Forms.Form
+
+
+    Private Sub ComboBoxSupplier_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSupplier.SelectedIndexChanged
+        Try
+            clearValues()
+            Me.TextBoxInvoiceNumber.Text = ""
+            Me.DataGridView1.Rows.Clear()
+            If frmshown = 0 Then
+                Exit Sub
+            End If
+            If ComboBoxSupplier.Text = "" Then Exit Sub
+
+            Dim SupplierCode As String
+
+            SupplierCode = GetSingleData("Party", "PARTY_CODE", "Select top 1 PARTY_CODE from Party where PARTY_NAME=N'" & ComboBoxSupplier.Text.Replace("'", "''") & "'")
+
+            FillProductList()
+            ShowExistingRecord()
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+            Exit Sub
+        End Try
+    End Sub
+
+    Private Sub showCurrentState()
+        If CheckBoxRounding.Checked Then
+            TextBoxTotalTradePrice.Text = Math.Round(TotalTradePrice)
+            TextBoxTotalSalePrice.Text = TotalInventorySalePrice
+            TextBoxTotalVAT.Text = TotalVAT
+            TextBoxTotalVATModified.Text = Math.Round(TotalVAT)
+            TextBoxNetInvoiceAmount.Text = Math.Round(NetInvoiceAmount)
+        Else
+            TextBoxTotalTradePrice.Text = Math.Round(TotalTradePrice, 2)
+            TextBoxTotalSalePrice.Text = TotalInventorySalePrice
+            TextBoxTotalVAT.Text = TotalVAT
+            TextBoxTotalVATModified.Text = Math.Round(TotalVAT, 2)
+            TextBoxNetInvoiceAmount.Text = Math.Round(NetInvoiceAmount, 2)
+        End If
+
+    End Sub
+    Private Sub CheckBoxRounding_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxRounding.CheckedChanged
+        VatModification()
+    End Sub
+    Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
+        Dim SaveSqlMaster As String = ""
+        Dim SaveSqlDetail As String = ""
+        Dim SaveSqlRemaining As String = ""
+
+        Dim SaveStockSql As String = ""
+
+        Dim ExistedRecordId = ""
+        Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        Dim NoOfRowsAffected As Integer
+        Dim SupplierCode As String
+
+        SupplierCode = GetSingleData("Party", "PARTY_CODE", "Select top 1 PARTY_CODE from Party where PARTY_NAME=N'" & ComboBoxSupplier.Text.Replace("'", "''") & "'")
+
+        Dim CashChallanId As String = ""
+
+        Dim EntryTime = Now.ToString("yyyy-MM-dd HH:mm:ss.fff")
+        VatModification()
+        SingleQuoteReplace(Me)
+        If NotValidData() Then Exit Sub
+
+        If GetSingleData("scm_ItemReceiveMasterDraft", "Entry_On", "select convert(varchar(30),Entry_On,121) as Entry_On from scm_ItemReceiveMasterDraft WHERE CHALLAN_NUMBER='" & TextBoxInvoiceNumber.Text.Trim & "' and SUPPLIER='" & SupplierCode & "'") = "" Then
+            MessageBox.Show("Before final save you need to save as draft.")
+            ButtonSaveDraft.Focus()
+            Exit Sub
+        End If
+
+        If TextBoxInvoiceNumber.Text.Trim <> "" Then
+            ExistedRecordId = GetSingleData("scm_ItemReceiveMaster", "Entry_On", "select convert(varchar(30),Entry_On,121) as Entry_On from scm_ItemReceiveMaster WHERE CHALLAN_NUMBER='" & TextBoxInvoiceNumber.Text.Trim & "' and SUPPLIER='" & SupplierCode & "'")
+        End If
+
+        If ExistedRecordId = "" Then
+            'Insert
+
+            SaveSqlMaster = "INSERT INTO scm_ItemReceiveMaster " &
+                                    "([CHALLAN_NUMBER]," &
+                                "[SUPPLIER]," &
+                                "[RECEIVE_DATE]," &
+                                "[ORDER_REF_NUMBER]," &
+                                "[RECEIVED_BY]," &
+                                "[REMARKS]," &
+                                "[ENTRY_BY]," &
+                                "[TotalTradePrice]," &
+                                "[TotalVAT]," &
+                               "[LessDiscountAmount]," &
+                                "[NetInvoiceAmount]," &
+                                "[AdjustmentAmount]," &
+                                "[TotalVATModified]," &
+                                "[NetInvoiceAmountModified]," &
+                                "[GRN]," &
+                                "[Entry_On]," &
+                                "[TotalChallanCash]," &
+                                "[TotalSalePrice]," &
+                                "[InvoiceType]," &
+                                "[InvoiceDueDate]," &
+                                "[WarehouseNo]," &
+                                 "[BillNo]," &
+                                  "[MasterInvoiceNo]," &
+                                 "[GateEntryNo]," &
+                                 "[Disc_TrackFair]," &
+                                  "[Disc_Buffing]," &
+                                   "[Disc_Milling]," &
+                                    "[Disc_Shiving]," &
+                                     "[Disc_Toggleing]," &
+                                      "[Disc_Others]," &
+                                       "[PurchaseOrderNo]," &
+                                        "[RequisitionNo]," &
+                                         "[MRRNo]," &
+                                          "[VerifiedBy]," &
+                                           "[ApprovedBy]," &
+                                            "[Inc_Insurance]," &
+                                             "[Inc_Transport]," &
+                                              "[Inc_CNF]," &
+                                               "[Inc_Freight]," &
+                                                "[Inc_Rework]," &
+                                                 "[Inc_LCCom]," &
+                                                  "[Inc_Bank]," &
+                                                   "[Inc_Custom]," &
+                                                    "[Inc_Port]," &
+                                                     "[Inc_Misc]," &
+                                                      "[Charges]," &
+                            "[PurchaseType]," &
+                            "[LCNo]," &
+                           "[ForeignCurrency],[ConversionRate]" &
+                                ") VALUES ('" &
+                                TextBoxInvoiceNumber.Text.Trim & "','" &
+                                SupplierCode & "','" &
+                               CDate(DateTimePickerDeliveryDate.Value.Date & " " & DateTimePickerDeliveryTime.Value.ToLongTimeString) & "','" &
+                              TextBoxOrderNo.Text & "','" &
+                             TextBoxReceivedBy.Text & "','" &
+                                TextBoxRemarks.Text & "','" &
+                                UserName & "','" &
+                              Val(TextBoxTotalTradePrice.Text) & "','" &
+                                 Val(TextBoxTotalVAT.Text) & "','" &
+                                  Val(TextBoxLessDiscountAmount.Text) & "','" &
+                                    Val(TextBoxNetInvoiceAmount.Text) & "','" &
+                                    AdjustmentAmount & "','" &
+                                    CDbl(TextBoxTotalVATModified.Text) & "','" &
+                                    CDbl(TextBoxNetInvoiceAmountModified.Text) & "','" &
+                                    IIf(TextBoxGRN.Text.Trim = "", getGRN(), TextBoxGRN.Text) & "',getdate(),'0','" &
+                                Val(TextBoxTotalSalePrice.Text) & "','" &
+                                ComboBoxInvoiceType.Text & "','" &
+                                  DateTimePickerDueDate.Value.Date & "','" &
+                                WarehouseNo & "','" &
+                                 TextBoxBillNo.Text & "','" &
+                                 TextBoxMasterInvoiceNo.Text & "','" &
+                                TextBoxGateEntryNo.Text & "','" &
+                                Val(TextBoxDisc_TrackFair.Text) & "','" &
+                              Val(TextBoxDisc_Buffing.Text) & "','" &
+                                Val(TextBoxDisc_Milling.Text) & "','" &
+                                Val(TextBoxDisc_Shiving.Text) & "','" &
+                                Val(TextBoxDisc_Toggleing.Text) & "','" &
+                                Val(TextBoxDisc_Others.Text) & "','" &
+                                      TextBoxPurchaseOrderNo.Text & "','" &
+                                TextBoxRequisitionNo.Text & "','" &
+                                TextBoxMRRNo.Text & "','" &
+                                 TextBoxVerifiedBy.Text & "','" &
+                                 TextBoxApprovedBy.Text & "','" &
+                                 Val(TextBoxInc_Insurance.Text) & "','" &
+                              Val(TextBoxInc_Transport.Text) & "','" &
+                                Val(TextBoxInc_CNF.Text) & "','" &
+                                Val(TextBoxInc_Freight.Text) & "','" &
+                                Val(TextBoxInc_Rework.Text) & "','" &
+                                 Val(TextBoxInc_LCCom.Text) & "','" &
+                                Val(TextBoxInc_Bank.Text) & "','" &
+                                   Val(TextBoxInc_Custom.Text) & "','" &
+                                  Val(TextBoxInc_Port.Text) & "','" &
+                                   Val(TextBoxInc_Misc.Text) & "','" &
+                                   Val(TextBoxCharges.Text) & "','" &
+                             ComboBoxPurchaseType.Text & "','" &
+                            TextBoxLCNo.Text & "','" &
+                            ComboBoxForeignCurrency.Text & "','" &
+                                 Val(TextBoxConversionRate.Text) &
+                           "');"
+            If DataGridView1.Rows.Count < 2 Then Exit Sub
+
+            If MessageBox.Show("Are you sure to parmanet save? In future you can not edit this.", belnelor,
+                  MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.No Then Exit Sub
+            Cursor = Cursors.WaitCursor
+
+            For i As Integer = 0 To DataGridView1.Rows.Count - 2
+
+                If WarehouseNo = "2" Then
+                    SaveStockSql = "update scm_Items set ItemStockInHandWarehouse2 = coalesce(ItemStockInHandWarehouse2,0) +" & Val(DataGridView1.Item("Qty", i).Value) &
+                                                       ",ItemStockInHandWeightWarehouse2 = coalesce(ItemStockInHandWeightWarehouse2,0) +" & Val(DataGridView1.Item("dgvWeight", i).Value) &
+                                   ",ItemStockInHandSizeWarehouse2 = coalesce(ItemStockInHandSizeWarehouse2,0) +" & Val(DataGridView1.Item("dgvSize", i).Value) &
+                                " Where ItemCode ='" & GridCellText("ProductCode", i) & "';"
+                ElseIf WarehouseNo = "3" Then
+                    SaveStockSql = "update scm_Items set ItemStockInHandWarehouse3 = coalesce(ItemStockInHandWarehouse3,0) +" & Val(DataGridView1.Item("Qty", i).Value) &
+                                                       ",ItemStockInHandWeightWarehouse3 = coalesce(ItemStockInHandWeightWarehouse3,0) +" & Val(DataGridView1.Item("dgvWeight", i).Value) &
+                                   ",ItemStockInHandSizeWarehouse3 = coalesce(ItemStockInHandSizeWarehouse3,0) +" & Val(DataGridView1.Item("dgvSize", i).Value) &
+                                " Where ItemCode ='" & GridCellText("ProductCode", i) & "';"
+                Else
+                    SaveStockSql = "update scm_Items set ItemStockInHand = coalesce(ItemStockInHand,0) +" & Val(DataGridView1.Item("Qty", i).Value) &
+                                                       ",ItemStockInHandWeight = coalesce(ItemStockInHandWeight,0) +" & Val(DataGridView1.Item("dgvWeight", i).Value) &
+                                   ",ItemStockInHandSize = coalesce(ItemStockInHandSize,0) +" & Val(DataGridView1.Item("dgvSize", i).Value) &
+                                " Where ItemCode ='" & GridCellText("ProductCode", i) & "';"
+                End If
+
+                SaveSqlDetail = SaveSqlDetail & "INSERT INTO [scm_ItemReceive](" &
+                        "[PRODUCT_CODE]," &
+                        "[CHALLAN_NUMBER]," &
+                        "[SUPPLIER]," &
+                        "[RECEIVE_DATE]," &
+                        "[QUANTITY]," &
+                        "[Weight]," &
+                        "[Size]," &
+                        "[PRICE]," &
+                        "[VAT]," &
+                        "[BATCH]," &
+                        "[ExpireDate]," &
+                        "[SLNo]," &
+                        "[WarehouseNo]," &
+                        "[RemainQuantity]," &
+                        "[RemainWeight]," &
+                        "[RemainSize]) VALUES('" &
+                   GridCellText("ProductCode", i) & "','" _
+                   & TextBoxInvoiceNumber.Text.Trim & "','" _
+                   & SupplierCode & "','" _
+                   & CDate(DateTimePickerDeliveryDate.Value.Date & " " & DateTimePickerDeliveryTime.Value.ToLongTimeString) & "','" _
+                   & Val(DataGridView1.Item("Qty", i).Value) & "','" _
+                    & Val(DataGridView1.Item("dgvWeight", i).Value) & "','" _
+                     & Val(DataGridView1.Item("dgvSize", i).Value) & "','" _
+                  & GridCellText("UnitPrice", i) & "','" _
+                  & GridCellText("UnitVAt", i) & "','" _
+                  & GridCellText("BATCH", i) & "','" _
+                  & GridCellText("ExpireDate", i) & "','" _
+                   & GridCellText("SN", i) & "','" _
+                   & WarehouseNo & "','" _
+                  & Val(DataGridView1.Item("Qty", i).Value) & "','" _
+                  & Val(DataGridView1.Item("dgvWeight", i).Value) & "','" _
+                   & Val(DataGridView1.Item("dgvSize", i).Value) _
+                   & "');" & SaveStockSql
+            Next
+        Else
+            Exit Sub
+        End If
+
+
+        cmd.CommandType = CommandType.Text
+
+        cmd.CommandText = SaveSqlMaster & SaveSqlDetail & SaveSqlRemaining &
+             "Delete from [scm_ItemReceiveDraft] where CHALLAN_NUMBER='" & TextBoxInvoiceNumber.Text.Trim & "' and SUPPLIER='" & SupplierCode & "';" &
+             "Delete from [scm_ItemReceiveMasterDraft] where CHALLAN_NUMBER='" & TextBoxInvoiceNumber.Text.Trim & "' and SUPPLIER='" & SupplierCode & "';"
+
+
+        Conn.Open()
+        Try
+            NoOfRowsAffected = cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        Me.Cursor = Cursors.Default
+
+        DateTimePickerDeliveryDate.Value = Now()
+        DateTimePickerDeliveryTime.Value = Now()
+        LabelSaveAs.Text = "Final"
+        MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+        ComboBoxSupplier.Focus()
+
+        FillProductList()
+    End Sub
+    Private Function GridCellText(ByVal columnName As String, ByVal rowIndex As Integer) As String
+        Dim text As String = DataGridView1.Item(columnName, rowIndex).Value & ""
+        Return text.Replace("'", "''")
+    End Function
+    Private Function getGRN() As String
+        Return GetSingleData("scm_ItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(challan_Number)+1 as varchar(5)),5) as GRNNo " &
+" from scm_ItemReceiveMaster where year(Entry_ON)=year(getDate()) and month(Entry_On)=month(getDate())")
+    End Function
+End Class

@@ -1,0 +1,4 @@
+Partial Class scm_SalesContract
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class scm_Styles
+    Inherits System.Windows.Forms.Form
+
+End Class
