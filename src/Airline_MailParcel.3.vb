@@ -3,10 +3,6 @@ Imports ClassLibraryMicrosoftVisualStudio
 Partial Public Class Airline_MailParcel
   Inherits System.Windows.Forms.Form
 
-  ''' <summary>
-  ''' Holds Nothing until something assigns it, so code that reads it first must allow for that.
-  ''' </summary>
-  Private Property newtablecmd As String
 
   ''' <summary>
   ''' Runs only after the form is disposed, so both sets keep their tables for the whole life of the

@@ -6,7 +6,7 @@ Partial Public Class Airline_MailParcel
     ''' Doubles single quotes so the value can sit inside a quoted literal, both in SQL text and in
     ''' DataTable.Select filters. A null value gives an empty string.
     ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
+    Private Shared Function SqlQuote(ByVal value As Object) As String
         Return Convert.ToString(value).Replace("'", "''")
     End Function
 
@@ -82,7 +82,7 @@ Partial Public Class Airline_MailParcel
         Try
             ' If no SaleItem row matches, dr(0) throws and the catch below shows the message. With
             ' duplicate names only the first match is used.
-            Dim dr As DataRow() = dsSales.Tables("SaleItem").Select("ItemName='" & SqlText(ComboBoxItemName.Text.Trim) & "'")
+            Dim dr As DataRow() = dsSales.Tables("SaleItem").Select("ItemName='" & SqlQuote(ComboBoxItemName.Text.Trim) & "'")
             ' Item master values are the defaults. They stay in effect when the sender type is
             ' neither General nor Corporate.
             Dim pukrul As Double = dr(0)("ItemFixedRate")
@@ -101,35 +101,35 @@ Partial Public Class Airline_MailParcel
 
                 ' Each field is a separate query with the same filter. Val turns a non-numeric
                 ' result into 0.
-                pukrul = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
-                pumex = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
-                pukirw = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
+                pukrul = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
+                pumex = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
+                pukirw = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
                 ' These run even when the connecting flight number is empty. The values are zeroed
                 ' further down.
-                pFR1 = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
-                pM1 = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
-                pIR1 = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
-                pFR2 = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
-                pM2 = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
-                pIR2 = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
+                pFR1 = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
+                pM1 = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
+                pIR1 = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
+                pFR2 = Val(GetSingleData("Airline_ItemFlight_Rate", "Rate", "select Rate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
+                pM2 = Val(GetSingleData("Airline_ItemFlight_Rate", "MaxQty", "select MaxQty from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
+                pIR2 = Val(GetSingleData("Airline_ItemFlight_Rate", "IncrRate", "select IncrRate from Airline_ItemFlight_Rate Where ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
 
             ElseIf ComboBoxParcelSenderType.Text = "Corporate" Then
                 ' The customer is found by name, so the rates below depend on customer names being
                 ' distinct.
-                Dim customerid As String = GetSingleData("Customer", "Customer_Code", "Select Customer_Code from Customer Where Customer_Name='" & SqlText(ComboBoxCustomer.Text) & "'")
+                Dim customerid As String = GetSingleData("Customer", "Customer_Code", "Select Customer_Code from Customer Where Customer_Name='" & SqlQuote(ComboBoxCustomer.Text) & "'")
 
-                pukrul = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
-                pumex = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
-                pukirw = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightNo.Text) & "'"))
+                pukrul = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
+                pumex = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
+                pukirw = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightNo.Text) & "'"))
 
 
-                pFR1 = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
-                pM1 = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
-                pIR1 = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon1.Text) & "'"))
+                pFR1 = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
+                pM1 = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
+                pIR1 = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon1.Text) & "'"))
 
-                pFR2 = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
-                pM2 = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
-                pIR2 = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlText(customerid) & "' and ItemCode='" & SqlText(dr(0)("ItemCode")) & "' and FlightNo='" & SqlText(TextBoxFlightCon2.Text) & "'"))
+                pFR2 = Val(GetSingleData("Airline_Customer_Item_Rate", "Rate", "select Rate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
+                pM2 = Val(GetSingleData("Airline_Customer_Item_Rate", "MaxQty", "select MaxQty from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
+                pIR2 = Val(GetSingleData("Airline_Customer_Item_Rate", "IncrRate", "select IncrRate from Airline_Customer_Item_Rate Where CustomerID='" & SqlQuote(customerid) & "' and ItemCode='" & SqlQuote(dr(0)("ItemCode")) & "' and FlightNo='" & SqlQuote(TextBoxFlightCon2.Text) & "'"))
             End If
 
             ' Zeroing here overrides both the looked-up values and the master defaults, so an
@@ -214,7 +214,7 @@ Partial Public Class Airline_MailParcel
 
     Private Sub TextBoxItemCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxItemCode.TextChanged
         ' Only active items are matched.
-        ComboBoxItemName.Text = GetSingleData("Airline_Items", "ItemName", "SELECT ItemName FROM [Airline_Items] Where [ItemCode]='" & SqlText(TextBoxItemCode.Text) & "' and ItemActive=1")
+        ComboBoxItemName.Text = GetSingleData("Airline_Items", "ItemName", "SELECT ItemName FROM [Airline_Items] Where [ItemCode]='" & SqlQuote(TextBoxItemCode.Text) & "' and ItemActive=1")
     End Sub
 
     ''' <summary>
@@ -283,7 +283,7 @@ Partial Public Class Airline_MailParcel
                 If ComboBoxParcelSenderType.Text = "Corporate" Then
                     ' Corporate senders use the customer's rounding type. Top 1 picks a single row
                     ' for the item across all flights.
-                    .Item("RoundingType", i).Value = GetSingleData("Airline_Customer_Item_Rate", "RoundingType", "select top 1 RoundingType from Airline_Customer_Item_Rate Where ItemCode='" & SqlText(itemcode) & "' and CustomerID=(select CUSTOMER_CODE from Customer Where CUSTOMER_NAME='" & SqlText(ComboBoxCustomer.Text) & "')")
+                    .Item("RoundingType", i).Value = GetSingleData("Airline_Customer_Item_Rate", "RoundingType", "select top 1 RoundingType from Airline_Customer_Item_Rate Where ItemCode='" & SqlQuote(itemcode) & "' and CustomerID=(select CUSTOMER_CODE from Customer Where CUSTOMER_NAME='" & SqlQuote(ComboBoxCustomer.Text) & "')")
 
                 End If
                 .Item("ItemFixedRate", i).Value = FixedRate

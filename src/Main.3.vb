@@ -19,7 +19,7 @@ Partial Public Class Main
     ''' loads module flags from AdminPage and the user's access strings from DBUsers, shows or hides
     ''' menus, and builds the navigation trees.
     ''' </summary>
-    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
             ' The comparison ignores letter case because both sides are lowered. It runs before

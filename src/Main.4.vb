@@ -608,4 +608,43 @@ Partial Public Class Main
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Diagnostic registration: the single-page appointment form with all of its controls.
+    ''' </summary>
+    Private Sub AppointmentSinglePage()
+        FormOpening = True
+        Dim FrmAppointmentSinglePage As New PMS_AppointmentSinglePage
+        FrmAppointmentSinglePage.MdiParent = Me
+        FrmAppointmentSinglePage.Text = "Diagnostic Registration"
+        FrmAppointmentSinglePage.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The report filter under its own title prints generated pathology reports.
+    ''' </summary>
+    Private Sub ShowGeneratedReportFilter()
+        FormOpening = True
+        Dim oFilterPathologyReport As New FilterPathologyReport
+        oFilterPathologyReport.MdiParent = Me
+        oFilterPathologyReport.Show()
+    End Sub
+
+    Private Sub ShowDataExport()
+        FormOpening = True
+        Dim FrmDataExport As New PMS_DataExport
+        FrmDataExport.MdiParent = Me
+        FrmDataExport.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The LIS console is the default instance, which Main_Disposed disposes; frmDataImport keeps
+    ''' it so the any-ID generator can close it.
+    ''' </summary>
+    Private Sub ShowDataImport()
+        FormOpening = True
+        frmDataImport = PMS_DataImport
+        frmDataImport.MdiParent = Me
+        frmDataImport.Show()
+    End Sub
+
 End Class

@@ -53,6 +53,101 @@ Partial Public Class Main
         CheckUserAccess()
     End Sub
 
+    ''' <summary>
+    ''' Shows the number of unread patient messages on the status bar. Like CheckUserAccess, a
+    ''' failed query is ignored, so Main_Load goes on.
+    ''' </summary>
+    Sub NoofMessage()
+        Try
+            ToolStripStatusLabelPatientMessage.Text = "Message (" & GetSingleData("PatientMessages", "NoofMessage", "select count(*) as NoofMessage from PatientMessages Where coalesce(MessageStatus,0)=0") & ")"
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub TimerPatientMessageNo_Tick(sender As Object, e As EventArgs) Handles TimerPatientMessageNo.Tick
+        NoofMessage()
+    End Sub
+
+    ''' <summary>
+    ''' True while the database server's time lies in one of the user's three schedule windows,
+    ''' USER_SYSTEM_ENTRY_FROM_n to USER_SYSTEM_ENTRY_TO_n (today's date and the stored time, set at
+    ''' login). The server time is shown on LabelMessage.
+    ''' </summary>
+    Friend Shared Function UserInSchedule(ByVal LabelMessage As Label) As Boolean
+        Dim CurrentTime As Date = CDate(GetSingleData("AdminPage", "CurrentTime", "select top 1 getdate() as CurrentTime from AdminPage"))
+        LabelMessage.Text = CurrentTime.ToString("dd/MM/yyyy hh:mm tt")
+        Return (CurrentTime >= CDate(USER_SYSTEM_ENTRY_FROM_1) And CurrentTime <= CDate(USER_SYSTEM_ENTRY_TO_1)) Or
+            (CurrentTime >= CDate(USER_SYSTEM_ENTRY_FROM_2) And CurrentTime <= CDate(USER_SYSTEM_ENTRY_TO_2)) Or
+            (CurrentTime >= CDate(USER_SYSTEM_ENTRY_FROM_3) And CurrentTime <= CDate(USER_SYSTEM_ENTRY_TO_3))
+    End Function
+
+    ''' <summary>
+    ''' Ends the program once the user's schedule time is over. As in CheckUserAccess, a failed
+    ''' check is ignored.
+    ''' </summary>
+    Private Sub TimerUserScheduleCheck_Tick(sender As Object, e As EventArgs) Handles TimerUserScheduleCheck.Tick
+        Try
+            If UserInSchedule(LabelUserSchedule) = False Then
+                TimerUserScheduleCheck.Enabled = False
+                MessageBox.Show("You are not in your Schedule time.", belnelor)
+                End
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Hides the program behind the login of the signed-in user. Closing the login ends the
+    ''' program.
+    ''' </summary>
+    Private Sub ToolStripMenuItemLock_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemLock.Click
+        Dim oLogIn As New LogIn
+        oLogIn.txtUserName.Text = UserName
+        oLogIn.txtUserName.Enabled = False
+        Me.Hide()
+        If oLogIn.ShowDialog() <> DialogResult.OK Then End
+        Me.Show()
+    End Sub
+
+    ' Forms read SystemLanguage when they load: "EN" English, "BN" Bangla.
+    Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click
+        SystemLanguage = "EN"
+    End Sub
+
+    Private Sub BanglaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BanglaToolStripMenuItem.Click
+        SystemLanguage = "BN"
+    End Sub
+
+    ''' <summary>
+    ''' Returns the printer the user picks; the current one stays when the dialog is cancelled.
+    ''' </summary>
+    Private Function SelectPrinter(ByVal PrinterName As String) As String
+        Dim oPrintDialog As New PrintDialog
+        If PrinterName <> "" Then oPrintDialog.PrinterSettings.PrinterName = PrinterName
+        If oPrintDialog.ShowDialog() = DialogResult.OK Then PrinterName = oPrintDialog.PrinterSettings.PrinterName
+        Return PrinterName
+    End Function
+
+    Private Sub POSPrinterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles POSPrinterToolStripMenuItem.Click
+        PosPrinterName = SelectPrinter(PosPrinterName)
+    End Sub
+
+    Private Sub RegularPrinterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegularPrinterToolStripMenuItem.Click
+        RegularPrinterName = SelectPrinter(RegularPrinterName)
+    End Sub
+
+    Private Sub BarCodePrinterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BarCodePrinterToolStripMenuItem.Click
+        BarCodePrinterName = SelectPrinter(BarCodePrinterName)
+    End Sub
+
+    Private Sub TagPrinterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TagPrinterToolStripMenuItem.Click
+        TagPrinterName = SelectPrinter(TagPrinterName)
+    End Sub
+
+    Private Sub ToolStripStatusLabel3_Click(sender As Object, e As EventArgs) Handles ToolStripStatusLabel3.Click
+        System.Diagnostics.Process.Start("http://" & ToolStripStatusLabel3.Text)
+    End Sub
+
 
     Private Sub MenuItemReportDeliveryOnApproval_Click(sender As Object, e As EventArgs) Handles MenuItemTestReportDeliveryOnApproval.Click
         FormOpening = True

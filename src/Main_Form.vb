@@ -219,7 +219,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub treeView1_NodeMouseClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
+    Private Sub treeView1_NodeMouseClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick, TreeView2.NodeMouseClick
         ' The clicked node's Name is the key passed to OpenFromTree, so renaming a node changes
         ' what it opens.
         OpenFromTree(e.Node.Name)

@@ -263,20 +263,4 @@ Partial Public Class PMS_DataImport
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Resolves both paths to absolute form and checks that the target starts with the base,
-    ''' ignoring case; an empty base means the current directory.
-    ''' </summary>
-    Private Function IsPathInsideFolder(ByVal baseFolder As String, ByVal filePath As String) As Boolean
-        Try
-            Dim root As String = System.IO.Path.GetFullPath(If(String.IsNullOrEmpty(baseFolder), ".", baseFolder))
-            If String.IsNullOrEmpty(baseFolder) OrElse baseFolder.EndsWith(System.IO.Path.DirectorySeparatorChar) OrElse baseFolder.EndsWith(System.IO.Path.AltDirectorySeparatorChar) Then
-                If Not root.EndsWith(System.IO.Path.DirectorySeparatorChar) Then root &= System.IO.Path.DirectorySeparatorChar
-            End If
-            Dim target As String = System.IO.Path.GetFullPath(filePath)
-            Return target.StartsWith(root, StringComparison.OrdinalIgnoreCase)
-        Catch
-            Return False
-        End Try
-    End Function
 End Class

@@ -5,7 +5,7 @@ Partial Public Class scm_DepartmentItemReceive
 
     Private DatagridProductNameRow As Integer = 0
     Dim frmshown As Integer = 0
-    Dim AdjustmentAmount As Double = 0, LessDiscountAmount As Double = 0, PreviousOutstandingAmount As Double = 0, TotalOutstandingAmount As Double = 0, TotalTradePrice As Double = 0, TotalVAT As Double = 0, NetInvoiceAmount As Double = 0, AccountCode As String = ""
+    Dim AdjustmentAmount As Double = 0
     Dim TotalInventorySalePrice As Double = 0
 
     Public Sub New()

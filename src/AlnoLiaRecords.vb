@@ -1,0 +1,3 @@
+Public Class AlnoLiaRecords
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AlnoLiaReports
+
+End Class

@@ -1,0 +1,3 @@
+Public Class BudgetBillReceive
+
+End Class

@@ -1,0 +1,3 @@
+Public Class BudgetReceive
+
+End Class

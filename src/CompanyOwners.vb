@@ -1,0 +1,3 @@
+Public Class CompanyOwners
+
+End Class

@@ -1,0 +1,3 @@
+Public Class DataImportProductionAmount
+
+End Class

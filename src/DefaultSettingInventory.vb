@@ -1,0 +1,3 @@
+Public Class DefaultSettingInventory
+
+End Class

@@ -1,0 +1,3 @@
+Public Class DefaultSettingOMS
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EmployeeItemDistribution
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EmployeeJobSetting
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EmployeeLeaveApplication
+
+End Class

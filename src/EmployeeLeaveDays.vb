@@ -1,0 +1,3 @@
+Public Class EmployeeLeaveDays
+
+End Class

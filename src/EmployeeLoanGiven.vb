@@ -1,0 +1,3 @@
+Public Class EmployeeLoanGiven
+
+End Class

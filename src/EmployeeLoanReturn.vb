@@ -1,0 +1,3 @@
+Public Class EmployeeLoanReturn
+
+End Class

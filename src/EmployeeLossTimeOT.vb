@@ -1,0 +1,3 @@
+Public Class EmployeeLossTimeOT
+
+End Class

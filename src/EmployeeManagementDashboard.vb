@@ -1,0 +1,3 @@
+Public Class EmployeeManagementDashboard
+
+End Class

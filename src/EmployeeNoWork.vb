@@ -1,0 +1,3 @@
+Public Class EmployeeNoWork
+
+End Class

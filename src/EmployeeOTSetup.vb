@@ -1,0 +1,3 @@
+Public Class EmployeeOTSetup
+
+End Class

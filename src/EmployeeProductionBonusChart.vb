@@ -1,0 +1,3 @@
+Public Class EmployeeProductionBonusChart
+
+End Class

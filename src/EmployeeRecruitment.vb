@@ -1,0 +1,3 @@
+Public Class EmployeeRecruitment
+
+End Class

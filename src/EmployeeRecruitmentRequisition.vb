@@ -1,0 +1,3 @@
+Public Class EmployeeRecruitmentRequisition
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FilterAccountsManagement
+
+End Class

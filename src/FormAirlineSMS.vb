@@ -1,0 +1,3 @@
+Public Class FormAirlineSMS
+
+End Class

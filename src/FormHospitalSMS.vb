@@ -1,0 +1,3 @@
+Public Class FormHospitalSMS
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FormLabelPrint
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Hotel_Food_Discount
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Hotel_Food_Sales
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Hotel_Reservation_Edit
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Hotel_Restaurant_Food_Ingredience
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Hotel_Restaurant_Token
+
+End Class

@@ -1,0 +1,3 @@
+Public Class InventoryManagementDashboard
+
+End Class

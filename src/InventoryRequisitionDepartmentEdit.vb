@@ -1,0 +1,3 @@
+Public Class InventoryRequisitionDepartmentEdit
+
+End Class

@@ -1,0 +1,3 @@
+Public Class InventorySupplierPayment
+
+End Class

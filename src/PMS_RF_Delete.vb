@@ -1,0 +1,3 @@
+Public Class PMS_RF_Delete
+
+End Class

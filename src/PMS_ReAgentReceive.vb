@@ -1,0 +1,3 @@
+Public Class PMS_ReAgentReceive
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PatientCaseRecord
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PatientIPD
+
+End Class

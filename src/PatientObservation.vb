@@ -1,0 +1,3 @@
+Public Class PatientObservation
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PatientOperationAgreement
+
+End Class

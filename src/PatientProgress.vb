@@ -1,0 +1,3 @@
+Public Class PatientProgress
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PatientQueueToken
+
+End Class

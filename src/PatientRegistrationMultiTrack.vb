@@ -1,0 +1,3 @@
+Public Class PatientRegistrationMultiTrack
+
+End Class

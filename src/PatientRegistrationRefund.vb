@@ -1,0 +1,3 @@
+Public Class PatientRegistrationRefund
+
+End Class

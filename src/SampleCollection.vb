@@ -1,0 +1,3 @@
+Public Class SampleCollection
+
+End Class

@@ -1,0 +1,3 @@
+Public Class UsersPatientManagement
+
+End Class

@@ -1,0 +1,3 @@
+Public Class scm_CuttingCollectionTransferQC
+
+End Class

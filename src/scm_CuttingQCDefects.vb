@@ -1,0 +1,3 @@
+Public Class scm_CuttingQCDefects
+
+End Class

@@ -1,0 +1,3 @@
+Public Class scm_CuttingQCDistributionReceive
+
+End Class

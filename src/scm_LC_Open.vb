@@ -1,0 +1,3 @@
+Public Class scm_LC_Open
+
+End Class

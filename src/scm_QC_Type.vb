@@ -1,0 +1,3 @@
+Public Class scm_QC_Type
+
+End Class

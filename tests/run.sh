@@ -1,0 +1,17 @@
+#!/bin/bash
+# Builds the program and its tests, runs the tests under Xvfb and prints "N passed, N failed".
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/AlnoLia.Tests/AlnoLia.Tests.vbproj -c Release -nologo -v q
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+out=tests/AlnoLia.Tests/bin/Release/net48
+set +e
+MONO_IOMAP=all xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
+code=$?
+set -e
+python3 - <<'PY'
+import xml.etree.ElementTree as ET
+a = ET.parse('/tmp/alnolia-tests.xml').getroot().find('assembly')
+print(f"{a.get('passed')} passed, {a.get('failed')} failed, {a.get('skipped')} skipped")
+PY
+exit $code
