@@ -307,49 +307,34 @@ Partial Class Airline_MailParcel
         Me.SuspendLayout()
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.ButtonClearForm.Name = "ButtonClearForm"
         Me.ButtonClearForm.Text = "Clear Form"
         Me.LayoutPanel.Controls.Add(Me.ButtonClearForm)
@@ -360,18 +345,14 @@ Partial Class Airline_MailParcel
         Me.LayoutPanel.Controls.Add(Me.DateTimePickerParcelDate)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridView1.Name = "DataGridView1"
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.Button2.Name = "Button2"
         Me.Button2.Text = "2"
         Me.LayoutPanel.Controls.Add(Me.Button2)
@@ -380,10 +361,8 @@ Partial Class Airline_MailParcel
         Me.LayoutPanel.Controls.Add(Me.ButtonAddForm)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.ComboBoxItemName.Name = "ComboBoxItemName"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxItemName)
         Me.Button1.Name = "Button1"
@@ -391,16 +370,12 @@ Partial Class Airline_MailParcel
         Me.LayoutPanel.Controls.Add(Me.Button1)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.LabelCardDetails.Name = "LabelCardDetails"
         Me.LabelCardDetails.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelCardDetails)
@@ -861,10 +836,8 @@ Partial Class Airline_MailParcel
         Me.LayoutPanel.Controls.Add(Me.Label29)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.ItemCode.Name = "ItemCode"
         Me.ItemCode.HeaderText = "Item Code"
         Me.DataGridView1.Columns.Add(Me.ItemCode)

@@ -18,6 +18,7 @@ Public Class FileReceiver
     Private Client As System.Net.Sockets.TcpClient
     Private ClientData As System.IO.StreamReader
     Public IMAGE_DIR As String = "D:\Images\"
+    Public AE_Title As String = "ALNOLIA"
 
     Private Const BUFFER_SIZE As Integer = 10240000
 

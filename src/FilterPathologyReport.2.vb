@@ -62,4 +62,44 @@ Partial Public Class FilterPathologyReport
         Me.Cursor = Cursors.Default
 
     End Sub
+
+    ''' <summary>
+    ''' Shows the appointment slip of a track with its track number and patient ID barcodes.
+    ''' </summary>
+    Private Sub PrintAppointmentSlip(ByVal TrackNumber As String)
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            SqlText = "exec spPatientRegistrationAppointmentSlip ?"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@TrackNumber", TrackNumber)
+            da.SelectCommand = cmd
+            ds.EnforceConstraints = False
+            If ds.Tables("Registration") IsNot Nothing Then ds.Tables("Registration").Clear()
+            da.Fill(ds, "Registration")
+            If ds.Tables("Registration").Rows.Count < 1 Then
+                Me.Cursor = Cursors.Default
+                MessageBox.Show("No record found", belnelor)
+                Exit Sub
+            End If
+            DrawBarCode(TrackNumber, PictureBoxTrackNumberBarcode, 1, 18)
+            DrawBarCode(ds.Tables("Registration").Rows(0)("PatientID") & "", PictureBoxPatientID, 1, 18)
+            For Each Row As DataRow In ds.Tables("Registration").Rows
+                Row("TrackNumberBarCode") = ConvertImagetoBytes(PictureBoxTrackNumberBarcode.Image)
+                Row("PatientIDBarCode") = ConvertImagetoBytes(PictureBoxPatientID.Image)
+            Next
+            Dim rptH As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            rptH.Load(ResourcePath & "\Reports\CrystalReportPMSAppointmentSlipSingle.rpt")
+            rptH.SetDataSource(ds.Tables("Registration"))
+            rptH.SetParameterValue("Pad", CheckBoxPad.Checked)
+            rptH.SetParameterValue("UserName", UserName)
+            Dim frmR As New Report
+            frmR.CrystalReportViewer1.ReportSource = rptH
+            frmR.WindowState = FormWindowState.Maximized
+            frmR.MdiParent = Me.MdiParent
+            frmR.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
 End Class

@@ -30,10 +30,10 @@ Partial Public Class FilterPathologyReport
     End Function
     Public Sub PrintPreviewPathologyReport(ByVal TrackNumber As String, ByVal ReportCode As String, ByVal Format As String, ByVal PadPrint As Boolean)
         Try
-            ' A four-character format is handed entirely to PMS_TestReportGenerate2, and none of
+            ' A four-character format is handed entirely to PMS_TestReportGenerate3, and none of
             ' the template filling below runs.
             If Len(Format) = 4 Then
-                Dim RptTestReportGenerate As PMS_TestReportGenerate2 = New PMS_TestReportGenerate2
+                Dim RptTestReportGenerate As PMS_TestReportGenerate3 = New PMS_TestReportGenerate3
                 RptTestReportGenerate.LoadReport(GetSingleData("TestReports", "DefaultReportFormat", "select top 1 DefaultReportFormat from TestReports Where Code='" & Replace(ReportCode, "'", "''") & "'"))
                 RptTestReportGenerate.ShowPathologyReport(TrackNumber, ReportCode, Format, GetSingleData("TestReports", "DefaultReportFormat", "select top 1 DefaultReportFormat from TestReports Where Code='" & Replace(ReportCode, "'", "''") & "'"), False, "", False, PadPrint, False)
                 Exit Sub

@@ -51,4 +51,67 @@ Partial Public Class FilterPatientManagement
 
 
     End Sub
+
+    Private Function FilterExit() As Boolean
+        Try
+            SqlText = "exec spCheckLicenseSecurity"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            da.SelectCommand = cmd
+            If ds.Tables("LicenseSecurity") IsNot Nothing Then ds.Tables("LicenseSecurity").Clear()
+            da.Fill(ds, "LicenseSecurity")
+            Return ds.Tables("LicenseSecurity").Rows(0).Item(0) <> 1
+        Catch ex As Exception
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Mails each report ticked in the grid, as the PDF that ReportOperation writes, to every valid
+    ''' address in TextBoxEmailTo. The account is the "Patient Management Report" row of
+    ''' EmailCommunication.
+    ''' </summary>
+    Private Sub Send_PMS_Report_EMail()
+        Try
+            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Patient Management Report'"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            da.SelectCommand = cmd
+            If ds.Tables("EmailCommunicationTable") IsNot Nothing Then ds.Tables("EmailCommunicationTable").Clear()
+            da.Fill(ds, "EmailCommunicationTable")
+            If ds.Tables("EmailCommunicationTable").Rows.Count < 1 Then
+                MessageBox.Show("Please contact with belnelor for email credential setting.")
+                Exit Sub
+            End If
+            Dim Account As DataRow = ds.Tables("EmailCommunicationTable").Rows(0)
+            Dim MailFrom As String = Account("MailFrom")
+            Dim Smtp_Server As New System.Net.Mail.SmtpClient(Account("SMTPHost").ToString.Trim)
+            Smtp_Server.Credentials = New System.Net.NetworkCredential(Account("NetworkCredentialUserName"), Account("NetworkCredentialPassword"))
+            If Account("SMTPHost").ToString.Trim <> "mail.belnelor.com" Then
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Port = CInt(Account("SMTPPort"))
+            End If
+            Dim ReportPath As String = "D:\Contoso\ERPReports\OperationReports\"
+            Dim objRegex As New RegexUtilities
+            For i = 0 To DataGridView1.Rows.Count - 1
+                If DataGridView1.Item("EMail", i).Value = True Then
+                    Text = DataGridView1.Item("ReportName", i).Value
+                    If CheckBoxAutoSend.Checked Then
+                        ReportOperation(Now.Date, CDate(Now.ToShortDateString & " " & Now.ToShortTimeString), "Mail")
+                    Else
+                        ReportOperation(CDate(DTPFrom.Value.ToShortDateString & " " & DateTimePickerTimeFrom.Value.ToLongTimeString), CDate(DTPTo.Value.ToShortDateString & " " & DateTimePickerTimeTo.Value.ToLongTimeString), "Mail")
+                    End If
+                    If Not System.IO.File.Exists(ReportPath & Text & ".pdf") Then Exit Sub
+                    For Each MailTo As String In TextBoxEmailTo.Text.Split(",")
+                        If objRegex.IsValidEmail(MailTo.Trim) Then
+                            Using e_mail As New System.Net.Mail.MailMessage(MailFrom, MailTo.Trim, Text, Text)
+                                e_mail.Attachments.Add(New System.Net.Mail.Attachment(ReportPath & Text & ".pdf"))
+                                Smtp_Server.Send(e_mail)
+                            End Using
+                        End If
+                    Next
+                End If
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+        End Try
+    End Sub
 End Class

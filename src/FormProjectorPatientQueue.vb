@@ -76,4 +76,15 @@ Public Class FormProjectorPatientQueue
         Timer1.Enabled = False
         Timer2.Enabled = False
     End Sub
+
+    ''' <summary>
+    ''' Writes the digits 0-9 of a text as Bangla digits; other characters stay as they are.
+    ''' </summary>
+    Private Function getNumberFromEnglishToBangla(ByVal EnglishNumber As String) As String
+        Dim Bangla As New System.Text.StringBuilder
+        For Each c As Char In EnglishNumber
+            Bangla.Append(If(c >= "0"c AndAlso c <= "9"c, ChrW(&H9E6 + AscW(c) - AscW("0"c)), c))
+        Next
+        Return Bangla.ToString
+    End Function
 End Class

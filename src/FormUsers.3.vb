@@ -248,4 +248,52 @@ Partial Public Class FormUsers
 
     End Sub
 
+    Private Sub SecuritySetup(ByVal btn As Button)
+        btn.Enabled = (UserType = "Administrator")
+    End Sub
+
+    Private Function NotValidData() As Boolean
+        If Trim(txtUserName.Text) = "" Then
+            MessageBox.Show("Provide user name", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            txtUserName.Focus()
+        ElseIf Trim(cboUserType.Text) = "" Then
+            MessageBox.Show("Select user type", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            cboUserType.Focus()
+        ElseIf txtPassword.Text <> txtConfirmPassword.Text Then
+            MessageBox.Show("Password and confirm password do not match", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            txtConfirmPassword.Focus()
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub LoadDataFromGrid()
+        Dim r As Integer = If(DataGridView1.CurrentRow Is Nothing, 0, DataGridView1.CurrentRow.Index)
+        With DataGridView1
+            txtUserName.Text = .Item("USER_NAME", r).Value & ""
+            cboUserType.Text = .Item("USER_TYPE", r).Value & ""
+            TextBoxMaxDiscountPercent.Text = .Item("USER_DISCOUNT_PERCENT", r).Value & ""
+            Dim ModuleAccess As String = "#" & .Item("USER_MODULE_ACCESS", r).Value & "#"
+            For i = 0 To DataGridViewModuleAccess.Rows.Count - 1
+                DataGridViewModuleAccess.Item("ModuleAccess", i).Value = ModuleAccess.Contains("#" & DataGridViewModuleAccess.Item("ItemName", i).Value & "#")
+            Next
+            Dim ReportAccess As String = "#" & .Item("USER_REPORT_ACCESS", r).Value & "#"
+            For i = 0 To DataGridViewReportAccess.Rows.Count - 1
+                DataGridViewReportAccess.Item("ReportAccess", i).Value = ReportAccess.Contains("#" & DataGridViewReportAccess.Item("ReportName", i).Value & "#")
+            Next
+            PictureBoxSignature.Image = If(IsDBNull(.Item("USER_SIGN", r).Value) Or .Item("USER_SIGN", r).Value Is Nothing, Nothing, ConvertBytesToImage(.Item("USER_SIGN", r).Value))
+            CheckBoxUSER_SYSTEM_ENTRY_STATUS.Checked = IIf(IsDBNull(.Item("USER_SYSTEM_ENTRY_STATUS", r).Value), False, .Item("USER_SYSTEM_ENTRY_STATUS", r).Value)
+            If IsDate(.Item("USER_SYSTEM_ENTRY_TILL", r).Value) Then DateTimePickerUSER_SYSTEM_ENTRY_TILL.Value = CDate(.Item("USER_SYSTEM_ENTRY_TILL", r).Value)
+            ComboBoxUSER_SYSTEM_ENTRY_SCHEDULE_NO.Text = .Item("USER_SYSTEM_ENTRY_SCHEDULE_NO", r).Value & ""
+            Dim Pickers() As DateTimePicker = {DateTimePickerUSER_SYSTEM_ENTRY_FROM_1, DateTimePickerUSER_SYSTEM_ENTRY_TO_1, DateTimePickerUSER_SYSTEM_ENTRY_FROM_2, DateTimePickerUSER_SYSTEM_ENTRY_TO_2, DateTimePickerUSER_SYSTEM_ENTRY_FROM_3, DateTimePickerUSER_SYSTEM_ENTRY_TO_3}
+            For Each Picker In Pickers
+                If IsDate(.Item(Picker.Name.Replace("DateTimePicker", ""), r).Value) Then Picker.Value = Now.Date + CDate(.Item(Picker.Name.Replace("DateTimePicker", ""), r).Value).TimeOfDay
+            Next
+            TextBoxUSER_NOTE.Text = .Item("USER_NOTE", r).Value & ""
+            TextBoxUSER_COMPUTER_ACCESS.Text = .Item("USER_COMPUTER_ACCESS", r).Value & ""
+            CheckBoxCreditSale.Checked = CBool(.Item("CreditSale", r).Value)
+        End With
+    End Sub
+
 End Class

@@ -270,7 +270,7 @@ Partial Public Class Main
                 FrmTestReportGenerateWordSupport.Show()
             Case "MenuItemTestReportGenerationAuto2"
                 FormOpening = True
-                Dim FrmTestReportGenerate2 As PMS_TestReportGenerate2 = New PMS_TestReportGenerate2
+                Dim FrmTestReportGenerate2 As PMS_TestReportGenerate3 = New PMS_TestReportGenerate3
                 FrmTestReportGenerate2.Text = "Test Report Generator (Format 2)"
                 FrmTestReportGenerate2.MdiParent = Me
                 FrmTestReportGenerate2.Show()

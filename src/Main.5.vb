@@ -488,7 +488,7 @@ Partial Public Class Main
        oPMS_EditIPDAllocation.MdiParent = Me
        oPMS_EditIPDAllocation.Show()
    End Sub
-   Private Sub ReportsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ReportsToolStripMenuItem.Click
+   Private Sub ReportsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ReportsToolStripMenuItem.Click, MenuItemSettingReports.Click, MenuItemSettingHRMReports.Click, MenuItemSettingInventoryReports.Click, MenuItemSettingStudentReports.Click
        FormOpening = True
        Dim oReports As New AlnoLiaReports()
        oReports.MdiParent = Me
@@ -548,5 +548,99 @@ Partial Public Class Main
         oscm_DepartmentRequisition.ButtonSave.Visible = False
         oscm_DepartmentRequisition.ComboBoxRequisitionStatus.Enabled = True
         oscm_DepartmentRequisition.Show()
+    End Sub
+
+    Private Sub AgencyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AgencyToolStripMenuItem.Click
+        Dim oForm As New Airline_Agency
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub FormsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FormsToolStripMenuItem.Click
+        Dim NewForm As New FormForms
+        NewForm.Text = "Airline Forms"
+        NewForm.MdiParent = Me
+        NewForm.Show()
+    End Sub
+
+    Private Sub ReportsToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ReportsToolStripMenuItem1.Click
+        Dim oForm As New FilterAirlineManagement
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_BankDeposit_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_BankDeposit.Click
+        Dim oForm As New Airline_CollectionBankDeposit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    ''' <summary>
+    ''' EBT and MR payment collection share one form, locked to their receipt type like the
+    ''' adjustment entries.
+    ''' </summary>
+    Private Sub MenuItemAirline_EBTPaymentCollection_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_EBTPaymentCollection.Click
+        Dim oForm As New Airline_Payment_Collection
+        oForm.MdiParent = Me
+        oForm.ComboBoxReceiptSample.Text = "EBT Collection - EC"
+        oForm.ComboBoxReceiptSample.Enabled = False
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MRPaymentCollection_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MRPaymentCollection.Click
+        Dim oForm As New Airline_Payment_Collection
+        oForm.MdiParent = Me
+        oForm.ComboBoxReceiptSample.Text = "Money Receipt - MR"
+        oForm.ComboBoxReceiptSample.Enabled = False
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_InvoiceCollectionCreateInvoice_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_InvoiceCollectionCreateInvoice.Click
+        Dim oForm As New Airline_CreateInvoice
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailParcelSendMailParcel_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailParcelSendMailParcel.Click
+        Dim oForm As New Airline_MailParcel
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailParcelDueCollection_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailParcelDueCollection.Click
+        Dim oForm As New Airline_MailParcel_Payment
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    ' The edit forms void or unvoid records when their title names no other mode.
+    Private Sub EditBankDepositToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditBankDepositToolStripMenuItem.Click
+        Dim oForm As New Airline_CollectionBankDeposit_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub EditCollectionEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditCollectionEntryToolStripMenuItem.Click
+        Dim oForm As New Airline_CollectionEntry_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub EditFundDepositToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditFundDepositToolStripMenuItem.Click
+        Dim oForm As New Airline_CollectionFundDepositEdit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub EditFundTransferToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditFundTransferToolStripMenuItem.Click
+        Dim oForm As New Airline_CollectionFundTransfer_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub EditMailParcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditMailParcelToolStripMenuItem.Click
+        Dim oForm As New Airline_MailParcel_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
     End Sub
 End Class

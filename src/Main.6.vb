@@ -477,4 +477,95 @@ Partial Public Class Main
         f.Show()
     End Sub
 
+    Private Sub MenuItemSettingInventoryProduct_Click(sender As Object, e As EventArgs) Handles MenuItemSettingInventoryProduct.Click
+        Dim f As New Product
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemSettingInventoryIngredience_Click(sender As Object, e As EventArgs) Handles MenuItemSettingInventoryIngredience.Click
+        Dim f As New ProductIngredience
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemProductSale_Click(sender As Object, e As EventArgs) Handles MenuItemProductSale.Click
+        Dim f As New SalesLotWise
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemInventoryAdminEditSale_Click(sender As Object, e As EventArgs) Handles MenuItemInventoryAdminEditSale.Click
+        Dim f As New SalesEdit
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemDuplicateInvoice_Click(sender As Object, e As EventArgs) Handles MenuItemDuplicateInvoice.Click
+        Dim f As New SearchInvoice
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemPriceQuotation_Click(sender As Object, e As EventArgs) Handles MenuItemPriceQuotation.Click
+        Dim f As New InventoryPriceQuotation
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemInventoryStatusItemReceive_Click(sender As Object, e As EventArgs) Handles MenuItemInventoryStatusItemReceive.Click
+        Dim f As New InventoryItemReceiveStatus
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemInventoryStatusStock_Click(sender As Object, e As EventArgs) Handles MenuItemInventoryStatusStock.Click
+        Dim f As New InventoryStockStatus
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockInProductReceive_Click(sender As Object, e As EventArgs) Handles MenuItemStockInProductReceive.Click
+        Dim f As New StockInProductReceiveMulty
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockInProductTransfer_Click(sender As Object, e As EventArgs) Handles MenuItemStockInProductTransfer.Click
+        Dim f As New StockInProductTransfer
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockInSaleReturn_Click(sender As Object, e As EventArgs) Handles MenuItemStockInSaleReturn.Click
+        Dim f As New StockInProductReturn
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockOutPartyReturn_Click(sender As Object, e As EventArgs) Handles MenuItemStockOutPartyReturn.Click
+        Dim f As New StockOutProductPartyReturn
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockOutProductConsume_Click(sender As Object, e As EventArgs) Handles MenuItemStockOutProductConsume.Click
+        Dim f As New StockOutProductWastage
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockOutProductTransfer_Click(sender As Object, e As EventArgs) Handles MenuItemStockOutProductTransfer.Click
+        Dim f As New StockOutProductTransfer
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemUserWiseNetIncome_Click(sender As Object, e As EventArgs) Handles MenuItemUserWiseNetIncome.Click
+        Dim f As New PMS_NetIncomeCalculation
+        f.Text = "Inventory User Wise Net Income"
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
 End Class

@@ -225,4 +225,174 @@ Partial Public Class Main
         OpenFromTree(e.Node.Name)
     End Sub
 
+    ''' <summary>
+    ''' Each of these menu items is named as its tree node, so it opens what OpenFromTree opens for
+    ''' that node.
+    ''' </summary>
+    Private Sub MenuItemOpenFromTree_Click(sender As Object, e As EventArgs) Handles MenuItemHospitalRegistration.Click, MenuItemAddService.Click, MenuItemPatientInformation.Click, MenuItemClinicalHistory.Click, MenuItemOPD.Click, MenuItemPatientMessages.Click,
+            MainMenuAccommodationAndOther.Click, MenuItemSampleCollection.Click, MenuItemLabSampleCollection.Click, MenuItemTestReportGenerationAuto.Click, MenuItemTestReportGenerationWord.Click, MenuItemTestReportGenerationAuto2.Click,
+            MenuItemUnpreparedTestReport.Click, MenuItemTestReportGeneationAnyID.Click, MenuItemReportCollection.Click, MenuItemTestReportPublish.Click, ReAgentUseToolStripMenuItem.Click, MenuItemPatientProgress.Click,
+            MenuItemPatientObservation.Click, MenuItemPatientDischarge.Click, MenuItemPatientOperationAgreement.Click, MenuItemPatientOperation.Click, MainMenuDoctorPrescription.Click, MainMenuRegistrationRefund.Click,
+            MenuItemRegistrationPayment.Click, MenuItemAccommodationOtherChargePayment.Click, MenuItemRFPayment.Click, MenuItemRFAdmission.Click, MenuItemPatientChargePayment.Click, MainMenuPatientChargeDistribution.Click,
+            MenuItemServiceReports.Click, MenuItemPathologyReports.Click, MenuItemServices.Click, MenuItemAppointmentSlip.Click, MenuItemMoneyReceipt.Click, MenuItemPrintDocuments.Click,
+            MenuItemPatientManagementExportData.Click, MenuItemPatientManagementImportData.Click, BloodDonorToolStripMenuItem.Click, BloodDonationToolStripMenuItem.Click, ReAgentsToolStripMenuItem.Click, ReAgentReceiveToolStripMenuItem.Click,
+            ReAgentAdjustmentToolStripMenuItem.Click
+        OpenFromTree(CType(sender, ToolStripItem).Name)
+    End Sub
+
+    ' These items open the tree node of another name.
+    Private Sub CareofToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CareofToolStripMenuItem.Click
+        OpenFromTree("CareOfAgentToolStripMenuItem")
+    End Sub
+
+    Private Sub PatientToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PatientToolStripMenuItem.Click
+        OpenFromTree("PatientToolStripMenuItem1")
+    End Sub
+
+    Private Sub MiscellaneousToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MiscellaneousToolStripMenuItem.Click
+        OpenFromTree("MiscellaneousToolStripMenuItem1")
+    End Sub
+
+    Private Sub UserWiseNetIncomeToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles UserWiseNetIncomeToolStripMenuItem2.Click
+        OpenFromTree("UserWiseNetIncomeToolStripMenuItem")
+    End Sub
+
+    Private Sub RegistrationMulitTrackSpecialCareOfToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrationMulitTrackSpecialCareOfToolStripMenuItem.Click
+        OpenFromTree("RegistrationMultiTrackToolStripMenuItem")
+    End Sub
+
+    Private Sub LabSampleCollectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LabSampleCollectionToolStripMenuItem.Click
+        OpenFromTree("MenuItemLabSampleCollection")
+    End Sub
+
+    Private Sub ToolStripStatusLabelPatientMessage_Click(sender As Object, e As EventArgs) Handles ToolStripStatusLabelPatientMessage.Click
+        OpenFromTree("MenuItemPatientMessages")
+    End Sub
+
+    Private Sub MedicineToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MedicineToolStripMenuItem.Click
+        FormOpening = True
+        Dim Medicine As New PMS_Medicine
+        Medicine.MdiParent = Me
+        Medicine.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSDoctor_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSDoctor.Click
+        FormOpening = True
+        Dim Doctors As New PMS_Doctors
+        Doctors.MdiParent = Me
+        Doctors.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSTest_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSTest.Click
+        FormOpening = True
+        Dim TestSetup As New PMS_TestSetup
+        TestSetup.MdiParent = Me
+        TestSetup.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSTestReport_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSTestReport.Click
+        FormOpening = True
+        Dim TestReportSetUp As New PMS_TestReportSetUp
+        TestReportSetUp.MdiParent = Me
+        TestReportSetUp.Show()
+    End Sub
+
+    Private Sub ServicesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ServicesToolStripMenuItem.Click
+        FormOpening = True
+        Dim ServiceSetup As New PMS_ServiceSetup
+        ServiceSetup.MdiParent = Me
+        ServiceSetup.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSForms_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSForms.Click
+        FormOpening = True
+        Dim NewForm As New FormForms
+        NewForm.Text = "Patient Forms"
+        NewForm.MdiParent = Me
+        NewForm.Show()
+    End Sub
+
+    Private Sub AssignClaimToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AssignClaimToolStripMenuItem.Click
+        FormOpening = True
+        Dim Claims As New PMS_Claims
+        Claims.MdiParent = Me
+        Claims.Show()
+    End Sub
+
+    Private Sub MenuItemEditAppointment_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemEditAppointment.Click
+        FormOpening = True
+        Dim EditAppointment As New PMS_EditAppointment
+        EditAppointment.MdiParent = Me
+        EditAppointment.Text = "Edit Appointment"
+        EditAppointment.Show()
+    End Sub
+
+    Private Sub TrackingMonitoringToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TrackingMonitoringToolStripMenuItem.Click
+        FormOpening = True
+        Dim TrackProgress As New PMS_TrackProgress
+        TrackProgress.MdiParent = Me
+        TrackProgress.Show()
+    End Sub
+
+    Private Sub SampleCollectionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SampleCollectionToolStripMenuItem.Click
+        FormOpening = True
+        Dim Samples As New SCHNB_Samples
+        Samples.MdiParent = Me
+        Samples.Show()
+    End Sub
+
+    Private Sub MenuItemSettingCharges_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingCharges.Click
+        Dim Charges As New CompanyCharges
+        Charges.MdiParent = Me
+        Charges.Show()
+    End Sub
+
+    Private Sub MenuItemSettingCustomer_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingCustomer.Click
+        Dim Customer As New Customer
+        Customer.MdiParent = Me
+        Customer.Show()
+    End Sub
+
+    Private Sub MenuItemSettingMembers_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingMembers.Click, MenuItemSettingHRMMembers.Click
+        Dim Members As New Members
+        Members.MdiParent = Me
+        Members.Show()
+    End Sub
+
+    Private Sub MenuItemSettingStudentAcademicInfo_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingStudentAcademicInfo.Click
+        Dim School As New SchoolInformation
+        School.MdiParent = Me
+        School.Show()
+    End Sub
+
+    ''' <summary>
+    ''' FormUsers shows the access rows of the module named before the hyphen of its title.
+    ''' </summary>
+    Private Sub MenuItemUsersEdit_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemUsersEdit.Click
+        FormOpening = True
+        Dim Users As New FormUsers
+        Users.Text = Me.Text.Split("-"c)(0).Trim() & " - Users"
+        Users.MdiParent = Me
+        Users.Show()
+    End Sub
+
+    Private Sub ChangePasswordToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles ChangePasswordToolStripMenuItem1.Click
+        FormOpening = True
+        Dim oChangePassword As New ChangePassword
+        oChangePassword.MdiParent = Me
+        oChangePassword.Show()
+    End Sub
+
+    Private Sub PropertyReservationToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PropertyReservationToolStripMenuItem.Click
+        Dim PropertyRent As New Hotel_Property_Rent
+        PropertyRent.MdiParent = Me
+        PropertyRent.Show()
+    End Sub
+
+    Private Sub DeletePropertyRentToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeletePropertyRentToolStripMenuItem.Click
+        Dim PropertyRentSearch As New Hotel_Property_Rent_Search
+        PropertyRentSearch.MdiParent = Me
+        PropertyRentSearch.Show()
+    End Sub
+
 End Class 'Main

@@ -99,4 +99,37 @@ Partial Public Class PMS_AccommodationPayment
         Me.TextBoxTrackNumber.Text = Me.DataGridView3.Item("dgvTrackNumber", DataGridView3.CurrentRow.Index).Value
     End Sub
 
+
+    ''' <summary>
+    ''' Shows the receipt of the money returned on a track from one accommodation source: its
+    ''' negative payment rows, with the amounts shown as returned.
+    ''' </summary>
+    Private Sub IPDPaymentReturnReceipt(ByVal TrackNumber As String, ByVal AccommodationFrom As String)
+        Try
+            SqlText = "select TrackNumber, AccommodationFrom, ChargeItem, -Amount as ReturnAmount, ReceivedOn, ReceivedBy, Note, (select PatientName from Patient where PatientId=(select PatientID from Registration r where r.TrackNumber=p.TrackNumber)) as PatientName, (select top 1 COMPANY_NAME from Company) as COMPANY_NAME from AccommodationPayment p Where TrackNumber=? and AccommodationFrom=? and Amount<0"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@TrackNumber", TrackNumber)
+            cmd.Parameters.AddWithValue("@AccommodationFrom", AccommodationFrom)
+            da.SelectCommand = cmd
+            If ds.Tables("IPDPaymentReturn") IsNot Nothing Then ds.Tables("IPDPaymentReturn").Clear()
+            da.Fill(ds, "IPDPaymentReturn")
+            If ds.Tables("IPDPaymentReturn").Rows.Count < 1 Then
+                MessageBox.Show("No return found", belnelor)
+                Exit Sub
+            End If
+            Dim Receipt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            Receipt.Load(ResourcePath & "\Reports\CrystalReportPMS_IPD_PaymentReturnReceipt.rpt")
+            Receipt.SetDataSource(ds.Tables("IPDPaymentReturn"))
+            Receipt.SetParameterValue("Pad", CheckBoxPad.Checked)
+            Receipt.SetParameterValue("UserName", UserName)
+            Dim ReportForm As New Report
+            ReportForm.CrystalReportViewer1.ReportSource = Receipt
+            ReportForm.Text = "IPD Payment Return Receipt"
+            ReportForm.WindowState = FormWindowState.Maximized
+            ReportForm.MdiParent = Me.MdiParent
+            ReportForm.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

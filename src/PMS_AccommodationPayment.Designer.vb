@@ -259,37 +259,26 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.Label17)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.Label18.Name = "Label18"
         Me.Label18.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label18)
@@ -433,22 +422,16 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.CheckBoxDoubleReceipt)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.TextBoxBill.Name = "TextBoxBill"
         Me.LayoutPanel.Controls.Add(Me.TextBoxBill)
         Me.Label12.Name = "Label12"
@@ -456,10 +439,8 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.Label12)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.TextBoxTotalBill.Name = "TextBoxTotalBill"
         Me.LayoutPanel.Controls.Add(Me.TextBoxTotalBill)
         Me.Label16.Name = "Label16"
@@ -490,7 +471,6 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.Label36)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.ButtonPaymentReturnRecord.Name = "ButtonPaymentReturnRecord"
         Me.ButtonPaymentReturnRecord.Text = "Payment Return Record"
         Me.LayoutPanel.Controls.Add(Me.ButtonPaymentReturnRecord)
@@ -524,16 +504,12 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.CheckBoxAutoPrintIPDPayment)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.CheckBoxShowBill.Name = "CheckBoxShowBill"
         Me.CheckBoxShowBill.Text = "Show Bill"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxShowBill)
@@ -544,7 +520,6 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.TextBoxCurrentTotalReturn)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.TextBoxReturn.Name = "TextBoxReturn"
         Me.LayoutPanel.Controls.Add(Me.TextBoxReturn)
         Me.Label40.Name = "Label40"
@@ -557,10 +532,8 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.Label41)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.Label42.Name = "Label42"
         Me.Label42.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label42)
@@ -663,10 +636,8 @@ Partial Class PMS_AccommodationPayment
         Me.LayoutPanel.Controls.Add(Me.Label52)
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         Me.DataGridViewTextBoxColumn28.HeaderText = "Data Grid View Text Box Column28"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn28)
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn29)
         Me.ChargeItem.Name = "ChargeItem"
         Me.ChargeItem.HeaderText = "Charge Item"
         Me.DataGridView3.Columns.Add(Me.ChargeItem)
@@ -722,7 +693,6 @@ Partial Class PMS_AccommodationPayment
         Me.DataGridView3.Columns.Add(Me.dgvPaymentDetails)
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         Me.DataGridViewTextBoxColumn30.HeaderText = "Data Grid View Text Box Column30"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn30)
         Me.LayoutPanel.AutoScroll = True
         Me.LayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LayoutPanel.Name = "LayoutPanel"

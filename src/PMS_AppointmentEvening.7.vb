@@ -16,6 +16,87 @@ Partial Public Class PMS_AppointmentEvening
 
     End Sub
 
+    ''' <summary>
+    ''' Saves an evening registration. InsertRegistrationEvening creates the patient when
+    ''' existingPatientid is empty, writes RegistrationEvening and its payment and returns the new
+    ''' track number; the job rows go to RegistrationItemsEvening.
+    ''' </summary>
+    Private Sub SaveRecord()
+        ButtonAddNew.Enabled = False
+        If NotValidData() OrElse MessageBox.Show("Do you want to Save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+            ButtonAddNew.Enabled = True
+            Exit Sub
+        End If
+        Dim ServiceSetupCode As String = ""
+        Dim PackageCharge As Double = 0
+        If ComboBoxPackages.Text.Trim <> "" Then
+            ServiceSetupCode = ComboBoxPackages.Text.Split("#")(0).Trim
+            PackageCharge = Val(ComboBoxPackages.Text.Split("#")(1).Replace("Charge:", "").Trim)
+        End If
+        If GetSingleData("CareOfSetup", "CAREOF_STATUS", "select CAREOF_STATUS from CareOfSetup Where CAREOf_NAME='" & ComboBoxCareOf.Text.Replace("'", "''") & "'") = "Special" Then
+            For i = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Item("Discount", i).Value = 0
+                DataGridView1.Item("Payment", i).Value = 0
+            Next
+            TextBoxDiscountAmount.Text = 0
+            TextBoxReceivedAmount.Text = 0
+        End If
+        Dim BirthDateLocal As Date = GetSingleData("AdminPage", "CurrentDate", "Select getdate() as CurrentDate from AdminPage")
+        BirthDateLocal = BirthDateLocal.AddYears(-Val(ComboBoxPatientAgeYear.Text)).AddMonths(-Val(ComboBoxPatientAgeMonth.Text)).AddDays(-Val(ComboBoxPatientAgeDay.Text))
+        Dim TrackAge As String = Microsoft.VisualBasic.Right("000" & ComboBoxPatientAgeYear.Text.Trim, 3) & Microsoft.VisualBasic.Right("00" & ComboBoxPatientAgeMonth.Text.Trim, 2) & Microsoft.VisualBasic.Right("00" & ComboBoxPatientAgeDay.Text.Trim, 2)
+        Try
+            SqlText = "exec InsertRegistrationEvening ?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?"
+            cmd = New OleDbCommand(SqlText, Conn)
+            For Each Value As Object In New Object() {existingPatientid, UserName, Val(TextBoxTotalRegistrationCharge.Text), Math.Min(Val(TextBoxReceivedAmount.Text), Val(TextBoxTotalBill.Text)), ReferredBy, Val(TextBoxDiscountAmount.Text), IIf(ComboBoxCareOf.Visible, TextBoxCareOfCode.Text, ""), CheckBoxHealhCardValid.Checked, ComboBoxDiscountFor.Text, TrackAge, ServiceSetupCode, PackageCharge, IIf(ComboBoxMarketingBy.Visible, TextBoxMarketingByCode.Text, ""),
+                TextBoxPatientName.Text, TextBoxPatientAddress.Text, TextBoxHealthCard.Text, ComboBoxDistrict.Text.Trim, TextBoxMobile.Text, ComboBoxSex.Text, BirthDateLocal, ComboBoxPoliceStation.Text.Split(",")(0).Trim, TextBoxFather.Text, TextBoxSpouse.Text, TextBoxPatientEmail.Text, TextBoxNID.Text,
+                DateTimePickerReportDeliveryDate.Value.Date + DateTimePickerReportDeliveryTime.Value.TimeOfDay, TextBoxWard.Text, TextBoxBed.Text, TextBoxCabin.Text, ComboBoxPatientBloodGroup.Text, ComboBoxPatientUnion.Text, ComboBoxDepartment.Text, ComboBoxPatientType.Text, ComboBoxPatientCategory.Text, ComboBoxPaymentType.Text, TextBoxPaymentDetails.Text, TextBoxTransactionID.Text, TextBoxRoomNumber.Text, AdmissionTrack}
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            da.SelectCommand = cmd
+            If datasetLocal.Tables("TrackNumber") IsNot Nothing Then datasetLocal.Tables("TrackNumber").Clear()
+            da.Fill(datasetLocal, "TrackNumber")
+            Dim LastTrackNumber As String = ""
+            If datasetLocal.Tables("TrackNumber").Rows.Count > 0 Then LastTrackNumber = datasetLocal.Tables("TrackNumber").Rows(0).Item(0) & ""
+            If LastTrackNumber = "" Then
+                MessageBox.Show("Registration is not saved.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ButtonAddNew.Enabled = True
+                Exit Sub
+            End If
+
+            Conn.Open()
+            For i = 0 To DataGridView2.Rows.Count - 1
+                cmd = New OleDbCommand("INSERT INTO RegistrationItemsEvening ([TrackNumber],[JobType],[Description],[Amount],[AppointmentDate],[AppointmentTime],[SampleCollection],[ReportGeneration],[ItemNote]) VALUES (?,?,?,?,?,?,'0','0',?)", Conn)
+                For Each Value As Object In New Object() {LastTrackNumber, IIf(DataGridView2.Item("Jobtype", i).Value = "Test", "T", "C"), DataGridView2.Item("ServiceCode", i).Value & "", Val(DataGridView2.Item("Amount", i).Value), CDate(DataGridView2.Item("AppointmentDate", i).Value).Date, DataGridView2.Item("AppointmentTime", i).Value & "", DataGridView2.Item("ItemNote", i).Value & ""}
+                    cmd.Parameters.AddWithValue("?", Value)
+                Next
+                cmdresults = cmd.ExecuteNonQuery()
+            Next
+            Conn.Close()
+            SaveServiceTypePayment(LastTrackNumber)
+            If CheckBoxB2B.Checked Then InsertB2B(LastTrackNumber, ComboBoxB2BOrganization.Text)
+            CheckBoxB2B.Checked = False
+
+            AutoCompletePatient.Add(TextBoxPatientName.Text)
+            TextBoxLastTrackNumber.Text = LastTrackNumber
+            TextBoxTrackNumber.Text = LastTrackNumber
+            ClearAll()
+            If CheckBoxPrintOnAddNew.Checked Then PrintTrackRecord(LastTrackNumber, 0)
+            PrintMoneyReceiptLocal(Me, LastTrackNumber, 0, "Money Receipt", False, TextBoxRoomNumber.Text, CheckBoxDoubleReceipt.Checked, CheckBoxPad.Checked, CheckBoxHideReferby.Checked, CheckBoxMoneyReceiptPrint.Checked, CheckBoxShowReport.Checked, CheckBoxReportDelivery.Checked, CInt(Val(ComboBoxCopies.Text)))
+            TextBoxRoomNumber.Text = ""
+            SetCurrentDate()
+            TextBoxDoctorCode.Text = DefaultReferedByCode
+            ComboBoxPaymentType.Text = "Cash"
+            TextBoxTransactionID.Text = ""
+            TextBoxPaymentDetails.Text = ""
+            TextBoxPatientName.Focus()
+            If AdmissionTrack <> "" And UserAccessFrom = "I" Then Me.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Conn.Close()
+        End Try
+        ButtonAddNew.Enabled = True
+    End Sub
+
     Private Sub InsertB2B(TrackNo As String, B2BClient As String)
 
         ' Nothing is written when no organization is chosen, whatever B2BClient holds.

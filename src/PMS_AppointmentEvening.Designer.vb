@@ -300,10 +300,8 @@ Partial Class PMS_AppointmentEvening
         Me.DataGridView1.Columns.Add(Me.ServiceType)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.GivenDiscountPercent.Name = "GivenDiscountPercent"
         Me.GivenDiscountPercent.HeaderText = "Given Discount Percent"
         Me.DataGridView1.Columns.Add(Me.GivenDiscountPercent)
@@ -410,13 +408,10 @@ Partial Class PMS_AppointmentEvening
         Me.LayoutPanel.Controls.Add(Me.LabelDepartment)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.CheckBoxLoadAppService.Name = "CheckBoxLoadAppService"
         Me.CheckBoxLoadAppService.Text = "Load App Service"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxLoadAppService)
@@ -437,7 +432,6 @@ Partial Class PMS_AppointmentEvening
         Me.LayoutPanel.Controls.Add(Me.TextBoxSpouse)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.LabelSpouse.Name = "LabelSpouse"
         Me.LabelSpouse.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelSpouse)
@@ -467,52 +461,37 @@ Partial Class PMS_AppointmentEvening
         Me.LayoutPanel.Controls.Add(Me.LabelWard)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.Label3.Name = "Label3"
         Me.Label3.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label3)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.TextBoxWard.Name = "TextBoxWard"
         Me.LayoutPanel.Controls.Add(Me.TextBoxWard)
         Me.ComboBoxPatientAgeDay.Name = "ComboBoxPatientAgeDay"
@@ -561,7 +540,7 @@ Partial Class PMS_AppointmentEvening
         Me.DataGridView2.Columns.Add(Me.DiscountPercent)
         Me.AppointmentTime.Name = "AppointmentTime"
         Me.AppointmentTime.HeaderText = "Appointment Time"
-        Me.DataGridView1.Columns.Add(Me.AppointmentTime)
+        Me.DataGridView2.Columns.Add(Me.AppointmentTime)
         Me.RDO.Name = "RDO"
         Me.RDO.HeaderText = "RDO"
         Me.DataGridView1.Columns.Add(Me.RDO)

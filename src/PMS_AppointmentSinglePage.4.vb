@@ -255,4 +255,52 @@ Partial Public Class PMS_AppointmentSinglePage
     End Sub
 
 
+
+    ''' <summary>
+    ''' The service list carries each fee raised by the charge increase: a percent, or Tk added
+    ''' when ComboBoxChargeIncreaseType says "Tk".
+    ''' </summary>
+    Private Sub LoadServices()
+        Dim ByTaka As Boolean = ComboBoxChargeIncreaseType.Text.Trim = "Tk"
+        SqlText = "select '' as ServiceCode,'' as ServiceType, '' as ServiceTitle, 0 as ServiceFee, '' as ServiceAvailableDays, 0 as ServiceMaxLimitPerDay, '' as ServiceRoom, 1 as ReportAfterDays Union select ServiceCode,ServiceType, ServiceTitle + ' # Charge: ' + cast(ServiceFee as varchar(15)),Round(ServiceFee" & IIf(ByTaka, "+", "*") & "?,0) as ServiceFee, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, coalesce(ReportAfterDays,1) as ReportAfterDays from ServiceSetup where ServiceStatus=1"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("?", IIf(ByTaka, Val(ComboBoxServiceIncreasePercent.Text), 1 + Val(ComboBoxServiceIncreasePercent.Text) * 0.01))
+        da.SelectCommand = cmd
+        If datasetLocal.Tables("NETSERVICELIST") IsNot Nothing Then datasetLocal.Tables("NETSERVICELIST").Clear()
+        da.Fill(datasetLocal, "NETSERVICELIST")
+        PopulateComboV2(ComboBoxTests, datasetLocal.Tables("NETSERVICELIST"), "ServiceTitle", "ServiceCode")
+    End Sub
+
+    ''' <summary>
+    ''' Packages are the active services of type Package, shown as "Code # Charge: Fee # Title".
+    ''' </summary>
+    Private Sub LoadPackages()
+        SqlText = "select '' as PackageTitle union select ServiceCode + ' # Charge: ' + cast(ServiceFee as varchar(15)) + ' # ' + ServiceTitle from ServiceSetup where ServiceStatus=1 and ServiceType='Package'"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        If datasetLocal.Tables("NETPACKAGELIST") IsNot Nothing Then datasetLocal.Tables("NETPACKAGELIST").Clear()
+        da.Fill(datasetLocal, "NETPACKAGELIST")
+        PopulateCombo(ComboBoxPackages, datasetLocal, "NETPACKAGELIST", "PackageTitle")
+    End Sub
+
+    Private Sub LoadMarketing()
+        SqlText = "select '' as MARKETING_NAME, '' as MARKETING_CODE union select MARKETING_NAME, MARKETING_CODE from MarketingSetup Where MarketingActive=1"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        If datasetLocal.Tables("NETMARKETINGLIST") IsNot Nothing Then datasetLocal.Tables("NETMARKETINGLIST").Clear()
+        da.Fill(datasetLocal, "NETMARKETINGLIST")
+        PopulateComboV2(ComboBoxMarketingBy, datasetLocal.Tables("NETMARKETINGLIST"), "MARKETING_NAME", "MARKETING_CODE")
+    End Sub
+
+    ''' <summary>
+    ''' Appointment and report delivery start from the server's date; delivery is at the
+    ''' PatientAppointmentReportOnTime setting.
+    ''' </summary>
+    Private Sub SetCurrentDate()
+        Dim CurrentDate As Date = GetSingleData("AdminPage", "CurrentDate", "Select getdate() as CurrentDate from AdminPage")
+        DateTimePickerAppointment.Value = CurrentDate
+        DateTimePickerAppointTime.Value = CurrentDate
+        DateTimePickerReportDeliveryDate.Value = CurrentDate.Date
+        DateTimePickerReportDeliveryTime.Value = CurrentDate.Date + TimeSpan.Parse(datasetLocal.Tables("DefaultPMS").Rows(0)("PatientAppointmentReportOnTime").ToString)
+    End Sub
 End Class

@@ -139,7 +139,7 @@ Partial Public Class PMS_AppointmentSinglePage
                         ShowPrePrescriptionForm(TextBoxTrackNumber.Text)
                     End If
                     If CheckBoxDoctorPad.Checked = False And CheckBoxPrePrescription.Checked = False Then
-                        PrintMoneyReceiptLocal(Me, LastTrackNumber, 0, "Money Receipt", False, TextBoxRoomNumber.Text, CheckBoxDoubleReceipt.Checked, CheckBoxPad.Checked, CheckBoxHideReferby.Checked, CheckBoxMoneyReceiptPrint.Checked, CheckBoxShowReport.Checked, CheckBoxReportDelivery.Checked, CInt(Val(ComboBoxCopies.Text)))
+                        PrintMoneyReceipt(Me, LastTrackNumber, 0, "Money Receipt", False, TextBoxRoomNumber.Text, CheckBoxDoubleReceipt.Checked, CheckBoxPad.Checked, CheckBoxHideReferby.Checked, CheckBoxMoneyReceiptPrint.Checked, CheckBoxShowReport.Checked, CheckBoxReportDelivery.Checked, CInt(Val(ComboBoxCopies.Text)))
                     End If
                     TextBoxRoomNumber.Text = ""
 
@@ -169,4 +169,184 @@ Partial Public Class PMS_AppointmentSinglePage
         End If
     End Sub
 
+
+
+    Private Sub ClearAll()
+        ComboBoxPatientType.Text = "New"
+        ComboBoxPatientCategory.Text = ""
+        DataGridViewServiceTypeBill.Rows.Clear()
+        DataGridViewItemBill.Rows.Clear()
+        TextBoxPatientId.Text = ""
+        TextBoxPatientName.Text = ""
+        TextBoxDiscountAmount.Text = ""
+        TextBoxReceivedAmount.Text = ""
+        ComboBoxCareOf.Text = ""
+        ComboBoxMarketingBy.Text = ""
+        ComboBoxDiscountFor.Text = ""
+        TextBoxHealthCard.Text = ""
+        CheckBoxHealhCardValid.Checked = False
+        ComboBoxPatientAgeMonth.SelectedIndex = 0
+        ComboBoxPatientAgeDay.SelectedIndex = 0
+        TextBoxMobile.Text = ""
+        TextBoxBed.Text = ""
+        TextBoxWard.Text = ""
+        TextBoxCabin.Text = ""
+        TextBoxPatientEmail.Text = ""
+        ComboBoxPatientBloodGroup.Text = ""
+        TextBoxPatientAddress.Text = ""
+        LabelHealthCardType.Text = ""
+        TextBoxDoctorCode.Text = ""
+        TextBoxCareOfCode.Text = ""
+        TextBoxMarketingByCode.Text = ""
+        TextBoxDiscountPercent.Text = ""
+        ShowUserWisePayment()
+        DateTimePickerAppointment.Value = Now
+        TextBoxFather.Text = ""
+        TextBoxSpouse.Text = ""
+        TextBoxNID.Text = ""
+        ComboBoxDistrict.Text = ""
+        ComboBoxPoliceStation.Text = ""
+        ComboBoxPatientUnion.Text = ""
+        ComboBoxTests.Text = ""
+        ComboBoxPackages.Text = ""
+        ComboBoxConsultency.Text = ""
+        ComboBoxDistrict.Text = GetSingleData("BangladeshLocationsThana", "District", "select top 1 District from BangladeshLocationsThana Where SetDefault=1")
+        TextBoxServiceCode.Text = ""
+        TextBoxConsultantCode.Text = ""
+    End Sub
+
+    Private Sub InsertB2B(TrackNo As String, B2BClient As String)
+        If ComboBoxB2BOrganization.Text <> "" Then
+            SqlText = "INSERT INTO [PatientB2BTrackNumber] ([TrackNumber],[B2BClient]) VALUES (?,?)"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@TrackNumber", TrackNo)
+            cmd.Parameters.AddWithValue("@B2BClient", B2BClient)
+            da.SelectCommand = cmd
+            If ds.Tables("B2BClientInsert") IsNot Nothing Then ds.Tables("B2BClientInsert").Clear()
+            da.Fill(ds, "B2BClientInsert")
+        End If
+    End Sub
+
+    Private Sub PrintTrackRecord(TrackNumber As String, status As Integer)
+        SqlText = "exec spPatientRegistrationAppointmentSlip ?"
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@TrackNumber", TrackNumber)
+            da.SelectCommand = cmd
+            datasetLocal.EnforceConstraints = False
+            If datasetLocal.Tables("Registration") IsNot Nothing Then datasetLocal.Tables("Registration").Clear()
+            da.Fill(datasetLocal, "Registration")
+            Dim TrackNumberBarCode As Byte() = Nothing
+            Dim PatientIDBarCode As Byte() = Nothing
+            If status = 0 Then
+                TrackNumberBarCode = ConvertImagetoBytes(PictureBoxLastEntryTrackNumberBarcode.Image)
+            Else
+                TrackNumberBarCode = ConvertImagetoBytes(PictureBoxTrackNumberBarcode.Image)
+            End If
+            DrawBarCode(TextBoxPatientId.Text, PictureBoxLastEntryTrackNumberBarcode, 1, 18)
+            PatientIDBarCode = ConvertImagetoBytes(PictureBoxLastEntryTrackNumberBarcode.Image)
+            For i As Integer = 0 To datasetLocal.Tables("Registration").Rows.Count - 1
+                datasetLocal.Tables("Registration").Rows(i)("TrackNumberBarCode") = TrackNumberBarCode
+                datasetLocal.Tables("Registration").Rows(i)("PatientIDBarCode") = PatientIDBarCode
+            Next
+            TrackNumberBarCode = Nothing
+            PatientIDBarCode = Nothing
+        Catch ex As OleDbException
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
+        Try
+            Dim ReportName As String = "CrystalReportPMSAppointmentSlipSingle.rpt"
+            Dim rptH As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            rptH.Load(ResourcePath + "\Reports\" + ReportName)
+            If CheckBoxDoubleReceipt.Checked Then
+                rptH.Load(ResourcePath + "\Reports\CrystalReportPMSAppointmentSlip.rpt")
+            End If
+            rptH.SetDataSource(datasetLocal.Tables("Registration"))
+            rptH.SetParameterValue("Pad", CheckBoxPad.Checked)
+            rptH.SetParameterValue("UserName", UserName)
+            If CheckBoxMoneyReceiptPrint.Checked Then
+                ReportByRegularPrinter(rptH, ComboBoxCopies.Text)
+            End If
+            If CheckBoxShowReport.Checked Then
+                Dim frmR As New Report
+                frmR.CrystalReportViewer1.ReportSource = rptH
+                frmR.WindowState = FormWindowState.Maximized
+                frmR.MdiParent = Me.MdiParent
+                frmR.Show()
+            End If
+            datasetLocal.Tables("Registration").Clear()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Shows or prints the money receipt of a track. Other forms call it too (FilterPathologyReport).
+    ''' </summary>
+    Sub PrintMoneyReceipt(ByRef frm As Form, ByVal TrackNumber As String, ByVal rType As Integer, ByVal Title As String, ByVal IsDuplicateReport As Boolean, ByVal RoomNumber As String, ByVal DoubleReceipt As Boolean, ByVal PadPrint As Boolean, ByVal HideReferBy As Boolean, ByVal bPrintMoneyReceipt As Boolean, ByVal ShowReport As Boolean, ByVal ShowReportDeliveryTime As Boolean, Optional ByVal PrintCopies As Integer = 0)
+        Me.Cursor = Cursors.WaitCursor
+        Dim _ImageData As Byte()
+        Try
+            SqlText = "exec spPatientRegistrationReport ?, ?"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@TrackNumber", "" & TrackNumber)
+            cmd.Parameters.AddWithValue("@rType", rType)
+            da.SelectCommand = cmd
+            datasetLocal.EnforceConstraints = False
+            If datasetLocal.Tables("PateintRegistrationReport") IsNot Nothing Then datasetLocal.Tables("PateintRegistrationReport").Clear()
+            da.Fill(datasetLocal, "PateintRegistrationReport")
+            PictureBoxTrackNumberBarcode.Image = Nothing
+            DrawBarCode(TrackNumber, PictureBoxTrackNumberBarcode, 1, 18)
+            _ImageData = ConvertImagetoBytes(PictureBoxTrackNumberBarcode.Image)
+            For r As Integer = 0 To datasetLocal.Tables("PateintRegistrationReport").Rows.Count - 1
+                datasetLocal.Tables("PateintRegistrationReport").Rows(r)("TrackNumberBarCode") = _ImageData
+            Next
+        Catch exp As OleDbException
+            Cursor = Cursors.Default
+            MessageBox.Show(exp.Message, "Print Money Receipt First Part")
+            Exit Sub
+        End Try
+        Try
+            Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip.rpt"
+            If DoubleReceipt Then MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip2Copy.rpt"
+            cryRpt.Load(MoneyReceipt)
+            If CheckBoxPOSPrint.Checked Then cryRpt.Load(ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlipPOSPrint.rpt")
+            cryRpt.SetDataSource(datasetLocal.Tables("PateintRegistrationReport"))
+            cryRpt.SetParameterValue("RoomNumber", RoomNumber)
+            cryRpt.SetParameterValue("Pad", PadPrint)
+            cryRpt.SetParameterValue("SuppressReferBy", HideReferBy)
+            cryRpt.SetParameterValue("ReportDeliveryRoom", ReportDeliveryRoom)
+            cryRpt.SetParameterValue("ReportDeliveryTimeMessage", GetSingleData("DefaultSettingPMS", "ReportDeliveryTimeMessage", "Select top 1 ReportDeliveryTimeMessage from DefaultSettingPMS"))
+            cryRpt.SetParameterValue("UserName", UserName)
+            cryRpt.SetParameterValue("Duplicate", IsDuplicateReport)
+            cryRpt.SetParameterValue("ShowReportDeliveryTime", ShowReportDeliveryTime)
+            If bPrintMoneyReceipt Then ReportByRegularPrinter(cryRpt, PrintCopies)
+            If ShowReport Then
+                Dim ReportForm As New Report
+                ReportForm.CrystalReportViewer1.ReportSource = cryRpt
+                ReportForm.CrystalReportViewer1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+                ReportForm.Text = Title
+                If Title = "Money Recipt - Before Edit" Or Title = "Money Recipt - After Edit" Then
+                    ReportForm.Height = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height
+                    ReportForm.StartPosition = FormStartPosition.Manual
+                    If rType = 1 Then ReportForm.Location = New Point(0, 0)
+                    If rType = 0 Then ReportForm.Location = New Point(ReportForm.Width, 0)
+                Else
+                    ReportForm.WindowState = FormWindowState.Maximized
+                    ReportForm.MdiParent = Me.MdiParent
+                End If
+                ReportForm.Show()
+            End If
+            datasetLocal.Tables("PateintRegistrationReport").Clear()
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+        Cursor = Cursors.Default
+    End Sub
 End Class

@@ -187,4 +187,47 @@ Partial Public Class PMS_AppointmentSinglePage
     End Sub
 
 
+
+    ''' <summary>
+    ''' Loads a consultancy request made through the apps (PatientAppointmentRequest): by RequestNo
+    ''' when the number is longer than 8 characters, otherwise by daily position and date. The
+    ''' requested doctor becomes the consultant.
+    ''' </summary>
+    Private Sub LoadAppsConsultancyRecord(DailyReq As String, ReqDate As Date)
+        If DailyReq = "" Then Exit Sub
+        Try
+            SqlText = "Select top 1 Coalesce(AppointmentTime,getdate()) as AppointmentTime, DoctorCode, PatientID, PatientName, PatientDOB, PatientSex, PatientContactNo, [PatientAddressLine1],[PatientCity],[PatientPoliceStation],[NID], coalesce(RequestAge,'') as RequestAge, Coalesce(Email,'') as Email, RequestDate from PatientAppointmentRequest Where " & IIf(DailyReq.Length > 8, "RequestNo=?", "DailyReqPosition=? and RequestDate=?")
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@RequestNo", DailyReq)
+            If DailyReq.Length <= 8 Then cmd.Parameters.AddWithValue("@RequestDate", ReqDate)
+            da.SelectCommand = cmd
+            If datasetLocal.Tables("RequestRecord") IsNot Nothing Then datasetLocal.Tables("RequestRecord").Clear()
+            da.Fill(datasetLocal, "RequestRecord")
+            If datasetLocal.Tables("RequestRecord").Rows.Count < 1 Then Exit Sub
+            With datasetLocal.Tables("RequestRecord").Rows(0)
+                If .Item("PatientID") & "" <> "" Then TextBoxPatientId.Text = .Item("PatientID")
+                DateTimePickerAppointment.Value = .Item("RequestDate")
+                DateTimePickerAppointTime.Value = .Item("AppointmentTime")
+                TextBoxPatientName.Text = .Item("PatientName") & ""
+                If .Item("RequestAge") = "" Then
+                    DateTimePickerBirthDate.Value = .Item("PatientDOB")
+                Else
+                    Dim Age As String = Microsoft.VisualBasic.Right("0000000" & .Item("RequestAge"), 7)
+                    ComboBoxPatientAgeYear.Text = Val(Mid(Age, 1, 3))
+                    ComboBoxPatientAgeMonth.Text = Mid(Age, 4, 2)
+                    ComboBoxPatientAgeDay.Text = Mid(Age, 6, 2)
+                End If
+                ComboBoxSex.Text = .Item("PatientSex") & ""
+                TextBoxMobile.Text = .Item("PatientContactNo") & ""
+                TextBoxPatientAddress.Text = .Item("PatientAddressLine1") & ""
+                ComboBoxPoliceStation.Text = .Item("PatientPoliceStation") & ", " & .Item("PatientCity")
+                ComboBoxDistrict.Text = .Item("PatientCity") & ""
+                TextBoxNID.Text = .Item("NID") & ""
+                TextBoxPatientEmail.Text = .Item("Email")
+                TextBoxConsultantCode.Text = .Item("DoctorCode") & ""
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, mazedatech)
+        End Try
+    End Sub
 End Class

@@ -315,4 +315,44 @@ Partial Public Class PMS_AppointmentSinglePage
 
 
 
+
+    ''' <summary>
+    ''' Fills the pre-prescription template for a track: every &lt;Column&gt; token is replaced by
+    ''' that column of the track's registration and patient row.
+    ''' </summary>
+    Private Sub ShowPrePrescriptionForm(ByVal TrackNo As String)
+        SqlText = "select * from Registration r inner join Patient p on r.PatientID=p.PatientId Where r.TrackNumber=?"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("@TrackNumber", TrackNo)
+        da.SelectCommand = cmd
+        If ds.Tables("PatientPrePrescription") IsNot Nothing Then ds.Tables("PatientPrePrescription").Clear()
+        da.Fill(ds, "PatientPrePrescription")
+        If ds.Tables("PatientPrePrescription").Rows.Count < 1 Then Exit Sub
+        Dim PrePrescription As New FormForms
+        PrePrescription.ButtonSave.Visible = False
+        PrePrescription.MdiParent = Me.MdiParent
+        If CheckBoxShowReport.Checked Then PrePrescription.Show()
+        PrePrescription.ComboBoxFormType.Text = "Patient Pre-Prescription Form"
+        PrePrescription.ComboBoxFormType.Enabled = False
+        With PrePrescription.RichTextBoxForms
+            For Each Column As DataColumn In ds.Tables("PatientPrePrescription").Columns
+                .Rtf = .Rtf.Replace("<" & Column.ColumnName & ">", ds.Tables("PatientPrePrescription").Rows(0)(Column).ToString)
+            Next
+        End With
+        If CheckBoxMoneyReceiptPrint.Checked Then
+            PrePrescription.PrintForm()
+            If CheckBoxShowReport.Checked = False Then PrePrescription.Dispose()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Replaces every FindText in the box; the caret is left where the last one was.
+    ''' </summary>
+    Private Sub FindReplaceRtf(ByVal rtb As RichTextBox, ByVal FindText As String, ByVal ReplaceText As String)
+        Dim Index As Integer = rtb.Find(FindText, RichTextBoxFinds.None)
+        While Index >= 0
+            rtb.SelectedText = ReplaceText
+            Index = rtb.Find(FindText, Index + ReplaceText.Length, RichTextBoxFinds.None)
+        End While
+    End Sub
 End Class

@@ -356,25 +356,19 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.LabelAge)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.CalendarColumn1.Name = "CalendarColumn1"
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
         Me.DataGridViewItemBill.Columns.Add(Me.CalendarColumn1)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.CalendarColumn2.Name = "CalendarColumn2"
         Me.CalendarColumn2.HeaderText = "Calendar Column2"
         Me.DataGridViewItemBill.Columns.Add(Me.CalendarColumn2)
@@ -562,7 +556,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.LabelHealthCardType)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.CheckBoxDoubleReceipt.Name = "CheckBoxDoubleReceipt"
         Me.CheckBoxDoubleReceipt.Text = "Double Receipt"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxDoubleReceipt)
@@ -570,7 +563,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.ComboBoxConsultancyTypeWithFee)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridViewItemBill.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.LabelDuration.Name = "LabelDuration"
         Me.LabelDuration.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelDuration)
@@ -582,19 +574,14 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.DataGridViewServiceTypeBill)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.TextBoxServiceCode.Name = "TextBoxServiceCode"
         Me.LayoutPanel.Controls.Add(Me.TextBoxServiceCode)
         Me.TextBoxConsultantCode.Name = "TextBoxConsultantCode"
@@ -606,13 +593,10 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.TextBoxMaxDiscountLimit)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.CheckBoxRFDiscountBoth.Name = "CheckBoxRFDiscountBoth"
         Me.CheckBoxRFDiscountBoth.Text = "RFDiscount Both"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxRFDiscountBoth)
@@ -641,7 +625,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.ComboBoxChargeIncreaseType)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DateTimePickerBirthDate.Name = "DateTimePickerBirthDate"
         Me.LayoutPanel.Controls.Add(Me.DateTimePickerBirthDate)
         Me.LabelTotalRF.Name = "LabelTotalRF"
@@ -669,7 +652,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.CheckBoxIrregularService)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.TextBoxRFDiscountLimitPercent.Name = "TextBoxRFDiscountLimitPercent"
         Me.LayoutPanel.Controls.Add(Me.TextBoxRFDiscountLimitPercent)
         Me.LabelMaxRF.Name = "LabelMaxRF"
@@ -716,7 +698,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.DataGridViewServiceTypeBill.Columns.Add(Me.GivenDiscountPercent)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.TextBoxPatientEmail.Name = "TextBoxPatientEmail"
         Me.LayoutPanel.Controls.Add(Me.TextBoxPatientEmail)
         Me.LabelEmail.Name = "LabelEmail"
@@ -749,10 +730,8 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.ButtonPackage)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.LabelLastEntryTime.Name = "LabelLastEntryTime"
         Me.LabelLastEntryTime.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelLastEntryTime)
@@ -861,7 +840,6 @@ Partial Class PMS_AppointmentSinglePage
         Me.LayoutPanel.Controls.Add(Me.CheckBoxDoctorPad)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.Jobtype.Name = "Jobtype"
         Me.Jobtype.HeaderText = "Jobtype"
         Me.DataGridViewItemBill.Columns.Add(Me.Jobtype)

@@ -29,4 +29,24 @@ Partial Public Class PMS_DataExport
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Sends one file to a FileReceiver: a byte giving the length of the file name, the name in
+    ''' UTF-16, then the file's bytes. Returns "File Sent", or the error message.
+    ''' </summary>
+    Public Function SendFile(ByVal ServerName As String, ByVal ServerPort As Integer, ByVal FilePath As String) As String
+        Try
+            Using Client As New System.Net.Sockets.TcpClient(ServerName, ServerPort), Stream As System.Net.Sockets.NetworkStream = Client.GetStream()
+                Dim FileNameBytes As Byte() = System.Text.Encoding.Unicode.GetBytes(System.IO.Path.GetFileName(FilePath))
+                Stream.WriteByte(CByte(FileNameBytes.Length))
+                Stream.Write(FileNameBytes, 0, FileNameBytes.Length)
+                Using File As System.IO.FileStream = System.IO.File.OpenRead(FilePath)
+                    File.CopyTo(Stream, BUFFER_SIZE)
+                End Using
+            End Using
+            Return "File Sent"
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
 End Class

@@ -105,7 +105,7 @@ Partial Public Class PMS_DataImport
 
 
                     Dim bd As New StringBuilder
-                    bd.Append(ControlChars.Enq)
+                    bd.Append(Chr(5))
                     gFrameENQ = bd.ToString
 
                     ' Frame numbers run 1 to 7 and then wrap to 0; after these four frames frameNo
@@ -113,7 +113,7 @@ Partial Public Class PMS_DataImport
                     Dim frameNo As Integer = 1
                     For J As Integer = 0 To 3
                         Dim bt As New StringBuilder
-                        bt.Append(ControlChars.Stx)
+                        bt.Append(Chr(2))
                         bt.Append(frameNo)
 
                         If J = 0 Then
@@ -128,7 +128,7 @@ Partial Public Class PMS_DataImport
                         End If
 
                         bt.Append(frameStr)
-                        bt.Append(ControlChars.Etx)
+                        bt.Append(Chr(3))
 
                         Dim CheckSumString As String = CheckSumAnalyzerMachinSerialData(frameNo, frameStr, 0)
                         ' Only the first and last characters of the checksum string are sent,
@@ -152,7 +152,7 @@ Partial Public Class PMS_DataImport
 
                     If frameNo = 5 Then
                         Dim be As New StringBuilder
-                        be.Append(ControlChars.Eot)
+                        be.Append(Chr(4))
                         gFrameEOT = be.ToString
                         UpdateText(TextBoxLISRespond, "Track: " & LISTrackNumber & ControlChars.CrLf & "Tests: " & Mid(Replace(TestCodeAll, "\^^^", ","), 2) & ControlChars.CrLf, True)
                         frameNo = 0

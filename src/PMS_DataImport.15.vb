@@ -139,7 +139,7 @@ Partial Public Class PMS_DataImport
                                 Next
                             End If
                             Dim bb As New StringBuilder
-                            bb.Append(ControlChars.Enq)
+                            bb.Append(Chr(5))
 
                             ' The port is reopened before each write in case it was closed in the
                             ' meantime.
@@ -155,7 +155,7 @@ Partial Public Class PMS_DataImport
                             Dim frameno As Integer = 1
                             For i1 = 0 To 3
                                 Dim a1 As New StringBuilder
-                                a1.Append(ControlChars.Stx)
+                                a1.Append(Chr(2))
                                 a1.Append(frameno)
                                 If i1 = 0 Then
                                     FrameData = "H|\^&|||AlnoLia^1|||||H7600|TSDWN^REPLY|P|1" & ControlChars.Cr
@@ -174,7 +174,7 @@ Partial Public Class PMS_DataImport
 
                                 a1.Append(FrameData)
 
-                                a1.Append(ControlChars.Etx)
+                                a1.Append(Chr(3))
 
                                 Dim CheckSum As String = CheckSumAnalyzerMachinSerialData(frameno, FrameData, 0)
 
@@ -196,7 +196,7 @@ Partial Public Class PMS_DataImport
                                 SerialPortCobas.Write(a1.ToString)
                             Next
                             Dim e1 As New StringBuilder
-                            e1.Append(ControlChars.Eot)
+                            e1.Append(Chr(4))
 
                             If Not SerialPortCobas.IsOpen = True Then
                                 SerialPortCobas.Open()

@@ -130,8 +130,8 @@ Partial Public Class PMS_DataImport
         Try
 
             If RadioButtonSerial.Checked = True Then
-                If MachineName.Split("#")(0) = "ARCHITECT" Then HandleArchitectMachinSerialData(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt").ToString.Split(vbCr))
-                If MachineName.Split("#")(0) = "Cell Dyn Rubi" Then HandleRubiMachinSerialData(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt").ToString.Split(vbCr))
+                If MachineName.Split("#")(0) = "ARCHITECT" Then AnalyzeBufferDataArchitect(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt"))
+                If MachineName.Split("#")(0) = "Cell Dyn Rubi" Then AnalyzeBufferDataCellDynRuby(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt"))
                 File.WriteAllText("C:\Windows\Temp\SydaNixLISLog.txt", "")
             Else
                 HandleHL7Data(File.ReadAllText("C:\Windows\Temp\SydaNixLISHL7Log.txt").ToString)

@@ -378,28 +378,20 @@ Partial Class PMS_DataImport
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.ButtonImportData.Name = "ButtonImportData"
         Me.ButtonImportData.Text = "Import Data"
         Me.LayoutPanel.Controls.Add(Me.ButtonImportData)
@@ -611,28 +603,20 @@ Partial Class PMS_DataImport
         Me.LayoutPanel.Controls.Add(Me.TextBoxAccessFileSearchExt)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.Label9.Name = "Label9"
         Me.Label9.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label9)
@@ -812,52 +796,36 @@ Partial Class PMS_DataImport
         Me.LayoutPanel.Controls.Add(Me.Label25)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         Me.DataGridViewTextBoxColumn28.HeaderText = "Data Grid View Text Box Column28"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn28)
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn29)
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         Me.DataGridViewTextBoxColumn30.HeaderText = "Data Grid View Text Box Column30"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn30)
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         Me.DataGridViewTextBoxColumn31.HeaderText = "Data Grid View Text Box Column31"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn31)
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         Me.DataGridViewTextBoxColumn32.HeaderText = "Data Grid View Text Box Column32"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn32)
         Me.TextBoxLISData.Name = "TextBoxLISData"
         Me.LayoutPanel.Controls.Add(Me.TextBoxLISData)
         Me.ButtonSendTestOrder.Name = "ButtonSendTestOrder"
@@ -965,7 +933,6 @@ Partial Class PMS_DataImport
         Me.DataGridView1.Columns.Add(Me.Field16)
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         Me.DataGridViewTextBoxColumn33.HeaderText = "Data Grid View Text Box Column33"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn33)
         Me.Label23.Name = "Label23"
         Me.Label23.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label23)

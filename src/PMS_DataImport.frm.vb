@@ -28,7 +28,7 @@ Partial Public Class PMS_DataImport
         dtLISResult.Rows.Clear()
 
         Try
-            For Data = 0 To UBound(Curr1)
+            For Data As Integer = 0 To UBound(Curr1)
                 ' TrackNumber, LISTrackNumber and SampleID are not reset per buffer, so an OBX
                 ' line that comes before any OBR line reuses the values from the previous message.
                 If InStr(Curr1(Data), "OBR|") > 0 Then
@@ -149,7 +149,7 @@ Partial Public Class PMS_DataImport
         Dim Curr1() As String = QBuffer.Split(vbCr)
         dtLISResult.Rows.Clear()
         Try
-            For Data = 0 To UBound(Curr1)
+            For Data As Integer = 0 To UBound(Curr1)
                 If InStr(Curr1(Data), "OBR|") > 0 Then
                     '01|						    ? OBR|
 
@@ -229,7 +229,7 @@ Partial Public Class PMS_DataImport
         Dim Curr1() As String = QBuffer.Split(vbCr)
         dtLISResult.Rows.Clear()
         Try
-            For Data = 0 To UBound(Curr1)
+            For Data As Integer = 0 To UBound(Curr1)
                 If InStr(Curr1(Data), "OBR|") > 0 Then
                     '01|						    ? OBR|
 
@@ -314,7 +314,7 @@ Partial Public Class PMS_DataImport
 
         dtLISResult.Rows.Clear()
         Try
-            For Data = 0 To UBound(Curr1)
+            For Data As Integer = 0 To UBound(Curr1)
                 If InStr(Curr1(Data), "OBR|") > 0 Then
                     '01|						    ? OBR|
 

@@ -313,25 +313,19 @@ Partial Class PMS_EditAppointment
         Me.LayoutPanel.Controls.Add(Me.Label26)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.CalendarColumn1.Name = "CalendarColumn1"
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
         Me.DataGridView2.Columns.Add(Me.CalendarColumn1)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.TextBoxHealthCard.Name = "TextBoxHealthCard"
         Me.LayoutPanel.Controls.Add(Me.TextBoxHealthCard)
         Me.CheckBoxHealhCardValid.Name = "CheckBoxHealhCardValid"

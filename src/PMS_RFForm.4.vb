@@ -706,4 +706,12 @@ Partial Public Class PMS_RFForm
         Me.Cursor = Cursors.Default
     End Sub
 
+
+    ''' <summary>
+    ''' Drops the listed RF rows and their total once a setting they were worked out from changes.
+    ''' </summary>
+    Private Sub ClearObjects()
+        DataGridView1.Rows.Clear()
+        TextBoxTotalRF.Text = ""
+    End Sub
 End Class

@@ -64,4 +64,14 @@ Partial Class PMS_ReportDeliveryOnApproval
     Friend WithEvents ReportFormat As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DefaultFormat As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ReportCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Department As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ReportCollectionNote As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ReportDeliveryNote As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PatientRegistrationType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DueAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DateTimePickerDeliveryDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePickerDeliveryDateFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ButtonNonGeneratedReports As System.Windows.Forms.Button
 End Class

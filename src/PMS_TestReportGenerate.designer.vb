@@ -308,31 +308,22 @@ Partial Class PMS_TestReportGenerate
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.RichTextBoxStudyName2.Name = "RichTextBoxStudyName2"
         Me.LayoutPanel.Controls.Add(Me.RichTextBoxStudyName2)
         Me.Label10.Name = "Label10"
@@ -373,7 +364,6 @@ Partial Class PMS_TestReportGenerate
         Me.LayoutPanel.Controls.Add(Me.CheckBoxCulture)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.Label14.Name = "Label14"
         Me.Label14.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label14)
@@ -385,7 +375,6 @@ Partial Class PMS_TestReportGenerate
         Me.LayoutPanel.Controls.Add(Me.GroupBoxFortmat)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.Label16.Name = "Label16"
         Me.Label16.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label16)
@@ -411,7 +400,6 @@ Partial Class PMS_TestReportGenerate
         Me.LayoutPanel.Controls.Add(Me.CheckBoxDoubleImagePerRow)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.ComboBoxReportName.Name = "ComboBoxReportName"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxReportName)
         Me.TestCode.Name = "TestCode"

@@ -379,7 +379,6 @@ Partial Class PMS_TestReportGenerate3
         Me.DataGridView1.Columns.Add(Me.EditTest)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.ListBoxRemarks.Name = "ListBoxRemarks"
         Me.LayoutPanel.Controls.Add(Me.ListBoxRemarks)
         Me.DataGridView3.Name = "DataGridView3"
@@ -399,69 +398,49 @@ Partial Class PMS_TestReportGenerate3
         Me.LayoutPanel.Controls.Add(Me.TextBoxTestCode)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView3.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewReports.Name = "DataGridViewReports"
         Me.LayoutPanel.Controls.Add(Me.DataGridViewReports)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.CheckBoxDoubleImagePerRow.Name = "CheckBoxDoubleImagePerRow"
         Me.CheckBoxDoubleImagePerRow.Text = "Double Image Per Row"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxDoubleImagePerRow)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.ButtonNotApproved.Name = "ButtonNotApproved"
         Me.ButtonNotApproved.Text = "Not Approved"
         Me.LayoutPanel.Controls.Add(Me.ButtonNotApproved)
@@ -470,7 +449,6 @@ Partial Class PMS_TestReportGenerate3
         Me.LayoutPanel.Controls.Add(Me.ButtonShowLISData)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridViewReports.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.LabelSelectAllImage.Name = "LabelSelectAllImage"
         Me.LabelSelectAllImage.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelSelectAllImage)
@@ -543,7 +521,6 @@ Partial Class PMS_TestReportGenerate3
         Me.LayoutPanel.Controls.Add(Me.ComboBoxTestComments)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView4.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.GroupBoxCulture.Name = "GroupBoxCulture"
         Me.GroupBoxCulture.Text = "Culture"
         Me.LayoutPanel.Controls.Add(Me.GroupBoxCulture)
@@ -605,13 +582,11 @@ Partial Class PMS_TestReportGenerate3
         Me.LayoutPanel.Controls.Add(Me.Label2)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.LabelSelectAll.Name = "LabelSelectAll"
         Me.LabelSelectAll.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelSelectAll)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.ComboBoxGeneratedReportFooter.Name = "ComboBoxGeneratedReportFooter"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxGeneratedReportFooter)
         Me.RichTextBoxStudyName2.Name = "RichTextBoxStudyName2"

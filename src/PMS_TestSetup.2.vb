@@ -55,4 +55,41 @@ Partial Public Class PMS_TestSetup
 
     End Sub
 
+
+    ''' <summary>
+    ''' Lists the tests in DataGridView1. Each field fills the grid column of the same name, or the
+    ''' column named in the map below.
+    ''' </summary>
+    Private Sub LoadDataP(ByVal SqlText As String)
+        FillGrid(DataGridView1, SqlText, "TestSetup", New Dictionary(Of String, String) From {{"TEST_CODE", "Code"}, {"TEST_TITLE", "TestTitle"}, {"TEST_NAME", "TestName"}, {"TEST_TYPE", "TestType"}, {"TEST_FEE", "TestFee"}, {"TEST_DESCRIPTION", "TestDescription"}, {"TEST_NORMAL_RANGE", "NormalRange"}, {"TEST_AVAILALE_DAYS", "AvailableDays"}, {"TEST_MAX_LIMIT_PER_DAY", "MaxTestPerDay"}, {"TEST_REPORTS", "TestReports"}, {"TEST_DEPARTMENTS", "TestDepartments"}})
+    End Sub
+
+    Private Sub LoadDataPreparation(ByVal SqlText As String)
+        FillGrid(CodePreparation.DataGridView, SqlText, "Preparation", New Dictionary(Of String, String) From {{"Code", "CodePreparation"}, {"Name", "NamePreparation"}, {"PreparationDescription", "DescriptionPreparation"}})
+    End Sub
+
+    Private Sub LoadDataTestReports()
+        FillGrid(CodeReport.DataGridView, "select Code as CodeReport, Name as NameReport, Department as DescriptionReport from TestReports", "TestReportList", New Dictionary(Of String, String))
+    End Sub
+
+    Private Sub LoadDataDepartments()
+        FillGrid(DepartmentCode.DataGridView, "select Code as DepartmentCode, Name as DepartmentName, Description as DepartmentDescription from Department where Active=1", "TestDepartmentList", New Dictionary(Of String, String))
+    End Sub
+
+    Private Sub FillGrid(ByVal dgv As DataGridView, ByVal Query As String, ByVal TableName As String, ByVal ColumnOf As Dictionary(Of String, String))
+        RegisterMicrosoftVisualStudio.cmd = New OleDb.OleDbCommand(Query, RegisterMicrosoftVisualStudio.Conn)
+        RegisterMicrosoftVisualStudio.da.SelectCommand = RegisterMicrosoftVisualStudio.cmd
+        With RegisterMicrosoftVisualStudio.ds
+            If .Tables(TableName) IsNot Nothing Then .Tables(TableName).Clear()
+            RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, TableName)
+            dgv.Rows.Clear()
+            For Each Row As DataRow In .Tables(TableName).Rows
+                Dim r As Integer = dgv.Rows.Add()
+                For Each Column As DataColumn In .Tables(TableName).Columns
+                    Dim GridColumn As String = If(ColumnOf.ContainsKey(Column.ColumnName), ColumnOf(Column.ColumnName), Column.ColumnName)
+                    If dgv.Columns.Contains(GridColumn) Then dgv(GridColumn, r).Value = Row(Column)
+                Next
+            Next
+        End With
+    End Sub
 End Class

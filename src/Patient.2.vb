@@ -174,4 +174,13 @@ L0:     Return ReturnValue
         End With
     End Sub
 
+    Public Sub PassTextbox(ByRef ptxtBox As TextBox, ByVal pchecker As Integer)
+        localTextBox = ptxtBox
+        Checker = pchecker
+    End Sub
+
 End Class
+
+Public Enum EntryMode
+    AddNewMode = 1
+End Enum

@@ -199,4 +199,56 @@ Partial Public Class PatientDischarge
         Next
     End Sub
 
+
+    ''' <summary>
+    ''' Lists the saved discharge record of the track in DataGridView1 and loads it back into the
+    ''' form: advice and treatment in the layouts GetAdviceList and GetTreatmentList write. With no
+    ''' record the grid stays empty.
+    ''' </summary>
+    Private Sub ShowPatientDischargeRecords()
+        SqlText = "select DischargeTime, TrackNumber, AdmissionTime, Diagnosis, Physician, Treatment, CaseSummary, OperationNote, Advice as Advice1, Remarks, EntryBy, AdmitUnder, AdmitFor, Followup, MedicalOfficer, Admission_GCS, Admission_BP, Discharge_GCS, Discharge_BP, CTScanReport, MRIReport, EventTime, Department as DepartmentName from PatientDischarge Where TrackNumber=?"
+        cmd = New OleDb.OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("@TrackNumber", TextBoxTrackNumber.Text)
+        da.SelectCommand = cmd
+        If ds.Tables("PatientDischarge") IsNot Nothing Then ds.Tables("PatientDischarge").Clear()
+        da.Fill(ds, "PatientDischarge")
+        DataGridView1.Rows.Clear()
+        For Each Row As DataRow In ds.Tables("PatientDischarge").Rows
+            Dim r As Integer = DataGridView1.Rows.Add()
+            For Each Column As DataColumn In ds.Tables("PatientDischarge").Columns
+                DataGridView1(Column.ColumnName, r).Value = Row(Column)
+            Next
+        Next
+        If DataGridView1.Rows.Count = 0 Then Exit Sub
+        With ds.Tables("PatientDischarge").Rows(0)
+            If IsDate(.Item("DischargeTime")) Then DateTimePickerPatientDischargeDate.Value = .Item("DischargeTime") : DateTimePickerPatientDischargeTime.Value = .Item("DischargeTime")
+            If IsDate(.Item("EventTime")) Then DateTimePickerEventDate.Value = .Item("EventTime") : DateTimePickerEventTime.Value = .Item("EventTime")
+            RichTextBoxDiagnosis.Text = .Item("Diagnosis") & ""
+            ComboBoxPhysician.Text = .Item("Physician") & ""
+            RichTextBoxCaseSummary.Text = .Item("CaseSummary") & ""
+            RichTextBoxOperationNote.Text = .Item("OperationNote") & ""
+            RichTextBoxRemarks.Text = .Item("Remarks") & ""
+            ComboBoxNextFollowup.Text = .Item("Followup") & ""
+            ComboBoxMedicalOfficer.Text = .Item("MedicalOfficer") & ""
+            TextBoxAdmission_GCS.Text = .Item("Admission_GCS") & ""
+            TextBoxAdmission_BP.Text = .Item("Admission_BP") & ""
+            TextBoxDischarge_GCS.Text = .Item("Discharge_GCS") & ""
+            TextBoxDischarge_BP.Text = .Item("Discharge_BP") & ""
+            RichTextBoxCTScanReport.Text = .Item("CTScanReport") & ""
+            RichTextBoxMRIReport.Text = .Item("MRIReport") & ""
+            ComboBoxDepartment.Text = .Item("DepartmentName") & ""
+            For Each Advice As String In (.Item("Advice1") & "").Split("#")
+                If Advice.Trim <> "" Then DataGridViewDoctorAdvice("Advice", DataGridViewDoctorAdvice.Rows.Add()).Value = Advice.Trim
+            Next
+            Dim MedicineColumns() As String = {"MedicineType", "MedicineName", "MedicineDose", "MedicineRoute", "MedicineGuidance", "MedicineDuration", "GenericName"}
+            For Each Medicine As String In (.Item("Treatment") & "").Split("#")
+                Dim Fields() As String = Medicine.Trim.Split(";")
+                If Fields.Length <> MedicineColumns.Length Then Continue For
+                Dim r As Integer = DataGridViewDoctorPrescription.Rows.Add()
+                For c As Integer = 0 To Fields.Length - 1
+                    DataGridViewDoctorPrescription(MedicineColumns(c), r).Value = Fields(c)
+                Next
+            Next
+        End With
+    End Sub
 End Class

@@ -309,13 +309,10 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.TextBoxSearchValue)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.Label15.Name = "Label15"
         Me.Label15.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label15)
@@ -329,16 +326,12 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.Label22)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.CalendarColumn1.Name = "CalendarColumn1"
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
         Me.DataGridView1.Columns.Add(Me.CalendarColumn1)
@@ -452,19 +445,14 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.Label25)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DateTimePickerAdmissionTime.Name = "DateTimePickerAdmissionTime"
         Me.LayoutPanel.Controls.Add(Me.DateTimePickerAdmissionTime)
         Me.DateTimePickerAdmissionDate.Name = "DateTimePickerAdmissionDate"
@@ -546,31 +534,22 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ButtonSearchCaseSummary)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.ButtonTestRowDown.Name = "ButtonTestRowDown"
         Me.ButtonTestRowDown.Text = "Test Row Down"
         Me.LayoutPanel.Controls.Add(Me.ButtonTestRowDown)
@@ -587,7 +566,6 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ButtonClearForm)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.Label26.Name = "Label26"
         Me.Label26.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label26)
@@ -610,25 +588,18 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.RadioButtonPage2)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         Me.DataGridViewTextBoxColumn28.HeaderText = "Data Grid View Text Box Column28"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn28)
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.DataGridViewTextBoxColumn29)
         Me.dgvColRemoveAdvice.Name = "dgvColRemoveAdvice"
         Me.dgvColRemoveAdvice.HeaderText = "dgv Col Remove Advice"
         Me.DataGridViewDoctorAdvice.Columns.Add(Me.dgvColRemoveAdvice)
@@ -664,16 +635,12 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ButtonDiagnosisRowUp)
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         Me.DataGridViewTextBoxColumn30.HeaderText = "Data Grid View Text Box Column30"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn30)
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         Me.DataGridViewTextBoxColumn31.HeaderText = "Data Grid View Text Box Column31"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn31)
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         Me.DataGridViewTextBoxColumn32.HeaderText = "Data Grid View Text Box Column32"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn32)
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         Me.DataGridViewTextBoxColumn33.HeaderText = "Data Grid View Text Box Column33"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn33)
         Me.Label36.Name = "Label36"
         Me.Label36.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label36)
@@ -713,16 +680,12 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.Label32)
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         Me.DataGridViewTextBoxColumn34.HeaderText = "Data Grid View Text Box Column34"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn34)
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         Me.DataGridViewTextBoxColumn35.HeaderText = "Data Grid View Text Box Column35"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn35)
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         Me.DataGridViewTextBoxColumn36.HeaderText = "Data Grid View Text Box Column36"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn36)
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         Me.DataGridViewTextBoxColumn37.HeaderText = "Data Grid View Text Box Column37"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn37)
         Me.dgvColRemoveInvestigation.Name = "dgvColRemoveInvestigation"
         Me.dgvColRemoveInvestigation.HeaderText = "dgv Col Remove Investigation"
         Me.DataGridViewPathologyTest.Columns.Add(Me.dgvColRemoveInvestigation)
@@ -789,7 +752,6 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ButtonDischargeRecord)
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         Me.DataGridViewTextBoxColumn38.HeaderText = "Data Grid View Text Box Column38"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn38)
         Me.Label28.Name = "Label28"
         Me.Label28.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label28)
@@ -866,7 +828,6 @@ Partial Class PatientDischarge
         Me.DataGridViewDiagnosis.Columns.Add(Me.DepartmentName)
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         Me.DataGridViewTextBoxColumn39.HeaderText = "Data Grid View Text Box Column39"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DataGridViewTextBoxColumn39)
         Me.ComboBoxFormat.Name = "ComboBoxFormat"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxFormat)
         Me.ButtonUpdate.Name = "ButtonUpdate"

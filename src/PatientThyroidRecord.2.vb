@@ -53,4 +53,34 @@ Partial Public Class PatientThyroidRecord
     End Sub
 
 
+
+    ''' <summary>
+    ''' Each normal-range list holds the values kept in AlnoLiaItemValues under the combo's name
+    ''' without its "ComboBox" prefix, e.g. SerumTSHNormalRange.
+    ''' </summary>
+    Private Sub LoadNormalRange()
+        For Each cbo As ComboBox In {ComboboxSerumTSHNormalRange, ComboBoxSerumCalciumLevelNormalRange, ComboBoxSerumParathormoneNormalRange, ComboBoxSerumThyroglobulinNormalRange, ComboBoxAntiTgAbNormalRange, ComboBoxVitaminDNormalRange}
+            SqlText = "SELECT '' as ItemValue Union SELECT [ItemValue] FROM [AlnoLiaItemValues] where ItemName=?"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@ItemName", cbo.Name.Substring("ComboBox".Length))
+            da.SelectCommand = cmd
+            If ds.Tables(cbo.Name) IsNot Nothing Then ds.Tables(cbo.Name).Clear()
+            da.Fill(ds, cbo.Name)
+            PopulateCombo(cbo, ds, cbo.Name, "ItemValue")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Both medicine pickers list the active medicines as "Name (Generic name)", as PMS_Medicine
+    ''' refreshes them.
+    ''' </summary>
+    Private Sub GetMedicineList()
+        SqlText = "Select '' as MedicineName Union select MedicineName + ' (' + coalesce(GenericName,'') + ')' as MedicineName from Medicine Where Active='True'"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        If ds.Tables("Prescribe_Medicine") IsNot Nothing Then ds.Tables("Prescribe_Medicine").Clear()
+        da.Fill(ds, "Prescribe_Medicine")
+        PopulateComboV2(ComboBoxMedicine, ds.Tables("Prescribe_Medicine"), "MedicineName", "MedicineName")
+        PopulateComboV2(ComboBoxMedicineName, ds.Tables("Prescribe_Medicine").Copy, "MedicineName", "MedicineName")
+    End Sub
 End Class

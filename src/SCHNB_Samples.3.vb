@@ -391,4 +391,54 @@ Partial Public Class SCHNB_Samples
 
     End Sub
 
+
+    Private Sub PopulateLocalCombos()
+        Me.WindowState = FormWindowState.Maximized
+        SqlText = "select '' as District union select Distinct District from BangladeshLocationsThana"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        If ds.Tables("District") IsNot Nothing Then ds.Tables("District").Clear()
+        da.Fill(ds, "District")
+        PopulateCombo(ComboBoxDistrict, ds, "District", "District")
+    End Sub
+
+    ''' <summary>
+    ''' The screening has one test, TSH; a result above 20 is positive.
+    ''' </summary>
+    Private Sub LoadTests()
+        DataGridView2.Rows.Clear()
+        Dim r As Integer = DataGridView2.Rows.Add()
+        DataGridView2("TestName", r).Value = "TSH"
+        DataGridView2("Unit", r).Value = "mIU/L"
+        DataGridView2("ReferenceValue", r).Value = "0-20"
+    End Sub
+
+    Private Sub ClearAllFields()
+        For Each tb As TextBox In {TextBoxSampletId, TextBoxID, TextBoxName, TextBoxMother, TextBoxAddress, TextBoxPhone, TextBoxPatientZipCode, TextBoxWeight, TextBoxSampleCollectionBy, TextBoxSampleCollectionFrom, TextBoxNote, TextBoxTrackNumber}
+            tb.Text = ""
+        Next
+        ComboBoxDistrict.Text = ""
+        ComboBoxPoliceStation.Text = ""
+        ComboBoxBloodGroup.Text = ""
+        ComboBoxResult.Text = ""
+        DataGridView1.Rows.Clear()
+        LoadTests()
+    End Sub
+
+    Private Sub LoadDataP(ByVal SqlText As String)
+        Dim SampleDataset As New DataSet
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        da.Fill(SampleDataset, "Sample")
+        DataGridView1.Rows.Clear()
+        For Each Row As DataRow In SampleDataset.Tables("Sample").Rows
+            Dim r As Integer = DataGridView1.Rows.Add()
+            DataGridView1("SampleID", r).Value = Row("SampleId")
+            DataGridView1("ID", r).Value = Row("ID")
+            DataGridView1("SampleName", r).Value = Row("Name")
+            DataGridView1("SamplePhone", r).Value = Row("Phone")
+            DataGridView1("SampleCity", r).Value = Row("City")
+            DataGridView1("SampleCollectionFrom", r).Value = Row("SampleCollectionFrom")
+        Next
+    End Sub
 End Class

@@ -336,46 +336,33 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.TextBoxSearchValue)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.HeaderText = "Data Grid View Text Box Column2"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn2)
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn3)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.HeaderText = "Data Grid View Text Box Column5"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn5)
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Data Grid View Text Box Column6"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn6)
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Data Grid View Text Box Column7"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn7)
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         Me.DataGridViewTextBoxColumn8.HeaderText = "Data Grid View Text Box Column8"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn8)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn9)
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Data Grid View Text Box Column10"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn10)
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         Me.DataGridViewTextBoxColumn11.HeaderText = "Data Grid View Text Box Column11"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn11)
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.ButtonAddItem.Name = "ButtonAddItem"
         Me.ButtonAddItem.Text = "Add Item"
         Me.LayoutPanel.Controls.Add(Me.ButtonAddItem)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.Label3.Name = "Label3"
         Me.Label3.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label3)
@@ -394,7 +381,6 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.ButtonClearForm)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.ButtonTrackSummary.Name = "ButtonTrackSummary"
         Me.ButtonTrackSummary.Text = "Track Summary"
         Me.LayoutPanel.Controls.Add(Me.ButtonTrackSummary)
@@ -403,10 +389,8 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.CheckBoxAutoChalan)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.ComboBoxProductCategory.Name = "ComboBoxProductCategory"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxProductCategory)
         Me.ComboBoxProductModel.Name = "ComboBoxProductModel"
@@ -421,15 +405,12 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.ButtonSaveNewCustomer)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridView1.Name = "DataGridView1"
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.Button2.Name = "Button2"
         Me.Button2.Text = "2"
         Me.LayoutPanel.Controls.Add(Me.Button2)
@@ -443,16 +424,12 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.CheckBoxBangla)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.TextBoxTrackNumber.Name = "TextBoxTrackNumber"
         Me.LayoutPanel.Controls.Add(Me.TextBoxTrackNumber)
         Me.CheckBoxPadPrint.Name = "CheckBoxPadPrint"
@@ -475,10 +452,8 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.Button1)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridView2.Name = "DataGridView2"
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.LabelCardDetails.Name = "LabelCardDetails"
@@ -696,76 +671,52 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.CheckBoxProductDetails)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         Me.DataGridViewTextBoxColumn28.HeaderText = "Data Grid View Text Box Column28"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn28)
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn29)
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         Me.DataGridViewTextBoxColumn30.HeaderText = "Data Grid View Text Box Column30"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn30)
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         Me.DataGridViewTextBoxColumn31.HeaderText = "Data Grid View Text Box Column31"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn31)
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         Me.DataGridViewTextBoxColumn32.HeaderText = "Data Grid View Text Box Column32"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn32)
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         Me.DataGridViewTextBoxColumn33.HeaderText = "Data Grid View Text Box Column33"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn33)
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         Me.DataGridViewTextBoxColumn34.HeaderText = "Data Grid View Text Box Column34"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn34)
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         Me.DataGridViewTextBoxColumn35.HeaderText = "Data Grid View Text Box Column35"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn35)
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         Me.DataGridViewTextBoxColumn36.HeaderText = "Data Grid View Text Box Column36"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn36)
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         Me.DataGridViewTextBoxColumn37.HeaderText = "Data Grid View Text Box Column37"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn37)
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         Me.DataGridViewTextBoxColumn38.HeaderText = "Data Grid View Text Box Column38"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn38)
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         Me.DataGridViewTextBoxColumn39.HeaderText = "Data Grid View Text Box Column39"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn39)
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
         Me.DataGridViewTextBoxColumn40.HeaderText = "Data Grid View Text Box Column40"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn40)
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
         Me.DataGridViewTextBoxColumn41.HeaderText = "Data Grid View Text Box Column41"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn41)
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
         Me.DataGridViewTextBoxColumn42.HeaderText = "Data Grid View Text Box Column42"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn42)
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         Me.DataGridViewTextBoxColumn43.HeaderText = "Data Grid View Text Box Column43"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn43)
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         Me.DataGridViewTextBoxColumn44.HeaderText = "Data Grid View Text Box Column44"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn44)
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         Me.DataGridViewTextBoxColumn45.HeaderText = "Data Grid View Text Box Column45"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn45)
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         Me.DataGridViewTextBoxColumn46.HeaderText = "Data Grid View Text Box Column46"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn46)
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         Me.DataGridViewTextBoxColumn47.HeaderText = "Data Grid View Text Box Column47"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn47)
         Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
         Me.DataGridViewTextBoxColumn48.HeaderText = "Data Grid View Text Box Column48"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn48)
         Me.DataGridViewTextBoxColumn49.Name = "DataGridViewTextBoxColumn49"
         Me.DataGridViewTextBoxColumn49.HeaderText = "Data Grid View Text Box Column49"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn49)
         Me.ButtonInventoryHotItems.Name = "ButtonInventoryHotItems"
         Me.ButtonInventoryHotItems.Text = "Inventory Hot Items"
         Me.LayoutPanel.Controls.Add(Me.ButtonInventoryHotItems)
@@ -823,19 +774,14 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.Label5)
         Me.DataGridViewTextBoxColumn50.Name = "DataGridViewTextBoxColumn50"
         Me.DataGridViewTextBoxColumn50.HeaderText = "Data Grid View Text Box Column50"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn50)
         Me.DataGridViewTextBoxColumn51.Name = "DataGridViewTextBoxColumn51"
         Me.DataGridViewTextBoxColumn51.HeaderText = "Data Grid View Text Box Column51"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn51)
         Me.DataGridViewTextBoxColumn52.Name = "DataGridViewTextBoxColumn52"
         Me.DataGridViewTextBoxColumn52.HeaderText = "Data Grid View Text Box Column52"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn52)
         Me.DataGridViewTextBoxColumn53.Name = "DataGridViewTextBoxColumn53"
         Me.DataGridViewTextBoxColumn53.HeaderText = "Data Grid View Text Box Column53"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn53)
         Me.DataGridViewTextBoxColumn54.Name = "DataGridViewTextBoxColumn54"
         Me.DataGridViewTextBoxColumn54.HeaderText = "Data Grid View Text Box Column54"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn54)
         Me.Label8.Name = "Label8"
         Me.Label8.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label8)
@@ -934,13 +880,11 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.TextBoxEntryBy)
         Me.DataGridViewTextBoxColumn55.Name = "DataGridViewTextBoxColumn55"
         Me.DataGridViewTextBoxColumn55.HeaderText = "Data Grid View Text Box Column55"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn55)
         Me.LabelTotalCredit.Name = "LabelTotalCredit"
         Me.LabelTotalCredit.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelTotalCredit)
         Me.DataGridViewTextBoxColumn56.Name = "DataGridViewTextBoxColumn56"
         Me.DataGridViewTextBoxColumn56.HeaderText = "Data Grid View Text Box Column56"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn56)
         Me.ButtonStock.Name = "ButtonStock"
         Me.ButtonStock.Text = "Stock"
         Me.LayoutPanel.Controls.Add(Me.ButtonStock)
@@ -1064,7 +1008,6 @@ Partial Class SalesLotWise
         Me.LayoutPanel.Controls.Add(Me.Label13)
         Me.DataGridViewTextBoxColumn57.Name = "DataGridViewTextBoxColumn57"
         Me.DataGridViewTextBoxColumn57.HeaderText = "Data Grid View Text Box Column57"
-        Me.DataGridView2.Columns.Add(Me.DataGridViewTextBoxColumn57)
         Me.ComboBoxRecommendation.Name = "ComboBoxRecommendation"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxRecommendation)
         Me.Label14.Name = "Label14"

@@ -142,31 +142,22 @@ Partial Class StockOutProductWastage
         Me.SuspendLayout()
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Data Grid View Text Box Column12"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn12)
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         Me.DataGridViewTextBoxColumn13.HeaderText = "Data Grid View Text Box Column13"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn13)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn14)
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn15)
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.HeaderText = "Data Grid View Text Box Column16"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn16)
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn17)
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.HeaderText = "Data Grid View Text Box Column18"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn18)
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.HeaderText = "Data Grid View Text Box Column19"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn19)
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.HeaderText = "Data Grid View Text Box Column20"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn20)
         Me.CheckBoxShowCompany.Name = "CheckBoxShowCompany"
         Me.CheckBoxShowCompany.Text = "Show Company"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxShowCompany)
@@ -174,13 +165,10 @@ Partial Class StockOutProductWastage
         Me.LayoutPanel.Controls.Add(Me.TextBoxCostPrice)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn21)
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.HeaderText = "Data Grid View Text Box Column22"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn22)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn23)
         Me.Label2.Name = "Label2"
         Me.Label2.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label2)
@@ -198,7 +186,6 @@ Partial Class StockOutProductWastage
         Me.LayoutPanel.Controls.Add(Me.DateTimePickerReceiveDate)
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.HeaderText = "Data Grid View Text Box Column24"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn24)
         Me.TextBoxBatch.Name = "TextBoxBatch"
         Me.LayoutPanel.Controls.Add(Me.TextBoxBatch)
         Me.Label4.Name = "Label4"
@@ -239,10 +226,8 @@ Partial Class StockOutProductWastage
         Me.DataGridView1.Columns.Add(Me.PRODUCT_STYLE)
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.HeaderText = "Data Grid View Text Box Column25"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn25)
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.HeaderText = "Data Grid View Text Box Column26"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn26)
         Me.ButtonStock.Name = "ButtonStock"
         Me.ButtonStock.Text = "Stock"
         Me.LayoutPanel.Controls.Add(Me.ButtonStock)
@@ -267,10 +252,8 @@ Partial Class StockOutProductWastage
         Me.LayoutPanel.Controls.Add(Me.ButtonLoadRecord)
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         Me.DataGridViewTextBoxColumn27.HeaderText = "Data Grid View Text Box Column27"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn27)
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         Me.DataGridViewTextBoxColumn28.HeaderText = "Data Grid View Text Box Column28"
-        Me.DataGridView1.Columns.Add(Me.DataGridViewTextBoxColumn28)
         Me.ITEM_CODE1.Name = "ITEM_CODE1"
         Me.ITEM_CODE1.HeaderText = "ITEM CODE1"
         Me.DataGridView1.Columns.Add(Me.ITEM_CODE1)

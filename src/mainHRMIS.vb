@@ -119,7 +119,7 @@ Partial Public Class Main
         CompanyOwners.MdiParent = Me
         CompanyOwners.Show()
     End Sub
-    Private Sub DueReceiveToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemDueReceive.Click
+    Private Sub DueReceiveToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemDueReceive.Click, MenuItemAddItem.Click
         Dim InventoryDueReceive As New Inventory_PaymentAdjustmentMultiInvoice
         InventoryDueReceive.MdiParent = Me
         InventoryDueReceive.Show()
@@ -847,5 +847,50 @@ Partial Public Class Main
         AppointmentSinglePage.MdiParent = Me
         AppointmentSinglePage.Text = "Evening Registration"
         AppointmentSinglePage.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The hospital's cash transfer is the expenses screen with module code "P", as the
+    ''' inventory one is with "I".
+    ''' </summary>
+    Private Sub CashTransferToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashTransferToolStripMenuItem1.Click
+        FormOpening = True
+        Dim oAlnoLiaExpenses As New AlnoLiaExpenses()
+        oAlnoLiaExpenses.TextBoxModule.Text = "P"
+        oAlnoLiaExpenses.MdiParent = Me
+        oAlnoLiaExpenses.Show()
+    End Sub
+
+    ''' <summary>
+    ''' New job assignments and edits of job records are both made in EmployeeData.
+    ''' </summary>
+    Private Sub MenuItemEmployeeEditJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEmployeeEditJob.Click, MenuItemEmployeeJobAssign.Click
+        Dim Employee As New EmployeeData
+        Employee.MdiParent = Me
+        Employee.Show()
+    End Sub
+
+    Private Sub MenuItemSettingHRMSalarySetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemSettingHRMSalarySetup.Click
+        Dim SalarySetup As New EmployeeSalarySetup
+        SalarySetup.MdiParent = Me
+        SalarySetup.Show()
+    End Sub
+
+    Private Sub MenuItemHRMReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemHRMReports.Click
+        Dim Report As New FilterOfficeManagement
+        Report.MdiParent = Me
+        Report.Show()
+    End Sub
+
+    Private Sub MenuItemSMSEmailCommunication_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemSMSEmailCommunication.Click
+        Dim Communication As New CommunicationSMSEmail
+        Communication.MdiParent = Me
+        Communication.Show()
+    End Sub
+
+    Private Sub ReportsToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem4.Click
+        Dim Report As New FilterOtherManagement
+        Report.MdiParent = Me
+        Report.Show()
     End Sub
 End Class

@@ -49,8 +49,8 @@ Public Class RichTextBoxPrintCtrl
   Protected Overrides ReadOnly Property CreateParams() As CreateParams
     Get
       Dim res As CreateParams = MyBase.CreateParams
-      ' Loading msftedit.dll registers RICHEDIT50W; if it fails, the base rich edit class is used.
-      If LoadLibrary("msftedit.dll") <> IntPtr.Zero Then
+      ' Loading msftedit.dll registers RICHEDIT50W on Windows; elsewhere, or if it fails, the base rich edit class is used.
+      If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso LoadLibrary("msftedit.dll") <> IntPtr.Zero Then
         res.ClassName = "RICHEDIT50W"
       End If
       Return res

@@ -1,0 +1,6 @@
+''' <summary>
+''' Adjustment entry screen; the opening menu locks ComboBoxReceiptSample to one receipt type.
+''' </summary>
+Public Class Airline_AdjustmentEntryMP
+
+End Class

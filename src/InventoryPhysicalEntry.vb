@@ -1,0 +1,6 @@
+''' <summary>
+''' The opening menu fills ComboBoxDepartment with the departments open to the user.
+''' </summary>
+Public Class InventoryPhysicalEntry
+
+End Class
