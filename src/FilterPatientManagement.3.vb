@@ -84,7 +84,7 @@ Partial Public Class FilterPatientManagement
             Dim Account As DataRow = ds.Tables("EmailCommunicationTable").Rows(0)
             Dim MailFrom As String = Account("MailFrom")
             Dim Smtp_Server As New System.Net.Mail.SmtpClient(Account("SMTPHost").ToString.Trim)
-            Smtp_Server.Credentials = New System.Net.NetworkCredential(Account("NetworkCredentialUserName"), Account("NetworkCredentialPassword"))
+            Smtp_Server.Credentials = New System.Net.NetworkCredential(Account("NetworkCredentialUserName").ToString, Account("NetworkCredentialPassword").ToString)
             If Account("SMTPHost").ToString.Trim <> "mail.belnelor.com" Then
                 Smtp_Server.EnableSsl = True
                 Smtp_Server.Port = CInt(Account("SMTPPort"))

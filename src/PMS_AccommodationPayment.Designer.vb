@@ -640,22 +640,22 @@ Partial Class PMS_AccommodationPayment
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
         Me.ChargeItem.Name = "ChargeItem"
         Me.ChargeItem.HeaderText = "Charge Item"
-        Me.DataGridView3.Columns.Add(Me.ChargeItem)
+        Me.DataGridView1.Columns.Add(Me.ChargeItem)
         Me.ChargeDiscount.Name = "ChargeDiscount"
         Me.ChargeDiscount.HeaderText = "Charge Discount"
-        Me.DataGridView3.Columns.Add(Me.ChargeDiscount)
+        Me.DataGridView1.Columns.Add(Me.ChargeDiscount)
         Me.ItemServiceCharge.Name = "ItemServiceCharge"
         Me.ItemServiceCharge.HeaderText = "Item Service Charge"
-        Me.DataGridView3.Columns.Add(Me.ItemServiceCharge)
+        Me.DataGridView1.Columns.Add(Me.ItemServiceCharge)
         Me.ItemBill.Name = "ItemBill"
         Me.ItemBill.HeaderText = "Item Bill"
-        Me.DataGridView3.Columns.Add(Me.ItemBill)
+        Me.DataGridView1.Columns.Add(Me.ItemBill)
         Me.PaidAmount.Name = "PaidAmount"
         Me.PaidAmount.HeaderText = "Paid Amount"
-        Me.DataGridView3.Columns.Add(Me.PaidAmount)
+        Me.DataGridView1.Columns.Add(Me.PaidAmount)
         Me.Returned.Name = "Returned"
         Me.Returned.HeaderText = "Returned"
-        Me.DataGridView3.Columns.Add(Me.Returned)
+        Me.DataGridView1.Columns.Add(Me.Returned)
         Me.NetPay.Name = "NetPay"
         Me.NetPay.HeaderText = "Net Pay"
         Me.DataGridView1.Columns.Add(Me.NetPay)

@@ -531,7 +531,7 @@ Partial Class PMS_AppointmentEvening
         Me.DataGridView2.Columns.Add(Me.ServiceCode)
         Me.Description.Name = "Description"
         Me.Description.HeaderText = "Description"
-        Me.DataGridView1.Columns.Add(Me.Description)
+        Me.DataGridView2.Columns.Add(Me.Description)
         Me.ButtonSearchConsultancy.Name = "ButtonSearchConsultancy"
         Me.ButtonSearchConsultancy.Text = "Search Consultancy"
         Me.LayoutPanel.Controls.Add(Me.ButtonSearchConsultancy)
@@ -543,7 +543,7 @@ Partial Class PMS_AppointmentEvening
         Me.DataGridView2.Columns.Add(Me.AppointmentTime)
         Me.RDO.Name = "RDO"
         Me.RDO.HeaderText = "RDO"
-        Me.DataGridView1.Columns.Add(Me.RDO)
+        Me.DataGridView2.Columns.Add(Me.RDO)
         Me.AppointmentDate.Name = "AppointmentDate"
         Me.AppointmentDate.HeaderText = "Appointment Date"
         Me.DataGridView2.Columns.Add(Me.AppointmentDate)
@@ -576,7 +576,7 @@ Partial Class PMS_AppointmentEvening
         Me.LayoutPanel.Controls.Add(Me.CheckBoxOverallDiscountTestOnly)
         Me.RD.Name = "RD"
         Me.RD.HeaderText = "RD"
-        Me.DataGridView1.Columns.Add(Me.RD)
+        Me.DataGridView2.Columns.Add(Me.RD)
         Me.LabelCabin.Name = "LabelCabin"
         Me.LabelCabin.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelCabin)
@@ -590,7 +590,7 @@ Partial Class PMS_AppointmentEvening
         Me.LayoutPanel.Controls.Add(Me.DateTimePickerBirthDate)
         Me.ServiceType1.Name = "ServiceType1"
         Me.ServiceType1.HeaderText = "Service Type1"
-        Me.DataGridView1.Columns.Add(Me.ServiceType1)
+        Me.DataGridView2.Columns.Add(Me.ServiceType1)
         Me.TextBoxMarketingByCode.Name = "TextBoxMarketingByCode"
         Me.LayoutPanel.Controls.Add(Me.TextBoxMarketingByCode)
         Me.ButtonBarCodePrint.Name = "ButtonBarCodePrint"

@@ -169,8 +169,6 @@ Partial Public Class PMS_AppointmentSinglePage
         End If
     End Sub
 
-
-
     Private Sub ClearAll()
         ComboBoxPatientType.Text = "New"
         ComboBoxPatientCategory.Text = ""

@@ -851,7 +851,7 @@ Partial Class PMS_AppointmentSinglePage
         Me.DataGridViewItemBill.Columns.Add(Me.RDO)
         Me.Description.Name = "Description"
         Me.Description.HeaderText = "Description"
-        Me.DataGridViewServiceTypeBill.Columns.Add(Me.Description)
+        Me.DataGridViewItemBill.Columns.Add(Me.Description)
         Me.UnderDiscount.Name = "UnderDiscount"
         Me.DataGridViewItemBill.Columns.Add(Me.UnderDiscount)
         Me.RD.Name = "RD"

@@ -900,7 +900,7 @@ Partial Class PMS_DataImport
         Me.DataGridView1.Columns.Add(Me.Field6)
         Me.TestTime.Name = "TestTime"
         Me.TestTime.HeaderText = "Test Time"
-        Me.DataGridView2.Columns.Add(Me.TestTime)
+        Me.DataGridView1.Columns.Add(Me.TestTime)
         Me.Field7.Name = "Field7"
         Me.Field7.HeaderText = "Field7"
         Me.DataGridView1.Columns.Add(Me.Field7)

@@ -407,31 +407,31 @@ Partial Class PMS_TestReportGenerate
         Me.DataGridView1.Columns.Add(Me.TestCode)
         Me.TEST_TYPE.Name = "TEST_TYPE"
         Me.TEST_TYPE.HeaderText = "TEST TYPE"
-        Me.DataGridView2.Columns.Add(Me.TEST_TYPE)
+        Me.DataGridView1.Columns.Add(Me.TEST_TYPE)
         Me.TestName.Name = "TestName"
         Me.TestName.HeaderText = "Test Name"
         Me.DataGridView1.Columns.Add(Me.TestName)
         Me.EstimatedValue.Name = "EstimatedValue"
         Me.EstimatedValue.HeaderText = "Estimated Value"
-        Me.DataGridView2.Columns.Add(Me.EstimatedValue)
+        Me.DataGridView1.Columns.Add(Me.EstimatedValue)
         Me.NormalRange.Name = "NormalRange"
         Me.NormalRange.HeaderText = "Normal Range"
-        Me.DataGridView2.Columns.Add(Me.NormalRange)
+        Me.DataGridView1.Columns.Add(Me.NormalRange)
         Me.TestDate.Name = "TestDate"
         Me.TestDate.HeaderText = "Test Date"
-        Me.DataGridView2.Columns.Add(Me.TestDate)
+        Me.DataGridView1.Columns.Add(Me.TestDate)
         Me.TestTime.Name = "TestTime"
         Me.TestTime.HeaderText = "Test Time"
-        Me.DataGridView2.Columns.Add(Me.TestTime)
+        Me.DataGridView1.Columns.Add(Me.TestTime)
         Me.TestBy.Name = "TestBy"
         Me.TestBy.HeaderText = "Test By"
-        Me.DataGridView2.Columns.Add(Me.TestBy)
+        Me.DataGridView1.Columns.Add(Me.TestBy)
         Me.Charges.Name = "Charges"
         Me.Charges.HeaderText = "Charges"
-        Me.DataGridView2.Columns.Add(Me.Charges)
+        Me.DataGridView1.Columns.Add(Me.Charges)
         Me.Remarks.Name = "Remarks"
         Me.Remarks.HeaderText = "Remarks"
-        Me.DataGridView2.Columns.Add(Me.Remarks)
+        Me.DataGridView1.Columns.Add(Me.Remarks)
         Me.Label1.Name = "Label1"
         Me.Label1.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label1)

@@ -205,4 +205,133 @@ Partial Public Class PMS_TestReportGenerate3
         If Conn.State = ConnectionState.Open Then Conn.Close()
     End Sub
 
+
+    Private Sub PopulatePMS_GeneratedReport_Footer(ByVal cbo As ComboBox)
+        SqlText = "SELECT '' as Title union SELECT [Title] FROM [GeneratedReportPredefinedValue] where [PredefinedField]='Footer'"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("GeneratedReportFooter") IsNot Nothing Then dsTestReportGenerate.Tables("GeneratedReportFooter").Clear()
+        da.Fill(dsTestReportGenerate, "GeneratedReportFooter")
+        PopulateComboV2(cbo, dsTestReportGenerate.Tables("GeneratedReportFooter"), "Title", "Title")
+    End Sub
+
+    Private Sub GenerateComoboTestResults()
+        ComboBoxTestResults.Width = DataGridView1.Columns("EstimatedValue").Width + 5
+        SqlText = "SELECT [TestTitle],[TestResult] FROM [ListCommonTestResults]"
+        cmd = New OleDbCommand(SqlText, Conn) : da.SelectCommand = cmd
+        If ds.Tables("ListCommonTestResults") IsNot Nothing Then ds.Tables("ListCommonTestResults").Clear()
+        da.Fill(ds, "ListCommonTestResults")
+    End Sub
+
+    ''' <summary>
+    ''' The WBC differential counts in the grid (neutrophils, lymphocytes, monocytes or mid cells,
+    ''' eosinophils, basophils) must add up to 100 %. A report without them passes.
+    ''' </summary>
+    Private Function IsWBCProfileOK() As Boolean
+        Dim Total As Double = 0, Found As Boolean = False
+        For Each Row As DataGridViewRow In DataGridView1.Rows
+            Dim TestName As String = (Row.Cells("TestName").Value & "").ToUpper
+            If {"NEUTRO", "LYMPHO", "MONO", "MID", "EOSINO", "BASO"}.Any(Function(Part) TestName.Contains(Part)) Then
+                Found = True
+                Total += Val(Row.Cells("EstimatedValue").Value)
+            End If
+        Next
+        Return Not Found OrElse Math.Round(Total) = 100
+    End Function
+
+    ''' <summary>
+    ''' Saves the results typed in DataGridView1 for the track: each test's TestResult row is
+    ''' updated, or added when the track has none for that test yet.
+    ''' </summary>
+    Private Sub SavePathologyTestResult()
+        Try
+            Conn.Open()
+            For Each Row As DataGridViewRow In DataGridView1.Rows
+                If Row.Cells("TestCode").Value & "" = "" Then Continue For
+                cmd = New OleDbCommand("update TestResult set EstimatedValue=?, TestBy=?, TestDate=getdate() where TestCode=? and TrackNumber=?", Conn)
+                For Each Value As Object In New Object() {Row.Cells("EstimatedValue").Value & "", UserName, Row.Cells("TestCode").Value & "", TextBoxTrackNumber.Text}
+                    cmd.Parameters.AddWithValue("?", Value)
+                Next
+                If cmd.ExecuteNonQuery() = 0 Then
+                    cmd.CommandText = "insert into TestResult (EstimatedValue, TestBy, TestDate, TestCode, TrackNumber) values (?,?,getdate(),?,?)"
+                    cmdresults = cmd.ExecuteNonQuery()
+                End If
+            Next
+        Finally
+            Conn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the report's culture sensitivity grid in CultureTestResult, one row per antibiotic
+    ''' with a result against bacteria A, B or C, where spPatientCultureReport reads it.
+    ''' </summary>
+    Private Sub SaveAntibioticTestResult(ByVal TrackNumber As String, ByVal ReportCode As String)
+        Try
+            Conn.Open()
+            cmd = New OleDbCommand("delete from CultureTestResult where TrackNumber=? and ReportCode=?", Conn)
+            cmd.Parameters.AddWithValue("?", TrackNumber)
+            cmd.Parameters.AddWithValue("?", ReportCode)
+            cmdresults = cmd.ExecuteNonQuery()
+            For Each Row As DataGridViewRow In DataGridView2.Rows
+                If Row.Cells("A").Value & Row.Cells("B").Value & Row.Cells("C").Value & "" = "" Then Continue For
+                cmd = New OleDbCommand("insert into CultureTestResult (TrackNumber, ReportCode, AntibioticName, MIC, BacteriaA, ResultA, BacteriaB, ResultB, BacteriaC, ResultC) values (?,?,?,?,?,?,?,?,?,?)", Conn)
+                For Each Value As Object In New Object() {TrackNumber, ReportCode, Row.Cells("Antibiotics").Value & "", Row.Cells("MICA").Value & "", ComboBoxBacteriaA.Text, Row.Cells("A").Value & "", ComboBoxBacteriaB.Text, Row.Cells("B").Value & "", ComboBoxBacteriaC.Text, Row.Cells("C").Value & ""}
+                    cmd.Parameters.AddWithValue("?", Value)
+                Next
+                cmdresults = cmd.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+        Conn.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the reports of the track, ticked when generated: those already generated and those
+    ''' holding one of the track's tests (TestSetup.TEST_REPORTS has the report codes).
+    ''' </summary>
+    Private Sub ShowReportList(ByVal TrackNumber As String)
+        SqlText = "select Name as Reports, case when Code in (select ReportCode from GeneratedReports where TrackNumber=?) then 1 else 0 end as Generated from TestReports where Code in (select ReportCode from GeneratedReports where TrackNumber=?) or exists (select 1 from TestResult r inner join TestSetup t on r.TestCode=t.TEST_CODE where r.TrackNumber=? and t.TEST_REPORTS like '%' + TestReports.Code + '%')"
+        cmd = New OleDbCommand(SqlText, Conn)
+        For p As Integer = 1 To 3
+            cmd.Parameters.AddWithValue("?", TrackNumber)
+        Next
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("TrackReportList") IsNot Nothing Then dsTestReportGenerate.Tables("TrackReportList").Clear()
+        da.Fill(dsTestReportGenerate, "TrackReportList")
+        DataGridViewReports.Rows.Clear()
+        For Each Row As DataRow In dsTestReportGenerate.Tables("TrackReportList").Rows
+            Dim r As Integer = DataGridViewReports.Rows.Add()
+            DataGridViewReports("Generated", r).Value = CBool(Row("Generated"))
+            DataGridViewReports("Reports", r).Value = Row("Reports")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lists the track's images: those of the chosen report in ComboBoxTrackTestImages, and the
+    ''' analyser images not yet put in a report (ReportName LIS_IMAGE) in DataGridViewTrackImages.
+    ''' </summary>
+    Private Sub getTrackReportImageList()
+        SqlText = "select '' as ImageName union select ImageName from TrackImages Where TrackNumber=? and ReportName=?"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("@TrackNumber", TextBoxTrackNumber.Text)
+        cmd.Parameters.AddWithValue("@ReportName", ComboBoxReportName.Text)
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("TrackReportImages") IsNot Nothing Then dsTestReportGenerate.Tables("TrackReportImages").Clear()
+        da.Fill(dsTestReportGenerate, "TrackReportImages")
+        PopulateComboV2(ComboBoxTrackTestImages, dsTestReportGenerate.Tables("TrackReportImages"), "ImageName", "ImageName")
+        SqlText = "select ImageName from TrackImages Where TrackNumber=? and ReportName='LIS_IMAGE'"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("@TrackNumber", TextBoxTrackNumber.Text)
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("TrackLISImages") IsNot Nothing Then dsTestReportGenerate.Tables("TrackLISImages").Clear()
+        da.Fill(dsTestReportGenerate, "TrackLISImages")
+        DataGridViewTrackImages.Rows.Clear()
+        For Each Row As DataRow In dsTestReportGenerate.Tables("TrackLISImages").Rows
+            Dim r As Integer = DataGridViewTrackImages.Rows.Add()
+            DataGridViewTrackImages("ImageName", r).Value = Row("ImageName")
+            DataGridViewTrackImages("Included", r).Value = False
+        Next
+    End Sub
 End Class

@@ -360,4 +360,63 @@ Partial Public Class PMS_TestReportGenerate3
         FilterPathologyReport.ShowDialog()
 
     End Sub
+
+    ''' <summary>
+    ''' Saves the patient details shown on the form, the age as a birth date counted back from
+    ''' today, and the track's age, ward, bed and cabin.
+    ''' </summary>
+    Private Sub UpdatePatientInfo()
+        If MessageBox.Show("Do you want to update patient info?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        Dim TrackAge As String = Microsoft.VisualBasic.Right("000" & ComboBoxPatientAgeYear.Text.Trim, 3) & Microsoft.VisualBasic.Right("00" & ComboBoxPatientAgeMonth.Text.Trim, 2) & Microsoft.VisualBasic.Right("00" & ComboBoxPatientAgeDay.Text.Trim, 2)
+        Dim BirthDate As Date = Now.Date.AddYears(-Val(ComboBoxPatientAgeYear.Text)).AddMonths(-Val(ComboBoxPatientAgeMonth.Text)).AddDays(-Val(ComboBoxPatientAgeDay.Text))
+        Try
+            Conn.Open()
+            For Each Statement As Object() In New Object()() {
+                    New Object() {"Update Patient set PatientName=?, PatientAddressLine1=?, PatientCity=?, PatientPhone2=?, PatientSex=?, PatientBirthDate=? where PatientID=?", TextBoxPatientName.Text, TextBoxPatientAddress.Text, TextBoxPatientCity.Text, TextBoxMobile.Text, ComboBoxSex.Text, BirthDate, TextBoxPatientId.Text},
+                    New Object() {"Update Registration set PatientTrackAge=?, Ward=?, Bed=?, Cabin=? where TrackNumber=?", TrackAge, TextBoxWard.Text, TextBoxBed.Text, TextBoxCabin.Text, TextBoxTrackNumber.Text}}
+                cmd = New OleDb.OleDbCommand(Statement(0), Conn)
+                For p As Integer = 1 To Statement.Length - 1
+                    cmd.Parameters.AddWithValue("?", Statement(p))
+                Next
+                cmdresults = cmd.ExecuteNonQuery()
+            Next
+            Conn.Close()
+            MessageBox.Show("Patient info updated.", belnelor)
+        Catch ex As Exception
+            Conn.Close()
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the saved report of the track in the chosen test format (TextBoxTestCode, or "auto"
+    ''' for the whole report) into the editor, as ButtonGenerateReport stored it.
+    ''' </summary>
+    Private Sub getData(ByVal RecordType As String)
+        Try
+            SqlText = "select top 1 [PF_StudyName1],[PF_StudyName2],[PF_Dose1],[PF_Findings],CommentsHead,[PF_Comments],[PF_ReportDateTime],CultureReport,DoubleImagePerRow from GeneratedReports where ReportCode=? and TrackNumber=? and ReportFormat=?"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            For Each Value As Object In New Object() {ReportCode, TextBoxTrackNumber.Text, IIf(TextBoxTestCode.Text.Trim = "", "auto", TextBoxTestCode.Text)}
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            da.SelectCommand = cmd
+            If ds.Tables(RecordType) IsNot Nothing Then ds.Tables(RecordType).Clear()
+            da.Fill(ds, RecordType)
+            If ds.Tables(RecordType).Rows.Count < 1 Then Exit Sub
+            With ds.Tables(RecordType).Rows(0)
+                RichTextBoxStudyName1.Rtf = .Item("PF_StudyName1")
+                RichTextBoxStudyName2.Rtf = .Item("PF_StudyName2")
+                RichTextBoxDose1.Rtf = .Item("PF_Dose1")
+                RichTextBoxFindings.Rtf = .Item("PF_Findings")
+                RichTextBoxClinicalHistory.Rtf = .Item("CommentsHead")
+                RichTextBoxComments.Rtf = .Item("PF_Comments")
+                DateTimePickerReportDate.Value = .Item("PF_ReportDateTime")
+                DateTimePickerReportTime.Value = .Item("PF_ReportDateTime")
+                CheckBoxCulture.Checked = .Item("CultureReport")
+                CheckBoxDoubleImagePerRow.Checked = .Item("DoubleImagePerRow")
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

@@ -302,26 +302,26 @@ Partial Class PMS_TestReportGenerate3
         Me.DataGridView4.Columns.Add(Me.PendingTrack)
         Me.Field15.Name = "Field15"
         Me.Field15.HeaderText = "Field15"
-        Me.DataGridView3.Columns.Add(Me.Field15)
+        Me.DataGridView1.Columns.Add(Me.Field15)
         Me.Field8.Name = "Field8"
         Me.Field8.HeaderText = "Field8"
-        Me.DataGridView3.Columns.Add(Me.Field8)
+        Me.DataGridView1.Columns.Add(Me.Field8)
         Me.DataFrom.Name = "DataFrom"
         Me.DataFrom.HeaderText = "Data From"
-        Me.DataGridView3.Columns.Add(Me.DataFrom)
+        Me.DataGridView1.Columns.Add(Me.DataFrom)
         Me.field5.Name = "field5"
         Me.field5.HeaderText = "field5"
-        Me.DataGridView3.Columns.Add(Me.field5)
+        Me.DataGridView1.Columns.Add(Me.field5)
         Me.field10.Name = "field10"
         Me.field10.HeaderText = "field10"
-        Me.DataGridView3.Columns.Add(Me.field10)
+        Me.DataGridView1.Columns.Add(Me.field10)
         Me.Printed.Name = "Printed"
-        Me.DataGridView3.Columns.Add(Me.Printed)
+        Me.DataGridView1.Columns.Add(Me.Printed)
         Me.TestList.Name = "TestList"
         Me.TestList.HeaderText = "Test List"
-        Me.DataGridView3.Columns.Add(Me.TestList)
+        Me.DataGridView1.Columns.Add(Me.TestList)
         Me.Approved.Name = "Approved"
-        Me.DataGridView3.Columns.Add(Me.Approved)
+        Me.DataGridView1.Columns.Add(Me.Approved)
         Me.Generated.Name = "Generated"
         Me.DataGridViewReports.Columns.Add(Me.Generated)
         Me.Reports.Name = "Reports"
@@ -331,37 +331,37 @@ Partial Class PMS_TestReportGenerate3
         Me.DataGridViewTrackImages.Columns.Add(Me.Included)
         Me.Code.Name = "Code"
         Me.Code.HeaderText = "Code"
-        Me.DataGridView3.Columns.Add(Me.Code)
+        Me.DataGridView1.Columns.Add(Me.Code)
         Me.ServiceCode.Name = "ServiceCode"
         Me.ServiceCode.HeaderText = "Service Code"
         Me.DataGridView1.Columns.Add(Me.ServiceCode)
         Me.TestMaxValue.Name = "TestMaxValue"
         Me.TestMaxValue.HeaderText = "Test Max Value"
-        Me.DataGridView3.Columns.Add(Me.TestMaxValue)
+        Me.DataGridView1.Columns.Add(Me.TestMaxValue)
         Me.TestMinValue.Name = "TestMinValue"
         Me.TestMinValue.HeaderText = "Test Min Value"
-        Me.DataGridView3.Columns.Add(Me.TestMinValue)
+        Me.DataGridView1.Columns.Add(Me.TestMinValue)
         Me.Charges.Name = "Charges"
         Me.Charges.HeaderText = "Charges"
-        Me.DataGridView3.Columns.Add(Me.Charges)
+        Me.DataGridView1.Columns.Add(Me.Charges)
         Me.TestBy.Name = "TestBy"
         Me.TestBy.HeaderText = "Test By"
-        Me.DataGridView3.Columns.Add(Me.TestBy)
+        Me.DataGridView1.Columns.Add(Me.TestBy)
         Me.TestDate.Name = "TestDate"
         Me.TestDate.HeaderText = "Test Date"
         Me.DataGridView1.Columns.Add(Me.TestDate)
         Me.Remarks.Name = "Remarks"
         Me.Remarks.HeaderText = "Remarks"
-        Me.DataGridView3.Columns.Add(Me.Remarks)
+        Me.DataGridView1.Columns.Add(Me.Remarks)
         Me.TestTime.Name = "TestTime"
         Me.TestTime.HeaderText = "Test Time"
-        Me.DataGridView3.Columns.Add(Me.TestTime)
+        Me.DataGridView1.Columns.Add(Me.TestTime)
         Me.NormalRange.Name = "NormalRange"
         Me.NormalRange.HeaderText = "Normal Range"
-        Me.DataGridView3.Columns.Add(Me.NormalRange)
+        Me.DataGridView1.Columns.Add(Me.NormalRange)
         Me.EstimatedValue2.Name = "EstimatedValue2"
         Me.EstimatedValue2.HeaderText = "Estimated Value2"
-        Me.DataGridView3.Columns.Add(Me.EstimatedValue2)
+        Me.DataGridView1.Columns.Add(Me.EstimatedValue2)
         Me.EstimatedValue.Name = "EstimatedValue"
         Me.EstimatedValue.HeaderText = "Estimated Value"
         Me.DataGridView1.Columns.Add(Me.EstimatedValue)
@@ -370,7 +370,7 @@ Partial Class PMS_TestReportGenerate3
         Me.DataGridView1.Columns.Add(Me.TestName)
         Me.TEST_TYPE.Name = "TEST_TYPE"
         Me.TEST_TYPE.HeaderText = "TEST TYPE"
-        Me.DataGridView3.Columns.Add(Me.TEST_TYPE)
+        Me.DataGridView1.Columns.Add(Me.TEST_TYPE)
         Me.TestCode.Name = "TestCode"
         Me.TestCode.HeaderText = "Test Code"
         Me.DataGridView1.Columns.Add(Me.TestCode)

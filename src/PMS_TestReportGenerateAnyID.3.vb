@@ -1039,4 +1039,95 @@ Partial Public Class PMS_TestReportGenerateAnyID
         End Try
     End Sub
 
+
+    Private Sub ShowAreaChart(ByVal SampleID As String, ByVal pTestName As String)
+        If pTestName = "" Then Exit Sub
+        Try
+            Chart1.Series.Clear()
+            Chart1.Series.Add(pTestName)
+            Chart1.Series(0).ChartType = DataVisualization.Charting.SeriesChartType.Spline
+            Chart1.Series(0).LegendText = "Time (min.)"
+            Chart1.Series(0).IsXValueIndexed = False
+            Chart1.Series(0).SmartLabelStyle.AllowOutsidePlotArea = CType(-1, DataVisualization.Charting.LabelOutsidePlotAreaStyle)
+            Chart1.Series(0).SmartLabelStyle.CalloutLineColor = Color.Transparent
+            Chart1.Series(0).SmartLabelStyle.CalloutStyle = DataVisualization.Charting.LabelCalloutStyle.None
+            Chart1.Series(0).SmartLabelStyle.IsOverlappedHidden = False
+            Chart1.Series(0).SmartLabelStyle.MaxMovingDistance = 40
+            Chart1.Series(0).SmartLabelStyle.MovingDirection = DataVisualization.Charting.LabelAlignmentStyles.Top
+            Chart1.ChartAreas(0).AxisX.IsStartedFromZero = True
+            Chart1.ChartAreas(0).AxisX.Minimum = 0
+            Chart1.ChartAreas(0).AxisX.Maximum = 6
+            Chart1.ChartAreas(0).AxisX.Interval = 1
+            Chart1.ChartAreas(0).AxisX.IntervalType = DataVisualization.Charting.DateTimeIntervalType.Number
+            Chart1.ChartAreas(0).AxisY.Minimum = 0
+            Chart1.ChartAreas(0).AxisY.Maximum = 45
+            Chart1.ChartAreas(0).AxisY.Interval = 7.5
+            Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Transparent
+            Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.Transparent
+            SqlText = "exec spPatientAreaChart ?,1"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@SampleID", If(SampleID, ""))
+            da.SelectCommand = cmd
+            If ds.Tables("TestChart") IsNot Nothing Then
+                ds.Tables("TestChart").Clear()
+            End If
+            da.Fill(ds, "TestChart")
+            Dim lIndex As Integer = 0
+            Chart1.Series(0).Points.Clear()
+            Dim mTime As Double = 0
+            Dim mArea As Double = 0
+            For i As Integer = 0 To ds.Tables("TestChart").Rows.Count - 1
+                mTime = ds.Tables("TestChart").Rows(i).Item("Time")
+                mArea = ds.Tables("TestChart").Rows(i).Item("Area")
+                Chart1.Series(0).Points.AddXY(mTime - 0.2, 0)
+                Chart1.Series(0).Points.AddXY(mTime, mArea)
+                Chart1.Series(0).Points.AddXY(mTime + 0.2, 0)
+                Chart1.Series(0).Points(lIndex).Label = "    " & mTime
+                lIndex = lIndex + 3
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ShowChart(ByVal SampleID As String, ByVal pTestName As String)
+        If pTestName = "" Then Exit Sub
+        Try
+            Chart1.Series.Clear()
+            Chart1.Series.Add(pTestName)
+            Chart1.Series(0).ChartType = DataVisualization.Charting.SeriesChartType.Spline
+            Chart1.Series(0).LegendText = pTestName
+            Chart1.Series(0).IsXValueIndexed = True
+            Chart1.Series(0).SmartLabelStyle.AllowOutsidePlotArea = CType(-1, DataVisualization.Charting.LabelOutsidePlotAreaStyle)
+            Chart1.Series(0).SmartLabelStyle.CalloutLineColor = Color.Transparent
+            Chart1.Series(0).SmartLabelStyle.CalloutStyle = DataVisualization.Charting.LabelCalloutStyle.None
+            Chart1.Series(0).SmartLabelStyle.IsOverlappedHidden = False
+            Chart1.Series(0).SmartLabelStyle.MaxMovingDistance = Double.NaN
+            Chart1.Series(0).SmartLabelStyle.MovingDirection = DataVisualization.Charting.LabelAlignmentStyles.Top
+            Chart1.ChartAreas(0).AxisX.IsStartedFromZero = True
+            Chart1.ChartAreas(0).AxisX.Minimum = Double.NaN
+            Chart1.ChartAreas(0).AxisX.Maximum = Double.NaN
+            Chart1.ChartAreas(0).AxisX.Interval = Double.NaN
+            Chart1.ChartAreas(0).AxisX.IntervalType = DataVisualization.Charting.DateTimeIntervalType.Number
+            Chart1.ChartAreas(0).AxisY.Minimum = Double.NaN
+            Chart1.ChartAreas(0).AxisY.Maximum = Double.NaN
+            Chart1.ChartAreas(0).AxisY.Interval = Double.NaN
+            Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Transparent
+            Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.Transparent
+            Dim chartValue As String = GetSingleData("DataImportDataChart", "ChartValue", "select top 1 ChartValue from DataImportDataChart Where TrackNumber='" & Replace(SampleID, "'", "''") & "' and TestName='" & Replace(pTestName, "'", "''") & "' order by EntryOn desc")
+            SqlText = "exec spLISBase64DecodeValues ?"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@ChartValue", If(chartValue, ""))
+            da.SelectCommand = cmd
+            If ds.Tables("TestChart") IsNot Nothing Then
+                ds.Tables("TestChart").Clear()
+            End If
+            da.Fill(ds, "TestChart")
+            For i As Integer = 0 To ds.Tables("TestChart").Rows.Count - 2
+                Chart1.Series(pTestName).Points.AddXY(ds.Tables("TestChart").Rows(i).Item("Value").ToString, ds.Tables("TestChart").Rows(i + 1).Item("Value").ToString)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
 End Class

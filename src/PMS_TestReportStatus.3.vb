@@ -195,4 +195,64 @@ Partial Public Class PMS_TestReportStatus
         Catch ex As Exception : MessageBox.Show(ex.Message, belnelor)
         End Try
     End Sub
+
+    Private Sub ClearAll()
+        DataGridView1.Rows.Clear()
+        DataGridView3.Rows.Clear()
+        RichTextBoxFindings.Text = ""
+        RichTextBoxComments.Text = ""
+        ComboBoxStatusNote.Text = ""
+        LabelTrackAndReport.Text = ""
+    End Sub
+
+    Private Sub LoadItems(ByRef cbo As ComboBox, ItemName As String)
+        Try
+            SqlText = "SELECT '' as ItemValue Union SELECT [ItemValue] FROM [AlnoLiaItemValues] where ItemName=?"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@ItemName", ItemName)
+            da.SelectCommand = cmd
+            If ds.Tables(ItemName) IsNot Nothing Then ds.Tables(ItemName).Clear()
+            da.Fill(ds, ItemName)
+            PopulateComboV2(cbo, ds.Tables(ItemName), "ItemValue", "ItemValue")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the track's results of the tests that belong to the report (TestSetup.TEST_REPORTS
+    ''' holds the report codes).
+    ''' </summary>
+    Private Sub ShowTestResultinGrid(ByVal TrackNumber As String, ByVal ReportName As String)
+        SqlText = "select TestCode, TEST_TYPE, TEST_TITLE as TestName, EstimatedValue, TEST_NORMAL_RANGE as NormalRange, TestDate, TestTime, TestBy, Charges, r.Remarks, TEST_MIN_VALUE as TestMinValue, TEST_MAX_VALUE as TestMaxValue from TestResult r inner join TestSetup t on r.TestCode=t.TEST_CODE Where r.TrackNumber=? and t.TEST_REPORTS like '%' + (select top 1 Code from TestReports where Name=?) + '%' order by t.TestDisplayOrder"
+        ShowInGrid(DataGridView1, "TrackTestResult", TrackNumber, ReportName)
+    End Sub
+
+    ''' <summary>
+    ''' Lists what the analysers sent for the track (DataImportData rows whose Field3 is the track).
+    ''' </summary>
+    Private Sub ShowLISData(ByVal TrackNumber As String)
+        SqlText = "select Field10 as field10, Field5 as field5, DataFrom from DataImportData Where Field3=? order by EntryOn"
+        ShowInGrid(DataGridView3, "TrackLISData", TrackNumber)
+    End Sub
+
+    ''' <summary>
+    ''' Runs SqlText with the given values and puts each field into the grid column of its name.
+    ''' </summary>
+    Private Sub ShowInGrid(ByVal dgv As DataGridView, ByVal TableName As String, ByVal ParamArray Values() As Object)
+        cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values
+            cmd.Parameters.AddWithValue("?", Value & "")
+        Next
+        da.SelectCommand = cmd
+        If ds.Tables(TableName) IsNot Nothing Then ds.Tables(TableName).Clear()
+        da.Fill(ds, TableName)
+        dgv.Rows.Clear()
+        For Each Row As DataRow In ds.Tables(TableName).Rows
+            Dim r As Integer = dgv.Rows.Add()
+            For Each Column As DataColumn In ds.Tables(TableName).Columns
+                dgv(Column.ColumnName, r).Value = Row(Column)
+            Next
+        Next
+    End Sub
 End Class

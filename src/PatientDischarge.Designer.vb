@@ -719,10 +719,10 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ButtonRemoveDiagnosis)
         Me.dgvColRemove.Name = "dgvColRemove"
         Me.dgvColRemove.HeaderText = "dgv Col Remove"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.dgvColRemove)
+        Me.DataGridViewDoctorPrescription.Columns.Add(Me.dgvColRemove)
         Me.dgvColSave.Name = "dgvColSave"
         Me.dgvColSave.HeaderText = "dgv Col Save"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.dgvColSave)
+        Me.DataGridViewDoctorPrescription.Columns.Add(Me.dgvColSave)
         Me.MedicineType.Name = "MedicineType"
         Me.MedicineType.HeaderText = "Medicine Type"
         Me.DataGridViewDoctorPrescription.Columns.Add(Me.MedicineType)
@@ -759,73 +759,73 @@ Partial Class PatientDischarge
         Me.LayoutPanel.Controls.Add(Me.ComboBoxDepartment)
         Me.DischargeTime.Name = "DischargeTime"
         Me.DischargeTime.HeaderText = "Discharge Time"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DischargeTime)
+        Me.DataGridView1.Columns.Add(Me.DischargeTime)
         Me.TrackNumber.Name = "TrackNumber"
         Me.TrackNumber.HeaderText = "Track Number"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.TrackNumber)
+        Me.DataGridView1.Columns.Add(Me.TrackNumber)
         Me.AdmissionTime.Name = "AdmissionTime"
         Me.AdmissionTime.HeaderText = "Admission Time"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.AdmissionTime)
+        Me.DataGridView1.Columns.Add(Me.AdmissionTime)
         Me.Diagnosis.Name = "Diagnosis"
         Me.Diagnosis.HeaderText = "Diagnosis"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Diagnosis)
+        Me.DataGridView1.Columns.Add(Me.Diagnosis)
         Me.Physician.Name = "Physician"
         Me.Physician.HeaderText = "Physician"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Physician)
+        Me.DataGridView1.Columns.Add(Me.Physician)
         Me.Treatment.Name = "Treatment"
         Me.Treatment.HeaderText = "Treatment"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Treatment)
+        Me.DataGridViewDoctorAdvice.Columns.Add(Me.Treatment)
         Me.CaseSummary.Name = "CaseSummary"
         Me.CaseSummary.HeaderText = "Case Summary"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.CaseSummary)
+        Me.DataGridView1.Columns.Add(Me.CaseSummary)
         Me.OperationNote.Name = "OperationNote"
         Me.OperationNote.HeaderText = "Operation Note"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.OperationNote)
+        Me.DataGridView1.Columns.Add(Me.OperationNote)
         Me.Advice1.Name = "Advice1"
         Me.Advice1.HeaderText = "Advice1"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Advice1)
+        Me.DataGridView1.Columns.Add(Me.Advice1)
         Me.Remarks.Name = "Remarks"
         Me.Remarks.HeaderText = "Remarks"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Remarks)
+        Me.DataGridView1.Columns.Add(Me.Remarks)
         Me.EntryBy.Name = "EntryBy"
         Me.EntryBy.HeaderText = "Entry By"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.EntryBy)
+        Me.DataGridView1.Columns.Add(Me.EntryBy)
         Me.AdmitUnder.Name = "AdmitUnder"
         Me.AdmitUnder.HeaderText = "Admit Under"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.AdmitUnder)
+        Me.DataGridView1.Columns.Add(Me.AdmitUnder)
         Me.AdmitFor.Name = "AdmitFor"
         Me.AdmitFor.HeaderText = "Admit For"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.AdmitFor)
+        Me.DataGridView1.Columns.Add(Me.AdmitFor)
         Me.Followup.Name = "Followup"
         Me.Followup.HeaderText = "Followup"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Followup)
+        Me.DataGridView1.Columns.Add(Me.Followup)
         Me.MedicalOfficer.Name = "MedicalOfficer"
         Me.MedicalOfficer.HeaderText = "Medical Officer"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.MedicalOfficer)
+        Me.DataGridView1.Columns.Add(Me.MedicalOfficer)
         Me.Admission_GCS.Name = "Admission_GCS"
         Me.Admission_GCS.HeaderText = "Admission GCS"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Admission_GCS)
+        Me.DataGridView1.Columns.Add(Me.Admission_GCS)
         Me.Admission_BP.Name = "Admission_BP"
         Me.Admission_BP.HeaderText = "Admission BP"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Admission_BP)
+        Me.DataGridView1.Columns.Add(Me.Admission_BP)
         Me.Discharge_GCS.Name = "Discharge_GCS"
         Me.Discharge_GCS.HeaderText = "Discharge GCS"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Discharge_GCS)
+        Me.DataGridView1.Columns.Add(Me.Discharge_GCS)
         Me.Discharge_BP.Name = "Discharge_BP"
         Me.Discharge_BP.HeaderText = "Discharge BP"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.Discharge_BP)
+        Me.DataGridView1.Columns.Add(Me.Discharge_BP)
         Me.CTScanReport.Name = "CTScanReport"
         Me.CTScanReport.HeaderText = "CTScan Report"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.CTScanReport)
+        Me.DataGridView1.Columns.Add(Me.CTScanReport)
         Me.MRIReport.Name = "MRIReport"
         Me.MRIReport.HeaderText = "MRIReport"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.MRIReport)
+        Me.DataGridView1.Columns.Add(Me.MRIReport)
         Me.EventTime.Name = "EventTime"
         Me.EventTime.HeaderText = "Event Time"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.EventTime)
+        Me.DataGridView1.Columns.Add(Me.EventTime)
         Me.DepartmentName.Name = "DepartmentName"
         Me.DepartmentName.HeaderText = "Department Name"
-        Me.DataGridViewDiagnosis.Columns.Add(Me.DepartmentName)
+        Me.DataGridView1.Columns.Add(Me.DepartmentName)
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         Me.DataGridViewTextBoxColumn39.HeaderText = "Data Grid View Text Box Column39"
         Me.ComboBoxFormat.Name = "ComboBoxFormat"

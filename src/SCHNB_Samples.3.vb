@@ -414,7 +414,7 @@ Partial Public Class SCHNB_Samples
     End Sub
 
     Private Sub ClearAllFields()
-        For Each tb As TextBox In {TextBoxSampletId, TextBoxID, TextBoxName, TextBoxMother, TextBoxAddress, TextBoxPhone, TextBoxPatientZipCode, TextBoxWeight, TextBoxSampleCollectionBy, TextBoxSampleCollectionFrom, TextBoxNote, TextBoxTrackNumber}
+        For Each tb As System.Windows.Forms.TextBox In {TextBoxSampletId, TextBoxID, TextBoxName, TextBoxMother, TextBoxAddress, TextBoxPhone, TextBoxPatientZipCode, TextBoxWeight, TextBoxSampleCollectionBy, TextBoxSampleCollectionFrom, TextBoxNote, TextBoxTrackNumber}
             tb.Text = ""
         Next
         ComboBoxDistrict.Text = ""

@@ -934,16 +934,16 @@ Partial Class SalesLotWise
         Me.DataGridView1.Columns.Add(Me.VATP)
         Me.SAVED_AMOUNT.Name = "SAVED_AMOUNT"
         Me.SAVED_AMOUNT.HeaderText = "SAVED AMOUNT"
-        Me.DataGridView2.Columns.Add(Me.SAVED_AMOUNT)
+        Me.DataGridView1.Columns.Add(Me.SAVED_AMOUNT)
         Me.OfferFromP.Name = "OfferFromP"
         Me.OfferFromP.HeaderText = "Offer From P"
-        Me.DataGridView2.Columns.Add(Me.OfferFromP)
+        Me.DataGridView1.Columns.Add(Me.OfferFromP)
         Me.OfferToP.Name = "OfferToP"
         Me.OfferToP.HeaderText = "Offer To P"
-        Me.DataGridView2.Columns.Add(Me.OfferToP)
+        Me.DataGridView1.Columns.Add(Me.OfferToP)
         Me.OfferDetailsP.Name = "OfferDetailsP"
         Me.OfferDetailsP.HeaderText = "Offer Details P"
-        Me.DataGridView2.Columns.Add(Me.OfferDetailsP)
+        Me.DataGridView1.Columns.Add(Me.OfferDetailsP)
         Me.ItemUnitCost.Name = "ItemUnitCost"
         Me.ItemUnitCost.HeaderText = "Item Unit Cost"
         Me.DataGridView1.Columns.Add(Me.ItemUnitCost)

@@ -64,7 +64,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Sub Open()
             If _state = ConnectionState.Open Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
-            TSqlFunctions.Register()
+            TSqlFunction.Register()
             Try
                 Lite = New SqliteConnection("Data Source=" & DataSource & ";Version=3;FailIfMissing=True")
                 Lite.Open()

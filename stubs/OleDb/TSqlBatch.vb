@@ -10,10 +10,11 @@
 ' (e.g. "-- when @ReportName = 'X'") start sections; the text before the first one always runs,
 ' then the first section whose condition holds. Only the last SELECT of a procedure is its
 ' result. A procedure without a file raises OleDbException, as SQL Server does.
-' The Procedures folder is looked up once: from the program's folder
-' (AppDomain.CurrentDomain.BaseDirectory) upward, the first of Database/Procedures or
-' src/Database/Procedures that exists (the build copies src/Database next to the program; tests
-' run below the repository); then beside the database file (Procedures or Database/Procedures).
+' The Procedures folder is looked up once, upward from the program's folder
+' (AppDomain.CurrentDomain.BaseDirectory), then from the folder of the assembly holding this
+' stand-in, then from the database file's folder: the first Database/Procedures,
+' src/Database/Procedures or Procedures folder found. The build copies src/Database next to the
+' program; tests running below the repository find src/Database/Procedures.
 Imports System.Globalization
 Imports System.IO
 Imports System.Text
@@ -39,7 +40,7 @@ Namespace Global.System.Data.OleDb
 
         ' Runs the command text; values are the ? markers in order.
         Public Sub Run(sql As String, values As IList(Of Object))
-            Dim t As List(Of SqlToken) = Lex(sql)
+            Dim t As List(Of SqlToken) = TSqlRewriter.Lex(sql)
             Dim n As Integer = 0
             For Each tk As SqlToken In t
                 If tk.Kind = "P"c Then
@@ -49,15 +50,15 @@ Namespace Global.System.Data.OleDb
                     n += 1
                 End If
             Next
-            DropDbo(t)
-            RunStatements(SplitStatements(t))
+            TSqlRewriter.DropDbo(t)
+            RunStatements(TSqlRewriter.SplitStatements(t))
         End Sub
 
         Private Sub RunStatements(stmts As List(Of List(Of SqlToken)))
             Dim i As Integer = 0
             While i < stmts.Count
                 If stmts(i)(0).Up = "IF" Then
-                    Dim cond As Boolean = CLng(Scalar(Lex("CASE WHEN").Concat(stmts(i).Skip(1)).Concat(Lex("THEN 1 ELSE 0 END")).ToList())) = 1
+                    Dim cond As Boolean = CLng(Scalar(TSqlRewriter.Lex("CASE WHEN").Concat(stmts(i).Skip(1)).Concat(TSqlRewriter.Lex("THEN 1 ELSE 0 END")).ToList())) = 1
                     Dim hasElse As Boolean = i + 3 < stmts.Count AndAlso stmts(i + 2)(0).Up = "ELSE"
                     If i + 1 < stmts.Count AndAlso cond Then RunOne(stmts(i + 1))
                     If hasElse AndAlso Not cond Then RunOne(stmts(i + 3))
@@ -97,7 +98,7 @@ Namespace Global.System.Data.OleDb
 
         ' Runs one statement; a SELECT adds its rows to Results when keep is set.
         Private Function Query(s As List(Of SqlToken), keep As Boolean) As DataTable
-            Dim sql As String = Rewrite(s)
+            Dim sql As String = TSqlRewriter.Rewrite(s)
             Using c As New SqliteCommand(sql, lite, tran)
                 For Each name As String In s.Where(Function(x) x.Kind = "V"c).Select(Function(x) x.Text).Distinct()
                     c.Parameters.Add(New SqliteParameter(name, ToDb(If(Vars.ContainsKey(name), Vars(name), Nothing))))
@@ -116,7 +117,7 @@ Namespace Global.System.Data.OleDb
 
         ' The first value of SELECT expression.
         Private Function Scalar(expr As List(Of SqlToken)) As Object
-            Dim table As DataTable = Query(Lex("SELECT").Concat(expr).ToList(), False)
+            Dim table As DataTable = Query(TSqlRewriter.Lex("SELECT").Concat(expr).ToList(), False)
             Return If(table Is Nothing OrElse table.Rows.Count = 0, DBNull.Value, table.Rows(0)(0))
         End Function
 
@@ -152,7 +153,7 @@ Namespace Global.System.Data.OleDb
                 proc.Vars(p) = DBNull.Value
             Next
             If names.Count > 0 Then
-                Dim row As DataRow = Query(Lex("SELECT").Concat(exprs).ToList(), False).Rows(0)
+                Dim row As DataRow = Query(TSqlRewriter.Lex("SELECT").Concat(exprs).ToList(), False).Rows(0)
                 For k As Integer = 0 To names.Count - 1
                     proc.Vars(names(k)) = row(k)
                 Next
@@ -173,7 +174,7 @@ Namespace Global.System.Data.OleDb
             parts.Add(body.ToString())
             proc.Run(parts(0), New Object() {})
             For k As Integer = 0 To conds.Count - 1
-                If CLng(proc.Scalar(Lex("CASE WHEN " & conds(k) & " THEN 1 ELSE 0 END"))) = 1 Then
+                If CLng(proc.Scalar(TSqlRewriter.Lex("CASE WHEN " & conds(k) & " THEN 1 ELSE 0 END"))) = 1 Then
                     proc.Run(parts(k + 1), New Object() {})
                     Exit For
                 End If
@@ -184,12 +185,10 @@ Namespace Global.System.Data.OleDb
 
         Private Function ProcedureFile(name As String) As String
             If procFolder Is Nothing Then
-                For Each start As String In {AppDomain.CurrentDomain.BaseDirectory, Path.GetDirectoryName(Path.GetFullPath(dbFile))}
+                For Each start As String In {AppDomain.CurrentDomain.BaseDirectory, Path.GetDirectoryName(GetType(TSqlBatch).Assembly.Location), Path.GetDirectoryName(Path.GetFullPath(dbFile))}
                     Dim d As DirectoryInfo = New DirectoryInfo(start)
                     While d IsNot Nothing AndAlso procFolder Is Nothing
-                        For Each sub_ As String In If(start = AppDomain.CurrentDomain.BaseDirectory, {"Database/Procedures", "src/Database/Procedures"}, {"Procedures", "Database/Procedures"})
-                            If procFolder Is Nothing AndAlso Directory.Exists(Path.Combine(d.FullName, sub_)) Then procFolder = Path.Combine(d.FullName, sub_)
-                        Next
+                        procFolder = {"Database/Procedures", "src/Database/Procedures", "Procedures"}.Select(Function(f) Path.Combine(d.FullName, f)).FirstOrDefault(Function(f) Directory.Exists(f))
                         d = d.Parent
                     End While
                     If procFolder IsNot Nothing Then Exit For
@@ -203,13 +202,13 @@ Namespace Global.System.Data.OleDb
         Public Shared Function ToDb(v As Object) As Object
             If v Is Nothing OrElse TypeOf v Is DBNull Then Return DBNull.Value
             If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
-            If TypeOf v Is DateTime Then Return Iso(CDate(v))
+            If TypeOf v Is DateTime Then Return TSqlFunction.Iso(CDate(v))
             If TypeOf v Is Byte() Then Return v
             If TypeOf v Is String Then
                 Dim s As String = CStr(v), iso As String = Nothing
                 If s.Equals("True", StringComparison.OrdinalIgnoreCase) Then Return 1L
                 If s.Equals("False", StringComparison.OrdinalIgnoreCase) Then Return 0L
-                Return If(TryIsoDate(s, iso), iso, s)
+                Return If(TSqlRewriter.TryIsoDate(s, iso), iso, s)
             End If
             If TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
                 Dim x As Double = Convert.ToDouble(v)
@@ -219,9 +218,9 @@ Namespace Global.System.Data.OleDb
             Return v.ToString()
         End Function
 
-        ' Reads all rows. Columns with a declared type keep it; expression columns take the type
-        ' of their values (Int64, Double, String, Byte()), DateTime when every value is ISO date
-        ' text, Object when mixed or empty.
+        ' Reads all rows. Columns with a declared type keep it; expression columns (and date
+        ' types Mono.Data.Sqlite reads as text) take the type of their values (Int64, Double,
+        ' String, Byte()), DateTime when every value is ISO date text, Object when mixed or empty.
         Private Shared Function Read(r As SqliteDataReader) As DataTable
             Dim t As New DataTable, n As Integer = r.FieldCount
             Dim declared(n - 1) As Boolean
@@ -230,7 +229,8 @@ Namespace Global.System.Data.OleDb
                 If name = "" Then name = "Column" & (i + 1)
                 Dim unique As String = name
                 While t.Columns.Contains(unique) : k += 1 : unique = name & k : End While
-                declared(i) = r.GetDataTypeName(i) <> ""
+                Dim decl As String = r.GetDataTypeName(i).ToUpperInvariant()
+                declared(i) = decl <> "" AndAlso Not (decl.Contains("DATE") AndAlso r.GetFieldType(i) Is GetType(String))
                 t.Columns.Add(unique, If(declared(i), r.GetFieldType(i), GetType(Object)))
             Next
             Dim rows As New List(Of Object())
@@ -247,7 +247,7 @@ Namespace Global.System.Data.OleDb
                 t.Columns(i).DataType = types(0)
                 If types(0) Is GetType(DateTime) Then
                     For Each v As Object() In rows
-                        If Not TypeOf v(i) Is DBNull Then v(i) = DateTime.ParseExact(CStr(v(i)), IsoFormat, CultureInfo.InvariantCulture)
+                        If Not TypeOf v(i) Is DBNull Then v(i) = DateTime.ParseExact(CStr(v(i)), TSqlRewriter.IsoFormat, CultureInfo.InvariantCulture)
                     Next
                 End If
             Next

@@ -10,38 +10,39 @@ Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
-    Friend Module TSqlFunctions
-        Private registered As Boolean
+    Friend MustInherit Class TSqlFunction
+        Inherits SqliteFunction
+        Private Shared registered As Boolean
 
-        Public Sub Register()
+        Public Shared Sub Register()
             If registered Then Exit Sub
             registered = True
-            For Each t As Type In {GetType(FnGetDate), GetType(FnAdd), GetType(FnLeft), GetType(FnRight), GetType(FnLen), GetType(FnCharIndex),
-                    GetType(FnPatIndex), GetType(FnIsNumeric), GetType(FnYear), GetType(FnMonth), GetType(FnDay), GetType(FnDateAdd), GetType(FnDateDiff),
+            For Each t As Type In {GetType(FnGetDate), GetType(FnAdd), GetType(FnLeft), GetType(FnRight), GetType(FnLen),
+                    GetType(FnPatIndex), GetType(FnIsNumeric), GetType(FnYear), GetType(FnMonth), GetType(FnDateAdd), GetType(FnDateDiff),
                     GetType(FnConvert), GetType(FnStuff), GetType(FnYearMonthDayV3), GetType(FnYearMonthDayAge), GetType(FnRemoveNonNumericChar)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
 
-        Public Function IsNull(v As Object) As Boolean
+        Public Shared Function IsNull(v As Object) As Boolean
             Return v Is Nothing OrElse TypeOf v Is DBNull
         End Function
 
-        Public Function ToDate(v As Object, ByRef d As DateTime) As Boolean
+        Public Shared Function ToDate(v As Object, ByRef d As DateTime) As Boolean
             If IsNull(v) Then Return False
             If TypeOf v Is DateTime Then d = CDate(v) : Return True
             Dim iso As String = Nothing
-            If Not TryIsoDate(CStr(v).Trim(), iso) Then Return False
-            d = DateTime.ParseExact(iso, IsoFormat, CultureInfo.InvariantCulture)
+            If Not TSqlRewriter.TryIsoDate(CStr(v).Trim(), iso) Then Return False
+            d = DateTime.ParseExact(iso, TSqlRewriter.IsoFormat, CultureInfo.InvariantCulture)
             Return True
         End Function
 
-        Public Function Iso(d As DateTime) As String
-            Return d.ToString(IsoFormat, CultureInfo.InvariantCulture)
+        Public Shared Function Iso(d As DateTime) As String
+            Return d.ToString(TSqlRewriter.IsoFormat, CultureInfo.InvariantCulture)
         End Function
 
         ' Text of a value as SQL Server converts it to varchar.
-        Public Function Text(v As Object) As String
+        Public Shared Function Text(v As Object) As String
             If TypeOf v Is Double Then
                 Dim x As Double = CDbl(v)
                 Return If(x = Math.Floor(x) AndAlso Math.Abs(x) < 1.0E+15, CLng(x).ToString(CultureInfo.InvariantCulture), x.ToString(CultureInfo.InvariantCulture))
@@ -49,28 +50,23 @@ Namespace Global.System.Data.OleDb
             Return Convert.ToString(v, CultureInfo.InvariantCulture)
         End Function
 
-        Public Function Number(v As Object, ByRef x As Double) As Boolean
+        Public Shared Function Number(v As Object, ByRef x As Double) As Boolean
             If TypeOf v Is Long OrElse TypeOf v Is Double Then x = CDbl(v) : Return True
             Return Double.TryParse(Text(v).Trim(), NumberStyles.Float, CultureInfo.InvariantCulture, x)
         End Function
 
-        Public Function Part(p As Object) As String
+        Public Shared Function Part(p As Object) As String
             Select Case CStr(p).ToLowerInvariant()
                 Case "year", "yy", "yyyy" : Return "y"
-                Case "quarter", "qq", "q" : Return "q"
                 Case "month", "mm", "m" : Return "m"
-                Case "week", "wk", "ww" : Return "w"
-                Case "hour", "hh" : Return "h"
-                Case "minute", "mi", "n" : Return "n"
-                Case "second", "ss", "s" : Return "s"
                 Case Else : Return "d"
             End Select
         End Function
-    End Module
+    End Class
 
     <SqliteFunction(Name:="GETDATE", Arguments:=0, FuncType:=FunctionType.Scalar)>
     Friend Class FnGetDate
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Return Iso(DateTime.Now)
         End Function
@@ -79,7 +75,7 @@ Namespace Global.System.Data.OleDb
     ' a + b: joins when both are text, otherwise adds (a date plus a number adds days).
     <SqliteFunction(Name:="TSQL_ADD", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend Class FnAdd
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim a As Object = args(0), b As Object = args(1), x As Double, y As Double, d As DateTime
             If IsNull(a) OrElse IsNull(b) Then Return DBNull.Value
@@ -93,7 +89,7 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="TSQL_LEFT", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend Class FnLeft
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) OrElse IsNull(args(1)) Then Return DBNull.Value
             Dim s As String = Text(args(0))
@@ -103,7 +99,7 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="TSQL_RIGHT", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend Class FnRight
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) OrElse IsNull(args(1)) Then Return DBNull.Value
             Dim s As String = Text(args(0))
@@ -114,29 +110,17 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="LEN", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnLen
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) Then Return DBNull.Value
             Return CLng(Text(args(0)).TrimEnd(" "c).Length)
         End Function
     End Class
 
-    <SqliteFunction(Name:="CHARINDEX", Arguments:=-1, FuncType:=FunctionType.Scalar)>
-    Friend Class FnCharIndex
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            If IsNull(args(0)) OrElse IsNull(args(1)) Then Return DBNull.Value
-            Dim start As Integer = If(args.Length > 2, Math.Max(0, CInt(args(2)) - 1), 0)
-            Dim s As String = Text(args(1))
-            If start > s.Length Then Return 0L
-            Return CLng(s.IndexOf(Text(args(0)), start, StringComparison.OrdinalIgnoreCase) + 1)
-        End Function
-    End Class
-
     ' PATINDEX('%[0-9]%', s): position of the LIKE pattern, [..] classes included.
     <SqliteFunction(Name:="PATINDEX", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend Class FnPatIndex
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) OrElse IsNull(args(1)) Then Return DBNull.Value
             Dim p As String = Text(args(0)), rx As New StringBuilder(If(p.StartsWith("%"), "", "^"))
@@ -151,7 +135,7 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="ISNUMERIC", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnIsNumeric
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim x As Double
             Return If(Not IsNull(args(0)) AndAlso Number(args(0), x), 1L, 0L)
@@ -160,7 +144,7 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="YEAR", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnYear
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim d As DateTime
             Return If(ToDate(args(0), d), CObj(CLng(d.Year)), DBNull.Value)
@@ -169,58 +153,39 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="MONTH", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnMonth
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim d As DateTime
             Return If(ToDate(args(0), d), CObj(CLng(d.Month)), DBNull.Value)
         End Function
     End Class
 
-    <SqliteFunction(Name:="DAY", Arguments:=1, FuncType:=FunctionType.Scalar)>
-    Friend Class FnDay
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Dim d As DateTime
-            Return If(ToDate(args(0), d), CObj(CLng(d.Day)), DBNull.Value)
-        End Function
-    End Class
-
     <SqliteFunction(Name:="DATEADD", Arguments:=3, FuncType:=FunctionType.Scalar)>
     Friend Class FnDateAdd
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim d As DateTime, n As Double
             If Not ToDate(args(2), d) OrElse Not Number(args(1), n) Then Return DBNull.Value
             Dim k As Integer = CInt(Math.Truncate(n))
             Select Case Part(args(0))
                 Case "y" : d = d.AddYears(k)
-                Case "q" : d = d.AddMonths(3 * k)
                 Case "m" : d = d.AddMonths(k)
-                Case "w" : d = d.AddDays(7 * k)
-                Case "h" : d = d.AddHours(k)
-                Case "n" : d = d.AddMinutes(k)
-                Case "s" : d = d.AddSeconds(k)
                 Case Else : d = d.AddDays(k)
             End Select
             Return Iso(d)
         End Function
     End Class
 
-    ' DATEDIFF counts the boundaries crossed between the two dates, as SQL Server does.
+    ' DATEDIFF counts the year, month or day boundaries crossed, as SQL Server does.
     <SqliteFunction(Name:="DATEDIFF", Arguments:=3, FuncType:=FunctionType.Scalar)>
     Friend Class FnDateDiff
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim a As DateTime, b As DateTime
             If Not ToDate(args(1), a) OrElse Not ToDate(args(2), b) Then Return DBNull.Value
             Select Case Part(args(0))
                 Case "y" : Return CLng(b.Year - a.Year)
-                Case "q" : Return CLng((b.Year - a.Year) * 4 + (b.Month - 1) \ 3 - (a.Month - 1) \ 3)
                 Case "m" : Return CLng((b.Year - a.Year) * 12 + b.Month - a.Month)
-                Case "w" : Return CLng(Math.Floor((b.Date.AddDays(-b.DayOfWeek) - a.Date.AddDays(-a.DayOfWeek)).TotalDays / 7))
-                Case "h" : Return b.Ticks \ TimeSpan.TicksPerHour - a.Ticks \ TimeSpan.TicksPerHour
-                Case "n" : Return b.Ticks \ TimeSpan.TicksPerMinute - a.Ticks \ TimeSpan.TicksPerMinute
-                Case "s" : Return b.Ticks \ TimeSpan.TicksPerSecond - a.Ticks \ TimeSpan.TicksPerSecond
                 Case Else : Return CLng((b.Date - a.Date).TotalDays)
             End Select
         End Function
@@ -229,7 +194,7 @@ Namespace Global.System.Data.OleDb
     ' CONVERT(type, value[, style]), CAST(value AS date..) and TRY_PARSE(value AS type).
     <SqliteFunction(Name:="TSQL_CONVERT", Arguments:=-1, FuncType:=FunctionType.Scalar)>
     Friend Class FnConvert
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim v As Object = args(1), d As DateTime, x As Double
             If IsNull(v) Then Return DBNull.Value
@@ -241,19 +206,10 @@ Namespace Global.System.Data.OleDb
                 Dim style As Integer = If(args.Length > 2 AndAlso Not IsNull(args(2)), CInt(args(2)), -1)
                 If style < 0 OrElse Not ToDate(v, d) Then Return Text(v)
                 Select Case style
-                    Case 23 : Return d.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)
-                    Case 101 : Return d.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
                     Case 103 : Return d.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
-                    Case 105 : Return d.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture)
-                    Case 106 : Return d.ToString("dd MMM yyyy", CultureInfo.InvariantCulture)
-                    Case 108 : Return d.ToString("HH:mm:ss", CultureInfo.InvariantCulture)
                     Case 109 : Return d.ToString("MMM ", CultureInfo.InvariantCulture) & d.Day.ToString().PadLeft(2) & d.ToString(" yyyy h:mm:ss:ffftt", CultureInfo.InvariantCulture)
-                    Case 110 : Return d.ToString("MM-dd-yyyy", CultureInfo.InvariantCulture)
-                    Case 111 : Return d.ToString("yyyy/MM/dd", CultureInfo.InvariantCulture)
-                    Case 112 : Return d.ToString("yyyyMMdd", CultureInfo.InvariantCulture)
-                    Case 120 : Return Iso(d)
                     Case 121 : Return d.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture)
-                    Case Else : Return d.ToString("MMM ", CultureInfo.InvariantCulture) & d.Day.ToString().PadLeft(2) & d.ToString(" yyyy h:mmtt", CultureInfo.InvariantCulture)
+                    Case Else : Return Iso(d)
                 End Select
             ElseIf Not Number(v, x) Then
                 Return DBNull.Value
@@ -269,7 +225,7 @@ Namespace Global.System.Data.OleDb
     ' STUFF(s, start, length, insert)
     <SqliteFunction(Name:="STUFF", Arguments:=4, FuncType:=FunctionType.Scalar)>
     Friend Class FnStuff
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) OrElse IsNull(args(1)) OrElse IsNull(args(2)) Then Return DBNull.Value
             Dim s As String = Text(args(0)), start As Integer = CInt(args(1)) - 1
@@ -282,7 +238,7 @@ Namespace Global.System.Data.OleDb
     ' 4 months and 12 days (PatientDischarge and SCHNB_Samples read it by position).
     <SqliteFunction(Name:="getYearMonthDayV3", Arguments:=2, FuncType:=FunctionType.Scalar)>
     Friend Class FnYearMonthDayV3
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             Dim b As DateTime, a As DateTime
             If Not ToDate(args(0), b) OrElse Not ToDate(args(1), a) Then Return DBNull.Value
@@ -303,7 +259,7 @@ Namespace Global.System.Data.OleDb
     ' "35 Y 4 M 12 D" for the reports; other text is returned as it is.
     <SqliteFunction(Name:="getYearMonthDayAge", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnYearMonthDayAge
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) Then Return DBNull.Value
             Dim s As String = Text(args(0)).Trim()
@@ -315,7 +271,7 @@ Namespace Global.System.Data.OleDb
 
     <SqliteFunction(Name:="RemoveNonNumericChar", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class FnRemoveNonNumericChar
-        Inherits SqliteFunction
+        Inherits TSqlFunction
         Public Overrides Function Invoke(args() As Object) As Object
             If IsNull(args(0)) Then Return DBNull.Value
             Return Regex.Replace(Text(args(0)), "[^0-9]", "")

@@ -45,25 +45,25 @@ Namespace Global.System.Data.OleDb
         End Property
     End Class
 
-    Friend Module TSqlRewriter
+    Friend NotInheritable Class TSqlRewriter
 
-        Private ReadOnly Keywords As New HashSet(Of String)(Words("SELECT FROM WHERE AND OR NOT AS ON IN IS LIKE BETWEEN WHEN THEN ELSE END JOIN INNER LEFT RIGHT OUTER CROSS FULL UNION ALL EXCEPT INTERSECT ORDER GROUP BY HAVING DISTINCT TOP LIMIT SET VALUES INTO INSERT UPDATE DELETE EXEC EXECUTE DECLARE EXISTS ASC DESC COLLATE ESCAPE OVER PARTITION IF USE WITH OFFSET"))
-        Private ReadOnly StatementStarts As New HashSet(Of String)(Words("INSERT UPDATE DELETE EXEC EXECUTE DECLARE USE IF ELSE SELECT SET PRINT RETURN BEGIN"))
-        Private ReadOnly UsDate As New Regex("^\s*\d{1,2}/\d{1,2}/\d{4}(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?(\s*[AP]M)?)?\s*$", RegexOptions.IgnoreCase)
-        Private ReadOnly IsoDate As New Regex("^\d{4}-\d{2}-\d{2}([ T]\d{2}:\d{2}(:\d{2}(\.\d+)?)?)?$")
+        Private Shared ReadOnly Keywords As New HashSet(Of String)(Words("SELECT FROM WHERE AND OR NOT AS ON IN IS LIKE BETWEEN WHEN THEN ELSE END JOIN INNER LEFT RIGHT OUTER CROSS FULL UNION ALL EXCEPT INTERSECT ORDER GROUP BY HAVING DISTINCT TOP LIMIT SET VALUES INTO INSERT UPDATE DELETE EXEC EXECUTE DECLARE EXISTS ASC DESC COLLATE ESCAPE OVER PARTITION IF USE WITH OFFSET"))
+        Private Shared ReadOnly StatementStarts As New HashSet(Of String)(Words("INSERT UPDATE DELETE EXEC EXECUTE DECLARE USE IF ELSE SELECT SET PRINT RETURN BEGIN"))
+        Private Shared ReadOnly UsDate As New Regex("^\s*\d{1,2}/\d{1,2}/\d{4}(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?(\s*[AP]M)?)?\s*$", RegexOptions.IgnoreCase)
+        Private Shared ReadOnly IsoDate As New Regex("^\d{4}-\d{2}-\d{2}([ T]\d{2}:\d{2}(:\d{2}(\.\d+)?)?)?$")
         Friend Const IsoFormat As String = "yyyy-MM-dd HH:mm:ss"
 
         ' The scalar functions that read tables become sub-queries; __a0.. are the arguments.
-        Private ReadOnly Inlined As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+        Private Shared ReadOnly Inlined As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
             {"fn_scm_GetDepartment", "SELECT coalesce(CASE __a0 WHEN 'Department 1' THEN Dept1Name WHEN 'Department 2' THEN Dept2Name WHEN 'Department 3' THEN Dept3Name END, '') FROM DefaultSettingSCM LIMIT 1"},
             {"getPatientPaymentTransactionID", "coalesce((SELECT TransactionID FROM RegistrationPayments WHERE PaymentType = __a0 AND TransactionID = __a1 AND __a1 <> '' LIMIT 1), '')"},
-            {"fnGetInventoryDue", "SELECT sum(coalesce(SALE_AMOUNT, 0) - coalesce(CASH_AMOUNT, 0) - coalesce(BANK_CARD_AMOUNT, 0) - coalesce(CHECK_AMOUNT, 0) - coalesce((SELECT sum(AdjustmentAmount) FROM PaymentAdjustment a WHERE a.InvoiceNumber = s.INVOICE_NUMBER AND a.SalesDate = s.SALES_DATE), 0)) FROM SALES s WHERE SALES_STATUS = 'A' AND ((s.INVOICE_NUMBER = __a0 AND s.SALES_DATE = __a1) OR (__a2 <> '' AND s.TrackNumber = __a2))"}}
+            {"fnGetInventoryDue", "SELECT sum(max(coalesce(SALE_AMOUNT, 0) - coalesce(CASH_AMOUNT, 0) - coalesce(BANK_CARD_AMOUNT, 0) - coalesce(CHECK_AMOUNT, 0), 0) - coalesce((SELECT sum(PaymentAmount) FROM PaymentAdjustment __pa WHERE __pa.InvoiceNumber = __sl.INVOICE_NUMBER AND __pa.SalesDate = __sl.SALES_DATE), 0)) FROM SALES __sl WHERE SALES_STATUS = 'A' AND ((__sl.INVOICE_NUMBER = __a0 AND __sl.SALES_DATE = __a1) OR (__a2 <> '' AND __sl.TrackNumber = __a2))"}}
 
-        Private Function Words(list As String) As String()
+        Private Shared Function Words(list As String) As String()
             Return list.Split(" "c)
         End Function
 
-        Public Function Lex(sql As String) As List(Of SqlToken)
+        Public Shared Function Lex(sql As String) As List(Of SqlToken)
             Dim list As New List(Of SqlToken)
             Dim i As Integer = 0, n As Integer = sql.Length
             While i < n
@@ -118,7 +118,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' Drops dbo. and db.dbo. before names.
-        Public Sub DropDbo(t As List(Of SqlToken))
+        Public Shared Sub DropDbo(t As List(Of SqlToken))
             Dim i As Integer = 0
             While i < t.Count - 1
                 If t(i).Kind = "I"c AndAlso t(i).Name.Equals("dbo", StringComparison.OrdinalIgnoreCase) AndAlso t(i + 1).Text = "." Then
@@ -131,7 +131,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' Splits a batch into statements at ; and at the keywords that begin a T-SQL statement.
-        Public Function SplitStatements(t As List(Of SqlToken)) As List(Of List(Of SqlToken))
+        Public Shared Function SplitStatements(t As List(Of SqlToken)) As List(Of List(Of SqlToken))
             Dim result As New List(Of List(Of SqlToken))
             Dim cur As New List(Of SqlToken)
             Dim depth As Integer = 0, caseDepth As Integer = 0, valuesSeen As Boolean = False
@@ -164,7 +164,7 @@ Namespace Global.System.Data.OleDb
             Return result
         End Function
 
-        Public Function MatchParen(t As List(Of SqlToken), open As Integer) As Integer
+        Public Shared Function MatchParen(t As List(Of SqlToken), open As Integer) As Integer
             Dim depth As Integer = 0
             For i As Integer = open To t.Count - 1
                 If t(i).Text = "(" Then depth += 1
@@ -174,7 +174,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' Index of the first token with text word at the depth of from..to_, or -1.
-        Private Function Find(t As List(Of SqlToken), word As String, from As Integer, to_ As Integer, Optional last As Boolean = False) As Integer
+        Private Shared Function Find(t As List(Of SqlToken), word As String, from As Integer, to_ As Integer, Optional last As Boolean = False) As Integer
             Dim depth As Integer = 0, found As Integer = -1
             For i As Integer = from To Math.Min(to_, t.Count - 1)
                 If t(i).Text = "(" Then depth += 1
@@ -187,12 +187,12 @@ Namespace Global.System.Data.OleDb
             Return found
         End Function
 
-        Private Function Tok(kind As Char, text As String) As SqlToken
+        Private Shared Function Tok(kind As Char, text As String) As SqlToken
             Return New SqlToken(kind, text) With {.NoCollate = True}
         End Function
 
         ' Normalises en-US or ISO date text to 'yyyy-MM-dd HH:mm:ss'.
-        Public Function TryIsoDate(s As String, ByRef iso As String) As Boolean
+        Public Shared Function TryIsoDate(s As String, ByRef iso As String) As Boolean
             Dim d As DateTime
             If UsDate.IsMatch(s) Then
                 If Not DateTime.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, d) AndAlso Not DateTime.TryParse(s, CultureInfo.GetCultureInfo("en-US"), DateTimeStyles.AllowWhiteSpaces, d) Then Return False
@@ -203,7 +203,7 @@ Namespace Global.System.Data.OleDb
             Return True
         End Function
 
-        Public Function Rewrite(t As List(Of SqlToken)) As String
+        Public Shared Function Rewrite(t As List(Of SqlToken)) As String
             ForXml(t)
             Functions(t)
             Literals(t)
@@ -214,7 +214,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' (SELECT x FROM .. FOR XML PATH('')) -> (SELECT group_concat(__x,'') FROM (SELECT x AS __x FROM ..))
-        Private Sub ForXml(t As List(Of SqlToken))
+        Private Shared Sub ForXml(t As List(Of SqlToken))
             For i As Integer = t.Count - 4 To 0 Step -1
                 If t(i).Up <> "FOR" OrElse t(i + 1).Up <> "XML" OrElse t(i + 3).Text <> "(" Then Continue For
                 Dim e As Integer = MatchParen(t, i + 3), depth As Integer = 0, s As Integer = i - 1
@@ -235,7 +235,7 @@ Namespace Global.System.Data.OleDb
             Next
         End Sub
 
-        Private Sub Functions(t As List(Of SqlToken))
+        Private Shared Sub Functions(t As List(Of SqlToken))
             Dim i As Integer = 0
             While i < t.Count
                 Dim u As String = t(i).Up
@@ -250,7 +250,7 @@ Namespace Global.System.Data.OleDb
                     t(i).Text = "TSQL_" & u
                 ElseIf (u = "VARCHAR" OrElse u = "NVARCHAR" OrElse u = "VARBINARY") AndAlso i + 3 < t.Count AndAlso t(i + 2).Up = "MAX" Then
                     t.RemoveRange(i + 1, 3)
-                ElseIf (u = "DATEADD" OrElse u = "DATEDIFF" OrElse u = "DATEPART") AndAlso i + 2 < t.Count AndAlso t(i + 2).Kind = "I"c Then
+                ElseIf (u = "DATEADD" OrElse u = "DATEDIFF") AndAlso i + 2 < t.Count AndAlso t(i + 2).Kind = "I"c Then
                     t(i + 2) = Tok("S"c, "'" & t(i + 2).Name.ToLowerInvariant() & "'")
                 ElseIf u = "CONVERT" Then
                     Dim comma As Integer = Find(t, ",", i + 2, MatchParen(t, i + 1))
@@ -265,7 +265,10 @@ Namespace Global.System.Data.OleDb
                     Dim asIdx As Integer = Find(t, "AS", i + 2, close - 1, True)
                     If asIdx > 0 AndAlso asIdx + 1 < close Then
                         Dim typeName As String = t(asIdx + 1).Name.ToLowerInvariant()
-                        If u <> "CAST" OrElse typeName Like "*date*" Then
+                        If typeName Like "*binary" OrElse typeName = "image" Then
+                            t(asIdx + 1) = Tok("I"c, "BLOB")
+                            t.RemoveRange(asIdx + 2, close - asIdx - 2)
+                        ElseIf u <> "CAST" OrElse typeName Like "*date*" OrElse typeName Like "*char" Then
                             t.RemoveRange(asIdx, close - asIdx)
                             t.InsertRange(i + 2, {Tok("S"c, "'" & typeName & "'"), Tok("O"c, ",")})
                             t(i).Text = "TSQL_CONVERT"
@@ -297,7 +300,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' Date literals to ISO text, 'True'/'False' to 1/0.
-        Private Sub Literals(t As List(Of SqlToken))
+        Private Shared Sub Literals(t As List(Of SqlToken))
             For i As Integer = 0 To t.Count - 1
                 If t(i).Kind <> "S"c OrElse t(i).NoCollate Then Continue For
                 Dim v As String = t(i).Value, iso As String = Nothing
@@ -311,7 +314,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' SELECT [DISTINCT] TOP n .. -> SELECT [DISTINCT] .. LIMIT n at the end of that SELECT.
-        Private Sub TopToLimit(t As List(Of SqlToken))
+        Private Shared Sub TopToLimit(t As List(Of SqlToken))
             For i As Integer = t.Count - 1 To 0 Step -1
                 If t(i).Up <> "SELECT" Then Continue For
                 Dim j As Integer = i + 1
@@ -341,7 +344,7 @@ Namespace Global.System.Data.OleDb
 
         ' UPDATE t SET .. FROM t [alias] [[INNER] JOIN x ON c] [WHERE w]
         '   -> UPDATE t [AS alias] SET .. [FROM x WHERE (c) [AND (w)]] [WHERE w]
-        Private Sub UpdateFrom(t As List(Of SqlToken))
+        Private Shared Sub UpdateFrom(t As List(Of SqlToken))
             If t.Count < 4 OrElse t(0).Up <> "UPDATE" Then Exit Sub
             Dim f As Integer = Find(t, "FROM", 2, t.Count - 1)
             If f < 0 OrElse f + 1 >= t.Count OrElse Not t(f + 1).Name.Equals(t(1).Name, StringComparison.OrdinalIgnoreCase) Then Exit Sub
@@ -365,7 +368,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' a + b + c -> TSQL_ADD(TSQL_ADD(a, b), c): SQL Server adds numbers and joins strings.
-        Private Sub PlusChains(t As List(Of SqlToken))
+        Private Shared Sub PlusChains(t As List(Of SqlToken))
             Dim i As Integer = 0
             While i < t.Count
                 Dim ends As New List(Of Integer)
@@ -389,7 +392,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' End (exclusive) of the operand of + that starts at i, or -1.
-        Private Function Operand(t As List(Of SqlToken), i As Integer) As Integer
+        Private Shared Function Operand(t As List(Of SqlToken), i As Integer) As Integer
             While i < t.Count AndAlso (t(i).Text = "-" OrElse t(i).Text = "~" OrElse t(i).Text = "+") : i += 1 : End While
             i = Primary(t, i)
             While i > 0 AndAlso i < t.Count AndAlso "*/%-&|^".Contains(t(i).Text) AndAlso t(i).Kind = "O"c
@@ -402,7 +405,7 @@ Namespace Global.System.Data.OleDb
             Return i
         End Function
 
-        Private Function Primary(t As List(Of SqlToken), i As Integer) As Integer
+        Private Shared Function Primary(t As List(Of SqlToken), i As Integer) As Integer
             If i >= t.Count Then Return -1
             Select Case t(i).Kind
                 Case "S"c, "N"c, "V"c, "P"c
@@ -428,11 +431,12 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' Joins the tokens; string literals get COLLATE NOCASE unless they are aliases.
-        Private Function Emit(t As List(Of SqlToken)) As String
+        Private Shared Function Emit(t As List(Of SqlToken)) As String
             Dim sb As New StringBuilder
             For i As Integer = 0 To t.Count - 1
                 Dim tk As SqlToken = t(i)
-                If sb.Length > 0 AndAlso tk.Text <> "." AndAlso Not (i > 0 AndAlso t(i - 1).Text = ".") Then sb.Append(" "c)
+                Dim glue As Boolean = tk.Text = "." OrElse tk.Text = ")" OrElse tk.Text = "," OrElse (i > 0 AndAlso (t(i - 1).Text = "." OrElse t(i - 1).Text = "(" OrElse (tk.Text = "(" AndAlso t(i - 1).Kind = "I"c)))
+                If sb.Length > 0 AndAlso Not glue Then sb.Append(" "c)
                 sb.Append(tk.Text)
                 If tk.Kind = "S"c AndAlso Not tk.NoCollate AndAlso i > 0 Then
                     Dim p As SqlToken = t(i - 1)
@@ -442,5 +446,5 @@ Namespace Global.System.Data.OleDb
             Next
             Return sb.ToString()
         End Function
-    End Module
+    End Class
 End Namespace
