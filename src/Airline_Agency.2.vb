@@ -27,4 +27,28 @@ Partial Public Class Airline_Agency
 
     End Sub
 
+
+    ''' <summary>
+    ''' Fills the e-mail boxes from the 'Agency Bank Guarantee Expire' row of EmailCommunication,
+    ''' as Customer does for its customers.
+    ''' </summary>
+    Private Sub LoadEmailSetting()
+        Try
+            RegisterMicrosoftVisualStudio.SqlText = "SELECT [MailTo],[MailSubject],[MailBody] FROM [EmailCommunication] Where EmailFor='Agency Bank Guarantee Expire'"
+            RegisterMicrosoftVisualStudio.da.SelectCommand = New OleDb.OleDbCommand(RegisterMicrosoftVisualStudio.SqlText, RegisterMicrosoftVisualStudio.Conn)
+            If RegisterMicrosoftVisualStudio.ds.Tables("EmailCommunicationTable") IsNot Nothing Then RegisterMicrosoftVisualStudio.ds.Tables("EmailCommunicationTable").Clear()
+            RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, "EmailCommunicationTable")
+            If RegisterMicrosoftVisualStudio.ds.Tables("EmailCommunicationTable").Rows.Count < 1 Then
+                MessageBox.Show("Please contact with belnelor for email credential setting.")
+                Exit Sub
+            End If
+            With RegisterMicrosoftVisualStudio.ds.Tables("EmailCommunicationTable").Rows(0)
+                TextBoxEmailTo.Text = .Item("MailTo")
+                TextBoxEMailSubject.Text = .Item("MailSubject")
+                TextBoxEmailMessage.Text = .Item("MailBody")
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+        End Try
+    End Sub
 End Class

@@ -293,4 +293,31 @@ Partial Public Class Airline_InvoiceCollectionSettlement
         DisplayPaymentData("IC", ComboBoxCustomerName.Text)
     End Sub
 
+    ''' <summary>
+    ''' Lists the customer's active payments of the given receipt type that are not settled yet,
+    ''' with what each has settled before and the balance still free to settle.
+    ''' </summary>
+    Private Sub DisplayPaymentData(ByVal ReceiveFromType As String, ByVal CustomerName As String)
+        Try
+            SqlText = "SELECT *, coalesce(SettleAmount,0) as PreviousSettle FROM [Airline_Payment_Collection] where PaymentStatus=1 and coalesce(IsSettle,0)<>1 and ReceiveFromType=? and ReceiveFrom=? order by ReceiveDate"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("?", ReceiveFromType)
+            cmd.Parameters.AddWithValue("?", CustomerName)
+            da.SelectCommand = cmd
+            If ds.Tables("PaymentsToSettle") IsNot Nothing Then ds.Tables("PaymentsToSettle").Clear()
+            da.Fill(ds, "PaymentsToSettle")
+            DataGridViewPayments.Rows.Clear()
+            For Each row As DataRow In ds.Tables("PaymentsToSettle").Rows
+                Dim n As Integer = DataGridViewPayments.Rows.Add()
+                For Each Column As String In {"ReceiptNo", "ReceiveDate", "ReceiveFromType", "ReceiveFromID", "ReceiveFrom", "Branch", "PSSRefNo", "PNR", "Currency", "CashPayment", "OtherPayment", "PreviousSettle", "OtherPaymentMethod", "EntryBy", "OtherPaymentDetails", "Note", "InvoiceNumber", "FlightNumber"}
+                    DataGridViewPayments.Item(Column, n).Value = row(Column)
+                Next
+                DataGridViewPayments.Item("ReceiveAmount", n).Value = Val(row("CashPayment").ToString) + Val(row("OtherPayment").ToString)
+                DataGridViewPayments.Item("PaymentSettleAmount", n).Value = 0
+                DataGridViewPayments.Item("Balance", n).Value = DataGridViewPayments.Item("ReceiveAmount", n).Value - Val(row("PreviousSettle").ToString)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
 End Class

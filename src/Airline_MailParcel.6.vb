@@ -333,4 +333,22 @@ Partial Public Class Airline_MailParcel
         calculatepayment()
     End Sub
 
+    ''' <summary>
+    ''' The highest discount percent the signed-in user may give (DBUSERS.USER_DISCOUNT_PERCENT).
+    ''' </summary>
+    Dim UserMaxDiscountPercent As Double
+
+    ''' <summary>
+    ''' Rounds a weight, quantity or amount as the item's rounding type (Airline_Items
+    ''' ItemRoundingType) says: "Round" to the nearest whole, "Ceiling" up, "Floor" down; "Actual"
+    ''' or anything else leaves it as it is.
+    ''' </summary>
+    Private Function SetRoundingModifiedValue(ByVal Value As Double, ByVal RoundingType As Object) As Double
+        Select Case Convert.ToString(RoundingType)
+            Case "Round" : Return Math.Round(Value, MidpointRounding.AwayFromZero)
+            Case "Ceiling" : Return Math.Ceiling(Value)
+            Case "Floor" : Return Math.Floor(Value)
+            Case Else : Return Value
+        End Select
+    End Function
 End Class

@@ -325,4 +325,16 @@ Partial Public Class Airline_MailParcel
         ' The save button becomes the accept button again when focus leaves.
         AcceptButton = ButtonSave
     End Sub
+    ''' <summary>
+    ''' Empties the booking for the next parcel: the items, totals, payment, receiver and parcel
+    ''' number. Branch, flight, sender and currency stay as they are.
+    ''' </summary>
+    Private Sub clearfields()
+        DataGridView1.Rows.Clear()
+        For Each Box As TextBox In {TextBoxParcelID, TextBoxTotalQuantity, TextBoxTotalAmount, TextBoxVATPercent, TextBoxTotalVAT, TextBoxServiceChargePercent, TextBoxTotalServiceCharge, TextBoxDiscountPercent, TextBoxTotalDiscount, TextBoxCustomerDiscountPercent, TextBoxCustomerDiscountAmount, TextBoxReturnAmount, TextBoxCashPayment, TextBoxOtherPayment, TextBoxDue, TextBoxDueDetails, TextBoxOtherDetails, TextBoxBankCardPart1, TextBoxBankCardPart2, TextBoxBankCardPart3, TextBoxBankCardPart4, TextBoxAuthorizationCode, TextBoxChequeNo, TextBoxParcelReceiver, TextBoxParcelReceiverContact, TextBoxParcelReceiverAddress, TextBoxRemarks, TextBoxTagNo}
+            Box.Text = ""
+        Next
+        ComboBoxOtherPaymentMethod.Text = ""
+    End Sub
+
 End Class

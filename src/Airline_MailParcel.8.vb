@@ -399,4 +399,51 @@ Partial Public Class Airline_MailParcel
         checkPrint = 0
     End Sub
 
+    ''' <summary>
+    ''' Shows or prints the parcel's bill (CrystalReport_Airline_MailParcel_Invoice), with the
+    ''' parcel number as a barcode, as the VAT challan is printed.
+    ''' </summary>
+    Private Sub printBill(ParcelID As String)
+        SqlText = "Exec Airline_spReports @ReportName='Mail Parcel Invoice', @DateFrom='1/1/2000', @DateTo='1/1/2000', @Administrator=0, @EntryBy=?, @BankReconciliationStatus='', @DepositType='', @InvoiceNo='', @ID=?, @ReceiptNumber='', @ReceiveFromType='', @Branch='', @Location='', @Currency='', @PaymentMethod=''"
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@EntryBy", UserName)
+            cmd.Parameters.AddWithValue("@ID", ParcelID)
+            da.SelectCommand = cmd
+            dsSales.EnforceConstraints = False
+            If Not dsSales.Tables("SalesInvoice") Is Nothing Then dsSales.Tables("SalesInvoice").Clear()
+            da.Fill(dsSales, "SalesInvoice")
+            DrawBarCode(ParcelID, PictureBoxParcelIDBarcode, 1, 18)
+            For Each row As DataRow In dsSales.Tables("SalesInvoice").Rows
+                row("ParcelIDBarCode") = ConvertImagetoBytes(PictureBoxParcelIDBarcode.Image)
+            Next
+            Dim rptDoc As New ReportDocument
+            rptDoc.Load(ResourcePath & "\Reports\CrystalReport_Airline_MailParcel_Invoice.rpt")
+            rptDoc.SetDataSource(dsSales.Tables("SalesInvoice"))
+            If CheckBoxDisplayReport.Checked Then
+                With New Report
+                    .CrystalReportViewer1.ReportSource = rptDoc
+                    .WindowState = FormWindowState.Maximized
+                    .MdiParent = MdiParent
+                    .Show()
+                End With
+            Else
+                ReportByPrinter(rptDoc)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Prints the report on the POS printer, as many copies as the copies box says, as the
+    ''' payment collection forms do.
+    ''' </summary>
+    Private Sub ReportByPrinter(ByVal Report As ReportDocument)
+        Report.PrintOptions.ApplyPageMargins(Report.PrintOptions.PageMargins)
+        If PosPrinterName <> "" Then Report.PrintOptions.PrinterName = PosPrinterName
+        Report.PrintToPrinter(CInt(Val(ComboBoxCopies.Text)), False, 0, 0)
+    End Sub
 End Class

@@ -343,4 +343,25 @@ Partial Public Class Airline_MailParcel_Payment
 
     End Sub
 
+    ''' <summary>
+    ''' Lists the payments received against mail parcels (Airline_PaymentAdjustment) whose
+    ''' adjustment date lies between DateFrom and DateTo.
+    ''' </summary>
+    Private Sub showAdjustmentPayments(ByVal DateFrom As Date, ByVal DateTo As Date)
+        Try
+            SqlText = "select ParcelID, SalesDate, AdjustmentDate, ReceiptNumber, CashPayment, OtherPayment, OtherPaymentMethod, EntryBy, EntryOn from Airline_PaymentAdjustment Where AdjustmentDate>=? and AdjustmentDate<=? order by EntryOn"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@DateFrom", DateFrom)
+            cmd.Parameters.AddWithValue("@DateTo", DateTo)
+            da.SelectCommand = cmd
+            If ds.Tables("AdjustmentPayments") IsNot Nothing Then ds.Tables("AdjustmentPayments").Clear()
+            da.Fill(ds, "AdjustmentPayments")
+            DataGridView2.Rows.Clear()
+            For Each row As DataRow In ds.Tables("AdjustmentPayments").Rows
+                DataGridView2.Rows.Add("", row("ParcelID"), row("SalesDate"), row("AdjustmentDate"), row("ReceiptNumber"), row("CashPayment"), row("OtherPayment"), row("OtherPaymentMethod"), row("EntryBy"), row("EntryOn"))
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

@@ -215,4 +215,13 @@ Partial Public Class Airline_Payment_Collection
     End Sub
 
 
+    ''' <summary>
+    ''' Prints the report on the POS printer, as many copies as the copies box says, as the
+    ''' IC and Mail Parcel collection forms do.
+    ''' </summary>
+    Private Sub ReportByPrinter(ByVal Report As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Report.PrintOptions.ApplyPageMargins(Report.PrintOptions.PageMargins)
+        If PosPrinterName <> "" Then Report.PrintOptions.PrinterName = PosPrinterName
+        Report.PrintToPrinter(CInt(Val(ComboBoxCopies.Text)), False, 0, 0)
+    End Sub
 End Class

@@ -235,4 +235,96 @@ Partial Public Class Airline_Payment_Collection_MailParcel
         Report.PrintToPrinter(CInt(Val(ComboBoxCopies.Text)), False, 0, 0)
     End Sub
 
+    ''' <summary>
+    ''' True, with a message, when the payer, the currency or the amount is missing.
+    ''' </summary>
+    Private Function NotValidData() As Boolean
+        If Trim(ComboBoxReceiveFrom.Text) = "" Then
+            MessageBox.Show("Select Customer", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ComboBoxReceiveFrom.Focus()
+        ElseIf Trim(ComboboxCurrency.Text) = "" Then
+            MessageBox.Show("Select Currency", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ComboboxCurrency.Focus()
+        ElseIf Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text) <= 0 Then
+            MessageBox.Show("Provide payment amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            TextBoxCashPayment.Focus()
+        ElseIf Val(TextBoxOtherPayment.Text) > 0 And ComboBoxOtherPaymentMethod.Text = "" Then
+            MessageBox.Show("Provide payment method", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ComboBoxOtherPaymentMethod.Focus()
+        Else
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Lists the active receipts of the given receipt type between the two dates, as
+    ''' Airline_Payment_Collection does: users other than the administrator see only their own,
+    ''' a booking reference shows green and a pending void request yellow.
+    ''' </summary>
+    Private Sub displaydata(ByVal dataType As String)
+        SqlText = "SELECT [ReceiptNo],[ReceiveDate],[ReceiveFromType],[ReceiveFrom],[Currency],[CashPayment],[OtherPayment],[OtherPaymentMethod],[OtherPaymentDetails],[Note],[EntryBy],[Branch],coalesce([PSSRefNo],'') as PSSRefNo, coalesce(ReceiveFromID,'') as ReceiveFromID, coalesce((select coalesce(RequestStatus,'W') from AlnoLia_VOID_Requests where Module='Airline' and RequestForm='PaymentCollection' and ID=ReceiptNo and [Date]=ReceiveDate),'') as RequestStatus FROM [Airline_Payment_Collection] where PaymentStatus=1 and [ReceiveDate]>=? and [ReceiveDate]<=? and ReceiveFromType=? and (?='Administrator' or EntryBy=?)"
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@DateFrom", DateTimePickerDateFrom.Value.Date)
+            cmd.Parameters.AddWithValue("@DateTo", DateTimePickerDateTo.Value.Date)
+            cmd.Parameters.AddWithValue("@ReceiveFromType", dataType)
+            cmd.Parameters.AddWithValue("@UserType", UserType)
+            cmd.Parameters.AddWithValue("@EntryBy", UserName)
+            da.SelectCommand = cmd
+            If ds.Tables("PaymentCollection") IsNot Nothing Then ds.Tables("PaymentCollection").Clear()
+            da.Fill(ds, "PaymentCollection")
+            DataGridView1.Rows.Clear()
+            For Each row As DataRow In ds.Tables("PaymentCollection").Rows
+                Dim n As Integer = DataGridView1.Rows.Add()
+                For Each Column As String In {"ReceiptNo", "ReceiveDate", "ReceiveFromType", "ReceiveFrom", "Currency", "CashPayment", "OtherPayment", "OtherPaymentMethod", "OtherPaymentDetails", "Note", "EntryBy", "Branch", "ReceiveFromID", "PSSRefNo"}
+                    DataGridView1.Item(Column, n).Value = row(Column)
+                Next
+                DataGridView1.Rows(n).DefaultCellStyle.BackColor = If(row("RequestStatus") = "W", Color.Yellow, If(row("PSSRefNo") <> "", Color.LightGreen, Color.White))
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Shows or prints the money receipt, with its number as a barcode, as
+    ''' Airline_Payment_Collection does.
+    ''' </summary>
+    Private Sub PrintMoneyReceipt(ByVal MoneyReceiptNo As String)
+        SqlText = "Exec Airline_spReports @ReportName='Collection Payment Receipt', @DateFrom='1/1/2000', @DateTo='1/1/2030', @Administrator=1, @EntryBy='', @BankReconciliationStatus='', @DepositType='', @InvoiceNo='', @ID='', @ReceiptNumber=?, @ReceiveFromType='', @Branch='', @Location='', @Currency='', @PaymentMethod=''"
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@ReceiptNumber", MoneyReceiptNo)
+            da.SelectCommand = cmd
+            ds.EnforceConstraints = False
+            If ds.Tables("PaymentReport") IsNot Nothing Then ds.Tables("PaymentReport").Clear()
+            da.Fill(ds, "PaymentReport")
+            DrawBarCode(MoneyReceiptNo, PictureBoxMoneyReceiptBarcode, 1, 18)
+            For Each row As DataRow In ds.Tables("PaymentReport").Rows
+                row("ReceiptNoBarCode") = ConvertImagetoBytes(PictureBoxMoneyReceiptBarcode.Image)
+            Next
+            Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            cryRpt.Load(ResourcePath & "\Reports\CrystalReport_Airline_PaymentReceipt.rpt")
+            cryRpt.SetDataSource(ds.Tables("PaymentReport"))
+            cryRpt.SetParameterValue("DateFrom", DateTimePickerDateFrom.Value.Date)
+            cryRpt.SetParameterValue("DateTo", DateTimePickerDateTo.Value.Date)
+            cryRpt.SetParameterValue("UserName", UserFullName & " (" & UserName & ")")
+            If CheckBoxDisplayReport.Checked Then
+                Dim frm As New Report
+                frm.CrystalReportViewer1.ReportSource = cryRpt
+                frm.WindowState = FormWindowState.Maximized
+                frm.MdiParent = Me.MdiParent
+                frm.Show()
+            Else
+                ReportByPrinter(cryRpt)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
 End Class

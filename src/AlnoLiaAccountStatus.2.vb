@@ -107,4 +107,20 @@ Partial Public Class AlnoLiaAccountStatus
 
     End Sub
 
+    ''' <summary>
+    ''' The module's name for its code in TextBoxModule, as the accounts menus set it: I, P, H, ST,
+    ''' HR, A or S.
+    ''' </summary>
+    Private Function GetModuleName(ByVal ModuleCode As String) As String
+        Select Case ModuleCode
+            Case "I" : Return "Inventory Management"
+            Case "P" : Return "Patient Management"
+            Case "H" : Return "Hotel Management"
+            Case "ST" : Return "Student Management"
+            Case "HR" : Return "Office Management"
+            Case "A" : Return "Airline Management"
+            Case "S" : Return "SCM"
+            Case Else : Return ModuleCode
+        End Select
+    End Function
 End Class

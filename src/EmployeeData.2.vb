@@ -271,4 +271,34 @@ Partial Public Class EmployeeData
             LoadDataFromGrid()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Shows the grid's current record (the first one after a reload) in the edit boxes.
+    ''' </summary>
+    Private Sub LoadDataFromGrid()
+        Dim CR As Integer = If(DataGridView1.CurrentRow Is Nothing, 0, DataGridView1.CurrentRow.Index)
+        With DataGridView1
+            ComboBoxEmployeeID.Text = Convert.ToString(.Item("EmployeeID", CR).Value)
+            LabelEmployeeName.Text = Convert.ToString(.Item("EmployeeName", CR).Value)
+            ComboBoxJobID.Text = Convert.ToString(.Item("JobID", CR).Value)
+            If IsDate(.Item("JoiningDateTime", CR).Value) Then
+                DateTimePickerJoiningDate.Value = CDate(.Item("JoiningDateTime", CR).Value)
+                DateTimePickerJoiningTime.Value = CDate(.Item("JoiningDateTime", CR).Value)
+            End If
+            ComboBoxSalaryGrade.Text = Convert.ToString(.Item("SalaryGrade", CR).Value)
+            ComboBoxHRStatus.Text = Convert.ToString(.Item("HR_Status", CR).Value)
+            ComboBoxEmployeePosition.Text = Convert.ToString(.Item("EmployeePosition", CR).Value)
+            ComboBoxDepartmentName.Text = Convert.ToString(.Item("Department", CR).Value)
+            ComboBoxSectionName.Text = Convert.ToString(.Item("Section", CR).Value)
+            ComboBoxLine.Text = Convert.ToString(.Item("Line", CR).Value)
+            ComboBoxJobArea.Text = Convert.ToString(.Item("JobArea", CR).Value)
+            ComboBoxBranch.Text = Convert.ToString(.Item("BranchName", CR).Value)
+            CheckBoxActive.Checked = Convert.ToString(.Item("Active", CR).Value) = "True" Or Convert.ToString(.Item("Active", CR).Value) = "1"
+            If IsDate(.Item("LastIncreamentDate", CR).Value) Then DateTimePickerLastIncreamentDate.Value = CDate(.Item("LastIncreamentDate", CR).Value)
+            TextBoxIncreamentAmount.Text = Convert.ToString(.Item("IncreamentAmount", CR).Value)
+            If IsDate(.Item("NextIncreamentDate", CR).Value) Then DateTimePickerNextIncreamentDate.Value = CDate(.Item("NextIncreamentDate", CR).Value)
+            TextBoxGrossSalary.Text = Convert.ToString(.Item("GrossSalary", CR).Value)
+        End With
+    End Sub
+
 End Class

@@ -7,6 +7,10 @@ Imports CrystalDecisions.CrystalReports.Engine
 ''' </summary>
 Public Class FilterHotelManagement
     Dim FromDateTime, ToDateTime As DateTime
+    ''' <summary>
+    ''' Title of the report chosen in the list.
+    ''' </summary>
+    Dim ERPReportTitle As String = ""
     Private Sub ButtonShowReport_Click(sender As Object, e As EventArgs) Handles ButtonShowReport.Click
         If DataGridView1.Rows.Count < 1 Then
             MessageBox.Show("No Report To Show.")

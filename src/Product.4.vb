@@ -498,4 +498,7 @@ Partial Public Class Product
         End With
     End Sub
 
+    Private Function ConvertBytesToMemoryStream(ByVal Bytes As Byte()) As IO.MemoryStream
+        Return New IO.MemoryStream(Bytes)
+    End Function
 End Class

@@ -243,4 +243,24 @@ Partial Public Class Product
 
 
 
+    ''' <summary>
+    ''' Adds newValue to the code list tblName (Code, Name, Description, EntryBy, EntryOn) under the
+    ''' code after the highest one qry returns, 101 when there is none, as scm_ItemReturnToParty
+    ''' does.
+    ''' </summary>
+    Private Sub InsertNewValue(ByVal tblName As String, ByVal fldName As String, ByVal qry As String, ByVal newValue As String, Optional ByRef objName As String = " ")
+        Dim Code As String = GetSingleData(tblName, fldName, qry)
+        If Code = "" Then Code = 100
+        cmd = New OleDbCommand("INSERT INTO " & tblName & " (Code, Name, Description, EntryBy, EntryOn) VALUES (?,?,'',?,getdate())", Conn)
+        cmd.Parameters.AddWithValue("@Code", CStr(CInt(Code) + 1))
+        cmd.Parameters.AddWithValue("@Name", If(newValue, ""))
+        cmd.Parameters.AddWithValue("@EntryBy", If(UserName, ""))
+        Conn.Open()
+        Try
+            cmdresults = cmd.ExecuteNonQuery
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Conn.Close()
+    End Sub
 End Class

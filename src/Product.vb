@@ -54,5 +54,10 @@ Partial Public Class Product
     ''' </summary>
     Dim cbo As ComboBox
     Dim dgv As DataGridView
+    ''' <summary>
+    ''' The code list a new value is added to, and the sales price being worked on.
+    ''' </summary>
+    Dim tblName As String
+    Dim amount As Double
 
 End Class

@@ -7,6 +7,10 @@ Public Class ProductIngredience
     Dim cmdSelect As OleDbCommand
     Dim ds As New DataSet
     Dim da As New OleDbDataAdapter
+    ''' <summary>
+    ''' The sales price worked out from unit cost, VAT and profit.
+    ''' </summary>
+    Dim amount As Double
 
     Private Sub ProductIngredience_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -10,6 +10,11 @@ Public Class SearchFormDateWise
     Dim comboAdjustmentType As New DataGridViewComboBoxColumn
     Dim FromDateTime As DateTime
     Dim ToDateTime As DateTime
+    ''' <summary>
+    ''' The ticked rows, "n|c8-c9-c3-qty-type|" each, for the form that opened this one to read
+    ''' after it closes.
+    ''' </summary>
+    Public foundValues As String = ""
 
     Private Sub SearchFormDateWise_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

@@ -226,4 +226,23 @@ Partial Public Class StockInProductReceiveMulty
 
         ShowExistingRecord()
     End Sub
+    ''' <summary>
+    ''' The server of the program's connection, for the connection string the final save builds.
+    ''' </summary>
+    Dim ServiceName As String = Conn.DataSource
+
+    ''' <summary>
+    ''' Empties the pool of connections the program (ApplicationName) keeps to the server of
+    ''' ConnectionString, so the long final save does not wait behind a pooled connection's
+    ''' locks. False when that fails.
+    ''' </summary>
+    Private Function CloseAllOtherConnections(ByVal ConnectionString As String, ByVal ApplicationName As String) As Boolean
+        Try
+            SqlClient.SqlConnection.ClearPool(New SqlClient.SqlConnection(ConnectionString & "Application Name=" & ApplicationName & ";"))
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
 End Class

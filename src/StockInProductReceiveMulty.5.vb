@@ -314,4 +314,46 @@ Partial Public Class StockInProductReceiveMulty
         VatModification()
     End Sub
 
+    ''' <summary>
+    ''' Loads the products (of the group chosen in Select By Group, when one is) into
+    ''' RECEIVINGPRODUCT and the name combo, as StockOutProductTransfer does.
+    ''' </summary>
+    Public Sub FillProductList()
+        cmd = New OleDbCommand("select Product_Code, Product_Name, PRODUCT_STOCK_IN_HAND,PRODUCT_UNIT_COST, PRODUCT_SALES_PRICE, PRODUCT_VAT, PRODUCT_SUPPLIER from product Where ?='' or PRODUCT_GROUP=?", Conn)
+        cmd.Parameters.AddWithValue("@ProductGroup", ComboBoxProductGroup.Text)
+        cmd.Parameters.AddWithValue("@PRODUCT_GROUP", ComboBoxProductGroup.Text)
+        da.SelectCommand = cmd
+        If Not ds.Tables("RECEIVINGPRODUCT") Is Nothing Then ds.Tables("RECEIVINGPRODUCT").Clear()
+        da.Fill(ds, "RECEIVINGPRODUCT")
+        PopulateComboV2(ComboBoxProductName, ds.Tables("RECEIVINGPRODUCT"), "Product_Name", "Product_Code")
+    End Sub
+
+    ''' <summary>
+    ''' Puts the product chosen in the name combo into the grid row being edited, with its stock,
+    ''' prices, VAT and, with Auto Batch, a new batch, as setProductFromSearch does for a new row.
+    ''' A product already on another row is left alone.
+    ''' </summary>
+    Private Sub setProduct()
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                If i <> DatagridProductNameRow And DataGridView1("dgvProductName", i).Value = ComboBoxProductName.Text Then Exit Sub
+            Next
+            foundRows = ds.Tables("RECEIVINGPRODUCT").Select("Product_Name='" & ComboBoxProductName.Text.Replace("'", "''") & "'")
+            If foundRows.Length > 0 Then
+                DataGridView1("ProductCode", DatagridProductNameRow).Value = foundRows(0)("Product_Code")
+                DataGridView1("dgvProductName", DatagridProductNameRow).Value = foundRows(0)("Product_Name")
+                DataGridView1("AutoBatch", DatagridProductNameRow).Value = IIf(CheckBoxAutoBatch.Checked, 1, 0)
+                DataGridView1("Stock", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_STOCK_IN_HAND")
+                DataGridView1("AutoVat", DatagridProductNameRow).Value = IIf(CheckBoxAutoVatP.Checked, 1, 0)
+                DataGridView1("UnitPrice", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_UNIT_COST")
+                DataGridView1("UnitVATP", DatagridProductNameRow).Value = IIf(CheckBoxIncludeDefaultVAT.Checked, foundRows(0)("PRODUCT_VAT"), 0)
+                DataGridView1("UnitSalePrice", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_SALES_PRICE")
+                If CheckBoxAutoBatch.Checked Then DataGridView1("Batch", DatagridProductNameRow).Value = getAutoBatch(foundRows(0)("Product_Code"))
+            End If
+            ComboBoxProductName.Visible = False
+            DataGridView1.NotifyCurrentCellDirty(True)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

@@ -196,4 +196,13 @@ Partial Public Class StockInProductReceiveMulty
     Private Sub StockInProductReceiveMulty_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         frmWait.Hide()
     End Sub
+    ''' <summary>
+    ''' The next batch number: one more than this product's receipts in the current year, as
+    ''' StockOutProductTransfer works it out.
+    ''' </summary>
+    Private Function getAutoBatch(ByVal pID As String) As String
+        SqlText = "select count(Product_Code)+1 as Batch from STOCK_IN_PRODUCT_RECEIVE Where year(Receive_Date)=year(getdate()) and Product_Code='" & Replace(pID, "'", "''") & "'"
+        Return GetSingleData("STOCK_IN_PRODUCT_RECEIVE", "Batch", SqlText)
+    End Function
+
 End Class

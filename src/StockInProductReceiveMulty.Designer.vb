@@ -155,6 +155,7 @@ Partial Class StockInProductReceiveMulty
         Me.ButtonShowMasterInvoice = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.ButtonSummaryInvoice = New System.Windows.Forms.Button()
+        Me.frmWait = New System.Windows.Forms.Label()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBoxAccessVerification.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -1557,6 +1558,16 @@ Partial Class StockInProductReceiveMulty
         Me.Controls.Add(Me.LabelOrderDate)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label8)
+        '
+        'frmWait
+        '
+        Me.frmWait.AutoSize = True
+        Me.frmWait.BackColor = System.Drawing.Color.LightYellow
+        Me.frmWait.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Bold)
+        Me.frmWait.Location = New System.Drawing.Point(420, 230)
+        Me.frmWait.Name = "frmWait"
+        Me.frmWait.Text = "Please wait..."
+        Me.Controls.Add(Me.frmWait)
         Me.Name = "StockInProductReceiveMulty"
         Me.Text = "Product Receive"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized

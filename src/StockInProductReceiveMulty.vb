@@ -12,6 +12,10 @@ Partial Public Class StockInProductReceiveMulty
 
     Friend WithEvents TotalSalePrice As DataGridViewTextBoxColumn
     Friend WithEvents TotalPrice As DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' "Please wait...", behind the grid until BringToFront shows it while the final save runs.
+    ''' </summary>
+    Friend WithEvents frmWait As Label
     Friend WithEvents TextBoxMasterInvoiceNo As TextBox
     Friend WithEvents ButtonShowMasterInvoice As Button
     Friend WithEvents GroupBox1 As GroupBox

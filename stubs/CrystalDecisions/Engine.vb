@@ -60,20 +60,9 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             End Get
         End Property
 
-        ''' <summary>Subreports by position or by name; each is made when first asked for.</summary>
-        Public ReadOnly Property Subreports(ByVal index As Object) As ReportDocument
+        Public ReadOnly Property Subreports As Subreports
             Get
-                If TypeOf index Is String Then
-                    For Each report As ReportDocument In subreportItems
-                        If String.Equals(report.Name, CStr(index), StringComparison.OrdinalIgnoreCase) Then Return report
-                    Next
-                    subreportItems.Add(New ReportDocument With {.Name = CStr(index)})
-                    Return subreportItems(subreportItems.Count - 1)
-                End If
-                While subreportItems.Count <= CInt(index)
-                    subreportItems.Add(New ReportDocument With {.Name = "Subreport" & subreportItems.Count})
-                End While
-                Return subreportItems(CInt(index))
+                Return New Subreports(subreportItems)
             End Get
         End Property
 
@@ -183,6 +172,31 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub New()
             Me.Name = Me.GetType().Name
         End Sub
+    End Class
+
+    ''' <summary>Subreports by position or by name; each is made when first asked for.</summary>
+    Public Class Subreports
+        Private ReadOnly items As List(Of ReportDocument)
+
+        Public Sub New(ByVal items As List(Of ReportDocument))
+            Me.items = items
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal index As Object) As ReportDocument
+            Get
+                If TypeOf index Is String Then
+                    For Each report As ReportDocument In items
+                        If String.Equals(report.Name, CStr(index), StringComparison.OrdinalIgnoreCase) Then Return report
+                    Next
+                    items.Add(New ReportDocument With {.Name = CStr(index)})
+                    Return items(items.Count - 1)
+                End If
+                While items.Count <= CInt(index)
+                    items.Add(New ReportDocument With {.Name = "Subreport" & items.Count})
+                End While
+                Return items(CInt(index))
+            End Get
+        End Property
     End Class
 
     Public Class Section

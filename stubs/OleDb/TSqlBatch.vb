@@ -241,7 +241,8 @@ Namespace Global.System.Data.OleDb
             End While
             For i As Integer = 0 To n - 1
                 If declared(i) Then Continue For
-                Dim types = rows.Select(Function(v) v(i)).Where(Function(v) Not TypeOf v Is DBNull).Select(Function(v) If(TypeOf v Is String AndAlso Regex.IsMatch(CStr(v), "^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$"), GetType(DateTime), v.GetType())).Distinct().ToList()
+                Dim col As Integer = i
+                Dim types = rows.Select(Function(v) v(col)).Where(Function(v) Not TypeOf v Is DBNull).Select(Function(v) If(TypeOf v Is String AndAlso Regex.IsMatch(CStr(v), "^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$"), GetType(DateTime), v.GetType())).Distinct().ToList()
                 If types.Count = 2 AndAlso types.Contains(GetType(Long)) AndAlso types.Contains(GetType(Double)) Then types = {GetType(Double)}.ToList()
                 If types.Count <> 1 Then Continue For
                 t.Columns(i).DataType = types(0)
