@@ -29,7 +29,8 @@ Public Class CalendarCell
     End Sub
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' The text box cell's own set-up would put a text box in the picker's place, so only the
+        ' picker is set up here.
         Dim picker As CalendarEditingControl = CType(DataGridView.EditingControl, CalendarEditingControl)
         If IsDate(Me.Value) Then
             picker.Value = CDate(Me.Value)

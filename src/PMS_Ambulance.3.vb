@@ -279,4 +279,44 @@ Partial Public Class PMS_Ambulance
             LoadDataFromGrid()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Shows the grid's current ambulance (the first one after a reload) in the edit boxes; the
+    ''' available-days digits, 1 = Sunday to 7 = Saturday, tick the day boxes.
+    ''' </summary>
+    Private Sub LoadDataFromGrid()
+        Dim Row As DataGridViewRow = If(DataGridView1.CurrentRow, DataGridView1.Rows(0))
+        Dim V = Function(Column As String) Convert.ToString(Row.Cells(Column).Value)
+        TextBoxCode.Text = V("AmbulanceCode")
+        TextBoxAmbulanceName.Text = V("AmbulanceName")
+        TextBoxAmbulanceDisplayName.Text = V("AmbulanceDisplayName")
+        ComboBoxAmbulanceType.Text = V("AmbulanceType")
+        TextBoxAmbulanceNumber.Text = V("AmbulanceNumber")
+        ComboBoxAmbulanceDepartment.Text = V("AmbulanceDepartment")
+        TextBoxAmbulanceFee.Text = V("AmbulanceFee")
+        TextBoxAddress1.Text = V("AmbulanceAddress1")
+        TextBoxAddress2.Text = V("AmbulanceAddress2")
+        txtCity.Text = V("AmbulanceCity")
+        txtZipCode.Text = V("AmbulanceZipCode")
+        cboCountry.Text = V("AmbulanceCountry")
+        txtTelephone.Text = V("AmbulancePhone")
+        txtFax.Text = V("AmbulanceFax")
+        txtMobile.Text = V("AmbulanceMobile")
+        txtEmail.Text = V("AmbulanceEmail")
+        txtWeb.Text = V("AmbulanceWeb")
+        TextBoxReferenceFee.Text = V("AmbulanceReferenceFee")
+        TextBoxAmbulanceZone.Text = V("AmbulanceZone")
+        ComboBoxMarketing.Text = V("MarketingBy")
+        CheckBoxAmbulanceActive.Checked = V("AmbulanceActive") = "True" Or V("AmbulanceActive") = "1"
+        CheckBoxShowInMobileApp.Checked = V("ShowInMobileApp") = "True" Or V("ShowInMobileApp") = "1"
+        Dim Days As String = V("AmbulanceAvailableDays")
+        CheckBoxSunday.Checked = Days.Contains("1")
+        CheckBoxMonday.Checked = Days.Contains("2")
+        CheckBoxTuesday.Checked = Days.Contains("3")
+        CheckBoxWednesday.Checked = Days.Contains("4")
+        CheckBoxThursday.Checked = Days.Contains("5")
+        CheckBoxFriday.Checked = Days.Contains("6")
+        CheckBoxSaturday.Checked = Days.Contains("7")
+    End Sub
+
 End Class

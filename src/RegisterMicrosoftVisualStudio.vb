@@ -210,6 +210,29 @@ Namespace Global.ClassLibraryMicrosoftVisualStudio
             Next
         End Sub
 
+        ''' <summary>Shows the cutting distributions entered in the period, with their status, as the SCM cutting status report.</summary>
+        Public Sub SCM_STATUS(ByVal DateFrom As Date, ByVal DateTo As Date)
+            Try
+                Dim dt As New DataTable("Report")
+                Dim command As New OleDbCommand("select CuttingDistributionID, ScheduleNo, EmployeeID, DistributionBy, Department, DistributionStatus, EntryOn from scm_CuttingDistribution Where EntryOn between ? and ? order by EntryOn", Conn)
+                command.Parameters.AddWithValue("@DateFrom", DateFrom)
+                command.Parameters.AddWithValue("@DateTo", DateTo)
+                Dim adapter As New OleDbDataAdapter(command)
+                adapter.Fill(dt)
+                Dim rpt As New ReportDocument()
+                rpt.Load(ResourcePath & "\Reports\CrystalReport_scm_CuttingStatus.rpt")
+                rpt.SetDataSource(dt)
+                rpt.SetParameterValue("DateFrom", DateFrom)
+                rpt.SetParameterValue("DateTo", DateTo)
+                Dim frmReport As New Global.AlnoLia.Report()
+                frmReport.CrystalReportViewer1.ReportSource = rpt
+                frmReport.Text = "Cutting Status"
+                frmReport.Show()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, belnelor)
+            End Try
+        End Sub
+
         ''' <summary>Shows the product's name and stock in hand.</summary>
         Public Sub ShowItemStock(ByVal ProductCode As String)
             Dim dt As New DataTable("ItemStock")

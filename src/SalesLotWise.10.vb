@@ -206,7 +206,7 @@ Partial Public Class SalesLotWise
                     USER_SYSTEM_ENTRY_TO_2 = ds.Tables("DBUserSetting").Rows(0)("CurrentDate") & " " & ds.Tables("DBUserSetting").Rows(0)("USER_SYSTEM_ENTRY_TO_2")
                     USER_SYSTEM_ENTRY_FROM_3 = ds.Tables("DBUserSetting").Rows(0)("CurrentDate") & " " & ds.Tables("DBUserSetting").Rows(0)("USER_SYSTEM_ENTRY_FROM_3")
                     USER_SYSTEM_ENTRY_TO_3 = ds.Tables("DBUserSetting").Rows(0)("CurrentDate") & " " & ds.Tables("DBUserSetting").Rows(0)("USER_SYSTEM_ENTRY_TO_3")
-                    If UserInSchedule(LabelMessage) = False Then
+                    If Main.UserInSchedule(LabelMessage) = False Then
                         Me.Cursor = Cursors.Default
                         MessageBox.Show("You are not in your Schedule time.", belnelor)
                         Exit Sub

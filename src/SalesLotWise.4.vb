@@ -209,4 +209,82 @@ Partial Public Class SalesLotWise
 
     End Sub
 
+    ''' <summary>
+    ''' Saves the sale on the screen under the next invoice number (a sale opened from SalesEdit
+    ''' goes to EditSale instead): one SALES_ITEMS row per item, costed from its oldest remaining
+    ''' stock (of the batch typed, if any) as EditSale does, the stock taken out of Product and
+    ''' STOCK_IN_PRODUCT_RECEIVE_REMAIN, then the SALES row. It prints the invoice (and challan),
+    ''' clears the screen and reloads the stock list.
+    ''' </summary>
+    Private Sub SaveSales()
+        If Val(TextBoxTotalQuantity.Text) <= 0 Then
+            MessageBox.Show("Select Items", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+        If TempUserName <> "" And Val(TextBoxDiscountPercent.Text) > tempUserMaxDiscountPercent Then
+            MessageBox.Show("You can provide maximum " & tempUserMaxDiscountPercent & " % discount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+        ' A shortfall is left on credit only when SaleAutoCredit allows it.
+        If Val(TextBoxChange.Text.Replace(",", "")) < 0 And Not SaleAutoCredit Then
+            MessageBox.Show("Insufficient amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            TextBoxCashAmount.Focus()
+            Exit Sub
+        End If
+        If CheckBoxPrintChallan.Checked AndAlso NotValidChallan() Then Exit Sub
+        ' A sale opened from SalesEdit is saved over its old invoice.
+        If OldInvoiceNo <> "" Then
+            EditSale(OldInvoiceNo, OldSaleDateTime)
+            Exit Sub
+        End If
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+
+        Dim Num = Function(Box As TextBox) If(IsNumeric(Box.Text), CDbl(Box.Text), 0)
+        Dim SaleDate As String = (DateTimePickerSaleDate.Value.Date + Now.TimeOfDay).ToString("yyyy-MM-dd HH:mm:ss.fff")
+        Dim SaveCommand As New OleDb.OleDbCommand("", Conn)
+        Dim Items As String = "", InventoryCost As Double = 0
+        InvNumber = LastInvoiceNumber() + 1
+        With DataGridView1
+            For x As Integer = 0 To .Rows.Count - 1
+                Dim Qty As Double = Val(.Item("QTY", x).Value), Code As String = .Item("ITEM_CODE", x).Value & "", ManualBatch As String = .Item("Batch_Manual", x).Value & ""
+                If Qty <= 0 Then Continue For
+                cmd = New OleDb.OleDbCommand("select cast(sum(Price) as float)/? as Price, Min(Receive_Date) as Receive_Date, Min([ExpireDate]) as [ExpireDate] from (select top " & Ceiling(Qty) & " Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=?" & If(ManualBatch <> "", " and Batch=?", "") & " order by RECEIVE_DATE,[ExpireDate]) t", Conn)
+                cmd.Parameters.AddWithValue("@qty", Qty)
+                cmd.Parameters.AddWithValue("@Product_Code", Code)
+                If ManualBatch <> "" Then cmd.Parameters.AddWithValue("@Batch", ManualBatch)
+                da.SelectCommand = cmd
+                If dsSales.Tables("SalesRemainItem") IsNot Nothing Then dsSales.Tables("SalesRemainItem").Clear()
+                da.Fill(dsSales, "SalesRemainItem")
+                With dsSales.Tables("SalesRemainItem")
+                    If .Rows.Count > 0 AndAlso Not IsDBNull(.Rows(0)("Price")) Then
+                        DataGridView1.Item("ItemUnitCost", x).Value = .Rows(0)("Price")
+                        DataGridView1.Item("ReceiveDate", x).Value = .Rows(0)("Receive_Date")
+                        DataGridView1.Item("ExpireDate", x).Value = .Rows(0)("ExpireDate")
+                    End If
+                End With
+                InventoryCost += Qty * Val(.Item("ItemUnitCost", x).Value)
+                Items &= "INSERT INTO SALES_ITEMS ([INVOICE_NUMBER],[SALES_DATE],[ITEM_CODE],[QTY],[AMT],CostAmount,ReceiveDate,ExpireDate,VAT,BATCH) VALUES (?,?,?,?,?,?,?,?,?,?); update Product set PRODUCT_STOCK_IN_HAND=PRODUCT_STOCK_IN_HAND-? Where PRODUCT_CODE=?; Exec spInventoryStockRemain @TransactionType='sale',@ItemCode=?,@qty=?,@ReceiveDate='1/1/2000',@CostPrice='12',@ExpireDate='1/1/2020',@Batch='',@ReceiveType='',@EntryBy=?,@ManualBatch=?;"
+                For Each Value As Object In {InvNumber, SaleDate, Code, Qty, Val(.Item("AMOUNT", x).Value), Val(.Item("ItemUnitCost", x).Value), .Item("ReceiveDate", x).Value, .Item("ExpireDate", x).Value, Val(.Item("VAT", x).Value), .Item("Batch", x).Value & "", Qty, Code, Code, Qty, Mid(UserName, 1, 10), ManualBatch}
+                    SaveCommand.Parameters.AddWithValue("?", Value)
+                Next
+            Next
+        End With
+        SaveCommand.CommandText = Items & "INSERT INTO SALES ([INVOICE_NUMBER],[SALES_DATE],[SALES_PERSON],[VAT],[SERVICE_CHARGE],[DISCOUNT_TYPE],[Discount],[TOTAL_AMOUNT],[AMOUNT_GIVEN],[RETURN_AMOUNT],[ENTRY_BY],[SALE_AMOUNT],[DISCOUNT_AMOUNT],[VAT_AMOUNT],[SERVICE_CHARGE_AMOUNT],[CASH_AMOUNT],[BANK_CARD_AMOUNT],[CHECK_AMOUNT],[CashBack],[CardAmountDetails],[CheckAmountDetails],[CustomerId],[CustomerDiscountAmount],[BILL_NUMBER],[CustomerName],[CustomerAddress],[SalesNote],[InventoryCost],[SALES_STATUS],[TrackNumber],[Reference],[Recommendation],[DeliveryTo]) VALUES (?,?,?,?,?,'',?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'A',?,?,?,?)"
+        For Each Value As Object In {InvNumber, SaleDate, ComboBoxServeBy.Text, Num(TextBoxVATPercent), Num(TextBoxServiceChargePercent), Num(TextBoxDiscountPercent), Num(TextBoxTotalAmount), Num(TextBoxAmountGiven), Num(TextBoxReturnAmount), IIf(TempUserName = "", UserName, TempUserName), Num(TextBoxTotalDue), Num(TextBoxTotalDiscount), Num(TextBoxTotalVAT), Num(TextBoxTotalServiceCharge), Num(TextBoxCashAmount), Num(TextBoxBankCardAmount), Num(TextBoxCheckAmount), Val(TextBoxChange.Text.Replace(",", "")), TextBoxCardDetails.Text, TextBoxCheckDetails.Text, CustomerId, Num(TextBoxCustomerDiscountAmount), IIf(TextBoxChallanNumber.Text = "", "0", TextBoxChallanNumber.Text), TextBoxCustomerName.Text, TextBoxCustomerAddress.Text, TextBoxRemarks.Text, InventoryCost, TextBoxTrackNumber.Text, ComboBoxReference.Text, ComboBoxRecommendation.Text, TextBoxDeliveryTo.Text}
+            SaveCommand.Parameters.AddWithValue("?", Value)
+        Next
+        Conn.Open()
+        Try
+            cmdresults = SaveCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        PrintReport(SaleDate, InvNumber, CheckBoxPadPrint.Checked, CheckBoxPOSPrint.Checked, "", MdiParent, CheckBoxAutoPrint.Checked, "")
+        If CheckBoxPrintChallan.Checked Then printChallan(SaleDate, InvNumber)
+        clearfields()
+        UpdateStock()
+    End Sub
 End Class

@@ -335,6 +335,8 @@ Partial Public Class SalesLotWise
         Dim StockInProduct As New StockInProductReturn
         StockInProduct.TopMost = True
         StockInProduct.Text = "Product return in sale"
+        ' The return form writes the returned amount into the global box, which is this form's.
+        TextBoxProductReturnAmountGlobal = TextBoxReturnAmount
         StockInProduct.ShowDialog()
 
     End Sub
@@ -353,4 +355,13 @@ Partial Public Class SalesLotWise
         LabelTotalCredit.Text = IIf(pTotalCredit > 0, pTotalCredit, 0)
     End Sub
 
+    ''' <summary>
+    ''' Prints the report on the POS printer, copies being a number or its text, as
+    ''' ReportByRegularPrinter prints on the regular one.
+    ''' </summary>
+    Private Sub ReportByPOSPrinter(ByVal Report As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal copies As Object)
+        Report.PrintOptions.ApplyPageMargins(Report.PrintOptions.PageMargins)
+        If PosPrinterName <> "" Then Report.PrintOptions.PrinterName = PosPrinterName
+        Report.PrintToPrinter(CInt(Val(copies)), False, 0, 0)
+    End Sub
 End Class

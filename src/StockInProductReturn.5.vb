@@ -268,4 +268,19 @@ Partial Public Class StockInProductReturn
         End Try
         Me.Cursor = Cursors.Default
     End Sub
+    ''' <summary>
+    ''' Shows the invoice's due after a return to it was added or deleted: its rows in the sales
+    ''' grid get the new fnGetInventoryDue amount, green once nothing is due, as the sale list
+    ''' shows it.
+    ''' </summary>
+    Private Sub UpdateInvoiceDueAmount(ByVal InvoiceNumber As String, ByVal SaleDate As String)
+        Dim Due As String = GetSingleData("SALES", "InventoryDue", "SELECT coalesce(dbo.fnGetInventoryDue ('" & Replace(InvoiceNumber, "'", "''") & "','" & Replace(SaleDate, "'", "''") & "',''),0) as InventoryDue")
+        For Each Row As DataGridViewRow In DataGridView1.Rows
+            If Convert.ToString(Row.Cells("INVOICE_NUMBER").Value) = InvoiceNumber Then
+                Row.Cells("InventoryDue").Value = Due
+                Row.DefaultCellStyle.BackColor = If(Val(Due) = 0, Color.LightGreen, Color.White)
+            End If
+        Next
+    End Sub
+
 End Class

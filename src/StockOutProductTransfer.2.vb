@@ -308,4 +308,28 @@ Partial Public Class StockOutProductTransfer
 
     End Function
 
+    ''' <summary>
+    ''' Mails the data file (TextBoxFile) to the addresses of the 'Inventory File Transfer' row of
+    ''' EmailCommunication, with that row's subject and body.
+    ''' </summary>
+    Private Sub Send_File_Transfer_EMail()
+        Try
+            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],coalesce([SMTPPort],465) as SMTPPort FROM [EmailCommunication] Where EmailFor='Inventory File Transfer'"
+            da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+            If ds.Tables("EmailCommunicationTable") IsNot Nothing Then ds.Tables("EmailCommunicationTable").Clear()
+            da.Fill(ds, "EmailCommunicationTable")
+            If ds.Tables("EmailCommunicationTable").Rows.Count < 1 Then
+                MessageBox.Show("Please contact with belnelor for email credential setting.")
+                Exit Sub
+            End If
+            With ds.Tables("EmailCommunicationTable").Rows(0)
+                Dim SmtpServer As New Net.Mail.SmtpClient(.Item("SMTPHost").ToString.Trim, CInt(.Item("SMTPPort")))
+                SmtpServer.EnableSsl = True
+                SmtpServer.Credentials = New Net.NetworkCredential(.Item("NetworkCredentialUserName").ToString, .Item("NetworkCredentialPassword").ToString)
+                Send_EMail(TextBoxFile.Text, .Item("MailTo").ToString, .Item("MailFrom").ToString, .Item("MailSubject").ToString, .Item("MailBody").ToString, SmtpServer, True)
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

@@ -432,4 +432,83 @@ Partial Public Class StockOutProductTransferDepartment
 
     End Sub
 
+    ''' <summary>
+    ''' Lists the transfers made between the two dates (the whole To day included), as
+    ''' StockOutProductTransfer does.
+    ''' </summary>
+    Private Sub DisplayData()
+        SqlText = "SELECT [CHALLAN_NUMBER],[RequisitionNumber],[TRANSFER_TO],[TRANSFER_DATE],[REF_NUMBER],[TRANSFER_BY],[REMARKS],[ENTRY_BY],[ENTRY_ON],[TotalCostPrice],[TotalPrice] FROM [STOCK_OUT_PRODUCT_TRANSFER_MASTER] WHERE [TRANSFER_DATE] between ? AND ?"
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@DateFrom", DTPFrom.Value.Date)
+            cmd.Parameters.AddWithValue("@DateTo", DTPTo.Value.Date.AddDays(1).AddMilliseconds(-1))
+            da.SelectCommand = cmd
+            ds.EnforceConstraints = False
+            If ds.Tables("MATERIAL_RECEIVE") IsNot Nothing Then ds.Tables("MATERIAL_RECEIVE").Clear()
+            da.Fill(ds, "MATERIAL_RECEIVE")
+            DataGridViewMaterialReceive.Rows.Clear()
+            For Each row As DataRow In ds.Tables("MATERIAL_RECEIVE").Rows
+                DataGridViewMaterialReceive.Rows.Add(row.ItemArray)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Sums the line totals into the cost and sales boxes, as StockOutProductTransfer does.
+    ''' </summary>
+    Private Sub recalculateAmount()
+        Dim MainAmountCost As Double = 0, MainAmountSales As Double = 0
+        For i As Integer = 0 To DataGridView1.Rows.Count - 1
+            MainAmountCost += Val(DataGridView1.Item("TotalCostPrice", i).Value)
+            MainAmountSales += Val(DataGridView1.Item("TotalSalePrice", i).Value)
+        Next
+        TextBoxTotalCostPrice.Text = MainAmountCost
+        TextBoxTotalSalesPrice.Text = MainAmountSales
+    End Sub
+
+    ''' <summary>
+    ''' Writes the challan's transfer lines, with their schema, to FileName as XML for the
+    ''' receiving side to read, as StockOutProductTransfer does.
+    ''' </summary>
+    Private Sub CreateDataFile(ByVal ChallanNo As String, ByVal FileName As String)
+        Try
+            Dim FileCommand As New OleDbCommand("select TRANSFER_TO, TRANSFER_DATE, TRANSFER_FROM, REF_NUMBER, PRODUCT_Code, Quantity, Price, VAT, BATCH, [ExpireDate] from STOCK_OUT_PRODUCT_TRANSFER_MASTER m inner join STOCK_OUT_PRODUCT_TRANSFER t on m.CHALLAN_NUMBER=t.CHALLAN_NUMBER where m.CHALLAN_NUMBER=?", Conn)
+            FileCommand.Parameters.AddWithValue("@ChallanNumber", ChallanNo)
+            Dim Report As New DataTable("Report")
+            Using FileAdapter As New OleDbDataAdapter(FileCommand)
+                FileAdapter.Fill(Report)
+            End Using
+            Report.WriteXml(FileName, XmlWriteMode.WriteSchema)
+        Catch ex As OleDbException
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Mails the data file (TextBoxFile) to the addresses of the 'Inventory File Transfer' row of
+    ''' EmailCommunication, with that row's subject and body.
+    ''' </summary>
+    Private Sub Send_File_Transfer_EMail()
+        Try
+            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],coalesce([SMTPPort],465) as SMTPPort FROM [EmailCommunication] Where EmailFor='Inventory File Transfer'"
+            da.SelectCommand = New OleDbCommand(SqlText, Conn)
+            If ds.Tables("EmailCommunicationTable") IsNot Nothing Then ds.Tables("EmailCommunicationTable").Clear()
+            da.Fill(ds, "EmailCommunicationTable")
+            If ds.Tables("EmailCommunicationTable").Rows.Count < 1 Then
+                MessageBox.Show("Please contact with belnelor for email credential setting.")
+                Exit Sub
+            End If
+            With ds.Tables("EmailCommunicationTable").Rows(0)
+                Dim SmtpServer As New Net.Mail.SmtpClient(.Item("SMTPHost").ToString.Trim, CInt(.Item("SMTPPort")))
+                SmtpServer.EnableSsl = True
+                SmtpServer.Credentials = New Net.NetworkCredential(.Item("NetworkCredentialUserName").ToString, .Item("NetworkCredentialPassword").ToString)
+                Send_EMail(TextBoxFile.Text, .Item("MailTo").ToString, .Item("MailFrom").ToString, .Item("MailSubject").ToString, .Item("MailBody").ToString, SmtpServer, True)
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

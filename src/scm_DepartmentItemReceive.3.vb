@@ -146,4 +146,15 @@ Partial Public Class scm_DepartmentItemReceive
 
 #End Region
 
+    ''' <summary>
+    ''' Loads the active scm items into RECEIVINGPRODUCT and the name combo, under the product
+    ''' column names the grid code reads, as StockOutProductTransfer does for products.
+    ''' </summary>
+    Public Sub FillProductList()
+        SqlText = "select ItemCode as Product_Code, ItemName as Product_Name, ItemThickness, ItemCategory, ItemGrade, ItemStockInHand as PRODUCT_STOCK_IN_HAND, ItemUnitCost as PRODUCT_UNIT_COST, ItemUnitVatP as PRODUCT_VAT, ItemSalesPrice as PRODUCT_SALES_PRICE from scm_Items Where ItemActive=1"
+        da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        If Not ds.Tables("RECEIVINGPRODUCT") Is Nothing Then ds.Tables("RECEIVINGPRODUCT").Clear()
+        da.Fill(ds, "RECEIVINGPRODUCT")
+        PopulateComboV2(ComboBoxProductName, ds.Tables("RECEIVINGPRODUCT"), "Product_Name", "Product_Code")
+    End Sub
 End Class

@@ -362,4 +362,42 @@ Partial Public Class scm_DepartmentItemReceive
         ' Keeps the serial number one-based as each row is entered, including the new-entry row.
         DataGridView1.Item("SN", e.RowIndex).Value = e.RowIndex + 1
     End Sub
+    ''' <summary>
+    ''' Works out each line and the invoice totals from the grid: net trade price = quantity ×
+    ''' unit price, sale total = quantity × unit sale price, and the line VAT from its percent
+    ''' (the form's VAT percent when Auto VAT is ticked, else the item's own; a line with neither
+    ''' keeps the VAT typed in). The sums and the discount go into the form-level amounts that
+    ''' the save uses, and the totals are shown.
+    ''' </summary>
+    Private Sub VatModification()
+        TotalTradePrice = 0 : TotalVAT = 0 : TotalInventorySalePrice = 0
+        With DataGridView1
+            For i As Integer = 0 To .Rows.Count - 1
+                If .Rows(i).IsNewRow Then Continue For
+                .Item("TotalPrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitPrice", i).Value)
+                .Item("TotalSalePrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitSalePrice", i).Value)
+                If CheckBoxAutoVatP.Checked Then .Item("UnitVATP", i).Value = Val(TextBoxVATPercent.Text)
+                If Val(.Item("UnitVATP", i).Value) > 0 Then .Item("UnitVAT", i).Value = Math.Round(.Item("TotalPrice", i).Value * Val(.Item("UnitVATP", i).Value) / 100, 2)
+                TotalTradePrice += .Item("TotalPrice", i).Value
+                TotalVAT += Val(.Item("UnitVAT", i).Value)
+                TotalInventorySalePrice += .Item("TotalSalePrice", i).Value
+            Next
+        End With
+        LessDiscountAmount = Val(TextBoxLessDiscountAmount.Text.Replace(",", ""))
+        NetInvoiceAmount = TotalTradePrice + TotalVAT - LessDiscountAmount
+        TotalOutstandingAmount = PreviousOutstandingAmount + NetInvoiceAmount - AdjustmentAmount
+        showCurrentState()
+    End Sub
+    ''' <summary>
+    ''' Shows the totals, whole numbers when Rounding is ticked, as scm_ItemReceive does.
+    ''' </summary>
+    Private Sub showCurrentState()
+        Dim Digits As Integer = If(CheckBoxRounding.Checked, 0, 2)
+        TextBoxTotalTradePrice.Text = Math.Round(TotalTradePrice, Digits)
+        TextBoxTotalSalePrice.Text = TotalInventorySalePrice
+        TextBoxTotalVAT.Text = TotalVAT
+        TextBoxTotalVATModified.Text = Math.Round(TotalVAT, Digits)
+        TextBoxNetInvoiceAmount.Text = Math.Round(NetInvoiceAmount, Digits)
+    End Sub
+
 End Class

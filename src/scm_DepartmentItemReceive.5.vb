@@ -338,4 +338,13 @@ Partial Public Class scm_DepartmentItemReceive
         gSearchValue = ""
         If TextBoxOrderNo.Text <> "" Then TextBoxOrderNo.Focus()
     End Sub
+    ''' <summary>
+    ''' The next batch number: one more than this item's receipts in the current year, as
+    ''' StockOutProductTransfer works it out for products.
+    ''' </summary>
+    Private Function getAutoBatch(ByVal pID As String) As String
+        SqlText = "select count(Product_Code)+1 as Batch from scm_ItemReceive Where year(Receive_Date)=year(getdate()) and Product_Code='" & Replace(pID, "'", "''") & "'"
+        Return GetSingleData("scm_ItemReceive", "Batch", SqlText)
+    End Function
+
 End Class

@@ -25,4 +25,36 @@ Partial Public Class scm_ItemConsume
         DisplayData()
 
     End Sub
+    ''' <summary>
+    ''' Loads the active scm items into RECEIVINGPRODUCT and the name combo, under the product
+    ''' column names the grid code reads, as StockOutProductTransfer does for products.
+    ''' </summary>
+    Public Sub FillProductList()
+        SqlText = "select ItemCode as Product_Code, ItemName as Product_Name, ItemThickness, ItemCategory, ItemGrade, ItemStockInHand as PRODUCT_STOCK_IN_HAND, ItemUnitCost as PRODUCT_UNIT_COST, ItemUnitVatP as PRODUCT_VAT, ItemSalesPrice as PRODUCT_SALES_PRICE from scm_Items Where ItemActive=1"
+        da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        If Not ds.Tables("RECEIVINGPRODUCT") Is Nothing Then ds.Tables("RECEIVINGPRODUCT").Clear()
+        da.Fill(ds, "RECEIVINGPRODUCT")
+        PopulateComboV2(ComboBoxProductName, ds.Tables("RECEIVINGPRODUCT"), "Product_Name", "Product_Code")
+    End Sub
+
+    ''' <summary>
+    ''' Lists the items consumed between the two dates (the To date included) in the records grid.
+    ''' </summary>
+    Private Sub DisplayData()
+        Try
+            SqlText = "SELECT CHALLAN_NUMBER, ItemCode, CONSUME_TYPE, CONSUME_DATE, BATCH, QUANTITY, [Weight], [Size], PRICE, ORDER_REF_NUMBER, CONSUME_BY, REMARKS, ENTRY_BY, ENTRY_ON, CostPrice FROM [scm_ItemConsume] WHERE CONSUME_DATE>=? and CONSUME_DATE<=? order by CONSUME_DATE"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@DateFrom", DTPFrom.Value.Date)
+            cmd.Parameters.AddWithValue("@DateTo", DTPTo.Value.Date.AddDays(1).AddMilliseconds(-1))
+            da.SelectCommand = cmd
+            If ds.Tables("MATERIAL_RECEIVE") IsNot Nothing Then ds.Tables("MATERIAL_RECEIVE").Clear()
+            da.Fill(ds, "MATERIAL_RECEIVE")
+            DataGridViewMaterialReceive.Rows.Clear()
+            For Each row As DataRow In ds.Tables("MATERIAL_RECEIVE").Rows
+                DataGridViewMaterialReceive.Rows.Add(row.ItemArray)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

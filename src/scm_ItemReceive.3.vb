@@ -280,4 +280,69 @@ Partial Public Class scm_ItemReceive
         Return GetSingleData("scm_ItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(challan_Number)+1 as varchar(5)),5) as GRNNo " &
 " from scm_ItemReceiveMaster where year(Entry_ON)=year(getDate()) and month(Entry_On)=month(getDate())")
     End Function
+    ''' <summary>
+    ''' Loads the active scm items into RECEIVINGPRODUCT and the name combo, under the product
+    ''' column names the grid code reads, as StockOutProductTransfer does for products.
+    ''' </summary>
+    Public Sub FillProductList()
+        SqlText = "select ItemCode as Product_Code, ItemName as Product_Name, ItemThickness, ItemCategory, ItemGrade, ItemStockInHand as PRODUCT_STOCK_IN_HAND, ItemUnitCost as PRODUCT_UNIT_COST, ItemUnitVatP as PRODUCT_VAT, ItemSalesPrice as PRODUCT_SALES_PRICE from scm_Items Where ItemActive=1"
+        da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        If Not ds.Tables("RECEIVINGPRODUCT") Is Nothing Then ds.Tables("RECEIVINGPRODUCT").Clear()
+        da.Fill(ds, "RECEIVINGPRODUCT")
+        PopulateComboV2(ComboBoxProductName, ds.Tables("RECEIVINGPRODUCT"), "Product_Name", "Product_Code")
+    End Sub
+
+    ''' <summary>
+    ''' True, with a message and the focus or selection on the first problem, when the receipt
+    ''' can't be saved, as scm_DepartmentItemReceive checks it.
+    ''' </summary>
+    Private Function NotValidData() As Boolean
+        If ComboBoxSupplier.Text = "" Then
+            MessageBox.Show("Provide Supplier Name", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ComboBoxSupplier.Focus()
+            Return True
+        ElseIf Not IsNumeric(TextBoxTotalVATModified.Text) Then
+            MessageBox.Show("Provide Numeric value", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            TextBoxTotalVATModified.Focus()
+            Return True
+        ElseIf DataGridView1.Rows.Count > 1 And TextBoxInvoiceNumber.Text = "" Then
+            MessageBox.Show("Provide Invoice Number", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            TextBoxInvoiceNumber.Focus()
+            Return True
+        End If
+        For i As Integer = 0 To DataGridView1.Rows.Count - 2
+            Dim Problem As String = ""
+            For Each Column As String In {"Qty", "UnitPrice", "UnitVAT"}
+                DataGridView1.Item(Column, i).Value = Replace(CStr(DataGridView1.Item(Column, i).Value), ",", "")
+            Next
+            If DataGridView1.Item("ProductCode", i).Value = "" Then
+                Problem = "Select Product"
+            ElseIf Not IsNumeric(DataGridView1.Item("Qty", i).Value) Then
+                Problem = "Provide valid quantity"
+            ElseIf Not IsNumeric(DataGridView1.Item("UnitPrice", i).Value) Then
+                Problem = "Provide unit price"
+            ElseIf Not IsNumeric(DataGridView1.Item("UnitVAT", i).Value) Then
+                Problem = "Provide Unit VAT"
+            End If
+            If Problem <> "" Then
+                MessageBox.Show(Problem, belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                DataGridView1.Rows(i).Selected = True
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Resets the running totals and the header fields; callers clear the grid themselves.
+    ''' </summary>
+    Private Sub clearValues()
+        PreviousOutstandingAmount = 0 : TotalOutstandingAmount = 0 : TotalTradePrice = 0 : TotalInventorySalePrice = 0
+        TotalVAT = 0 : NetInvoiceAmount = 0 : AdjustmentAmount = 0 : LessDiscountAmount = 0 : Charges = 0
+        TextBoxOrderNo.Text = ""
+        TextBoxGRN.Text = ""
+        TextBoxRemarks.Text = ""
+        TextBoxMasterInvoiceNo.Text = ""
+        TextBoxLessDiscountAmount.Text = 0
+    End Sub
 End Class

@@ -175,4 +175,31 @@ Partial Public Class scm_ItemReceive
         VatModification()
     End Sub
 
+    ''' <summary>
+    ''' Works out each line and the invoice totals from the grid: net trade price = quantity ×
+    ''' unit price, sale total = quantity × unit sale price, and the line VAT from its percent
+    ''' (the form's VAT percent when Auto VAT is ticked, else the item's own; a line with neither
+    ''' keeps the VAT typed in). The sums, discount and charges go into the form-level amounts that
+    ''' the save uses, and the totals are shown.
+    ''' </summary>
+    Private Sub VatModification()
+        TotalTradePrice = 0 : TotalVAT = 0 : TotalInventorySalePrice = 0
+        With DataGridView1
+            For i As Integer = 0 To .Rows.Count - 1
+                If .Rows(i).IsNewRow Then Continue For
+                .Item("TotalPrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitPrice", i).Value)
+                .Item("TotalSalePrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitSalePrice", i).Value)
+                If CheckBoxAutoVatP.Checked Then .Item("UnitVATP", i).Value = Val(TextBoxVATPercent.Text)
+                If Val(.Item("UnitVATP", i).Value) > 0 Then .Item("UnitVAT", i).Value = Math.Round(.Item("TotalPrice", i).Value * Val(.Item("UnitVATP", i).Value) / 100, 2)
+                TotalTradePrice += .Item("TotalPrice", i).Value
+                TotalVAT += Val(.Item("UnitVAT", i).Value)
+                TotalInventorySalePrice += .Item("TotalSalePrice", i).Value
+            Next
+        End With
+        LessDiscountAmount = Val(TextBoxLessDiscountAmount.Text.Replace(",", ""))
+        Charges = Val(TextBoxCharges.Text.Replace(",", ""))
+        NetInvoiceAmount = TotalTradePrice + TotalVAT + Charges - LessDiscountAmount
+        TotalOutstandingAmount = PreviousOutstandingAmount + NetInvoiceAmount - AdjustmentAmount
+        showCurrentState()
+    End Sub
 End Class

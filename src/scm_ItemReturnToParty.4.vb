@@ -367,4 +367,18 @@ Partial Public Class scm_ItemReturnToParty
     Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
 
     End Sub
+    ''' <summary>
+    ''' Lists the received items SqlText returns (scm_ItemReceive rows with PRODUCT_NAME and
+    ''' SUPPLIER_NAME) in the received-items grid, as StockOutProductPartyReturn does.
+    ''' </summary>
+    Private Sub LoadDataP(ByVal SqlText As String)
+        da.SelectCommand = New OleDbCommand(SqlText, Conn)
+        If ds.Tables("PRODUCT") IsNot Nothing Then ds.Tables("PRODUCT").Clear()
+        da.Fill(ds, "PRODUCT")
+        DataGridView1.Rows.Clear()
+        For Each row As DataRow In ds.Tables("PRODUCT").Rows
+            DataGridView1.Rows.Add(row("SUPPLIER_NAME"), row("CHALLAN_NUMBER"), row("BATCH"), row("PRODUCT_CODE"), row("PRODUCT_NAME"), row("SUPPLIER"), row("PRICE"), row("VAT"), Nothing, row("QUANTITY"), row("Weight"), row("Size"), row("RECEIVE_DATE"), row("ExpireDate"))
+        Next
+    End Sub
+
 End Class

@@ -199,4 +199,25 @@ Partial Public Class scm_Items
         ComboBoxItemType.SelectedIndex = 1
     End Sub
 
+    ''' <summary>
+    ''' Fills the category list with the categories the items already have, and a blank choice.
+    ''' </summary>
+    Private Sub LoadItemCategory()
+        SqlText = "select '' as ItemCategory Union SELECT DISTINCT ItemCategory FROM scm_Items"
+        da.SelectCommand = New OleDbCommand(SqlText, Conn)
+        If ds.Tables("ItemCategory") IsNot Nothing Then ds.Tables("ItemCategory").Clear()
+        da.Fill(ds, "ItemCategory")
+        PopulateCombo(ComboBoxItemCategory, ds, "ItemCategory", "ItemCategory")
+    End Sub
+
+    ''' <summary>
+    ''' Fills the thickness list the same way.
+    ''' </summary>
+    Private Sub LoadItemThickness()
+        SqlText = "select '' as ItemThickness Union SELECT DISTINCT ItemThickness FROM scm_Items"
+        da.SelectCommand = New OleDbCommand(SqlText, Conn)
+        If ds.Tables("ItemThickness") IsNot Nothing Then ds.Tables("ItemThickness").Clear()
+        da.Fill(ds, "ItemThickness")
+        PopulateCombo(ComboBoxItemThickness, ds, "ItemThickness", "ItemThickness")
+    End Sub
 End Class

@@ -344,4 +344,99 @@ Partial Public Class scm_PlanProduction
     End Sub
 
 
+    ''' <summary>
+    ''' Gives each order row of the style whose department items are still empty the style's items
+    ''' from scm_StyleItems (Raw for cutting, Sewing for swing, Finish for finishing), worked out as
+    ''' the detail grids do: required = quantity × the item's RequiredQty, need = production
+    ''' required − stock. Rows whose items were already set keep them.
+    ''' </summary>
+    Private Sub setStyleItems(ByVal StyleNo As Object)
+        If Convert.ToString(StyleNo) = "" Then Exit Sub
+        cmd = New OleDb.OleDbCommand("select Item, ItemType, coalesce(RequiredQty,0) as RequiredQty, coalesce((select top 1 ItemStockInHand from scm_Items Where ItemName=Item),0) as Stock from scm_StyleItems Where StyleNo=?", Conn)
+        cmd.Parameters.AddWithValue("@StyleNo", Convert.ToString(StyleNo))
+        da.SelectCommand = cmd
+        If ds.Tables("StyleItems") IsNot Nothing Then ds.Tables("StyleItems").Clear()
+        da.Fill(ds, "StyleItems")
+        For r As Integer = 0 To DataGridView1.Rows.Count - 1
+            If DataGridView1.Rows(r).IsNewRow OrElse Convert.ToString(DataGridView1.Item("StyleNo", r).Value) <> Convert.ToString(StyleNo) Then Continue For
+            Dim Order As Double = Val(DataGridView1.Item("Qty", r).Value), Production As Double = Val(DataGridView1.Item("ProductionQuantity", r).Value)
+            For Each Department As String() In {New String() {"CuttingItems", "Raw"}, New String() {"SwingItems", "Sewing"}, New String() {"FinishingItems", "Finish"}}
+                If Convert.ToString(DataGridView1.Item(Department(0), r).Value).Replace("#", "").Trim <> "" Then Continue For
+                Dim Items As String = "", n As Integer = 0
+                For Each Item As DataRow In ds.Tables("StyleItems").Select("ItemType='" & Department(1) & "'")
+                    n += 1
+                    Items &= n & "#" & Item("Item") & "#" & Order & "#" & Production & "#" & Item("Stock") & "#" & Production * Item("RequiredQty") - Item("Stock") & "#" & Order * Item("RequiredQty") & "#" & Production * Item("RequiredQty") & "#" & vbCrLf
+                Next
+                If Items <> "" Then DataGridView1.Item(Department(0), r).Value = Items
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Loads the plan numbered in TextBoxPlanNumber, the saved plan when there is one, else its
+    ''' draft: the header, the styles and each style's department items in the layout LoadDetails
+    ''' reads, then the summaries. LabelSaveAs tells which of the two was found.
+    ''' </summary>
+    Private Sub ShowExistingRecord()
+        Try
+            LabelSaveAs.Text = ""
+            For Each Suffix As String In {"", "_Draft"}
+                cmd = New OleDb.OleDbCommand("select * from scm_Planning" & Suffix & " Where PlanNo=?", Conn)
+                cmd.Parameters.AddWithValue("@PlanNo", TextBoxPlanNumber.Text.Trim)
+                da.SelectCommand = cmd
+                If ds.Tables("PlanMaster") IsNot Nothing Then ds.Tables("PlanMaster").Clear()
+                da.Fill(ds, "PlanMaster")
+                If ds.Tables("PlanMaster").Rows.Count = 0 Then Continue For
+                With ds.Tables("PlanMaster").Rows(0)
+                    TextBoxPlanningAt.Text = .Item("PlanningAt") & ""
+                    ComboBoxBuyer.Text = .Item("BuyerName") & ""
+                    TextBoxFileNo.Text = .Item("FileNo") & ""
+                    If IsDate(.Item("ShipmentDate")) Then DateTimePickerShipment.Value = CDate(.Item("ShipmentDate"))
+                    TextBoxOrderNo.Text = .Item("OrderNumber") & ""
+                    TextBoxPreparedBy.Text = .Item("PreparedBy") & ""
+                    TextBoxPreparedByDesignation.Text = .Item("PreparedByDesignation") & ""
+                    TextBoxApprovedBy.Text = .Item("ApprovedBy") & ""
+                    TextBoxApprovedByDesignation.Text = .Item("ApprovedByDesignation") & ""
+                    TextBoxCheckedBy.Text = .Item("CheckedBy") & ""
+                    TextBoxCheckedByDesignation.Text = .Item("CheckedByDesignation") & ""
+                    TextBoxRemarks.Text = .Item("Remarks") & ""
+                    ComboBoxCurrency.Text = .Item("Currency") & ""
+                    TextBoxProductionNo.Text = .Item("ProductionNo") & ""
+                End With
+                For Each Detail As String In {"Styles", "Items"}
+                    cmd = New OleDb.OleDbCommand("select *" & If(Detail = "Styles", ", (select top 1 ProductName from scm_Products p Where p.ProductCode=s.ProductCode) as ProductName", "") & " from scm_Planning" & Detail & Suffix & " s Where PlanNo=? order by SN", Conn)
+                    cmd.Parameters.AddWithValue("@PlanNo", TextBoxPlanNumber.Text.Trim)
+                    da.SelectCommand = cmd
+                    If ds.Tables("Plan" & Detail) IsNot Nothing Then ds.Tables("Plan" & Detail).Clear()
+                    da.Fill(ds, "Plan" & Detail)
+                Next
+                For Each Style As DataRow In ds.Tables("PlanStyles").Rows
+                    Dim r As Integer = DataGridView1.Rows.Add()
+                    DataGridView1.Item("SN", r).Value = r + 1
+                    DataGridView1.Item("dgvProductCode", r).Value = Style("ProductCode")
+                    DataGridView1.Item("dgvProductName", r).Value = Style("ProductName")
+                    DataGridView1.Item("Qty", r).Value = Style("QTY")
+                    For Each Column As String In {"StyleNo", "BuyerProposedDeliveryDate", "FinishedGoodStock", "ProductionQuantity", "FactoryProposedDeliveryDate", "CTN", "PONo", "CBM", "PackingLength", "PackingHeight", "PackingWidth", "GrossWeight", "NetWeight", "RefNo"}
+                        DataGridView1.Item(Column, r).Value = Style(Column)
+                    Next
+                    For Each Department As String() In {New String() {"CuttingItems", "Department 1"}, New String() {"SwingItems", "Department 2"}, New String() {"FinishingItems", "Department 3"}}
+                        Dim Items As String = "", n As Integer = 0
+                        For Each Item As DataRow In ds.Tables("PlanItems").Rows
+                            If Item("StyleNo").ToString <> Style("StyleNo").ToString Or Item("BuyerProposedDeliveryDate").ToString <> Style("BuyerProposedDeliveryDate").ToString Or Item("DepartmentName").ToString <> Department(1) Then Continue For
+                            n += 1
+                            Items &= n & "#" & Item("ItemName") & "#" & Item("OrderQty") & "#" & Item("ProductionQty") & "#" & Item("StockQty") & "#" & Item("NeedQty") & "#" & Item("TotalRequired") & "#" & Item("ProductionRequired") & "#" & vbCrLf
+                        Next
+                        DataGridView1.Item(Department(0), r).Value = If(Items = "", "#######", Items)
+                    Next
+                Next
+                ShowSummary(DataGridViewCuttingSummary, "CuttingItems")
+                ShowSummary(DataGridViewSwingSummary, "SwingItems")
+                ShowSummary(DataGridViewFinishingSummary, "FinishingItems")
+                LabelSaveAs.Text = If(Suffix = "", "Final", "Draft")
+                Exit For
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, mazedatech)
+        End Try
+    End Sub
 End Class

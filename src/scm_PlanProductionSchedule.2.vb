@@ -153,4 +153,31 @@ Partial Public Class scm_PlanProductionSchedule
         End If
     End Function
 
+    ''' <summary>
+    ''' Gives each schedule row of the style whose department items are still empty the style's
+    ''' items from scm_StyleItems (Raw for cutting, Sewing for swing, Finish for finishing) in the
+    ''' layout GetItems gives, worked out as the detail grids do: required = quantity × the item's
+    ''' RequiredQty, need = schedule required − stock. Rows whose items were set keep them.
+    ''' </summary>
+    Private Sub setStyleItems(ByVal StyleNo As Object)
+        If Convert.ToString(StyleNo) = "" Then Exit Sub
+        cmd = New OleDb.OleDbCommand("select Item, ItemType, coalesce(RequiredQty,0) as RequiredQty, coalesce((select top 1 ItemStockInHand from scm_Items Where ItemName=Item),0) as Stock from scm_StyleItems Where StyleNo=?", Conn)
+        cmd.Parameters.AddWithValue("@StyleNo", Convert.ToString(StyleNo))
+        da.SelectCommand = cmd
+        If ds.Tables("StyleItems") IsNot Nothing Then ds.Tables("StyleItems").Clear()
+        da.Fill(ds, "StyleItems")
+        For r As Integer = 0 To DataGridView1.Rows.Count - 1
+            If DataGridView1.Rows(r).IsNewRow OrElse Convert.ToString(DataGridView1.Item("StyleNo", r).Value) <> Convert.ToString(StyleNo) Then Continue For
+            Dim Order As Double = Val(DataGridView1.Item("Qty", r).Value), Production As Double = Val(DataGridView1.Item("ProductionQuantity", r).Value), Schedule As Double = Val(DataGridView1.Item("ScheduleQty", r).Value)
+            For Each Department As String() In {New String() {"CuttingItems", "Raw"}, New String() {"SwingItems", "Sewing"}, New String() {"FinishingItems", "Finish"}}
+                If Convert.ToString(DataGridView1.Item(Department(0), r).Value).Replace("#", "").Trim <> "" Then Continue For
+                Dim Items As String = "", n As Integer = 0
+                For Each Item As DataRow In ds.Tables("StyleItems").Select("ItemType='" & Department(1) & "'")
+                    n += 1
+                    Items &= n & "#" & Item("Item") & "#" & Order & "#" & Production & "#" & Schedule & "#" & Item("Stock") & "#" & Schedule * Item("RequiredQty") - Item("Stock") & "#" & Order * Item("RequiredQty") & "#" & Production * Item("RequiredQty") & "#" & Schedule * Item("RequiredQty") & vbCrLf
+                Next
+                If Items <> "" Then DataGridView1.Item(Department(0), r).Value = Items
+            Next
+        Next
+    End Sub
 End Class

@@ -254,4 +254,62 @@ Partial Public Class scm_PurchaseOrder
             Me.TextBoxPurchaseOrderNumber.Focus()
         End If
     End Sub
+    ''' <summary>
+    ''' The next purchase order number: two-digit year, two-digit month and a five-digit count of
+    ''' this month's orders plus one, as scm_SalesOrder numbers its orders.
+    ''' </summary>
+    Private Function getGRN() As String
+        Return GetSingleData("scm_PurchaseOrderMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(PurchaseOrderNumber)+1 as varchar(5)),5) as GRNNo  from scm_PurchaseOrderMaster where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
+    End Function
+
+    ''' <summary>
+    ''' True, with a message, when no supplier is chosen.
+    ''' </summary>
+    Private Function NotValidData() As Boolean
+        If Trim(ComboBoxSupplier.Text) = "" Then
+            MessageBox.Show("Select Supplier", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ComboBoxSupplier.Focus()
+            Return True
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Shows the purchase order in CrystalReport_scm_PurchaseOrder, the report the e-mail
+    ''' attaches.
+    ''' </summary>
+    Private Sub PrintReport(ByVal PurchaseOrderNumber As String)
+        Try
+            SqlText = "Exec scm_spReports @ReportName='scmPurchaseOrder', @DateFrom='1/1/2000', @DateTo='1/1/2030', @Administrator=1, @EntryBy='', @InvoiceNo=?, @ID='101', @ReceiptNumber='', @ReceiveFromType='IC', @Branch='', @Location='', @Currency='', @PaymentMethod=''"
+            cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("?", PurchaseOrderNumber)
+            da.SelectCommand = cmd
+            ds.EnforceConstraints = False
+            If ds.Tables("Report") IsNot Nothing Then ds.Tables("Report").Clear()
+            da.Fill(ds, "Report")
+            Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            cryRpt.Load(ResourcePath & "\Reports\CrystalReport_scm_PurchaseOrder.rpt")
+            cryRpt.SetDataSource(ds.Tables("Report"))
+            Dim frm As New Report
+            frm.CrystalReportViewer1.ReportSource = cryRpt
+            frm.WindowState = FormWindowState.Maximized
+            frm.MdiParent = Me.MdiParent
+            frm.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Empties the order's header, supplier, prices and the selection lines for a new order; the
+    ''' order lines are cleared by the caller.
+    ''' </summary>
+    Private Sub ClearForm()
+        DataGridView2.Rows.Clear()
+        For Each Box As Control In {TextBoxPurchaseOrderNote, TextBoxProductionNo, TextBoxSalesOrderNo, ComboBoxPurchaseOrderType, ComboBoxSupplier, TextBoxSupplierContact, TextBoxContactPerson, TextBoxTermsAndConditions, TextBoxItemPrice, TextBoxVAT, TextBoxShippingCost, TextBoxOtherCost, TextBoxTotalPrice, TextBoxDiscount, TextBoxNetPrice}
+            Box.Text = ""
+        Next
+        DateTimePickerPurchaseOrderDate.Value = Now
+    End Sub
+
 End Class

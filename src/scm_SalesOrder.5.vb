@@ -130,4 +130,12 @@ Partial Public Class scm_SalesOrder
         SetGridSN(DataGridView1, "SN", DataGridView1.Rows.Count - 2)
     End Sub
 
+    ''' <summary>
+    ''' Numbers the grid's rows 0 to LastRow from 1 in column ColumnName.
+    ''' </summary>
+    Private Sub SetGridSN(ByVal dgv As DataGridView, ByVal ColumnName As String, ByVal LastRow As Integer)
+        For i As Integer = 0 To LastRow
+            dgv.Item(ColumnName, i).Value = i + 1
+        Next
+    End Sub
 End Class

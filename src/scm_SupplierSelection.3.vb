@@ -182,4 +182,44 @@ Partial Public Class scm_SupplierSelection
         TextBoxItemPurchaseRequisitionNo.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' Empties the requisition lines, so a newly chosen requisition replaces them.
+    ''' </summary>
+    Private Sub ClearForm()
+        DataGridView2.Rows.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the items of the approved purchase requisition, with the stock of the warehouse the
+    ''' selection is made for, as scm_PurchaseOrder lists a selection's items.
+    ''' </summary>
+    Private Sub ShowExistingRecords(ByVal RequisitionNumber As String)
+        Try
+            Dim W As String = If(ComboBoxSelectionFrom.Text = "Warehouse 2", "Warehouse2", If(ComboBoxSelectionFrom.Text = "Warehouse 3", "Warehouse3", ""))
+            SqlText = "select d.InventoryCode, d.OrderQuantity, d.OrderWeight, d.OrderSize, i.ItemName, i.ItemCategory, i.ItemThickness, ItemBeginingStock" & W & "+ItemStockInHand" & W & " as ItemStockInHand, ItemBeginingWeight" & W & "+ItemStockInHandWeight" & W & " as ItemStockInHandWeight, ItemBeginingSize" & W & "+ItemStockInHandSize" & W & " as ItemStockInHandSize from [scm_PurchaseRequisitionMaster] m inner join [scm_PurchaseRequisitionDetails] d on m.[RequisitionNumber]=d.[RequisitionNumber] left outer join scm_items i on d.InventoryCode=i.ItemCode Where m.[RequisitionNumber]=? and RequisitionStatus='Approved' Order by SN"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("?", RequisitionNumber)
+            da.SelectCommand = cmd
+            If ds.Tables("ExitsingRecords") IsNot Nothing Then ds.Tables("ExitsingRecords").Clear()
+            da.Fill(ds, "ExitsingRecords")
+            For Each row As DataRow In ds.Tables("ExitsingRecords").Rows
+                If IsDBNull(row("ItemName")) Then Continue For
+                Dim n As Integer = DataGridView2.Rows.Add()
+                DataGridView2.Item("SN1", n).Value = n + 1
+                DataGridView2.Item("Requisition1", n).Value = ComboBoxSelectionFrom.Text & "#" & RequisitionNumber
+                DataGridView2.Item("InventoryCode1", n).Value = row("InventoryCode")
+                DataGridView2.Item("ItemName1", n).Value = row("ItemName")
+                DataGridView2.Item("ItemCategory1", n).Value = row("ItemCategory")
+                DataGridView2.Item("ItemThickness1", n).Value = row("ItemThickness")
+                DataGridView2.Item("OrderQuantity1", n).Value = row("OrderQuantity")
+                DataGridView2.Item("StockQuantity1", n).Value = row("ItemStockInHand")
+                DataGridView2.Item("OrderWeight1", n).Value = row("OrderWeight")
+                DataGridView2.Item("StockWeight1", n).Value = row("ItemStockInHandWeight")
+                DataGridView2.Item("OrderSize1", n).Value = row("OrderSize")
+                DataGridView2.Item("StockSize1", n).Value = row("ItemStockInHandSize")
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
 End Class

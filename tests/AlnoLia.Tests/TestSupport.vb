@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Reflection
 
@@ -16,9 +15,10 @@ Public Module TestDatabase
                 command.ExecuteNonQuery()
             End Using
         End Using
-        If Conn IsNot Nothing AndAlso Conn.State = ConnectionState.Open Then Conn.Close()
-        Conn = New OleDbConnection("Provider=SQLOLEDB;Data Source=" & file)
+        If Conn.State = ConnectionState.Open Then Conn.Close()
+        Conn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & file
         Conn.Open()
+        CurrentFile = file
         ds = New DataSet
         UserName = "admin"
         UserType = "Administrator"
@@ -28,10 +28,15 @@ Public Module TestDatabase
         Return file
     End Function
 
-    ''' <summary>Runs a query through the program's connection and returns the first value.</summary>
+    Public CurrentFile As String
+
+    ''' <summary>Reads the test's database file directly (not through the program's connection).</summary>
     Public Function Scalar(ByVal sql As String) As Object
-        Using command As New OleDbCommand(sql, Conn)
-            Return command.ExecuteScalar()
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & CurrentFile)
+            connection.Open()
+            Using command As New Mono.Data.Sqlite.SqliteCommand(sql, connection)
+                Return command.ExecuteScalar()
+            End Using
         End Using
     End Function
 End Module
