@@ -211,6 +211,35 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub ExecWithNamedArgumentsRunsTheWhenSectionOfTheRecordName()
+        TestDatabase.Fresh()
+        SqlText = "INSERT INTO scm_DepartmentItemReceiveMaster (CHALLAN_NUMBER, ReceiveFrom, ReceiveAt, RECEIVE_DATE) VALUES (?, ?, ?, ?)"
+        Execute("DR1", "Central", "Department 1", New Date(2026, 2, 20))
+        Execute("DR2", "Central", "Department 1", New Date(2026, 3, 31, 16, 0, 0))
+        Execute("DR3", "Warehouse 2", "Department 2", New Date(2026, 3, 10))
+        SqlText = "INSERT INTO scm_DepartmentItemReceive (PRODUCT_CODE, CHALLAN_NUMBER, QUANTITY, BATCH) VALUES (?, ?, ?, ?)"
+        Execute("22000004", "DR1", 10, "1")
+        Execute("22000004", "DR2", 5, "1")
+        Execute("22000004", "DR2", 7, "2")
+        Execute("22000005", "DR2", 3, "1")
+        Execute("22000004", "DR3", 4, "1")
+        ' scm_ItemReceive.8.vb:72 (ItemLedgerReport): the ledger of item 22000004 in Department 1 for
+        ' March, read before the handler clears it; lot 1 brings its February receipt along.
+        Dim ledger As DataTable = Nothing
+        ds.Tables.Add("StockInReport")
+        AddHandler ds.Tables("StockInReport").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then ledger = e.Table.Copy()
+        Using prompts As New Prompts, form As New scm_ItemReceive
+            form.ItemLedgerReport(New Date(2026, 3, 1), New Date(2026, 3, 31), False)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Empty(prompts.Messages)
+        End Using
+        Assert.Equal({"DR2", "DR2"}, Column(ledger, "ReferenceNo"))
+        Assert.Equal({"1", "2"}, Column(ledger, "BATCH"))
+        Assert.Equal({"5", "7"}, Column(ledger, "ReceiveQuantity"))
+        Assert.Equal({"15", "7"}, Column(ledger, "BalanceQuantity"))
+    End Sub
+
+    <Fact>
     Public Sub RolledBackDeleteLeavesTheRows()
         TestDatabase.Fresh()
         SqlText = "INSERT INTO CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType) VALUES (?, ?)"
