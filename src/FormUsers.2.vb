@@ -10,7 +10,7 @@ Partial Public Class FormUsers
     ''' The module and report lists depend on this name, so a caption change alters which rows they
     ''' show.
     ''' </summary>
-    Private Sub FormUsers_Load(sender As Object, e As EventArgs)
+    Private Sub FormUsers_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.WindowState = FormWindowState.Maximized
 
         ' The 'admin' account and any user whose type is not one of these three roles are left out

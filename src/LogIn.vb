@@ -84,6 +84,7 @@ Public Class LogIn
             End With
             With ds.Tables("SystemStatus").Rows(0)
                 SystemLanguage = .Item("SystemLanguage").ToString
+                EMailModule = (.Item("EmailModule").ToString = "1" OrElse .Item("EmailModule").ToString = "True")
                 companyTitle = .Item("COMPANY_TITLE").ToString
                 If Not IsDBNull(.Item("COMPANY_LOGO")) Then CompanyLogo = ConvertBytesToImage(.Item("COMPANY_LOGO"))
             End With

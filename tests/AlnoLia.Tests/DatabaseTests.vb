@@ -18,7 +18,13 @@ Public Class DatabaseTests
 
     Private Shared Function Execute(ParamArray values() As Object) As Integer
         Prepare(values)
-        Return cmd.ExecuteNonQuery()
+        ' As the program does: Conn is open only around the execute.
+        Conn.Open()
+        Try
+            Return cmd.ExecuteNonQuery()
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
     Private Shared Sub Prepare(values() As Object)
@@ -245,12 +251,14 @@ Public Class DatabaseTests
         SqlText = "INSERT INTO CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType) VALUES (?, ?)"
         Execute("C001", "Monthly")
         ' CustomerInvoiceSetting.3.vb:83-122: delete and inserts in one transaction, rolled back on error.
+        Conn.Open()
         Dim tran = Conn.BeginTransaction()
         SqlText = "Delete from CustomerInvoiceSetting where InvoiceForCustomer=? and InvoiceType=?"
         Prepare({"C001", "Monthly"})
         cmd.Transaction = tran
         Assert.Equal(1, cmd.ExecuteNonQuery())
         tran.Rollback()
+        Conn.Close()
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from CustomerInvoiceSetting"))
     End Sub
 

@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' Each test gets a fresh SQLite database made from src/Database/AlnoLia.sql, opened through the
-''' program's own Conn, and the globals that LogIn fills.
+''' Each test gets a fresh SQLite database made from src/Database/AlnoLia.sql, set as the program's
+''' own Conn, and the globals that LogIn fills.
 ''' </summary>
 Public Module TestDatabase
     Public Function Fresh() As String
@@ -16,8 +16,8 @@ Public Module TestDatabase
             End Using
         End Using
         If Conn.State = ConnectionState.Open Then Conn.Close()
+        ' The program keeps Conn closed and opens it only around ExecuteNonQuery, as LogIn leaves it.
         Conn.ConnectionString = "Provider=SQLOLEDB;Data Source=" & file
-        Conn.Open()
         CurrentFile = file
         ds = New DataSet
         UserName = "admin"
