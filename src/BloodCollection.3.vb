@@ -26,8 +26,8 @@ Partial Public Class BloodCollection
         End If
         ' Together with the next line, this makes the default search cover the whole day, so no
         ' time of day is filtered out.
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
-        DateTimePickerTimeTo.Text = "11:59:59 PM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
+        DateTimePickerTimeTo.Value = DateTime.Parse("11:59:59 PM")
     End Sub
 
     ''' <summary>

@@ -179,7 +179,7 @@ Public Class FilterAirlineManagement
         Try
             WindowState = FormWindowState.Maximized
             ' The From time starts at midnight, while the To time keeps the picker's default.
-            DateTimePickerTimeFrom.Text = "00:00:00 AM"
+            DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
             ' This clears every table in the shared ds, not only the ones this form fills.
             ds.Tables.Clear()
             If UserType = "Administrator" Then

@@ -112,7 +112,7 @@ Public Class FilterHotelManagement
         Me.WindowState = FormWindowState.Maximized
         ' The range starts at midnight of the From date. The To time keeps the picker's own
         ' initial value.
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
 
         ' Administrator sees every active module report. Advance User sees all except those marked
         ' Administrator. Anyone else sees only Normal User reports.

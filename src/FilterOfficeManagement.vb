@@ -234,7 +234,7 @@ Public Class FilterOfficeManagement
         Me.WindowState = FormWindowState.Maximized
         ' The start time defaults to midnight so the default range begins at the start of the day.
         ' The end time keeps the current time.
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
         ' The blank first row lets the department be left empty, which is what sends Job Card down
         ' the single-employee path.
         SqlText = "Select '' as Name Union select Name from Department"

@@ -77,7 +77,7 @@ Partial Public Class PMS_AppointmentEvening
                 ComboBoxPatientAgeMonth.Text = Mid(.Rows(0)("PatientAge"), 4, 2)
                 ComboBoxPatientAgeDay.Text = Mid(.Rows(0)("PatientAge"), 6, 2)
                 TextBoxMobile.Text = .Rows(0)("PatientPhone2")
-                DateTimePickerTrackDate.Text = .Rows(0)("EntryOn")
+                DateTimePickerTrackDate.Value = CDate(.Rows(0)("EntryOn"))
                 TextBoxHealthCard.Text = .Rows(0)("HealthCard")
                 ' Set only after a matching row is found, so it stays empty for unknown IDs.
                 existingPatientid = TextBoxPatientId.Text

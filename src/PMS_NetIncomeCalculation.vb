@@ -6,7 +6,7 @@ Public Class PMS_NetIncomeCalculation
         Me.WindowState = FormWindowState.Maximized
         ' Starts the range at the beginning of the From day. The To time keeps the picker's
         ' default, which is the moment the form opened.
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
         ' The caption alone marks the inventory variant, and LoadData tests the same exact text,
         ' so both must change together. In that variant the head filter is hidden.
         If Me.Text = "Inventory User Wise Net Income" Then

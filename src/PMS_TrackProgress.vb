@@ -4,7 +4,7 @@ Public Class PMS_TrackProgress
     Private Sub FormPatientManagementTrackProgress_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         ' Starts the window at midnight of the chosen day.
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
         Timer1.Enabled = True
     End Sub
 

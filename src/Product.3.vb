@@ -207,7 +207,7 @@ Partial Public Class Product
                 ComboBoxColor.Text = .Item("PRODUCT_COLOR", i).Value
                 ComboBoxBrand.Text = .Item("PRODUCT_BRAND", i).Value
                 ComboBoxModel.Text = .Item("PRODUCT_MODEL", i).Value
-                DateTimePickerExpiryDate.Text = .Item("PRODUCT_EXPIRY_DATE", i).Value
+                DateTimePickerExpiryDate.Value = CDate(.Item("PRODUCT_EXPIRY_DATE", i).Value)
                 TextBoxSerialNumber.Text = .Item("PRODUCT_SERIAL_NUMBER", i).Value
                 ComboBoxProductDepartment.Text = .Item("ProductDepartment", i).Value
             End With

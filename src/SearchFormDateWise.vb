@@ -18,8 +18,8 @@ Public Class SearchFormDateWise
 
     Private Sub SearchFormDateWise_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
-        DateTimePickerTimeTo.Text = "11:59:59 PM"
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
+        DateTimePickerTimeTo.Value = DateTime.Parse("11:59:59 PM")
 
         ' Clears the previous results and columns so a reused form starts empty. This also lets
         ' the Columns.Count guard in ButtonShow_Click add the unbound columns again.

@@ -27,12 +27,12 @@ Partial Public Class StockInProductReturn
         Me.WindowState = FormWindowState.Maximized
 
         ' Set default time values covering the whole day
-        DateTimePickerSaleTimeFrom.Text = "00:00:00 AM"
+        DateTimePickerSaleTimeFrom.Value = DateTime.Parse("00:00:00 AM")
         ' These whole-day defaults are set after the query has already run, so the first load used
         ' whatever times the pickers held before this point, not midnight to 23:59:59.
-        DateTimePickerSaleTimeTo.Text = "11:59:59 PM"
-        DateTimePickerTimeFrom.Text = "00:00:00 AM"
-        DateTimePickerTimeTo.Text = "11:59:59 PM"
+        DateTimePickerSaleTimeTo.Value = DateTime.Parse("11:59:59 PM")
+        DateTimePickerTimeFrom.Value = DateTime.Parse("00:00:00 AM")
+        DateTimePickerTimeTo.Value = DateTime.Parse("11:59:59 PM")
 
         ' Set focus to the product code input field
         txtProductCode.Focus()
