@@ -404,6 +404,7 @@ Partial Class Airline_MailParcel
         Me.LabelTotalDue.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelTotalDue)
         Me.ComboBoxCopies.Name = "ComboBoxCopies"
+        Me.ComboBoxCopies.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxCopies)
         Me.TextBoxParcelID.Name = "TextBoxParcelID"
         Me.LayoutPanel.Controls.Add(Me.TextBoxParcelID)

@@ -643,4 +643,106 @@ Partial Public Class Main
         oForm.MdiParent = Me
         oForm.Show()
     End Sub
+
+    Private Sub ItemsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ItemsToolStripMenuItem.Click
+        Dim oForm As New Airline_Items
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub PassengerToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PassengerToolStripMenuItem1.Click
+        Dim oForm As New Airline_Passenger
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub ExcessBaggageRateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExcessBaggageRateToolStripMenuItem.Click
+        Dim oForm As New Airline_ExcessBaggageRate
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub FlightRouteSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FlightRouteSetupToolStripMenuItem.Click
+        Dim oForm As New Airline_FlightRouteSetup
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub CustomerMailParcelRateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CustomerMailParcelRateToolStripMenuItem.Click
+        Dim oForm As New Airline_CustomerItemRate
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemSettingAirlineDefaultSetting_Click(sender As Object, e As EventArgs) Handles MenuItemSettingAirlineDefaultSetting.Click
+        Dim oForm As New DefaultSettingAirline
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MRAgencyInvoiceEntry_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MRAgencyInvoiceEntry.Click
+        Dim oForm As New Airline_AgencyInvoiceEntry
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailParcelCreateCreditInvoice_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailParcelCreateCreditInvoice.Click
+        Dim oForm As New Airline_MailParcelCreditInvoice
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailParcelEditCreditInvoice_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailParcelEditCreditInvoice.Click
+        Dim oForm As New Airline_MailParcelCreditInvoice_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_CollectionFundTransfer_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_CollectionFundTransfer.Click
+        Dim oForm As New Airline_CollectionFundTransfer
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub CollectionDepositToBankToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CollectionDepositToBankToolStripMenuItem.Click
+        Dim oForm As New Airline_CollectionFundDeposit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailCargoManifestLoading_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailCargoManifestLoading.Click
+        Dim oForm As New Airline_MailCargoManifestLoading
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailCargoManifestDestinationReceive_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailCargoManifestDestinationReceive.Click
+        Dim oForm As New Airline_MailCargoManifestDestinationReceive
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_MailCargoManifestCustomerReceive_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_MailCargoManifestCustomerReceive.Click
+        Dim oForm As New Airline_MailCargoManifestCustomerReceive
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_CollectionEntry_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_CollectionEntry.Click
+        Dim oForm As New Airline_CollectionEntry
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub MenuItemAirline_BankReconciliation_Click(sender As Object, e As EventArgs) Handles MenuItemAirline_BankReconciliation.Click
+        Dim oForm As New Airline_BankReconciliation
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
+
+    Private Sub EditInvoiceEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditInvoiceEntryToolStripMenuItem.Click
+        Dim oForm As New Airline_AgencyInvoiceEntry_Edit
+        oForm.MdiParent = Me
+        oForm.Show()
+    End Sub
 End Class

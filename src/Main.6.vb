@@ -568,4 +568,90 @@ Partial Public Class Main
         f.Show()
     End Sub
 
+    Private Sub UserToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserToolStripMenuItem.Click
+        Dim f As New InventoryRequisitionUser
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub BranchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BranchToolStripMenuItem.Click
+        Dim f As New InventoryRequisitionBranch
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub EditUserRequisitionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditUserRequisitionToolStripMenuItem.Click
+        Dim f As New InventoryRequisitionUserEdit
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemPurchaseOrderPrepare_Click(sender As Object, e As EventArgs) Handles MenuItemPurchaseOrderPrepare.Click
+        Dim f As New InventoryPurchaseOrder
+        f.Text = "Purchase Order Prepare"
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemPurchaseOrderEdit_Click(sender As Object, e As EventArgs) Handles MenuItemPurchaseOrderEdit.Click
+        Dim f As New InventoryPurchaseOrder
+        f.Text = "Purchase Order Edit/Send/Approval"
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockInPrdouctLoan_Click(sender As Object, e As EventArgs) Handles MenuItemStockInPrdouctLoan.Click
+        Dim f As New StockInProductLoan
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockInLoanReturn_Click(sender As Object, e As EventArgs) Handles MenuItemStockInLoanReturn.Click
+        Dim f As New StockInProductLoanReturn
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockOutProductLoan_Click(sender As Object, e As EventArgs) Handles MenuItemStockOutProductLoan.Click
+        Dim f As New StockOutProductLoan
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemStockOutLoanReturn_Click(sender As Object, e As EventArgs) Handles MenuItemStockOutLoanReturn.Click
+        Dim f As New StockOutProductLoanReturn
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemInventoryReports_Click(sender As Object, e As EventArgs) Handles MenuItemInventoryReports.Click
+        Dim f As New FilterInventoryManagement
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub InventoryPackagesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InventoryPackagesToolStripMenuItem.Click
+        Dim f As New InventoryPackages
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub ServeByToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServeByToolStripMenuItem.Click
+        Dim f As New InventoryServeBy
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub MenuItemSettingInventorySaleOffer_Click(sender As Object, e As EventArgs) Handles MenuItemSettingInventorySaleOffer.Click
+        Dim f As New InventorySaleOffer
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
+    Private Sub SMSMessagesListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SMSMessagesListToolStripMenuItem.Click
+        Dim f As New InventorySMSMessagesList
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+
 End Class

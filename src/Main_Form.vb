@@ -395,4 +395,328 @@ Partial Public Class Main
         PropertyRentSearch.Show()
     End Sub
 
+    Private Sub AntibioticAndBacteriaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AntibioticAndBacteriaToolStripMenuItem.Click
+        FormOpening = True
+        Dim AntibioticAndBacteria As New PMS_AntibioticAndBacteria
+        AntibioticAndBacteria.MdiParent = Me
+        AntibioticAndBacteria.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSDepartments_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSDepartments.Click
+        FormOpening = True
+        Dim Departments As New PMS_Departments
+        Departments.MdiParent = Me
+        Departments.Show()
+    End Sub
+
+    Private Sub MenuItemSettingB2BSetup_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingB2BSetup.Click
+        FormOpening = True
+        Dim B2BFacilitySetup As New PMS_B2BFacilitySetup
+        B2BFacilitySetup.MdiParent = Me
+        B2BFacilitySetup.Show()
+    End Sub
+
+    Private Sub MenuItemSettingHealthCardFacility_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingHealthCardFacility.Click
+        FormOpening = True
+        Dim HealthCardFacility As New PMS_HealthCardFacility
+        HealthCardFacility.MdiParent = Me
+        HealthCardFacility.Show()
+    End Sub
+
+    Private Sub LISAssayListToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LISAssayListToolStripMenuItem.Click
+        FormOpening = True
+        Dim LISAssayList As New PMS_LISAssayList
+        LISAssayList.MdiParent = Me
+        LISAssayList.Show()
+    End Sub
+
+    Private Sub DoctorConsultancyFeesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DoctorConsultancyFeesToolStripMenuItem.Click
+        FormOpening = True
+        Dim DoctorConsultancyFees As New PMS_DoctorConsultancyFees
+        DoctorConsultancyFees.MdiParent = Me
+        DoctorConsultancyFees.Show()
+    End Sub
+
+    Private Sub SMSMessageListToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SMSMessageListToolStripMenuItem.Click
+        FormOpening = True
+        Dim SMSMessageList As New PMS_SMSMessageList
+        SMSMessageList.MdiParent = Me
+        SMSMessageList.Show()
+    End Sub
+
+    Private Sub IPDAccommodationToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IPDAccommodationToolStripMenuItem.Click
+        FormOpening = True
+        Dim IPDAccommodation As New PMS_IPDAccommodation
+        IPDAccommodation.MdiParent = Me
+        IPDAccommodation.Show()
+    End Sub
+
+    Private Sub IPDChargesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IPDChargesToolStripMenuItem.Click
+        FormOpening = True
+        Dim IPDCharges As New PMS_IPDCharges
+        IPDCharges.MdiParent = Me
+        IPDCharges.Show()
+    End Sub
+
+    Private Sub PackageToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PackageToolStripMenuItem.Click
+        FormOpening = True
+        Dim ServicePackage As New PMS_ServicePackage
+        ServicePackage.MdiParent = Me
+        ServicePackage.Show()
+    End Sub
+
+    Private Sub MenuItemSettingPMSCareOf_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingPMSCareOf.Click
+        FormOpening = True
+        Dim CareOf As New PMS_CareOf
+        CareOf.MdiParent = Me
+        CareOf.Show()
+    End Sub
+
+    Private Sub NursesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles NursesToolStripMenuItem.Click
+        FormOpening = True
+        Dim Nurses As New PMS_Nurses
+        Nurses.MdiParent = Me
+        Nurses.Show()
+    End Sub
+
+    Private Sub TherapistsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TherapistsToolStripMenuItem.Click
+        FormOpening = True
+        Dim Therapists As New PMS_Therapists
+        Therapists.MdiParent = Me
+        Therapists.Show()
+    End Sub
+
+    Private Sub AssistantsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AssistantsToolStripMenuItem.Click
+        FormOpening = True
+        Dim Assistants As New PMS_Assistants
+        Assistants.MdiParent = Me
+        Assistants.Show()
+    End Sub
+
+    Private Sub PathologistsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PathologistsToolStripMenuItem.Click
+        FormOpening = True
+        Dim Pathologists As New PMS_Pathologists
+        Pathologists.MdiParent = Me
+        Pathologists.Show()
+    End Sub
+
+    Private Sub PharmacistsToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles PharmacistsToolStripMenuItem1.Click
+        FormOpening = True
+        Dim Pharmacists As New PMS_Pharmacists
+        Pharmacists.MdiParent = Me
+        Pharmacists.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem41_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem41.Click
+        FormOpening = True
+        Dim Anaesthetist As New PMS_Anaesthetist
+        Anaesthetist.MdiParent = Me
+        Anaesthetist.Show()
+    End Sub
+
+    Private Sub MarketingToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MarketingToolStripMenuItem.Click
+        FormOpening = True
+        Dim Marketing As New PMS_Marketing
+        Marketing.MdiParent = Me
+        Marketing.Show()
+    End Sub
+
+    Private Sub KidneyDialysisRoasterToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles KidneyDialysisRoasterToolStripMenuItem.Click
+        FormOpening = True
+        Dim PatientKidneyDialysisRoaster As New PatientKidneyDialysisRoaster
+        PatientKidneyDialysisRoaster.MdiParent = Me
+        PatientKidneyDialysisRoaster.Show()
+    End Sub
+
+    Private Sub MenuItemDoctorReportFee_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemDoctorReportFee.Click
+        FormOpening = True
+        Dim DoctorReportFee As New PMS_DoctorReportFee
+        DoctorReportFee.MdiParent = Me
+        DoctorReportFee.Show()
+    End Sub
+
+    Private Sub ImportRegistrationDataToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ImportRegistrationDataToolStripMenuItem.Click
+        FormOpening = True
+        Dim ImportRegistrationData As New PMS_ImportRegistrationData
+        ImportRegistrationData.MdiParent = Me
+        ImportRegistrationData.Show()
+    End Sub
+
+    Private Sub ShowAndSaveRISImagesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ShowAndSaveRISImagesToolStripMenuItem.Click
+        FormOpening = True
+        Dim RISImages As New PMS_RISImages
+        RISImages.MdiParent = Me
+        RISImages.Show()
+    End Sub
+
+    Private Sub IngredianceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles IngredianceToolStripMenuItem.Click
+        FormOpening = True
+        Dim MealIngredients As New PMS_MealIngredients
+        MealIngredients.MdiParent = Me
+        MealIngredients.Show()
+    End Sub
+
+    Private Sub FoodsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FoodsToolStripMenuItem.Click
+        FormOpening = True
+        Dim Meals As New PMS_Meals
+        Meals.MdiParent = Me
+        Meals.Show()
+    End Sub
+
+    Private Sub MealRequestToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MealRequestToolStripMenuItem.Click
+        FormOpening = True
+        Dim MealBilling As New PMS_MealBilling
+        MealBilling.MdiParent = Me
+        MealBilling.Show()
+    End Sub
+
+    Private Sub MenuItemUserDiscountLimit_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemUserDiscountLimit.Click
+        FormOpening = True
+        Dim UserDiscountLimit As New PMS_UserDiscountLimit
+        UserDiscountLimit.MdiParent = Me
+        UserDiscountLimit.Show()
+    End Sub
+
+    Private Sub MenuItemSettingCompany_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingCompany.Click
+        FormOpening = True
+        Dim CompanyInformation As New CompanyInformation
+        CompanyInformation.MdiParent = Me
+        CompanyInformation.Show()
+    End Sub
+
+    Private Sub MenuItemSettingDepartments_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingDepartments.Click
+        FormOpening = True
+        Dim CompanyDepartments As New CompanyDepartments
+        CompanyDepartments.MdiParent = Me
+        CompanyDepartments.Show()
+    End Sub
+
+    Private Sub MenuItemSettingBranches_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingBranches.Click
+        FormOpening = True
+        Dim CompanyBranches As New CompanyBranches
+        CompanyBranches.MdiParent = Me
+        CompanyBranches.Show()
+    End Sub
+
+    Private Sub MenuItemSettingBankAccounts_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingBankAccounts.Click
+        FormOpening = True
+        Dim CompanyBankAccounts As New CompanyBankAccounts
+        CompanyBankAccounts.MdiParent = Me
+        CompanyBankAccounts.Show()
+    End Sub
+
+    Private Sub BranchBankAccountToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BranchBankAccountToolStripMenuItem.Click
+        FormOpening = True
+        Dim CompanyBranchBankAccount As New CompanyBranchBankAccount
+        CompanyBranchBankAccount.MdiParent = Me
+        CompanyBranchBankAccount.Show()
+    End Sub
+
+    Private Sub MenuItemSettingParty_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingParty.Click
+        FormOpening = True
+        Dim CompanyParty As New CompanyParty
+        CompanyParty.MdiParent = Me
+        CompanyParty.Show()
+    End Sub
+
+    Private Sub AutoTextToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AutoTextToolStripMenuItem.Click
+        FormOpening = True
+        Dim CompanyAutoText As New CompanyAutoText
+        CompanyAutoText.MdiParent = Me
+        CompanyAutoText.Show()
+    End Sub
+
+    Private Sub MembershipToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MembershipToolStripMenuItem.Click
+        FormOpening = True
+        Dim Membership As New Membership
+        Membership.MdiParent = Me
+        Membership.Show()
+    End Sub
+
+    Private Sub MembersPaymentsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MembersPaymentsToolStripMenuItem.Click
+        FormOpening = True
+        Dim MembersPayments As New MembersPayments
+        MembersPayments.MdiParent = Me
+        MembersPayments.Show()
+    End Sub
+
+    Private Sub CompanyFundInToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CompanyFundInToolStripMenuItem.Click
+        FormOpening = True
+        Dim CompanyFundIn As New CompanyFundIn
+        CompanyFundIn.MdiParent = Me
+        CompanyFundIn.Show()
+    End Sub
+
+    Private Sub MenuItemStudentInformation_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemStudentInformation.Click
+        Dim StudentInformation As New StudentInformation
+        StudentInformation.MdiParent = Me
+        StudentInformation.Show()
+    End Sub
+
+    Private Sub StudentBillContractToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StudentBillContractToolStripMenuItem.Click
+        Dim StudentBillContract As New StudentBillContract
+        StudentBillContract.MdiParent = Me
+        StudentBillContract.Show()
+    End Sub
+
+    Private Sub MenuItemStudentBillPayment_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemStudentBillPayment.Click
+        Dim StudentBillPayment As New StudentBillPayment
+        StudentBillPayment.MdiParent = Me
+        StudentBillPayment.Show()
+    End Sub
+
+    Private Sub MenuItemStudentMarks_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemStudentMarks.Click
+        Dim StudentMarks As New StudentMarks
+        StudentMarks.MdiParent = Me
+        StudentMarks.Show()
+    End Sub
+
+    Private Sub MenuItemStudentReports_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemStudentReports.Click
+        Dim FilterStudentManagement As New FilterStudentManagement
+        FilterStudentManagement.MdiParent = Me
+        FilterStudentManagement.Show()
+    End Sub
+
+    Private Sub StudentBillingReportsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StudentBillingReportsToolStripMenuItem.Click
+        Dim FilterStudentBilling As New FilterStudentBilling
+        FilterStudentBilling.MdiParent = Me
+        FilterStudentBilling.Show()
+    End Sub
+
+    Private Sub MenuItemSettingStudentSubjects_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingStudentSubjects.Click
+        Dim StudentSubjects As New StudentSubjects
+        StudentSubjects.MdiParent = Me
+        StudentSubjects.Show()
+    End Sub
+
+    Private Sub MenuItemSettingStudentAcademicRegistration_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemSettingStudentAcademicRegistration.Click
+        Dim StudentAcademicRegistration As New StudentAcademicRegistration
+        StudentAcademicRegistration.MdiParent = Me
+        StudentAcademicRegistration.Show()
+    End Sub
+
+    Private Sub StudentBillParticularsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StudentBillParticularsToolStripMenuItem.Click
+        Dim StudentBillParticulars As New StudentBillParticulars
+        StudentBillParticulars.MdiParent = Me
+        StudentBillParticulars.Show()
+    End Sub
+
+    Private Sub MenuItemEditStudentBillPayment_Click(sender As System.Object, e As System.EventArgs) Handles MenuItemEditStudentBillPayment.Click
+        Dim StudentBillPaymentEdit As New StudentBillPaymentEdit
+        StudentBillPaymentEdit.MdiParent = Me
+        StudentBillPaymentEdit.Show()
+    End Sub
+
+    Private Sub PropertiesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PropertiesToolStripMenuItem.Click
+        Dim Properties As New Hotel_Properties
+        Properties.MdiParent = Me
+        Properties.Show()
+    End Sub
+
+    Private Sub PropertyChargesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PropertyChargesToolStripMenuItem.Click
+        Dim PropertyCharges As New Hotel_Property_Charges
+        PropertyCharges.MdiParent = Me
+        PropertyCharges.Show()
+    End Sub
+
 End Class 'Main

@@ -170,6 +170,7 @@ Partial Class PMS_TestReportSetUp
         Me.btnSave.Text = "btn Save"
         Me.LayoutPanel.Controls.Add(Me.btnSave)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.Size = New System.Drawing.Size(600, 300)
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.Label2.Name = "Label2"
         Me.Label2.AutoSize = True

@@ -244,6 +244,7 @@ Partial Class Patient
         Me.TextBoxSearchValue.Name = "TextBoxSearchValue"
         Me.LayoutPanel.Controls.Add(Me.TextBoxSearchValue)
         Me.ComboBoxSex.Name = "ComboBoxSex"
+        Me.ComboBoxSex.Items.AddRange(New Object() {"", "M", "F", "O"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxSex)
         Me.Label13.Name = "Label13"
         Me.Label13.AutoSize = True

@@ -293,6 +293,7 @@ Partial Class SCHNB_Samples
         Me.GroupBoxSearch.Text = "Search"
         Me.LayoutPanel.Controls.Add(Me.GroupBoxSearch)
         Me.ComboBoxSex.Name = "ComboBoxSex"
+        Me.ComboBoxSex.Items.AddRange(New Object() {"", "M", "F", "O"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxSex)
         Me.Label13.Name = "Label13"
         Me.Label13.AutoSize = True

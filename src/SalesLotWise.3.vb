@@ -118,7 +118,7 @@ Partial Public Class SalesLotWise
                 ' 2.5 reads 3 rows, and batches B1, B1, B2 give "B1,B2". FOR XML PATH
                 ' entity-encodes characters such as &.
                 SqlText = "SELECT STUFF((SELECT ',' + s.BATCH FROM (select distinct BATCH from (select top " & Math.Ceiling(Val(DataGridView1.Item("QTY", e.RowIndex).Value)) & " BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN Where Product_Code='" & Replace(Convert.ToString(DataGridView1.Item("ITEM_CODE", e.RowIndex).Value), "'", "''") & "') t) s ORDER BY s.BATCH FOR XML PATH('')),1,1,'') AS BATCH_CSV"
-                DataGridView1.Item("Batch", e.RowIndex).Value = GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH_CSV", SqlText).Trim
+                SetCellValue(DataGridView1.Item("Batch", e.RowIndex), GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH_CSV", SqlText).Trim)
 
             End If
 
@@ -130,7 +130,7 @@ Partial Public Class SalesLotWise
                     ' Writing QTY here raises CellValueChanged again from inside this handler. On
                     ' that pass the quantity no longer exceeds stock, so the batch list is rebuilt
                     ' for the capped amount and the nesting stops.
-                    DataGridView1.Item("QTY", e.RowIndex).Value = Val(DataGridView1.Item("DG1_Stock", e.RowIndex).Value)
+                    SetCellValue(DataGridView1.Item("QTY", e.RowIndex), Val(DataGridView1.Item("DG1_Stock", e.RowIndex).Value))
                 End If
             End If
             recalculateqty(e.RowIndex, e.ColumnIndex)
@@ -140,6 +140,15 @@ Partial Public Class SalesLotWise
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.mazedatech)
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Writes the cell only when the value differs: .NET raises CellValueChanged only on a real
+    ''' change, Mono on every write, which would make the handler and recalculateqty call each other
+    ''' without end.
+    ''' </summary>
+    Private Sub SetCellValue(ByVal cell As DataGridViewCell, ByVal value As Object)
+        If Not Equals(cell.Value, value) Then cell.Value = value
     End Sub
 
     ''' <summary>
@@ -188,7 +197,7 @@ Partial Public Class SalesLotWise
                         And Val(.Item("ProductQuantity4", rindex).Value) > QuantityFrom _
                         And Val(.Item("ProductQuantity5", rindex).Value) > QuantityFrom _
                         And Val(.Item("ProductQuantity6", rindex).Value) > QuantityFrom Then
-                            .Item("Total", rindex).Value = QuantityFrom * sellingPrice
+                            SetCellValue(.Item("Total", rindex), QuantityFrom * sellingPrice)
                         End If
                         ' n1 End
 
@@ -200,13 +209,13 @@ And Val(.Item("ProductQuantity3", rindex).Value) = 0 _
 And Val(.Item("ProductQuantity4", rindex).Value) = 0 _
 And Val(.Item("ProductQuantity5", rindex).Value) = 0 _
 And Val(.Item("ProductQuantity6", rindex).Value) = 0 Then
-                            .Item("Total", rindex).Value = QuantityFrom * sellingPrice
+                            SetCellValue(.Item("Total", rindex), QuantityFrom * sellingPrice)
                         End If
                         'n2 end
 
                         'n3
                         If Val(.Item("ProductQuantity1", rindex).Value) > 0 And Val(.Item("ProductQuantity1", rindex).Value) > QuantityFrom Then
-                            .Item("Total", rindex).Value = QuantityFrom * sellingPrice
+                            SetCellValue(.Item("Total", rindex), QuantityFrom * sellingPrice)
                         End If
                         'n3 end
 
@@ -252,7 +261,7 @@ And Val(.Item("ProductQuantity6", rindex).Value) = 0 Then
                                 TotalAmount += (QuantityFrom * sellingPrice)
                                 QuantityFrom = 0
                             End If
-                            .Item("Total", rindex).Value = TotalAmount
+                            SetCellValue(.Item("Total", rindex), TotalAmount)
                             ' TotalAmount is reused below as the grid-wide sum, so this row's
                             ' figure must not carry into it.
                             TotalAmount = 0
@@ -262,13 +271,13 @@ And Val(.Item("ProductQuantity6", rindex).Value) = 0 Then
                     Else
 
                         ' A quantity of zero or less prices the row at 0.
-                        .Item("Total", rindex).Value = 0
+                        SetCellValue(.Item("Total", rindex), 0)
 
                     End If
 
 
                     ' VATP is a percent, so a Total of 228 at 5 gives a VAT of 11.4.
-                    .Item("VAT", rindex).Value = .Item("Total", rindex).Value * .Item("VATP", rindex).Value * 0.01
+                    SetCellValue(.Item("VAT", rindex), .Item("Total", rindex).Value * .Item("VATP", rindex).Value * 0.01)
                 End If
 
 

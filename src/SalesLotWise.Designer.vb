@@ -406,6 +406,8 @@ Partial Class SalesLotWise
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Data Grid View Text Box Column15"
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.Size = New System.Drawing.Size(1200, 300)
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.HeaderText = "Data Grid View Text Box Column23"
@@ -455,6 +457,7 @@ Partial Class SalesLotWise
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.HeaderText = "Data Grid View Text Box Column17"
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.Size = New System.Drawing.Size(1000, 300)
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.LabelCardDetails.Name = "LabelCardDetails"
         Me.LabelCardDetails.AutoSize = True
@@ -804,7 +807,7 @@ Partial Class SalesLotWise
         Me.PRODUCT_NAME.Name = "PRODUCT_NAME"
         Me.PRODUCT_NAME.HeaderText = "PRODUCT NAME"
         Me.DataGridView2.Columns.Add(Me.PRODUCT_NAME)
-        Me.Stock.Name = "Stock"
+        Me.Stock.Name = "STOCK"
         Me.Stock.HeaderText = "Stock"
         Me.DataGridView2.Columns.Add(Me.Stock)
         Me.PRODUCT_STYLE.Name = "PRODUCT_STYLE"

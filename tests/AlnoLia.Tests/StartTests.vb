@@ -65,7 +65,9 @@ Public Class StartTests
                     {"MenuItemClinicalHistory", "PMS_ClinicalHistory"},
                     {"MenuItemDuplicateInvoice", "SearchInvoice"},
                     {"MenuItemAirline_BankDeposit", "Airline_CollectionBankDeposit"},
-                    {"MenuItemInventoryStatusStock", "InventoryStockStatus"}}
+                    {"MenuItemInventoryStatusStock", "InventoryStockStatus"},
+                    {"MenuItemStudentInformation", "StudentInformation"},
+                    {"PropertiesToolStripMenuItem", "Hotel_Properties"}}
                 Part(Of ToolStripMenuItem)(main, item.Key).PerformClick()
                 Assert.Contains(main.MdiChildren, Function(child) child.GetType().Name = item.Value)
             Next

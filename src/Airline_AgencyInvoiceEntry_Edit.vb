@@ -1,0 +1,3 @@
+Public Class Airline_AgencyInvoiceEntry_Edit
+
+End Class

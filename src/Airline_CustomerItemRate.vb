@@ -1,0 +1,3 @@
+Public Class Airline_CustomerItemRate
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Airline_FlightRouteSetup
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyAutoText
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyBankAccounts
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyBranchBankAccount
+
+End Class

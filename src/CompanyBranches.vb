@@ -1,0 +1,3 @@
+Public Class CompanyBranches
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyDepartments
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyFundIn
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyInformation
+
+End Class

@@ -1,0 +1,3 @@
+Public Class CompanyParty
+
+End Class

@@ -1,0 +1,3 @@
+Public Class DataImportAttendanceRecords
+
+End Class

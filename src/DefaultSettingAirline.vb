@@ -1,0 +1,3 @@
+Public Class DefaultSettingAirline
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EmployeeAttendanceEdit
+
+End Class

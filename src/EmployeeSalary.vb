@@ -1,0 +1,3 @@
+Public Class EmployeeSalary
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FilterInventoryManagement
+
+End Class

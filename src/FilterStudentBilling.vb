@@ -1,0 +1,3 @@
+Public Class FilterStudentBilling
+
+End Class

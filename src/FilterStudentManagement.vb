@@ -1,0 +1,3 @@
+Public Class FilterStudentManagement
+
+End Class

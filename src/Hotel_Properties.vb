@@ -1,0 +1,3 @@
+Public Class Hotel_Properties
+
+End Class

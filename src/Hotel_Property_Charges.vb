@@ -1,0 +1,3 @@
+Public Class Hotel_Property_Charges
+
+End Class

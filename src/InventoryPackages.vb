@@ -1,0 +1,3 @@
+Public Class InventoryPackages
+
+End Class

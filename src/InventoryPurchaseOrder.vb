@@ -1,0 +1,3 @@
+Public Class InventoryPurchaseOrder
+
+End Class

@@ -1,0 +1,3 @@
+Public Class InventoryRequisitionBranch
+
+End Class

@@ -1,0 +1,3 @@
+Public Class InventoryRequisitionUser
+
+End Class

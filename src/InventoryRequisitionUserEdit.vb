@@ -1,0 +1,3 @@
+Public Class InventoryRequisitionUserEdit
+
+End Class

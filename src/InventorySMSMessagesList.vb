@@ -1,0 +1,3 @@
+Public Class InventorySMSMessagesList
+
+End Class

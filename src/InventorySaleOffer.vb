@@ -1,0 +1,3 @@
+Public Class InventorySaleOffer
+
+End Class

@@ -1,0 +1,3 @@
+Public Class InventoryServeBy
+
+End Class

@@ -1,0 +1,3 @@
+Public Class MembersPayments
+
+End Class

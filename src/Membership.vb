@@ -1,0 +1,3 @@
+Public Class Membership
+
+End Class

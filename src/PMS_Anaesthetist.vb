@@ -1,0 +1,3 @@
+Public Class PMS_Anaesthetist
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PMS_Assistants
+
+End Class

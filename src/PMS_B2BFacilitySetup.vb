@@ -1,0 +1,3 @@
+Public Class PMS_B2BFacilitySetup
+
+End Class

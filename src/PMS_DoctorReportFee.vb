@@ -1,0 +1,3 @@
+Public Class PMS_DoctorReportFee
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PMS_IPDAccommodation
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PatientKidneyDialysisRoaster
+
+End Class

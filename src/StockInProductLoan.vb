@@ -1,0 +1,3 @@
+Public Class StockInProductLoan
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StockInProductLoanReturn
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StockOutProductLoan
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StockOutProductLoanReturn
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StudentAcademicRegistration
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StudentBillContract
+
+End Class

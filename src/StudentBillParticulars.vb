@@ -1,0 +1,3 @@
+Public Class StudentBillParticulars
+
+End Class

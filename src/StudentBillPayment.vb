@@ -1,0 +1,3 @@
+Public Class StudentBillPayment
+
+End Class

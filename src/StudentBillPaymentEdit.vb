@@ -1,0 +1,3 @@
+Public Class StudentBillPaymentEdit
+
+End Class

@@ -1,0 +1,3 @@
+Public Class StudentInformation
+
+End Class

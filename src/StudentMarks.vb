@@ -1,0 +1,3 @@
+Public Class StudentMarks
+
+End Class

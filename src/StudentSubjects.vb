@@ -1,0 +1,3 @@
+Public Class StudentSubjects
+
+End Class
