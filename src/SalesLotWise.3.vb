@@ -79,7 +79,7 @@ Partial Public Class SalesLotWise
             ' There is no ORDER BY, so which row's batch comes back is not fixed, and a null batch
             ' reads as '1'. Setting QTY at the end of this method replaces this value with the
             ' batch list from CellValueChanged.
-            .Item("Batch", i).Value = GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH", "select top 1 coalesce(BATCH,'1') as BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code='" & Replace(itemcode, "'", "''") & "'").Trim
+            .Item("BATCH", i).Value = GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH", "select top 1 coalesce(BATCH,'1') as BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code='" & Replace(itemcode, "'", "''") & "'").Trim
 
             .Item("ProductQuantity1", i).Value = ProductQuantity1
             .Item("ProductPrice1", i).Value = ProductPrice1
@@ -118,7 +118,7 @@ Partial Public Class SalesLotWise
                 ' 2.5 reads 3 rows, and batches B1, B1, B2 give "B1,B2". FOR XML PATH
                 ' entity-encodes characters such as &.
                 SqlText = "SELECT STUFF((SELECT ',' + s.BATCH FROM (select distinct BATCH from (select top " & Math.Ceiling(Val(DataGridView1.Item("QTY", e.RowIndex).Value)) & " BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN Where Product_Code='" & Replace(Convert.ToString(DataGridView1.Item("ITEM_CODE", e.RowIndex).Value), "'", "''") & "') t) s ORDER BY s.BATCH FOR XML PATH('')),1,1,'') AS BATCH_CSV"
-                SetCellValue(DataGridView1.Item("Batch", e.RowIndex), GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH_CSV", SqlText).Trim)
+                SetCellValue(DataGridView1.Item("BATCH", e.RowIndex), GetSingleData("STOCK_IN_PRODUCT_RECEIVE_REMAIN", "BATCH_CSV", SqlText).Trim)
 
             End If
 

@@ -955,40 +955,40 @@ Partial Class SalesLotWise
         Me.DataGridView1.Columns.Add(Me.ReceiveDate)
         Me.ProductPrice1.Name = "ProductPrice1"
         Me.ProductPrice1.HeaderText = "Product Price1"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice1)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice1)
         Me.ProductPrice2.Name = "ProductPrice2"
         Me.ProductPrice2.HeaderText = "Product Price2"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice2)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice2)
         Me.ProductPrice3.Name = "ProductPrice3"
         Me.ProductPrice3.HeaderText = "Product Price3"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice3)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice3)
         Me.ProductPrice4.Name = "ProductPrice4"
         Me.ProductPrice4.HeaderText = "Product Price4"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice4)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice4)
         Me.ProductPrice5.Name = "ProductPrice5"
         Me.ProductPrice5.HeaderText = "Product Price5"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice5)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice5)
         Me.ProductPrice6.Name = "ProductPrice6"
         Me.ProductPrice6.HeaderText = "Product Price6"
-        Me.DataGridView2.Columns.Add(Me.ProductPrice6)
+        Me.DataGridView1.Columns.Add(Me.ProductPrice6)
         Me.ProductQuantity1.Name = "ProductQuantity1"
         Me.ProductQuantity1.HeaderText = "Product Quantity1"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity1)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity1)
         Me.ProductQuantity2.Name = "ProductQuantity2"
         Me.ProductQuantity2.HeaderText = "Product Quantity2"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity2)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity2)
         Me.ProductQuantity3.Name = "ProductQuantity3"
         Me.ProductQuantity3.HeaderText = "Product Quantity3"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity3)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity3)
         Me.ProductQuantity4.Name = "ProductQuantity4"
         Me.ProductQuantity4.HeaderText = "Product Quantity4"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity4)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity4)
         Me.ProductQuantity5.Name = "ProductQuantity5"
         Me.ProductQuantity5.HeaderText = "Product Quantity5"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity5)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity5)
         Me.ProductQuantity6.Name = "ProductQuantity6"
         Me.ProductQuantity6.HeaderText = "Product Quantity6"
-        Me.DataGridView2.Columns.Add(Me.ProductQuantity6)
+        Me.DataGridView1.Columns.Add(Me.ProductQuantity6)
         Me.ComboBoxItemName.Name = "ComboBoxItemName"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxItemName)
         Me.Label11.Name = "Label11"
