@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PMS_ReportDeliveryOnApproval
     Inherits System.Windows.Forms.Form
 
