@@ -45,8 +45,8 @@ Partial Public Class InventoryPriceQuotation
                 ' The code is quote-escaped the same way as the name.
                 DataGridView1.Item("Unit", DatagridProductNameRow).Value = (GetSingleData("product", "PRODUCT_SALES_UNIT", "select top 1 PRODUCT_SALES_UNIT from product Where Product_Code='" & Replace(foundRows(0)("Product_Code").ToString(), "'", "''") & "'"))
                 DataGridView1.Item("StockQuantity", DatagridProductNameRow).Value = (foundRows(0)("PRODUCT_STOCK_IN_HAND"))
-                DataGridView1.Item("Amount", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_SALES_PRICE")
-                DataGridView1.Item("VatP", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_VAT")
+                DataGridView1.Item("AMOUNT", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_SALES_PRICE")
+                DataGridView1.Item("VATP", DatagridProductNameRow).Value = foundRows(0)("PRODUCT_VAT")
 
                 ' Val reads only the leading number of the text, so empty text gives 0.
                 DataGridView1.Item("ProductQuantity1", DatagridProductNameRow).Value = Val(foundRows(0)("ProductQuantity1"))

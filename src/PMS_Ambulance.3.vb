@@ -257,7 +257,7 @@ Partial Public Class PMS_Ambulance
             Me.DataGridView1.Item("AmbulanceAddress1", k).Value = dt.Rows(i).Item("AmbulanceAddress1")
             Me.DataGridView1.Item("AmbulanceAddress2", k).Value = dt.Rows(i).Item("AmbulanceAddress2")
             Me.DataGridView1.Item("AmbulanceCity", k).Value = dt.Rows(i).Item("AmbulanceCity")
-            Me.DataGridView1.Item("AmbulanceZipCode", k).Value = dt.Rows(i).Item("AmbulanceZipCode")
+            Me.DataGridView1.Item("AmbulanceZipcode", k).Value = dt.Rows(i).Item("AmbulanceZipCode")
             Me.DataGridView1.Item("AmbulanceCountry", k).Value = dt.Rows(i).Item("AmbulanceCountry")
             Me.DataGridView1.Item("AmbulancePhone", k).Value = dt.Rows(i).Item("AmbulancePhone")
             Me.DataGridView1.Item("AmbulanceFax", k).Value = dt.Rows(i).Item("AmbulanceFax")

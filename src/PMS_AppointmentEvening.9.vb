@@ -151,7 +151,7 @@ Partial Public Class PMS_AppointmentEvening
         DataGridView2.CurrentRow.Selected = True
 
         ListBoxTestDescription.Items.Clear()
-        If DataGridView2.Item("JobType", e.RowIndex).Value <> "Test" Then
+        If DataGridView2.Item("Jobtype", e.RowIndex).Value <> "Test" Then
             Exit Sub
         End If
         Dim drr As DataRow() = datasetLocal.Tables("ServicePreparationDescription").Select("ServiceCode = '" & DataGridView2.Item("ServiceCode", e.RowIndex).Value & "'")

@@ -44,7 +44,7 @@ Partial Public Class PMS_AppointmentSinglePage
             Try
                 Dim ItemSql As String = ""
                 For i = 0 To DataGridViewItemBill.RowCount - 1
-                    If Trim(DataGridViewItemBill.Item("JobType", i).Value) = "" Or Trim(DataGridViewItemBill.Item("ServiceCode", i).Value) = "" Then
+                    If Trim(DataGridViewItemBill.Item("Jobtype", i).Value) = "" Or Trim(DataGridViewItemBill.Item("ServiceCode", i).Value) = "" Then
                         MessageBox.Show("Please add a job", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         ButtonAddNew.Enabled = True
                         Exit Sub
@@ -68,7 +68,7 @@ Partial Public Class PMS_AppointmentSinglePage
                         End If
                     End If
 
-                    ItemSql = ItemSql & ",  (''@TrackNumber'',''" & IIf(DataGridViewItemBill.Item("JobType", i).Value = "Test", "T", "C") & "'',''" & DataGridViewItemBill.Item("ServiceCode", i).Value & "''," & DataGridViewItemBill.Item("Amount", i).Value & "," & Val(DataGridViewItemBill.Item("ItemDiscountAmount", i).Value) & ",''" & CDate(DataGridViewItemBill.Item("AppointmentDate", i).Value) & "'',''" & DataGridViewItemBill.Item("AppointmentTime", i).Value & "'',''0'',''0'',''" & DataGridViewItemBill.Item("ItemNote", i).Value & "'')"
+                    ItemSql = ItemSql & ",  (''@TrackNumber'',''" & IIf(DataGridViewItemBill.Item("Jobtype", i).Value = "Test", "T", "C") & "'',''" & DataGridViewItemBill.Item("ServiceCode", i).Value & "''," & DataGridViewItemBill.Item("Amount", i).Value & "," & Val(DataGridViewItemBill.Item("ItemDiscountAmount", i).Value) & ",''" & CDate(DataGridViewItemBill.Item("AppointmentDate", i).Value) & "'',''" & DataGridViewItemBill.Item("AppointmentTime", i).Value & "'',''0'',''0'',''" & DataGridViewItemBill.Item("ItemNote", i).Value & "'')"
                 Next
                 ItemSql = " INSERT INTO RegistrationItems ([TrackNumber],[JobType],[Description],[Amount],[ItemDiscountAmount],[AppointmentDate],[AppointmentTime],[SampleCollection],[ReportGeneration],[ItemNote]) VALUES " & Mid(ItemSql, 2)
 

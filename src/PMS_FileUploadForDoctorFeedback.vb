@@ -255,7 +255,7 @@ Public Class PMS_FileUploadForDoctorFeedback
                     DataGridView1.Rows.Add()
                     DataGridView1.Item("FileName", rowCount).Value = TextBoxFileName.Text
                     DataGridView1.Item("FileLocation", rowCount).Value = TextBoxFile.Text
-                    DataGridView1.Item("Filetype", rowCount).Value = ComboBoxFileType.Text
+                    DataGridView1.Item("FileType", rowCount).Value = ComboBoxFileType.Text
                     DataGridView1.Item("TrackNumber", rowCount).Value = TextBoxTrackNumber.Text
                     DataGridView1.Item("PatientName", rowCount).Value = TextBoxPatientName.Text
                     DataGridView1.Item("PatientAge", rowCount).Value = TextBoxAge.Text

@@ -83,10 +83,10 @@ Partial Public Class Product
                     strProductGroup(intK) = strGroup & DataGridView1.Rows(i).Cells("PRODUCT_GROUP").Value
                     strProductSubGroup(intK) = strSubGroup & DataGridView1.Rows(i).Cells("PRODUCT_SUB_GROUP").Value
                     strProductStyle(intK) = strStyle & DataGridView1.Rows(i).Cells("PRODUCT_STYLE").Value
-                    strProductSize(intK) = strSize & DataGridView1.Rows(i).Cells("PRODUCT_Size").Value
+                    strProductSize(intK) = strSize & DataGridView1.Rows(i).Cells("PRODUCT_SIZE").Value
                     strProductColor(intK) = strColor & DataGridView1.Rows(i).Cells("PRODUCT_COLOR").Value
                     strProductUnit(intK) = strUnit & DataGridView1.Rows(i).Cells("PRODUCT_SALES_UNIT").Value
-                    strProductCategory(intK) = strCategory & DataGridView1.Rows(i).Cells("PRODUCT_Category").Value
+                    strProductCategory(intK) = strCategory & DataGridView1.Rows(i).Cells("PRODUCT_CATEGORY").Value
                     strProductBrand(intK) = strBrand & DataGridView1.Rows(i).Cells("PRODUCT_BRAND").Value
                     strProductModel(intK) = strmodel & DataGridView1.Rows(i).Cells("PRODUCT_MODEL").Value
                     strProductSlNo(intK) = strSerialNo & DataGridView1.Rows(i).Cells("PRODUCT_SERIAL_NUMBER").Value

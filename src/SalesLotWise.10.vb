@@ -33,7 +33,7 @@ Partial Public Class SalesLotWise
                 ' the clear above.
                 For i = 0 To ds.Tables("QuotationItems").Rows.Count - 1
                     Call AddProductInList(.Rows(i)("ProductCode"))
-                    DataGridView1.Item("Amount", i).Value = .Rows(i)("Rate")
+                    DataGridView1.Item("AMOUNT", i).Value = .Rows(i)("Rate")
                     DataGridView1.Item("QTY", i).Value = .Rows(i)("OrderQuantity")
                 Next
             End With

@@ -264,7 +264,7 @@ Partial Public Class SalesLotWise
                 End With
                 InventoryCost += Qty * Val(.Item("ItemUnitCost", x).Value)
                 Items &= "INSERT INTO SALES_ITEMS ([INVOICE_NUMBER],[SALES_DATE],[ITEM_CODE],[QTY],[AMT],CostAmount,ReceiveDate,ExpireDate,VAT,BATCH) VALUES (?,?,?,?,?,?,?,?,?,?); update Product set PRODUCT_STOCK_IN_HAND=PRODUCT_STOCK_IN_HAND-? Where PRODUCT_CODE=?; Exec spInventoryStockRemain @TransactionType='sale',@ItemCode=?,@qty=?,@ReceiveDate='1/1/2000',@CostPrice='12',@ExpireDate='1/1/2020',@Batch='',@ReceiveType='',@EntryBy=?,@ManualBatch=?;"
-                For Each Value As Object In {InvNumber, SaleDate, Code, Qty, Val(.Item("AMOUNT", x).Value), Val(.Item("ItemUnitCost", x).Value), .Item("ReceiveDate", x).Value, .Item("ExpireDate", x).Value, Val(.Item("VAT", x).Value), .Item("Batch", x).Value & "", Qty, Code, Code, Qty, Mid(UserName, 1, 10), ManualBatch}
+                For Each Value As Object In {InvNumber, SaleDate, Code, Qty, Val(.Item("AMOUNT", x).Value), Val(.Item("ItemUnitCost", x).Value), .Item("ReceiveDate", x).Value, .Item("ExpireDate", x).Value, Val(.Item("VAT", x).Value), .Item("BATCH", x).Value & "", Qty, Code, Code, Qty, Mid(UserName, 1, 10), ManualBatch}
                     SaveCommand.Parameters.AddWithValue("?", Value)
                 Next
             Next

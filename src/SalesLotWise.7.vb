@@ -53,7 +53,7 @@ Partial Public Class SalesLotWise
                 End If
 
                 SqlText = "select getdate() as CurrentDate, cast(cast(sum(Price) as float)/cast(" & Val(DataGridView1.Item("QTY", x).Value) & " as float) as float) as Price,Min(Receive_Date) as Receive_Date, Min([ExpireDate]) as [ExpireDate] from (select top " & Math.Ceiling(Val(DataGridView1.Item("QTY", x).Value)) & " Price, Receive_Date, [ExpireDate], coalesce(BATCH,'1') as BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code='" & EscapeSqlString(DataGridView1.Item("ITEM_CODE", x).Value) & "'" &
-                    IIf(DataGridView1.Item("BATCH_MANUAL", x).Value <> "", " and Batch='" & EscapeSqlString(DataGridView1.Item("BATCH_MANUAL", x).Value) & "'", "") &
+                    IIf(DataGridView1.Item("Batch_Manual", x).Value <> "", " and Batch='" & EscapeSqlString(DataGridView1.Item("Batch_Manual", x).Value) & "'", "") &
                     " order by RECEIVE_DATE,[ExpireDate])t"
                 cmd = New OleDb.OleDbCommand(SqlText, Conn)
                 da.SelectCommand = cmd

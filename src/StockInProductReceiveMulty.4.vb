@@ -83,8 +83,8 @@ Partial Public Class StockInProductReceiveMulty
                         DataGridView1.Item("Qty", j).Value = .Rows(i)("QUANTITY")
                         DataGridView1.Item("UnitPrice", j).Value = Val(.Rows(i)("PRICE"))
                         DataGridView1.Item("UnitVAT", j).Value = .Rows(i)("VAT")
-                        DataGridView1.Item("STOCK", j).Value = .Rows(i)("STOCK")
-                        DataGridView1.Item("BATCH", j).Value = .Rows(i)("BATCH")
+                        DataGridView1.Item("Stock", j).Value = .Rows(i)("STOCK")
+                        DataGridView1.Item("Batch", j).Value = .Rows(i)("BATCH")
                         DataGridView1.Item("ExpireDate", j).Value = Format(CDate(.Rows(i)("ExpireDate")), "dd/MM/yyyy").ToString
                         j = j + 1
                     Next
@@ -135,8 +135,8 @@ Partial Public Class StockInProductReceiveMulty
                         DataGridView1.Item("UnitPrice", j).Value = Val(.Rows(i)("PRICE"))
                         DataGridView1.Item("UnitSalePrice", j).Value = .Rows(i)("UnitSalePrice")
                         DataGridView1.Item("UnitVAT", j).Value = .Rows(i)("VAT")
-                        DataGridView1.Item("STOCK", j).Value = .Rows(i)("STOCK")
-                        DataGridView1.Item("BATCH", j).Value = .Rows(i)("BATCH")
+                        DataGridView1.Item("Stock", j).Value = .Rows(i)("STOCK")
+                        DataGridView1.Item("Batch", j).Value = .Rows(i)("BATCH")
                         DataGridView1.Item("ExpireDate", j).Value = Format(CDate(.Rows(i)("ExpireDate")), "dd/MM/yyyy").ToString
                         j = j + 1
                     Next

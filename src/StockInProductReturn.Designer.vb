@@ -1113,7 +1113,7 @@ Partial Class StockInProductReturn
         'Return_CostAmount
         '
         resources.ApplyResources(Me.Return_CostAmount, "Return_CostAmount")
-        Me.Return_CostAmount.Name = "Return_CostAmount"
+        Me.Return_CostAmount.Name = "RETURN_CostAmount"
         '
         'RETURN_REMARKS
         '
@@ -1131,17 +1131,17 @@ Partial Class StockInProductReturn
         'Return_ReceiveDate
         '
         resources.ApplyResources(Me.Return_ReceiveDate, "Return_ReceiveDate")
-        Me.Return_ReceiveDate.Name = "Return_ReceiveDate"
+        Me.Return_ReceiveDate.Name = "RETURN_ReceiveDate"
         '
         'Return_ExpireDate
         '
         resources.ApplyResources(Me.Return_ExpireDate, "Return_ExpireDate")
-        Me.Return_ExpireDate.Name = "Return_ExpireDate"
+        Me.Return_ExpireDate.Name = "RETURN_ExpireDate"
         '
         'Return_Batch
         '
         resources.ApplyResources(Me.Return_Batch, "Return_Batch")
-        Me.Return_Batch.Name = "Return_Batch"
+        Me.Return_Batch.Name = "RETURN_BATCH"
         '
         'RETURN_DATE
         '

@@ -180,8 +180,8 @@ Partial Public Class StockOutProductPartyReturn
 
             DataGridView2.Item("RETURN_RECEIVED_QUANTITY", rowindex).Value = DataGridView1.Item("RECEIVED_QUANTITY", xCell.RowIndex).Value
             DataGridView2.Item("RETURN_VAT", rowindex).Value = DataGridView1.Item("RECEIVED_VAT", xCell.RowIndex).Value
-            DataGridView2.Item("RETURN_CostAmount", rowindex).Value = DataGridView1.Item("RECEIVED_PRICE", xCell.RowIndex).Value
-            DataGridView2.Item("RETURN_ExpireDate", rowindex).Value = DataGridView1.Item("RECEIVED_ExpireDate", xCell.RowIndex).Value
+            DataGridView2.Item("Return_CostAmount", rowindex).Value = DataGridView1.Item("RECEIVED_PRICE", xCell.RowIndex).Value
+            DataGridView2.Item("Return_ExpireDate", rowindex).Value = DataGridView1.Item("RECEIVED_ExpireDate", xCell.RowIndex).Value
             DataGridView2.Item("RETURN_QUANTITY", rowindex).Value = 1
 
             DataGridView2.Item("RETURN_RETURN_DATE", rowindex).Value = DateTimePickerChallanDate.Value.Date

@@ -219,7 +219,7 @@ Partial Public Class StockOutProductTransfer
             ' Totals and lookups run only once frmshown is 1, so values written while the grid is
             ' being filled do not trigger them.
             If e.RowIndex <> -1 And frmshown = 1 Then
-                If e.ColumnIndex = DataGridView1.Columns("QTY").Index Or e.ColumnIndex = DataGridView1.Columns("UnitPrice").Index Then
+                If e.ColumnIndex = DataGridView1.Columns("Qty").Index Or e.ColumnIndex = DataGridView1.Columns("UnitPrice").Index Then
                     DataGridView1.Item("UnitVAT", e.RowIndex).Value = 0
                     ' Val turns a blank or non-numeric cell into 0, so an incomplete row totals 0
                     ' and does not raise an error. For example, 12.5 × 4 gives 50.

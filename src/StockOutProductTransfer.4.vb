@@ -118,9 +118,9 @@ Partial Public Class StockOutProductTransfer
                         DataGridView1("UnitPrice", j).Value = .Rows(i)("PRODUCT_UNIT_COST")
                         DataGridView1("UnitSalePrice", j).Value = .Rows(i)("PRODUCT_SALES_PRICE")
                         DataGridView1("UnitVAT", j).Value = .Rows(i)("PRODUCT_VAT")
-                        DataGridView1("STOCK", j).Value = .Rows(i)("PRODUCT_STOCK_IN_HAND")
+                        DataGridView1("Stock", j).Value = .Rows(i)("PRODUCT_STOCK_IN_HAND")
 
-                        DataGridView1("BATCH", j).Value = getAutoBatch(.Rows(i)("InventoryCode"))
+                        DataGridView1("Batch", j).Value = getAutoBatch(.Rows(i)("InventoryCode"))
 
                         ' Prices the line from the oldest stock: it takes the top N rows of
                         ' remaining stock by receive date, then expiry, where N is the quantity
@@ -128,10 +128,10 @@ Partial Public Class StockOutProductTransfer
                         ' of 2.5 gives N = 3, and rows priced 10, 10 and 12 give 32 / 3 = 10.67.
                         SqlText = "select getdate() as CurrentDate, " & _
                                 "cast(cast(sum(Price) as float)/" & _
-                                "cast(" & Math.Ceiling(Val(DataGridView1("QTY", j).Value)) & " as float) as float) as Price," & _
+                                "cast(" & Math.Ceiling(Val(DataGridView1("Qty", j).Value)) & " as float) as float) as Price," & _
                                 "Min(Receive_Date) as Receive_Date, " & _
                                 "Min([ExpireDate]) as [ExpireDate] from " & _
-                                "(select top " & Math.Ceiling(Val(DataGridView1("QTY", j).Value)) & " Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=? order by RECEIVE_DATE,[ExpireDate])t"
+                                "(select top " & Math.Ceiling(Val(DataGridView1("Qty", j).Value)) & " Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=? order by RECEIVE_DATE,[ExpireDate])t"
 
                         cmd = New OleDbCommand(SqlText, Conn)
                         cmd.Parameters.AddWithValue("@ProductCode", DataGridView1("ProductCode", j).Value)
@@ -209,8 +209,8 @@ Partial Public Class StockOutProductTransfer
                     DataGridView2("dgvITEM", i).Value = ds.Tables("LoadRecords").Rows(i)("ITEM")
                     DataGridView2("dgvBATCH", i).Value = ds.Tables("LoadRecords").Rows(i)("BATCH")
                     DataGridView2("dgvQTY", i).Value = ds.Tables("LoadRecords").Rows(i)("QTY")
-                    DataGridView2("dgvTOTAL", i).Value = ds.Tables("LoadRecords").Rows(i)("TOTAL")
-                    DataGridView2("dgvPRICE", i).Value = ds.Tables("LoadRecords").Rows(i)("PRICE")
+                    DataGridView2("dgvTotal", i).Value = ds.Tables("LoadRecords").Rows(i)("TOTAL")
+                    DataGridView2("dgvPrice", i).Value = ds.Tables("LoadRecords").Rows(i)("PRICE")
                     DataGridView2("dgvEXPIRE_DATE", i).Value = ds.Tables("LoadRecords").Rows(i)("EXPIRE_DATE")
                     DataGridView2("dgvRECEIVE_DATE", i).Value = CDate(ds.Tables("LoadRecords").Rows(i)("RECEIVE_DATE")).ToShortDateString
                     DataGridView2("dgvID", i).Value = ds.Tables("LoadRecords").Rows(i)("ID")

@@ -74,7 +74,7 @@ Partial Public Class StockOutProductTransferDepartment
                     SqlTextRev = SqlTextRev & "INSERT INTO [STOCK_OUT_PRODUCT_TRANSFER]([CHALLAN_NUMBER],[PRODUCT_CODE],[QUANTITY],[PRICE],[VAT],[BATCH],[ExpireDate],[UNIT_COST],[ReceiveDate]) " & _
                                   "VALUES(@ChallanNo,?,?,?,?,?,?,?,?);" & _
                                   "Update Product set PRODUCT_STOCK_IN_HAND = PRODUCT_STOCK_IN_HAND - ? Where PRODUCT_CODE =?;"
-                    SqlParams.AddRange(New Object() {CellText(Me.DataGridView1.Item("ProductCode", I).Value), CellText(Me.DataGridView1.Item("Qty", I).Value), CellText(Me.DataGridView1.Item("UnitSalePrice", I).Value), CellText(Me.DataGridView1.Item("UnitVAt", I).Value), CellText(Me.DataGridView1.Item("BATCH", I).Value), CellText(Me.DataGridView1.Item("ExpireDate", I).Value), CellText(Me.DataGridView1.Item("UnitPrice", I).Value), CellText(Me.DataGridView1.Item("BatchReceiveDate", I).Value), _
+                    SqlParams.AddRange(New Object() {CellText(Me.DataGridView1.Item("ProductCode", I).Value), CellText(Me.DataGridView1.Item("Qty", I).Value), CellText(Me.DataGridView1.Item("UnitSalePrice", I).Value), CellText(Me.DataGridView1.Item("UnitVAT", I).Value), CellText(Me.DataGridView1.Item("Batch", I).Value), CellText(Me.DataGridView1.Item("ExpireDate", I).Value), CellText(Me.DataGridView1.Item("UnitPrice", I).Value), CellText(Me.DataGridView1.Item("BatchReceiveDate", I).Value), _
                                                      Val(CellText(Me.DataGridView1.Item("Qty", I).Value)), CellText(Me.DataGridView1.Item("ProductCode", I).Value)})
 
                     Batch1 = Me.DataGridView1.Item("Batch", I).Value

@@ -248,7 +248,7 @@ Partial Public Class StockOutProductTransferDepartment
             ' trigger totals.
             If Not (e.RowIndex = -1) And frmshown = 1 Then
                 '***************Column Value Validation*************
-                If (e.ColumnIndex = DataGridView1.Columns("QTY").Index Or e.ColumnIndex = DataGridView1.Columns("UnitPrice").Index) Then
+                If (e.ColumnIndex = DataGridView1.Columns("Qty").Index Or e.ColumnIndex = DataGridView1.Columns("UnitPrice").Index) Then
 
 
                     ' Editing Qty or UnitPrice resets UnitVAT to 0. Val turns an empty or

@@ -141,8 +141,8 @@ Partial Public Class scm_DepartmentItemReceive
                         DataGridView1.Item("dgvSize", n).Value = .Rows(index).Item("SIZE")
                         DataGridView1.Item("UnitPrice", n).Value = .Rows(index).Item("PRICE")
                         DataGridView1.Item("UnitVAT", n).Value = .Rows(index).Item("VAT")
-                        DataGridView1.Item("STOCK", n).Value = .Rows(index).Item("ItemStockInHand")
-                        DataGridView1.Item("BATCH", n).Value = .Rows(index).Item("BATCH")
+                        DataGridView1.Item("Stock", n).Value = .Rows(index).Item("ItemStockInHand")
+                        DataGridView1.Item("Batch", n).Value = .Rows(index).Item("BATCH")
                         DataGridView1.Item("ExpireDate", n).Value = .Rows(index).Item("ExpireDate")
                         n = n + 1
                     Next
@@ -187,8 +187,8 @@ Partial Public Class scm_DepartmentItemReceive
                         DataGridView1.Item("dgvSize", n).Value = .Rows(index).Item("SIZE")
                         DataGridView1.Item("UnitPrice", n).Value = .Rows(index).Item("PRICE")
                         DataGridView1.Item("UnitVAT", n).Value = .Rows(index).Item("VAT")
-                        DataGridView1.Item("STOCK", n).Value = .Rows(index).Item("ItemStockInHand")
-                        DataGridView1.Item("BATCH", n).Value = .Rows(index).Item("BATCH")
+                        DataGridView1.Item("Stock", n).Value = .Rows(index).Item("ItemStockInHand")
+                        DataGridView1.Item("Batch", n).Value = .Rows(index).Item("BATCH")
                         DataGridView1.Item("ExpireDate", n).Value = .Rows(index).Item("ExpireDate")
                         n = n + 1
                     Next

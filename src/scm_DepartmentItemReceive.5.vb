@@ -104,8 +104,8 @@ Partial Public Class scm_DepartmentItemReceive
                 AddTextParameter(cmd, Val(DataGridView1.Item("dgvWeight", I).Value))
                 AddTextParameter(cmd, Val(DataGridView1.Item("dgvSize", I).Value))
                 AddTextParameter(cmd, DataGridView1.Item("UnitPrice", I).Value)
-                AddTextParameter(cmd, DataGridView1.Item("UnitVAt", I).Value)
-                AddTextParameter(cmd, DataGridView1.Item("BATCH", I).Value)
+                AddTextParameter(cmd, DataGridView1.Item("UnitVAT", I).Value)
+                AddTextParameter(cmd, DataGridView1.Item("Batch", I).Value)
                 AddTextParameter(cmd, DataGridView1.Item("ExpireDate", I).Value)
                 AddTextParameter(cmd, DataGridView1.Item("SN", I).Value)
 
@@ -147,7 +147,7 @@ Partial Public Class scm_DepartmentItemReceive
                     AddTextParameter(cmd, Val(DataGridView1.Item("dgvSize", I).Value))
                     AddTextParameter(cmd, DataGridView1.Item("UnitPrice", I).Value)
                     AddTextParameter(cmd, DataGridView1.Item("UnitVAT", I).Value)
-                    AddTextParameter(cmd, DataGridView1.Item("BATCH", I).Value)
+                    AddTextParameter(cmd, DataGridView1.Item("Batch", I).Value)
                     AddTextParameter(cmd, DataGridView1.Item("ExpireDate", I).Value)
                     AddTextParameter(cmd, DataGridView1.Item("SN", I).Value)
 
@@ -320,7 +320,7 @@ Partial Public Class scm_DepartmentItemReceive
                         DataGridView1.Item("dgvWeight", J).Value = .Rows(i)("OrderWeight")
                         DataGridView1.Item("dgvSize", J).Value = .Rows(i)("OrderSize")
                         DataGridView1.Item("UnitPrice", J).Value = .Rows(i)("ItemUnitCost")
-                        DataGridView1.Item("STOCK", J).Value = .Rows(i)("ItemStockInHand")
+                        DataGridView1.Item("Stock", J).Value = .Rows(i)("ItemStockInHand")
 
                         J += 1
                     Next

@@ -233,10 +233,10 @@ Partial Public Class scm_ItemDistribute
                         DataGridView1.Item("UnitPrice", K).Value = .Rows(I).Item("ItemUnitCost")
                         DataGridView1.Item("UnitSalePrice", K).Value = .Rows(I).Item("ItemSalesPrice")
                         DataGridView1.Item("UnitVAT", K).Value = .Rows(I).Item("ItemUnitVatP")
-                        DataGridView1.Item("STOCK", K).Value = .Rows(I).Item("ItemStockInHand")
+                        DataGridView1.Item("Stock", K).Value = .Rows(I).Item("ItemStockInHand")
                         DataGridView1.Item("ItemStockInHandWeight", K).Value = .Rows(I).Item("ItemStockInHandWeight")
                         DataGridView1.Item("ItemStockInHandSize", K).Value = .Rows(I).Item("ItemStockInHandSize")
-                        DataGridView1.Item("BATCH", K).Value = getAutoBatch(.Rows(I).Item("InventoryCode"))
+                        DataGridView1.Item("Batch", K).Value = getAutoBatch(.Rows(I).Item("InventoryCode"))
                         ' Batch amounts start blank for the user to enter against the suggested
                         ' batch.
                         DataGridView1.Item("BatchQuantity", K).Value = ""

@@ -115,8 +115,8 @@ Partial Public Class scm_ItemReceive
                         DataGridView1.Item("dgvSize", i).Value = .Rows(j).Item("SIZE")
                         DataGridView1.Item("UnitPrice", i).Value = .Rows(j).Item("PRICE")
                         DataGridView1.Item("UnitVAT", i).Value = .Rows(j).Item("VAT")
-                        DataGridView1.Item("STOCK", i).Value = .Rows(j).Item("ItemStockInHand")
-                        DataGridView1.Item("BATCH", i).Value = .Rows(j).Item("BATCH")
+                        DataGridView1.Item("Stock", i).Value = .Rows(j).Item("ItemStockInHand")
+                        DataGridView1.Item("Batch", i).Value = .Rows(j).Item("BATCH")
                         DataGridView1.Item("ExpireDate", i).Value = .Rows(j).Item("ExpireDate")
                         ' Line total is quantity times unit price, for example 12 × 4.50 = 54. Val
                         ' reads the leading number of the text and gives 0 when there is none.
@@ -214,8 +214,8 @@ Partial Public Class scm_ItemReceive
                             DataGridView1.Item("dgvSize", i).Value = .Rows(j).Item("SIZE")
                             DataGridView1.Item("UnitPrice", i).Value = .Rows(j).Item("PRICE")
                             DataGridView1.Item("UnitVAT", i).Value = .Rows(j).Item("VAT")
-                            DataGridView1.Item("STOCK", i).Value = .Rows(j).Item("ItemStockInHand")
-                            DataGridView1.Item("BATCH", i).Value = .Rows(j).Item("BATCH")
+                            DataGridView1.Item("Stock", i).Value = .Rows(j).Item("ItemStockInHand")
+                            DataGridView1.Item("Batch", i).Value = .Rows(j).Item("BATCH")
                             DataGridView1.Item("ExpireDate", i).Value = .Rows(j).Item("ExpireDate")
                             DataGridView1.Item("TotalPrice", i).Value = Val(.Rows(j).Item("QUANTITY")) * Val(DataGridView1.Item("UnitPrice", i).Value)
                             DataGridView1.Item("TotalSalePrice", i).Value = Val(.Rows(j).Item("QUANTITY")) * Val(DataGridView1.Item("UnitSalePrice", i).Value)

@@ -47,7 +47,7 @@ Partial Public Class scm_ItemReceive
                         DataGridView1.Item("dgvWeight", I).Value = .Rows(J).Item("OrderWeight")
                         DataGridView1.Item("dgvSize", I).Value = .Rows(J).Item("OrderSize")
                         DataGridView1.Item("UnitPrice", I).Value = .Rows(J).Item("ItemUnitCost")
-                        DataGridView1.Item("STOCK", I).Value = .Rows(J).Item("ItemStockInHand")
+                        DataGridView1.Item("Stock", I).Value = .Rows(J).Item("ItemStockInHand")
                         ' Each loaded row gets an expiry one year after the current date and time.
                         ' Loading on 10 June gives 10 June of next year.
                         DataGridView1.Item("ExpireDate", I).Value = DateAdd(DateInterval.Year, 1, Now)
@@ -299,7 +299,7 @@ Partial Public Class scm_ItemReceive
                         DataGridView1.Item("dgvWeight", I).Value = .Rows(J).Item("OrderWeight")
                         DataGridView1.Item("dgvSize", I).Value = .Rows(J).Item("OrderSize")
                         DataGridView1.Item("UnitPrice", I).Value = .Rows(J).Item("ItemUnitCost")
-                        DataGridView1.Item("STOCK", I).Value = .Rows(J).Item("ItemStockInHand")
+                        DataGridView1.Item("Stock", I).Value = .Rows(J).Item("ItemStockInHand")
                         DataGridView1.Item("ExpireDate", I).Value = DateAdd(DateInterval.Year, 1, Now)
 
                         I = I + 1

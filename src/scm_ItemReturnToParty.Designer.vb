@@ -1718,7 +1718,7 @@ Partial Class scm_ItemReturnToParty
         'Weight
         '
         Me.Weight.HeaderText = "Weight"
-        Me.Weight.Name = "Weight"
+        Me.Weight.Name = "WEIGHT"
         Me.Weight.ReadOnly = True
         '
         'dgvSize

@@ -202,7 +202,7 @@ Partial Public Class scm_PlanProduction
                 DataGridView1.Item("dgvProductName", i).Value = dt.Rows(i)("ProductName")
                 DataGridView1.Item("RefPO", i).Value = dt.Rows(i)("RefPO")
                 DataGridView1.Item("FinishedGoodStock", DatagridStyleNoRow).Value = Val(RegisterMicrosoftVisualStudio.GetSingleData("scm_Styles", "StyleStockInHand", "select StyleStockInHand from scm_Styles Where StyleNo='" & QuoteSql(ComboBoxStyleNo.Text) & "' and ProductName='" & QuoteSql(ComboBoxProductName.Text) & "'"))
-                DataGridView1.Item("QTY", i).Value = dt.Rows(i)("OrderQuantity")
+                DataGridView1.Item("Qty", i).Value = dt.Rows(i)("OrderQuantity")
                 DataGridView1.Item("PONo", i).Value = dt.Rows(i)("POOrderNo")
                 DataGridView1.Item("BuyerProposedDeliveryDate", i).Value = CDate(dt.Rows(i)("BuyerProposedDeliveryDate"))
                 DataGridView1.Item("FactoryProposedDeliveryDate", i).Value = CDate(dt.Rows(i)("FactoryProposedDeliveryDate"))

@@ -48,7 +48,7 @@ Partial Public Class scm_PlanProductionSchedule
                     DataGridView1.Item("StyleNo", i).Value = dt.Rows(X).Item("StyleNo")
                     DataGridView1.Item("dgvProductCode", i).Value = dt.Rows(X).Item("ProductCode")
                     DataGridView1.Item("dgvProductName", i).Value = dt.Rows(X).Item("ProductName")
-                    DataGridView1.Item("QTY", i).Value = dt.Rows(X).Item("QTY")
+                    DataGridView1.Item("Qty", i).Value = dt.Rows(X).Item("QTY")
                     DataGridView1.Item("FinishedGoodStock", i).Value = dt.Rows(X).Item("FinishedGoodStock")
                     DataGridView1.Item("ProductionQuantity", i).Value = dt.Rows(X).Item("ProductionQuantity")
                     DataGridView1.Item("BuyerProposedDeliveryDate", i).Value = CDate(dt.Rows(X).Item("BuyerProposedDeliveryDate"))

@@ -39,7 +39,7 @@ Partial Public Class scm_PlanProductionSchedule
                     ' added so far left in the grid.
                     DataGridView1.Item("ShipmentDate", CurrRow).Value = CDate(.Rows(i)("ShipmentDate"))
                     DataGridView1.Item("StyleNo", CurrRow).Value = .Rows(i)("StyleNo")
-                    DataGridView1.Item("QTY", CurrRow).Value = .Rows(i)("QTY")
+                    DataGridView1.Item("Qty", CurrRow).Value = .Rows(i)("QTY")
                     DataGridView1.Item("FinishedGoodStock", CurrRow).Value = .Rows(i)("FinishedGoodStock")
                     DataGridView1.Item("ProductionQuantity", CurrRow).Value = .Rows(i)("ProductionQuantity")
                     DataGridView1.Item("ScheduleQty", CurrRow).Value = .Rows(i)("ScheduleQty")

@@ -58,7 +58,7 @@ Partial Public Class scm_SalesOrder
                             DataGridView1.Item("Qty", i).Value = .Rows(Counter)("OrderQuantity")
                             DataGridView1.Item("InventoryDetails", i).Value = .Rows(Counter)("InventoryDetails")
                             DataGridView1.Item("Unit", i).Value = .Rows(Counter)("Unit")
-                            DataGridView1.Item("Amount", i).Value = .Rows(Counter)("Rate")
+                            DataGridView1.Item("AMOUNT", i).Value = .Rows(Counter)("Rate")
                             DataGridView1.Item("Total", i).Value = .Rows(Counter)("Total")
                             DataGridView1.Item("Remarks", i).Value = .Rows(Counter)("Remarks")
                             DataGridView1.Item("POOrderNo", i).Value = .Rows(Counter)("POOrderNo")

@@ -137,7 +137,7 @@ Partial Public Class scm_SalesOrder
                 End If
 
                 If rindex <> -1 Then
-                    QtyCurrent = Val(.Item("QTY", rindex).Value)
+                    QtyCurrent = Val(.Item("Qty", rindex).Value)
                     UnitPriceCurrent = Val(.Item("AMOUNT", rindex).Value)
                     ' Line total is quantity times unit price, for example 3 × 12.50 = 37.5.
                     DataGridView1.Item("Total", rindex).Value = QtyCurrent * UnitPriceCurrent
@@ -145,7 +145,7 @@ Partial Public Class scm_SalesOrder
 
                 For i = 0 To .Rows.Count - 1
                     ' A quantity that is not numeric counts as 0 in the sum.
-                    QtySum = QtySum + IIf(IsNumeric(.Item("QTY", i).Value) = True, .Item("QTY", i).Value, 0)
+                    QtySum = QtySum + IIf(IsNumeric(.Item("Qty", i).Value) = True, .Item("Qty", i).Value, 0)
                     AmoutSum = AmoutSum + .Item("Total", i).Value
                 Next
 

@@ -53,7 +53,7 @@ Partial Public Class scm_SalesOrder
                             DataGridView1("Qty", n).Value = .Rows(i)("OrderQuantity")
                             DataGridView1("InventoryDetails", n).Value = .Rows(i)("InventoryDetails")
                             DataGridView1("Unit", n).Value = .Rows(i)("Unit")
-                            DataGridView1("Amount", n).Value = .Rows(i)("Rate")
+                            DataGridView1("AMOUNT", n).Value = .Rows(i)("Rate")
                             DataGridView1("Total", n).Value = .Rows(i)("Total")
                             DataGridView1("Remarks", n).Value = .Rows(i)("Remarks")
                             ' A new order starts with no PO number, and both delivery dates are
