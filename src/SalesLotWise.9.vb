@@ -129,6 +129,19 @@ Partial Public Class SalesLotWise
         ' Checked selects Bengali; any other state falls to the English branch.
         languageSettings(IIf(CheckBoxBangla.Checked, "BN", "EN"))
     End Sub
+    ''' <summary>
+    ''' The customer list opens as ButtonSaveNewCustomer fills it: a blank walk-in entry first (the
+    ''' one clearfields selects), then each customer as "name code".
+    ''' </summary>
+    Private Sub SalesLotWise_Load(sender As Object, e As EventArgs) Handles Me.Load
+        SqlText = "select ' ' as CustomerName, '0' as Customer_Code " &
+            "Union select  CUSTOMER_NAME + ' ' + CUSTOMER_CODE as CustomerName, CUSTOMER_CODE from customer"
+        cmd = New OleDbCommand(SqlText, Conn)
+        da.SelectCommand = cmd
+        da.Fill(dsSales, "CUSTOMER")
+        PopulateComboV2(ComboBoxCustomer, dsSales.Tables("CUSTOMER"), "CustomerName", "CUSTOMER_CODE")
+    End Sub
+
     Private Sub ButtonSaveNewCustomer_Click(sender As Object, e As EventArgs) Handles ButtonSaveNewCustomer.Click
         Dim strCustomer As String = Trim(TextBoxCustomerName.Text)
         If strCustomer = "" Then
