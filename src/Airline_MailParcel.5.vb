@@ -252,12 +252,13 @@ Partial Public Class Airline_MailParcel
         ' A RowIndex of -1 means the header row, which holds no item values.
         If e.RowIndex = -1 Then Exit Sub
         ' Weight and quantity are rounded by the row's own RoundingType before recalculation, so
-        ' the row totals use the rounded figure.
+        ' the row totals use the rounded figure. The value is written back only when rounding changes
+        ' it: Mono raises CellValueChanged again for a value equal to the one the cell holds.
         If e.ColumnIndex = DataGridView1.Columns("ItemWeight").Index Then
-            DataGridView1("ItemWeight", e.RowIndex).Value = SetRoundingModifiedValue(Val(DataGridView1("ItemWeight", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value)
+            If SetRoundingModifiedValue(Val(DataGridView1("ItemWeight", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value) <> Val(DataGridView1("ItemWeight", e.RowIndex).Value) Then DataGridView1("ItemWeight", e.RowIndex).Value = SetRoundingModifiedValue(Val(DataGridView1("ItemWeight", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value)
             recalculateqty(e.RowIndex)
         ElseIf e.ColumnIndex = DataGridView1.Columns("Quantity").Index Then
-            DataGridView1("Quantity", e.RowIndex).Value = SetRoundingModifiedValue(Val(DataGridView1("Quantity", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value)
+            If SetRoundingModifiedValue(Val(DataGridView1("Quantity", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value) <> Val(DataGridView1("Quantity", e.RowIndex).Value) Then DataGridView1("Quantity", e.RowIndex).Value = SetRoundingModifiedValue(Val(DataGridView1("Quantity", e.RowIndex).Value), DataGridView1("RoundingType", e.RowIndex).Value)
             recalculateqty(e.RowIndex)
         ElseIf e.ColumnIndex = DataGridView1.Columns("ItemDiscount").Index Then
             recalculateqty(e.RowIndex)

@@ -446,4 +446,50 @@ Partial Public Class Airline_MailParcel
         If PosPrinterName <> "" Then Report.PrintOptions.PrinterName = PosPrinterName
         Report.PrintToPrinter(CInt(Val(ComboBoxCopies.Text)), False, 0, 0)
     End Sub
+
+    ''' <summary>
+    ''' Books the parcel: the next ParcelID, the parcel row and one row per item; a corporate
+    ''' sender's credit grows by the net bill (the edit form's void takes it back). Then the bill is
+    ''' printed and the form cleared for the next parcel.
+    ''' </summary>
+    Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
+        If NotValidData() = True Then Exit Sub
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        ParcelID = GetSingleData("Airline_Mail_Parcel", "ParcelID", "select coalesce(max(cast(ParcelID as Numeric(18,0))),0)+1 as ParcelID from Airline_Mail_Parcel")
+        SqlText = "INSERT INTO Airline_Mail_Parcel ([ParcelID],[ParcelDate],[ParcelSender],[ParcelSenderContact],[ParcelSenderAddress],[ParcelSenderType],[ParcelReceiver],[ParcelReceiverContact],[ParcelReceiverAddress],[TotalBill],[VAT],[Charge],[Discount],[NetBill],[CashPayment],[OtherPayment],[OtherPaymentDetails],[Due],[Remarks],[EntryBy],[EntryByDesignation],[Sector],[FlightNo],[ORG],[DEST]) VALUES (?,getdate(),?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?);"
+        cmd = New OleDbCommand(SqlText, Conn)
+        For Each v As Object In {ParcelID, TextBoxParcelSender.Text, TextBoxParcelSenderContact.Text, TextBoxParcelSenderAddress.Text, ComboBoxParcelSenderType.Text, TextBoxParcelReceiver.Text, TextBoxParcelReceiverContact.Text, TextBoxParcelReceiverAddress.Text,
+                CDbl(TextBoxTotalAmount.Text), CDbl(TextBoxTotalVAT.Text), CDbl(TextBoxTotalServiceCharge.Text), CDbl(TextBoxTotalDiscount.Text), CDbl(TextBoxTotalDue.Text), Val(TextBoxCashPayment.Text), Val(TextBoxOtherPayment.Text),
+                ComboBoxOtherPaymentMethod.Text & "#" & TextBoxOtherDetails.Text & TextBoxDueDetails.Text, Val(TextBoxDue.Text), TextBoxRemarks.Text, UserName, UserDesignation, ComboBoxORG.Text & "-" & ComboBoxDEST.Text, TextBoxFlightNo.Text, ComboBoxORG.Text, ComboBoxDEST.Text}
+            cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+        Next
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            cmd.CommandText &= " INSERT INTO Airline_Mail_Parcel_Items ([ParcelID],[Item],[Weight],[Quantity],[Amount],[VAT]) VALUES (?,?,?,?,?,?);"
+            For Each v As Object In {ParcelID, row.Cells("ItemCode").Value, Val(row.Cells("ItemWeight").Value), Val(row.Cells("Quantity").Value), Val(row.Cells("NetItemTotal").Value), Val(row.Cells("ItemVAT").Value)}
+                cmd.Parameters.AddWithValue("@p" & cmd.Parameters.Count, v)
+            Next
+        Next
+        If ComboBoxParcelSenderType.Text = "Corporate" Then
+            cmd.CommandText &= " Update Customer Set CurrentCredit=coalesce(CurrentCredit,0)+? Where Customer_Name=?;"
+            cmd.Parameters.AddWithValue("@NetBill", CDbl(TextBoxTotalDue.Text))
+            cmd.Parameters.AddWithValue("@CustomerName", ComboBoxCustomer.Text)
+        End If
+        Conn.Open()
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        TextBoxParcelID.Text = ParcelID
+        printBill(ParcelID)
+        clearfields()
+    End Sub
+
+    ''' <summary>Item rates are looked up only once the form is on screen (see ComboBoxItemName_SelectedIndexChanged).</summary>
+    Private Sub Airline_MailParcel_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        DisplayStatus = True
+    End Sub
 End Class

@@ -350,6 +350,7 @@ Partial Class Airline_MailParcel
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.HeaderText = "Data Grid View Text Box Column21"

@@ -40,4 +40,17 @@ Partial Public Class BloodCollection
         ' The data set is disposed here and is not used after the form closes.
         datasetBloodCollection.Dispose()
     End Sub
+
+    ''' <summary>Saves the donation with its screening results under the donor's code.</summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If MessageBox.Show("Do you want to save?", mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
+        Conn.Open()
+        cmd = New OleDbCommand("insert into BloodCollection (DonorID,CollectionDate,DonateTo,ExpireDate,HBsAgReactive,HCVReactive,HIVReactive,VDRLReactvie,MalarialReactive,BloodGroup,EntryOn) values (?,?,?,?,?,?,?,?,?,?,CURRENT_TIMESTAMP)", Conn)
+        For Each Value As Object In New Object() {TextBoxDonorID.Text, DateTimePickerCollectionDate.Value.Date + DateTimePickerCollectionTime.Value.TimeOfDay, TextBoxDonateTo.Text, DateTimePickerExpireDate.Value.Date + DateTimePickerExpireTime.Value.TimeOfDay, CheckBoxHBsAgReactive.Checked, CheckBoxHCVReactive.Checked, CheckBoxHIVReactive.Checked, CheckBoxVDRLReactvie.Checked, CheckBoxMalarialReactive.Checked, ComboBoxDonorBloodGroup.Text}
+            cmd.Parameters.AddWithValue("@Value", Value)
+        Next
+        cmd.ExecuteNonQuery()
+        Conn.Close()
+        MessageBox.Show("Saved", mazedatech, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+    End Sub
 End Class

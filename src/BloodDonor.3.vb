@@ -99,9 +99,10 @@ Partial Public Class BloodDonor
     ''' The caller's SQL must return DonorID, DonorName, DonorAddressLine2 and DonorPhone2, or the
     ''' row copy fails. A new DataSet is used each call, so nothing needs clearing.
     ''' </summary>
-    Sub LoadDataP(ByVal SqlText As String)
+    Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
         Dim DonorDataset As New DataSet
         cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values : cmd.Parameters.AddWithValue("@Value", Value) : Next
         da.SelectCommand = cmd
         da.Fill(DonorDataset, "Donor")
         If DonorDataset.Tables("Donor").Rows.Count < 1 Then Exit Sub
@@ -199,7 +200,7 @@ Partial Public Class BloodDonor
             Next
         End With
     End Sub
-    Private Sub DataGridView1_RowHeaderMouseDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGridView1_RowHeaderMouseDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseDoubleClick
 
         Dim currentCell As DataGridViewCell = DataGridView1.CurrentCell
 
@@ -272,5 +273,31 @@ Partial Public Class BloodDonor
         ComboBoxDonorAgeDay.Text = "00"
         ComboBoxSex.Text = "Male"
         ComboBoxHealthCardType.Text = ""
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If NotValidData() Then Exit Sub
+        If MessageBox.Show("Do you want to save?", mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
+        ' A new donor takes the next number as code; a shown donor is saved over its old row.
+        If Trim(TextBoxDonorId.Text) = "" Then TextBoxDonorId.Text = GetSingleData("BloodDonor", "DonorId", "select coalesce(max(cast(DonorId as int)),0)+1 as DonorId from BloodDonor")
+        Conn.Open()
+        cmd = New OleDbCommand("delete from BloodDonor where DonorId=?", Conn)
+        cmd.Parameters.AddWithValue("@DonorId", TextBoxDonorId.Text)
+        cmd.ExecuteNonQuery()
+        cmd = New OleDbCommand("insert into BloodDonor (DonorId,DonorName,DonorBloodGroup,DonorCareOf,DonorAddressLine1,DonorAddressLine2,DonorCity,DonorZipCode,DonorPoliceStation,DonorCountry,DonorPhone1,DonorPhone2,DonorStatus,DonorSex,HealthCardIssueDate,HealthCardExpireDate,DonorReligion,DonorOtherAddress,DonorEducation,DonorOccupation,DonorFather,MaritalStatus,DonorSpouse,HealthCardType,DonorBirthDate) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxDonorId.Text, TextBoxDonorName.Text, ComboBoxDonorBloodGroup.Text, ComboBoxDonorCareOf.Text, TextBoxDonorAddressLine1.Text, TextBoxHealthCard.Text, ComboBoxDistrict.Text, TextBoxDonorZipCode.Text, ComboBoxPoliceStation.Text, ComboBoxCountry.Text, TextBoxDonorPhone1.Text, TextBoxDonorPhone2.Text, CheckBoxActive.Checked, ComboBoxSex.Text, DateTimePickerHealtechCardIssueDate.Value, DateTimePickerHealthCardExpireDate.Value, ComboBoxDonorReligion.Text, TextBoxDonorOtherAddress.Text, ComboBoxDonorEducation.Text, ComboBoxDonorOccupation.Text, TextBoxFather.Text, ComboBoxMaritalStatus.Text, TextBoxSpouse.Text, ComboBoxHealthCardType.Text, Now.Date.AddYears(-Val(ComboBoxDonorAgeYear.Text)).AddMonths(-Val(ComboBoxDonorAgeMonth.Text)).AddDays(-Val(ComboBoxDonorAgeDay.Text))}
+            cmd.Parameters.AddWithValue("@Value", Value)
+        Next
+        cmd.ExecuteNonQuery()
+        Conn.Close()
+        MessageBox.Show("Saved", mazedatech, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+    End Sub
+
+    Private Sub ButtonSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSearch.Click
+        LoadDataP("select DonorID, DonorName, DonorAddressLine2, DonorPhone2 from BloodDonor where DonorID like ? and DonorName like ? and coalesce(DonorPhone2,'') like ? and coalesce(DonorAddressLine2,'') like ?", TextBoxSearchByDonorID.Text & "%", "%" & TextBoxSearchByDonorName.Text & "%", "%" & TextBoxSearchByDonorPhone.Text & "%", TextBoxSearchByHealthCardNo.Text & "%")
+    End Sub
+
+    Private Sub TextBoxDonorId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxDonorId.TextChanged
+        LoadDataFromGrid(TextBoxDonorId.Text)
     End Sub
 End Class

@@ -282,7 +282,7 @@ Partial Public Class FormUsers
             For i = 0 To DataGridViewReportAccess.Rows.Count - 1
                 DataGridViewReportAccess.Item("ReportAccess", i).Value = ReportAccess.Contains("#" & DataGridViewReportAccess.Item("ReportName", i).Value & "#")
             Next
-            PictureBoxSignature.Image = If(IsDBNull(.Item("USER_SIGN", r).Value) Or .Item("USER_SIGN", r).Value Is Nothing, Nothing, ConvertBytesToImage(.Item("USER_SIGN", r).Value))
+            PictureBoxSignature.Image = If(TypeOf .Item("USER_SIGN", r).Value Is Byte(), ConvertBytesToImage(.Item("USER_SIGN", r).Value), Nothing)
             CheckBoxUSER_SYSTEM_ENTRY_STATUS.Checked = IIf(IsDBNull(.Item("USER_SYSTEM_ENTRY_STATUS", r).Value), False, .Item("USER_SYSTEM_ENTRY_STATUS", r).Value)
             If IsDate(.Item("USER_SYSTEM_ENTRY_TILL", r).Value) Then DateTimePickerUSER_SYSTEM_ENTRY_TILL.Value = CDate(.Item("USER_SYSTEM_ENTRY_TILL", r).Value)
             ComboBoxUSER_SYSTEM_ENTRY_SCHEDULE_NO.Text = .Item("USER_SYSTEM_ENTRY_SCHEDULE_NO", r).Value & ""

@@ -4,6 +4,23 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class StockInProductReceiveMulty
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Fills the supplier list from PARTY and the product list, as StockOutProductTransfer does.
+    ''' </summary>
+    Private Sub StockInProductReceiveMulty_Load(sender As Object, e As EventArgs) Handles Me.Load
+        languageSettings(SystemLanguage)
+        SqlText = "SELECT PARTY_CODE, PARTY_NAME FROM PARTY"
+        da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        If ds.Tables("ReceiveSupplier") IsNot Nothing Then ds.Tables("ReceiveSupplier").Clear()
+        da.Fill(ds, "ReceiveSupplier")
+        PopulateComboV2(ComboBoxSupplier, ds.Tables("ReceiveSupplier"), "PARTY_NAME", "PARTY_CODE")
+        FillProductList()
+    End Sub
+
+    Private Sub StockInProductReceiveMulty_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        frmshown = 1
+    End Sub
+
     Private Sub ButtonShowMasterInvoice_Click(sender As System.Object, e As System.EventArgs)
         ' Supplier is checked before invoice number, so focus goes to the first empty field.
         If ComboBoxSupplier.Text = "" Then

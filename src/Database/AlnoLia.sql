@@ -340,7 +340,11 @@ CREATE TABLE Airline_Mail_Parcel (
 
 CREATE TABLE Airline_Mail_Parcel_Items (
     ParcelID TEXT COLLATE NOCASE,
-    Item TEXT COLLATE NOCASE
+    Item TEXT COLLATE NOCASE,
+    Weight NUMERIC,
+    Quantity NUMERIC,
+    Amount NUMERIC,
+    VAT NUMERIC
 );
 
 CREATE TABLE Airline_Passenger (
@@ -507,7 +511,15 @@ CREATE TABLE BankAccounts (
 CREATE TABLE BloodCollection (
     CollectionDate DATETIME,
     DonateTo TEXT COLLATE NOCASE,
-    DonorID TEXT COLLATE NOCASE
+    DonorID TEXT COLLATE NOCASE,
+    ExpireDate DATETIME,
+    HBsAgReactive BIT,
+    HCVReactive BIT,
+    HIVReactive BIT,
+    VDRLReactvie BIT,
+    MalarialReactive BIT,
+    BloodGroup TEXT COLLATE NOCASE,
+    EntryOn DATETIME
 );
 
 CREATE TABLE BloodDonor (

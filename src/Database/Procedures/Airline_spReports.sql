@@ -1,0 +1,11 @@
+-- params: @ReportName, @DateFrom, @DateTo, @Administrator, @EntryBy, @BankReconciliationStatus, @DepositType, @InvoiceNo, @ID, @ReceiptNumber, @ReceiveFromType, @Branch, @Location, @Currency, @PaymentMethod
+-- Airline reports, picked by @ReportName.
+
+-- when @ReportName IN ('Mail Parcel Invoice', 'Mail Parcel Vat Challan', 'Mail Parcel Baggage ACK')
+-- Parcel @ID, one row per item, with the airports of its route; ParcelIDBarCode is left for the
+-- form to fill with the parcel number's barcode.
+SELECT p.*, i.Item, i.Weight, i.Quantity, i.Amount, i.VAT AS ItemVAT, a.ItemNameDisplay AS ItemName, a.ItemUnit,
+    o.AirportName AS Origin_AirportName, d.AirportName AS Destination_AirportName, CAST(NULL AS BLOB) AS ParcelIDBarCode
+FROM Airline_Mail_Parcel p JOIN Airline_Mail_Parcel_Items i ON i.ParcelID = p.ParcelID
+    LEFT JOIN Airline_Items a ON a.ItemCode = i.Item LEFT JOIN Airline_City o ON o.CityCode = p.ORG LEFT JOIN Airline_City d ON d.CityCode = p.DEST
+WHERE p.ParcelID = @ID;

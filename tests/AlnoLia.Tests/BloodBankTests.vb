@@ -1,0 +1,73 @@
+Imports System.Reflection
+
+''' <summary>The blood bank: a donor is registered on BloodDonor and found again by its search.</summary>
+Public Class BloodBankTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    ''' <summary>Opens a screen as Main's navigation tree does (OpenFromTree with the node's name).</summary>
+    Private Shared Function Open(ByVal main As Main, ByVal node As String) As Form
+        GetType(Main).GetMethod("OpenFromTree", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {node})
+        Return main.MdiChildren.Last()
+    End Function
+
+    ''' <summary>Runs a button's Click handler (the form's MDI parent is not shown, so PerformClick would not fire).</summary>
+    Private Shared Sub Click(ByVal form As Form, ByVal button As String)
+        form.GetType().GetMethod(button & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Part(Of Button)(form, button), EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub ADonorIsRegisteredAndFoundAgain()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main
+            main.Text = "Patient Management"
+            Dim form As Form = Open(main, "BloodDonorToolStripMenuItem")
+            Assert.IsType(Of BloodDonor)(form)
+            Part(Of TextBox)(form, "TextBoxDonorName").Text = "Rahim Uddin"
+            Part(Of ComboBox)(form, "ComboBoxDonorAgeYear").Text = "30"
+            Part(Of ComboBox)(form, "ComboBoxSex").Text = "Male"
+            Part(Of ComboBox)(form, "ComboBoxDonorBloodGroup").Text = "O+"
+            Part(Of TextBox)(form, "TextBoxDonorPhone2").Text = "01711000000"
+            Part(Of CheckBox)(form, "CheckBoxActive").Checked = True
+            Click(form, "btnSave")
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+            Assert.Equal("1", Part(Of TextBox)(form, "TextBoxDonorId").Text)
+            Assert.Equal("Rahim Uddin O+ Male 01711000000 1", TestDatabase.Scalar("select DonorName || ' ' || DonorBloodGroup || ' ' || DonorSex || ' ' || DonorPhone2 || ' ' || DonorStatus from BloodDonor where DonorId = '1'"))
+            Assert.Equal(CLng(Now.Year - 30), TestDatabase.Scalar("select cast(strftime('%Y', DonorBirthDate) as integer) from BloodDonor"))
+
+            Part(Of TextBox)(form, "TextBoxSearchByDonorName").Text = "rahim"
+            Click(form, "ButtonSearch")
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("1 Rahim Uddin 01711000000", list("DonorID", 0).Value & " " & list("DonorName", 0).Value & " " & list("DonorPhone2", 0).Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADonationIsSavedAndShownInTheDonorsHistory()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into BloodDonor (DonorId, DonorName, DonorBloodGroup, DonorCareOf, DonorAddressLine1, DonorAddressLine2, DonorCity, DonorZipCode, DonorPoliceStation, DonorCountry, DonorPhone1, DonorPhone2, DonorStatus, DonorSex, HealthCardIssueDate, HealthCardExpireDate, DonorReligion, DonorOtherAddress, DonorEducation, DonorOccupation, DonorFather, MaritalStatus, DonorSpouse, HealthCardType, DonorBirthDate) values ('1', 'Rahim Uddin', 'O+', '', '', '', '', '', '', '', '', '', 1, 'Male', '2026-01-01', '2027-01-01', '', '', '', '', '', '', '', '', '1990-01-01')")
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main
+            main.Text = "Patient Management"
+            Dim form As Form = Open(main, "BloodDonationToolStripMenuItem")
+            Assert.IsType(Of BloodCollection)(form)
+            Part(Of TextBox)(form, "TextBoxDonorID").Text = "1"
+            Part(Of TextBox)(form, "TextBoxDonateTo").Text = "Karim"
+            Part(Of ComboBox)(form, "ComboBoxDonorBloodGroup").Text = "O+"
+            Part(Of DateTimePicker)(form, "DateTimePickerCollectionDate").Value = New Date(2026, 3, 5)
+            Part(Of CheckBox)(form, "CheckBoxHBsAgReactive").Checked = True
+            Click(form, "btnSave")
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+            Assert.Equal("Karim O+ 1 0", TestDatabase.Scalar("select DonateTo || ' ' || BloodGroup || ' ' || HBsAgReactive || ' ' || HIVReactive from BloodCollection where DonorID = '1'"))
+
+            Dim donor As Form = Open(main, "BloodDonorToolStripMenuItem")
+            Part(Of TextBox)(donor, "TextBoxDonorId").Text = "1"
+            Assert.Equal("Rahim Uddin", Part(Of TextBox)(donor, "TextBoxDonorName").Text)
+            Dim history As DataGridView = Part(Of DataGridView)(donor, "DataGridView2")
+            Assert.Equal("Karim", history("DonateTo", 0).Value)
+            Assert.Equal(New Date(2026, 3, 5), CDate(history("CollectionDate", 0).Value).Date)
+        End Using
+    End Sub
+End Class
