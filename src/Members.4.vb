@@ -295,6 +295,42 @@ Partial Public Class Members
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Saves the fields as a new Members row (the columns LoadDataFromGrid reads). With Auto ID the
+    ''' member takes the next number; the saved member is then shown again from its ID.
+    ''' </summary>
+    Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
+        If TextBoxMemberName.Text = "" Then
+            MessageBox.Show("Provide Member Name", belnelor)
+            Exit Sub
+        End If
+        Dim MemberID As String = If(CheckBoxAutoCode.Checked, GetSingleData("Members", "LoginName", "select coalesce(max(cast(LoginName as int)),0)+1 as LoginName from Members"), Trim(ComboBoxMemberID.Text))
+        If MemberID = "" OrElse Not NoRecordExists("Members", "LoginName", MemberID, "", "") Then
+            MessageBox.Show("Provide a new Member ID", belnelor)
+            Exit Sub
+        End If
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+        Dim Departments As New List(Of String)
+        For n As Integer = 0 To DataGridViewDepartment.Rows.Count - 1
+            If DataGridViewDepartment.Item("DepartmentSelect", n).Value = True Then Departments.Add(DataGridViewDepartment.Item("DepartmentName", n).Value)
+        Next
+        Try
+            Conn.Open()
+            cmd = New OleDbCommand("insert into Members (LoginName,MemberName,Status,StatusFor,StatusDate,Remarks,EmailAddress,AddressLine1,AddressLine2,City,SubDistrict,Thana,Zipcode,Country,City1,SubDistrict1,Thana1,Zipcode1,Country1,AccountNo,AccountDetails,PaymentType,JoiningDate,DateofBirth,PhoneNumber,FaxNumber,MobileNumber,MaritalStatus,Education,UserType,MemberImage,MemberSignature,MemberDocuments,PoliceVerification,MemberDepartment,MemberName1,Education1,Address3,District3,SubDistrict3,Thana3,ZipCode3,Country3,Address4,District4,SubDistrict4,Thana4,ZipCode4,Country4,MarritalStatus1,MemberType1) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+            For Each Value As Object In New Object() {MemberID, TextBoxMemberName.Text, ComboBoxStatus.SelectedValue, ComboBoxStatusFor.Text, DateTimePickerStatusDate.Value, TextBoxRemarks.Text, TextBoxEmail.Text, TextBoxAddress1.Text, TextBoxAddress2.Text, ComboBoxDistrict.Text, ComboBoxSubDistrict.Text, ComboBoxThana.Text, TextBoxZipCode.Text, ComboBoxCountry.Text, ComboBoxDistrict1.Text, ComboBoxSubDistrict1.Text, ComboBoxThana1.Text, TextBoxZipCode1.Text, ComboBoxCountry1.Text, TextBoxAccountNo.Text, TextBoxAccountDetails.Text, ComboBoxPaymentType.Text, DateTimePickerJoiningDate.Value, DateTimePickerDateofBirth.Value, TextBoxPhone.Text, TextBoxFax.Text, TextBoxMobile.Text, ComboBoxMarritalStatus.Text, ComboBoxEducation.Text, ComboBoxMemberType.Text, ConvertImagetoBytes(PictureBoxMember.Image), ConvertImagetoBytes(PictureBoxSignature.Image), "", CheckBoxPoliceVarification.Checked, String.Join(",", Departments),
+                    TextBoxMemberName1.Text, ComboBoxEducation1.Text, TextBoxAddress3.Text, ComboBoxDistrict3.Text, ComboBoxSubDistrict3.Text, ComboBoxThana3.Text, TextBoxZipCode3.Text, ComboBoxCountry3.Text, TextBoxAddress4.Text, ComboBoxDistrict4.Text, ComboBoxSubDistrict4.Text, ComboBoxThana4.Text, TextBoxZipCode4.Text, ComboBoxCountry4.Text, ComboBoxMarritalStatus1.Text, ComboBoxMemberType1.Text}
+                cmd.Parameters.AddWithValue("@Value", Value)
+            Next
+            cmd.ExecuteNonQuery()
+            Conn.Close()
+            ComboBoxMemberID.Text = MemberID
+            MessageBox.Show("Saved", belnelor)
+        Catch ex As Exception
+            Conn.Close()
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
+
     Private Sub ButtonClear_Click(sender As Object, e As EventArgs) Handles ButtonClear.Click
         ClearFields()
     End Sub

@@ -345,6 +345,7 @@ Partial Class PMS_AppointmentSinglePage
         Me.ButtonAddNew.Text = "Add New"
         Me.LayoutPanel.Controls.Add(Me.ButtonAddNew)
         Me.DataGridViewItemBill.Name = "DataGridViewItemBill"
+        Me.DataGridViewItemBill.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridViewItemBill)
         Me.LabelTrackNo.Name = "LabelTrackNo"
         Me.LabelTrackNo.AutoSize = True
@@ -420,8 +421,10 @@ Partial Class PMS_AppointmentSinglePage
         Me.TextBoxWard.Name = "TextBoxWard"
         Me.LayoutPanel.Controls.Add(Me.TextBoxWard)
         Me.ComboBoxPatientAgeDay.Name = "ComboBoxPatientAgeDay"
+        Me.ComboBoxPatientAgeDay.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeDay)
         Me.ComboBoxPatientAgeMonth.Name = "ComboBoxPatientAgeMonth"
+        Me.ComboBoxPatientAgeMonth.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeMonth)
         Me.ComboBoxPatientAgeYear.Name = "ComboBoxPatientAgeYear"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeYear)
@@ -571,6 +574,7 @@ Partial Class PMS_AppointmentSinglePage
         Me.TextBoxCareOfCode.Name = "TextBoxCareOfCode"
         Me.LayoutPanel.Controls.Add(Me.TextBoxCareOfCode)
         Me.DataGridViewServiceTypeBill.Name = "DataGridViewServiceTypeBill"
+        Me.DataGridViewServiceTypeBill.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridViewServiceTypeBill)
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Data Grid View Text Box Column9"

@@ -230,8 +230,8 @@ Partial Public Class scm_ItemReceive
                     & Val(DataGridView1.Item("dgvWeight", i).Value) & "','" _
                      & Val(DataGridView1.Item("dgvSize", i).Value) & "','" _
                   & GridCellText("UnitPrice", i) & "','" _
-                  & GridCellText("UnitVAt", i) & "','" _
-                  & GridCellText("BATCH", i) & "','" _
+                  & GridCellText("UnitVAT", i) & "','" _
+                  & GridCellText("Batch", i) & "','" _
                   & GridCellText("ExpireDate", i) & "','" _
                    & GridCellText("SN", i) & "','" _
                    & WarehouseNo & "','" _
@@ -271,6 +271,23 @@ Partial Public Class scm_ItemReceive
         ComboBoxSupplier.Focus()
 
         FillProductList()
+    End Sub
+    ''' <summary>
+    ''' Fills the supplier and item lists, and takes the warehouse number from the receive point
+    ''' Main sets ("Warehouse 2" gives "2"; Central stays "").
+    ''' </summary>
+    Private Sub scm_ItemReceive_Load(sender As Object, e As EventArgs) Handles Me.Load
+        SqlText = "SELECT PARTY_CODE, PARTY_NAME FROM PARTY"
+        da.SelectCommand = New OleDb.OleDbCommand(SqlText, Conn)
+        If ds.Tables("ItemReceiveSupplier") IsNot Nothing Then ds.Tables("ItemReceiveSupplier").Clear()
+        da.Fill(ds, "ItemReceiveSupplier")
+        PopulateComboV2(ComboBoxSupplier, ds.Tables("ItemReceiveSupplier"), "PARTY_NAME", "PARTY_CODE")
+        If TextBoxReceiveAt.Text Like "Warehouse #" Then WarehouseNo = TextBoxReceiveAt.Text.Substring(10)
+        FillProductList()
+    End Sub
+
+    Private Sub scm_ItemReceive_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        frmshown = 1
     End Sub
     Private Function GridCellText(ByVal columnName As String, ByVal rowIndex As Integer) As String
         Dim text As String = DataGridView1.Item(columnName, rowIndex).Value & ""

@@ -190,7 +190,7 @@ Partial Public Class scm_ItemReceive
                 .Item("TotalPrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitPrice", i).Value)
                 .Item("TotalSalePrice", i).Value = Val(.Item("Qty", i).Value) * Val(.Item("UnitSalePrice", i).Value)
                 If CheckBoxAutoVatP.Checked Then .Item("UnitVATP", i).Value = Val(TextBoxVATPercent.Text)
-                If Val(.Item("UnitVATP", i).Value) > 0 Then .Item("UnitVAT", i).Value = Math.Round(.Item("TotalPrice", i).Value * Val(.Item("UnitVATP", i).Value) / 100, 2)
+                If CheckBoxAutoVatP.Checked OrElse Val(.Item("UnitVATP", i).Value) > 0 Then .Item("UnitVAT", i).Value = Math.Round(.Item("TotalPrice", i).Value * Val(.Item("UnitVATP", i).Value) / 100, 2)
                 TotalTradePrice += .Item("TotalPrice", i).Value
                 TotalVAT += Val(.Item("UnitVAT", i).Value)
                 TotalInventorySalePrice += .Item("TotalSalePrice", i).Value

@@ -1,8 +1,8 @@
 ' Stands in for: SQL Server running a T-SQL batch, the part of the server System.Data.OleDb
 ' hands each command to. Runs the statements of one command on SQLite in order: DECLARE/SET of
 ' @variables, IF .. [ELSE ..], USE (ignored: one database file), EXEC of a stored procedure
-' and every other statement after TSqlRewriter has put it into SQLite. Each SELECT gives a
-' result set, read whole into a DataTable.
+' or of a text (EXEC (@sql)) and every other statement after TSqlRewriter has put it into
+' SQLite. Each SELECT gives a result set, read whole into a DataTable.
 '
 ' Stored procedures: "exec name args" runs Procedures/<name>.sql (name matched ignoring case).
 ' Its first line names the parameters in order ("-- params: @DateFrom, @DateTo"); positional
@@ -73,7 +73,8 @@ Namespace Global.System.Data.OleDb
         Private Sub RunOne(s As List(Of SqlToken))
             Select Case s(0).Up
                 Case "EXEC", "EXECUTE"
-                    RunProcedure(s)
+                    ' EXEC (@sql): the text of the expression runs as a batch of its own.
+                    If s(1).Text = "(" Then Run(CStr(Scalar(s.Skip(1).ToList())), New Object() {}) Else RunProcedure(s)
                 Case "DECLARE"
                     ' DECLARE @a [AS] type [= value] [, @b ...]
                     Dim i As Integer = 1

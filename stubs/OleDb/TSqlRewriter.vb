@@ -140,6 +140,7 @@ Namespace Global.System.Data.OleDb
                 If depth = 0 AndAlso u = ";" Then
                     If cur.Count > 0 Then result.Add(cur)
                     cur = New List(Of SqlToken)
+                    valuesSeen = False
                     Continue For
                 End If
                 If depth = 0 AndAlso caseDepth = 0 AndAlso cur.Count > 0 AndAlso StatementStarts.Contains(u) Then
