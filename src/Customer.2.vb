@@ -8,7 +8,7 @@ Partial Public Class Customer
     ''' Refreshes the shared customer pick-list only when Checker is 1. Otherwise closing leaves cbo
     ''' and the "CUSTOMER" table untouched.
     ''' </summary>
-    Private Sub Customer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Customer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Checker = 1 Then
             ' The display text puts the name before the code, so "Acme" with code "C01" shows as
             ' "Acme C01", while the code stays the value.
@@ -38,7 +38,7 @@ Partial Public Class Customer
         End If
 
     End Sub
-    Private Sub Branches_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Branches_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         ' This selects the second entry and throws if the list holds fewer than two items.
         cboBranchType.SelectedIndex = 1

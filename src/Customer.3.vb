@@ -40,8 +40,9 @@ Partial Public Class Customer
     ''' reading that column throws. The command, adapter and dataset are shared fields that each
     ''' call reuses.
     ''' </summary>
-    Private Sub LoadDataP(ByVal SqlText As String)
+    Private Sub LoadDataP(ByVal SqlText As String, Optional ByVal Code As String = "")
         cmd = New OleDbCommand(SqlText, Conn)
+        If Code <> "" Then cmd.Parameters.AddWithValue("?", Code)
         da.SelectCommand = cmd
 
         ' Fill adds rows to a table that already exists, so without this clear, rows from earlier
@@ -110,5 +111,80 @@ Partial Public Class Customer
 
             Me.CheckBoxIsDefault.Checked = False
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the customer: a new one (empty code) takes the next numeric code, as
+    ''' SalesLotWise.InsertNewCustomer counts them; an existing one is updated. The grid is then
+    ''' reloaded with the saved customer through TextBoxCode.
+    ''' </summary>
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        If NotValidData() Then Exit Sub
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        Dim Code As String = Trim(TextBoxCode.Text)
+        Dim Values As New Dictionary(Of String, Object) From {{"CUSTOMER_TITLE", txtCompanyTitle.Text}, {"CUSTOMER_NAME", txtCompanyName.Text}, {"CUSTOMER_TYPE", cboBranchType.Text}, {"CUSTOMER_ADDRESS_1", txtAddress.Text}, {"CUSTOMER_ADDRESS_2", TextBoxAddress2.Text}, {"CUSTOMER_ADDRESS_CITY", txtCity.Text}, {"CUSTOMER_ADDRESS_ZIPCODE", txtZipCode.Text}, {"CUSTOMER_ADDRESS_COUNTRY", cboCountry.Text}, {"CUSTOMER_TELEPHONE", txtTelephone.Text}, {"CUSTOMER_FAX", txtFax.Text}, {"CUSTOMER_MOBILE", txtMobile.Text}, {"CUSTOMER_EMAIL", txtEmail.Text}, {"CUSTOMER_WEB", txtWeb.Text}, {"NID", TextBoxNID.Text}, {"PASSPORT", TextBoxPassport.Text}, {"CustomerActive", CheckBoxCustomerActive.Checked}, {"CustomerShortName", TextBoxShortName.Text}, {"InvoiceFormat", ComboBoxInvoiceFormat.Text}, {"TermsAndConditions", TextBoxTermsAndConditions.Text}, {"TradeTerms", TextBoxTradeTerms.Text}, {"IsDefault", CheckBoxIsDefault.Checked}, {"BirthDate", DateTimePickerBirthDate.Value.Date}, {"Company", TextBoxCompany.Text}, {"Designation", TextBoxDesignation.Text}, {"Customer_Address_Union", TextBoxAddressUnion.Text}, {"Customer_Address_Subdistrict", TextBoxAddressSubDistrict.Text}, {"CUSTOMER_ADDRESS_DIVISION", TextBoxDivision.Text}, {"ContactPerson", TextBoxContactPerson.Text}, {"ContactPersonAddress", TextBoxContactPersonAddress.Text}, {"TotalBankGuarantee", Val(TextBoxTotalBankGuarantee.Text)}, {"TotalCreditApprove", Val(TextBoxTotalCreditApprove.Text)}, {"InitialAmount", Val(TextBoxInitialAmount.Text)}, {"OpeningAmount", Val(TextBoxOpeningAmount.Text)}, {"GeneralLimit", Val(TextBoxGeneralLimit.Text)}, {"TotalCreditLimit", Val(TextBoxTotalCreditLimit.Text)}}
+        For i As Integer = 1 To 4
+            Dim Bank As Control() = {Me.Controls.Find("TextBoxBank" & i & "Name", True)(0), Me.Controls.Find("TextBoxBank" & i & "Branch", True)(0), Me.Controls.Find("TextBoxBank" & i & "GuranteeAmount", True)(0), Me.Controls.Find("TextBoxCredit" & i & "Name", True)(0), Me.Controls.Find("TextBoxCredit" & i & "Details", True)(0), Me.Controls.Find("TextBoxCredit" & i & "Amount", True)(0)}
+            Values.Add("Bank" & i & "Name", Bank(0).Text) : Values.Add("Bank" & i & "Branch", Bank(1).Text) : Values.Add("Bank" & i & "GuranteeAmount", Val(Bank(2).Text))
+            Values.Add("Bank" & i & "GuaranteeExpireDate", CType(Me.Controls.Find("DateTimePickerBank" & i & "GuaranteeExpireDate", True)(0), DateTimePicker).Value.Date)
+            Values.Add("Credit" & i & "Name", Bank(3).Text) : Values.Add("Credit" & i & "Details", Bank(4).Text) : Values.Add("Credit" & i & "Amount", Val(Bank(5).Text))
+        Next
+        If Code = "" Then
+            Code = GetSingleData("CUSTOMER", "CUSTOMER_CODE", "Select max(cast(dbo.RemoveNonNumericChar(CUSTOMER_CODE) as numeric(18,0))) as CUSTOMER_CODE from CUSTOMER")
+            Code = CStr(Val(If(Code = "", "100", Code)) + 1)
+            SqlText = "INSERT INTO CUSTOMER (" & String.Join(",", Values.Keys) & ",CUSTOMER_CODE) VALUES (" & String.Join(",", Values.Keys.Select(Function(k) "?")) & ",?)"
+        Else
+            SqlText = "UPDATE CUSTOMER SET " & String.Join(",", Values.Keys.Select(Function(k) k & "=?")) & " WHERE CUSTOMER_CODE=?"
+        End If
+        cmd = New OleDbCommand(SqlText, Conn)
+        ' OleDb binds "?" by position: the values in key order, then the code.
+        For Each v As Object In Values.Values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.Parameters.AddWithValue("?", Code)
+        Conn.Open()
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If TextBoxCode.Text = Code Then TextBoxCode.Text = ""
+        TextBoxCode.Text = Code
+    End Sub
+
+    ''' <summary>An empty code lists every customer; a code lists that customer only.</summary>
+    Private Sub TextBoxCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCode.TextChanged
+        LoadDataP("SELECT CUSTOMER_CODE as 'Customer Code', CUSTOMER_TITLE as 'Title', CUSTOMER_NAME as 'Name', CUSTOMER_TYPE as 'Type', CUSTOMER_ADDRESS_1 as Address1, CUSTOMER_ADDRESS_2 as Address2, CUSTOMER_ADDRESS_CITY as City, CUSTOMER_ADDRESS_ZIPCODE as 'Zip Code', CUSTOMER_ADDRESS_COUNTRY as 'Country', CUSTOMER_TELEPHONE as Telephone, CUSTOMER_FAX as Fax, CUSTOMER_MOBILE as 'Contact Mobile', CUSTOMER_EMAIL as Email, CUSTOMER_WEB as Web, coalesce(NID,'') as NID, coalesce(PASSPORT,'') as PASSPORT, CustomerActive, coalesce(CustomerShortName,'') as CustomerShortName, coalesce(InvoiceFormat,'') as InvoiceFormat FROM CUSTOMER" & If(Trim(TextBoxCode.Text) = "", " ORDER BY CUSTOMER_CODE DESC", " WHERE CUSTOMER_CODE = ?"), Trim(TextBoxCode.Text))
+    End Sub
+
+    ''' <summary>Shows only the grid rows whose search column (chosen by clicking a cell) holds the typed text.</summary>
+    Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
+        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
+        For Each r As DataGridViewRow In DataGridView1.Rows
+            If Not r.IsNewRow Then r.Visible = r.Cells(col).Value.ToString.ToUpper Like SearchValue
+        Next
+    End Sub
+
+    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
+        GroupBoxSearch.Text = "Search by - " & DataGridView1.Columns(e.ColumnIndex).HeaderText
+        col = e.ColumnIndex
+    End Sub
+
+    ''' <summary>The totals follow the amounts: guarantees and credits add up, and the credit limit is their sum with the general limit.</summary>
+    Private Sub TextBoxBankGuranteeAmount_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBank1GuranteeAmount.TextChanged, TextBoxBank2GuranteeAmount.TextChanged, TextBoxBank3GuranteeAmount.TextChanged, TextBoxBank4GuranteeAmount.TextChanged
+        TextBoxTotalBankGuarantee.Text = Val(TextBoxBank1GuranteeAmount.Text) + Val(TextBoxBank2GuranteeAmount.Text) + Val(TextBoxBank3GuranteeAmount.Text) + Val(TextBoxBank4GuranteeAmount.Text)
+    End Sub
+
+    Private Sub TextBoxCreditAmount_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCredit1Amount.TextChanged, TextBoxCredit2Amount.TextChanged, TextBoxCredit3Amount.TextChanged, TextBoxCredit4Amount.TextChanged
+        TextBoxTotalCreditApprove.Text = Val(TextBoxCredit1Amount.Text) + Val(TextBoxCredit2Amount.Text) + Val(TextBoxCredit3Amount.Text) + Val(TextBoxCredit4Amount.Text)
+    End Sub
+
+    Private Sub TextBoxGeneralLimit_TextChanged(sender As Object, e As EventArgs) Handles TextBoxGeneralLimit.TextChanged, TextBoxTotalBankGuarantee.TextChanged, TextBoxTotalCreditApprove.TextChanged
+        TextBoxTotalCreditLimit.Text = Val(TextBoxTotalBankGuarantee.Text) + Val(TextBoxTotalCreditApprove.Text) + Val(TextBoxGeneralLimit.Text)
     End Sub
 End Class

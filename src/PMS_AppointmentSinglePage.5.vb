@@ -318,5 +318,46 @@ Partial Public Class PMS_AppointmentSinglePage
         End If
     End Function
 
+    Private Sub ComboBoxTests_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxTests.SelectedIndexChanged
+        ' The blank first row, and the DataRowView the combo reads while it is being bound, are
+        ' no pick.
+        If ComboBoxTests.SelectedIndex < 0 OrElse ComboBoxTests.Text = "" OrElse TypeOf ComboBoxTests.SelectedValue Is DataRowView Then Exit Sub
+        Try
+            Dim foundRows() As DataRow = datasetLocal.Tables("NETSERVICELIST").Select("ServiceTitle = '" & ComboBoxTests.Text.Replace("'", "''") & "'")
+            TextBoxAmount.Text = foundRows(0)("ServiceFee")
+            ' The service's room goes to the end of the room list, once.
+            Dim room As String = foundRows(0)("ServiceRoom").ToString
+            If room <> "" Then TextBoxRoomNumber.Text = (TextBoxRoomNumber.Text.Replace(room, "").Trim & " " & room).Trim
+            LabelMaxTestPerDay.Text = foundRows(0)("ServiceMaxLimitPerDay").ToString
+            TestAvailableDays = foundRows(0)("ServiceAvailableDays").ToString
+            AddServiceTypeDiscount(foundRows(0)("ServiceType"))
+            SupportingParent = foundRows(0)("ServiceCode")
+            ' The text before " # Charge: " is the service name.
+            IncludeServiceInList(Mid(ComboBoxTests.Text, 1, InStr(ComboBoxTests.Text, " # Charge: ") - 1), foundRows(0)("ServiceCode"), foundRows(0)("ServiceType"), foundRows(0)("ReportAfterDays"))
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps one service-type bill row per service type, with the user's discount limit for it.
+    ''' </summary>
+    Private Sub AddServiceTypeDiscount(ByVal sType As String)
+        For c As Integer = 0 To DataGridViewServiceTypeBill.Rows.Count - 1
+            If DataGridViewServiceTypeBill.Item("ServiceType", c).Value = sType Then Exit Sub
+        Next
+        Dim r As Integer = DataGridViewServiceTypeBill.Rows.Add()
+        DataGridViewServiceTypeBill.Item("ServiceType", r).Value = sType
+        DataGridViewServiceTypeBill.Item("DiscountPercentLimit", r).Value = Val(GetSingleValue("PatientUserDiscountLimit", "DiscountLimitP", "select DiscountLimitP from PatientUserDiscountLimit Where UserName=? and ServiceType=? and ServiceFor='Diagnostic'", UserName, sType))
+    End Sub
+
+    ''' <summary>
+    ''' Total bill is charge minus discount, and change is received minus that bill.
+    ''' </summary>
+    Private Sub TextBoxTotalRegistrationCharge_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxTotalRegistrationCharge.TextChanged
+        TextBoxTotalBill.Text = Val(TextBoxTotalRegistrationCharge.Text) - Val(TextBoxDiscountAmount.Text)
+        TextBoxChangeAmount.Text = Val(TextBoxReceivedAmount.Text) - Val(TextBoxTotalBill.Text)
+        LabelTotalCharge.Text = NumberToWords(CInt(Val(TextBoxTotalBill.Text)))
+    End Sub
 
 End Class

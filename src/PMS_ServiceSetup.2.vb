@@ -49,4 +49,61 @@ Partial Public Class PMS_ServiceSetup
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
     End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        AvaliableTestDays = ""
+        For Each Day As CheckBox In {CheckBoxSaturday, CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday}
+            If Day.Checked Then AvaliableTestDays &= Day.Text & ","
+        Next
+        ' A service is saved over its old row of the same code.
+        Conn.Open()
+        cmd = New OleDb.OleDbCommand("delete from ServiceSetup where ServiceCode=?", Conn)
+        cmd.Parameters.AddWithValue("@ServiceCode", TextBoxCode.Text)
+        cmd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand("insert into ServiceSetup (ServiceCode,ServiceTitle,ServiceType,ServiceGroup,ServiceFee,RF,ServiceAvailableDays,ServiceMaxLimitPerDay,ServiceRoom,IrregularService,ReportAfterDays,ServiceStatus) values (?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, ComboBoxTestType.Text, ComboBoxServiceGroup.Text, Val(TextBoxTestFee.Text), TextBoxRF.Text, AvaliableTestDays, TextBoxMaxTestPerDay.Text, TextBoxServiceRoom.Text, CheckBoxIrregularService.Checked, Val(ComboBoxReportAfterDays.Text), CheckBoxServiceStatus.Checked}
+            cmd.Parameters.AddWithValue("@Value", Value)
+        Next
+        cmd.ExecuteNonQuery()
+        Conn.Close()
+        MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>Lists the services whose code or title holds the search text in DataGridView1.</summary>
+    Private Sub TextBoxSearchValue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxSearchValue.TextChanged
+        cmd = New OleDb.OleDbCommand("select ServiceCode, ServiceTitle, ServiceType, ServiceGroup, ServiceFee, RF, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, ReportAfterDays, ServiceStatus from ServiceSetup where ServiceCode like ? or ServiceTitle like ? order by ServiceCode", Conn)
+        cmd.Parameters.AddWithValue("@Code", "%" & TextBoxSearchValue.Text & "%")
+        cmd.Parameters.AddWithValue("@Title", "%" & TextBoxSearchValue.Text & "%")
+        da.SelectCommand = cmd
+        If ds.Tables("ServiceSetup") IsNot Nothing Then ds.Tables("ServiceSetup").Clear()
+        da.Fill(ds, "ServiceSetup")
+        DataGridView1.Rows.Clear()
+        For Each Row As DataRow In ds.Tables("ServiceSetup").Rows
+            Dim r As Integer = DataGridView1.Rows.Add()
+            For Each Column As DataColumn In ds.Tables("ServiceSetup").Columns
+                DataGridView1(Column.ColumnName, r).Value = Row(Column)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Shows the clicked service in the fields, to be edited and saved again.</summary>
+    Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        With DataGridView1.Rows(e.RowIndex)
+            TextBoxCode.Text = .Cells("ServiceCode").Value & ""
+            TextBoxTestTitle.Text = .Cells("ServiceTitle").Value & ""
+            ComboBoxTestType.Text = .Cells("ServiceType").Value & ""
+            ComboBoxServiceGroup.Text = .Cells("ServiceGroup").Value & ""
+            TextBoxTestFee.Text = .Cells("ServiceFee").Value & ""
+            TextBoxRF.Text = .Cells("RF").Value & ""
+            TextBoxMaxTestPerDay.Text = .Cells("ServiceMaxLimitPerDay").Value & ""
+            TextBoxServiceRoom.Text = .Cells("ServiceRoom").Value & ""
+            ComboBoxReportAfterDays.Text = .Cells("ReportAfterDays").Value & ""
+            CheckBoxServiceStatus.Checked = Val(.Cells("ServiceStatus").Value & "") <> 0
+            For Each Day As CheckBox In {CheckBoxSaturday, CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday}
+                Day.Checked = InStr(.Cells("ServiceAvailableDays").Value & "", Day.Text) > 0
+            Next
+        End With
+    End Sub
 End Class

@@ -17,12 +17,14 @@ Public Class RegistrationTests
     <Fact>
     Public Sub AReceptionistRegistersANewPatientForATestAndTakesTheCash()
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF) values ('S001', 'Pathology', 'CBC', 500, 1, '0')")
+        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567')")
         Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
             ' What Registered_Load fills before and after its licence check, as far as the job needs.
             Dim local As DataSet = DirectCast(form.GetType().GetField("datasetLocal", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), DataSet)
             local.Tables.Add("DefaultPMS").Columns.Add("PatientAppointmentReportOnTime")
             local.Tables("DefaultPMS").Rows.Add("19:00:00")
+            local.Tables.Add("CompanyHolyday").Columns.Add("HolydayDate")
+            local.Tables.Add("CardFacility").Columns.AddRange({New DataColumn("HealthCardType"), New DataColumn("ServiceType")})
             Run(form, "LoadServices")
             Run(form, "ShowUserWisePayment")
             Run(form, "SetCurrentDate")
@@ -33,18 +35,10 @@ Public Class RegistrationTests
             Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
             Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
             Part(Of TextBox)(form, "TextBoxMobile").Text = "01711000000"
-            ' The test line as IncludeServiceInList puts it on the bill for CBC from the service list.
-            Dim service As DataRow = local.Tables("NETSERVICELIST").Select("ServiceCode = 'S001'")(0)
-            Dim bill As DataGridView = Part(Of DataGridView)(form, "DataGridViewItemBill")
-            Dim s As Integer = bill.Rows.Add()
-            For Each cell In New Dictionary(Of String, Object) From {{"Jobtype", "Test"}, {"Description", "CBC"}, {"ServiceCode", "S001"}, {"ServiceType1", "Pathology"},
-                    {"AppointmentDate", Now}, {"AppointmentTime", Now.ToShortTimeString}, {"DiscountPercent", 0}, {"Amount", service("ServiceFee")},
-                    {"ItemDiscountAmount", 0}, {"SupportingItemParent", ""}, {"RF", "0"}, {"RDO", 1}, {"RD", 1}}
-                bill(cell.Key, s).Value = cell.Value
-            Next
-            Run(form, "CalculateTotalRegistrationCharge")
-            Assert.Equal("500", Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text)
-            Part(Of TextBox)(form, "TextBoxTotalBill").Text = "500"
+            ' The receptionist picks CBC from the service list: IncludeServiceInList puts it on the bill.
+            Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxTests")
+            services.SelectedIndex = services.FindStringExact("CBC # Charge: 500")
+            Assert.Equal("CBC 500", Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalBill").Text)
             Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "1000"
             Run(form, "SaveRecord")
             Application.DoEvents()
@@ -58,6 +52,7 @@ Public Class RegistrationTests
         Assert.Equal(patient & " Rahima Begum F 01711000000 35", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || PatientPhone2 || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) from Patient"))
         Assert.Equal(patient & " admin 500 0 500 0350000", TestDatabase.Scalar("select PatientID || ' ' || EntryBy || ' ' || TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment || ' ' || PatientTrackAge from Registration"))
         Assert.Equal("T S001 500 0 " & Now.ToString("yyyy-MM-dd"), TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount || ' ' || ItemDiscountAmount || ' ' || date(AppointmentDate) from RegistrationItems where TrackNumber = (select TrackNumber from Registration)"))
+        Assert.Equal("Pathology 1 500", TestDatabase.Scalar("select ServiceType || ' ' || ServiceQuantity || ' ' || Bill from RegistrationPaymentOnServiceType"))
         Assert.Equal("500 Cash admin", TestDatabase.Scalar("select PaymentAmount || ' ' || PaymentType || ' ' || EntryBy from RegistrationPayments where TrackNumber = (select TrackNumber from Registration)"))
     End Sub
 End Class

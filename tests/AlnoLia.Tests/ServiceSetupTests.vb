@@ -1,0 +1,45 @@
+Imports System.Reflection
+
+''' <summary>The hospital's service setup: a service is added with its fee on PMS_ServiceSetup, found by its search and edited.</summary>
+Public Class ServiceSetupTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub AServiceIsAddedFoundAndEdited()
+        TestDatabase.Fresh()
+        ' Opened as Main's tree does (OpenFromTree "MenuItemServices"), without Main as MDI parent.
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_ServiceSetup
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "S101"
+            Part(Of TextBox)(form, "TextBoxTestTitle").Text = "CBC"
+            Part(Of ComboBox)(form, "ComboBoxTestType").Text = "Pathology"
+            Part(Of ComboBox)(form, "ComboBoxServiceGroup").Text = "Haematology"
+            Part(Of TextBox)(form, "TextBoxTestFee").Text = "450"
+            Part(Of TextBox)(form, "TextBoxRF").Text = "10"
+            Part(Of TextBox)(form, "TextBoxServiceRoom").Text = "Lab 2"
+            Part(Of CheckBox)(form, "CheckBoxMonday").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxServiceStatus").Checked = True
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+            Assert.Equal("CBC Pathology Haematology 450 10 Lab 2 Monday, 1", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceType || ' ' || ServiceGroup || ' ' || ServiceFee || ' ' || RF || ' ' || ServiceRoom || ' ' || ServiceAvailableDays || ' ' || ServiceStatus from ServiceSetup where ServiceCode = 'S101'"))
+
+            Part(Of TextBox)(form, "TextBoxSearchValue").Text = "cb"
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal(1, list.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Assert.Equal("S101 CBC 450", list("ServiceCode", 0).Value & " " & list("ServiceTitle", 0).Value & " " & list("ServiceFee", 0).Value)
+
+            Part(Of TextBox)(form, "TextBoxTestFee").Text = ""
+            Part(Of CheckBox)(form, "CheckBoxMonday").Checked = False
+            form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {list, New DataGridViewCellEventArgs(1, 0)})
+            Assert.Equal("450", Part(Of TextBox)(form, "TextBoxTestFee").Text)
+            Assert.True(Part(Of CheckBox)(form, "CheckBoxMonday").Checked)
+            Part(Of TextBox)(form, "TextBoxTestFee").Text = "500"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("1 500", TestDatabase.Scalar("select count(*) || ' ' || max(ServiceFee) from ServiceSetup"))
+        End Using
+    End Sub
+End Class
