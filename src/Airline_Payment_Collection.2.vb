@@ -216,6 +216,64 @@ Partial Public Class Airline_Payment_Collection
 
 
     ''' <summary>
+    ''' Saves the collection as the IC and Mail Parcel collection forms do: the receipt number is
+    ''' the type code, the year's last two digits and a yearly sequence per payer type, the payer
+    ''' type being the one displaydata lists for the code. A customer's credit drops by the amount.
+    ''' The list is refreshed, the money receipt printed and the entry cleared.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim Code As String = TextBoxReceiptSampleID.Text
+        Dim FromType As String = If(Code = "AD", "Agency(Debit)", If(Code = "AC", "Agency(Credit)", If(Code = "EC", "Passenger", If(Code = "OC", "Customer", "MR"))))
+        If Code = "" Or Trim(ComboBoxReceiveFrom.Text) = "" Or Trim(ComboboxCurrency.Text) = "" Or Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text) <= 0 Or (Val(TextBoxOtherPayment.Text) > 0 And ComboBoxOtherPaymentMethod.Text = "") Then
+            MessageBox.Show("Provide receipt type, " & LabelReceiveFrom.Text & ", currency, payment amount and method", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        If MessageBox.Show("Do you want to save this record?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+        Dim ReceiptNo As String = ""
+        SqlText = "Declare @ReceiptNo varchar(12)=(select ? + right(Year(getdate()),2) + (select right('00000000'+cast(isnull(max(right(ReceiptNo,8)),0)+1 as varchar(10)),8) as ReceiptNo from [Airline_Payment_Collection] where ReceiveFromType=? and year(EntryOn)=Year(getdate()))); " &
+            "INSERT INTO [Airline_Payment_Collection]([ReceiptNo],[ReceiveDate],[ReceiveFromType],[ReceiveFrom],[ReceiveFromContact],[Currency],[CashPayment],[OtherPayment],[OtherPaymentMethod],[OtherPaymentDetails],[Note],[EntryBy],[InvoiceNumber],[PNR],[FlightNumber],[ExcessWeight],[Station],[Sector],[TicketNo],[FlightDate],[Branch],[Location],[ORG],[DEST],[BankCardNo],[AuthorizationCode],[ReceiveFromID],[PSSRefNo]) VALUES(" &
+            "@ReceiptNo,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'','',?,?,?,?,?,?,?,?,?,'');" &
+            If(FromType = "Customer", " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Name=?;", "") & " Select @ReceiptNo as MoneyReceipt;"
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            For Each Value As Object In New Object() {Code, FromType, DateTimePickerReceiveDate.Value.Date, FromType, ComboBoxReceiveFrom.Text, TextBoxReceiveFromContact.Text, ComboboxCurrency.Text, Val(TextBoxCashPayment.Text), Val(TextBoxOtherPayment.Text), ComboBoxOtherPaymentMethod.Text,
+                    ComboBoxBank.Text & ", " & ComboBoxBankBranch.Text & "#" & TextBoxChequeNo.Text & "#" & DateTimePickerChequeDate.Value.Date & "#" & TextBoxPaymentMethodDetails.Text, TextBoxNote.Text, UserName, TextBoxInvoiceNumber.Text, TextBoxPNR.Text,
+                    TextBoxFlightNo.Text & If(TextBoxFlightCon1.Text.Trim <> "", "#" & TextBoxFlightCon1.Text.Trim, "") & If(TextBoxFlightCon2.Text.Trim <> "", "#" & TextBoxFlightCon2.Text.Trim, ""), Val(TextBoxExcessWeight.Text), TextBoxTicketNo.Text, DateTimePickerFlightDate.Value.Date,
+                    ComboBoxBranch.Text, ComboBoxLocation.Text, If(ComboBoxORG.Visible, ComboBoxORG.Text, ""), If(ComboBoxDEST.Visible, ComboBoxDEST.Text, ""),
+                    String.Join("-", {TextBoxBankCardPart1.Text, TextBoxBankCardPart2.Text, TextBoxBankCardPart3.Text, TextBoxBankCardPart4.Text}.Select(Function(Part) If(Part = "", "XXXX", Part))), TextBoxAuthorizationCode.Text, If(ComboBoxReceiveFrom.SelectedValue, "").ToString}
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            If FromType = "Customer" Then
+                cmd.Parameters.AddWithValue("?", Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text))
+                cmd.Parameters.AddWithValue("?", ComboBoxReceiveFrom.Text)
+            End If
+            da.SelectCommand = cmd
+            If ds.Tables("ReceiptNo") IsNot Nothing Then ds.Tables("ReceiptNo").Clear()
+            da.Fill(ds, "ReceiptNo")
+            If ds.Tables("ReceiptNo").Rows.Count > 0 Then ReceiptNo = ds.Tables("ReceiptNo").Rows(0)(0)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        displaydata(Code)
+        PrintMoneyReceipt(ReceiptNo)
+        ButtonClearForm_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Clears the payer and payment entries; the receipt type, branch, location, currency and
+    ''' dates stay for the next receipt.
+    ''' </summary>
+    Private Sub ButtonClearForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClearForm.Click
+        For Each Box As Control In New Control() {ComboBoxReceiveFrom, TextBoxReceiveFromContact, TextBoxInvoiceNumber, TextBoxTicketNo, TextBoxPNR, TextBoxFlightNo, TextBoxFlightCon1, TextBoxFlightCon2, TextBoxPaymentMethodDetails, TextBoxNote, TextBoxExcessWeight, TextBoxCashPayment, TextBoxOtherPayment,
+                TextBoxBankCardPart1, TextBoxBankCardPart2, TextBoxBankCardPart3, TextBoxBankCardPart4, TextBoxAuthorizationCode, TextBoxChequeNo, TextBoxCode, ComboBoxOtherPaymentMethod, ComboBoxBank, ComboBoxBankBranch}
+            Box.Text = ""
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Prints the report on the POS printer, as many copies as the copies box says, as the
     ''' IC and Mail Parcel collection forms do.
     ''' </summary>

@@ -4,7 +4,7 @@ Imports ClassLibraryMicrosoftVisualStudio
 Partial Public Class StockOutProductTransferDepartment
     Inherits System.Windows.Forms.Form
 
-    Private Sub StockOutProductTransferDepartment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockOutProductTransferDepartment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Me.WindowState = FormWindowState.Maximized
         RegisterMicrosoftVisualStudio.ds.Tables.Clear()

@@ -306,7 +306,7 @@ Partial Public Class StockOutProductTransferDepartment
     Private Sub DataGridView1_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.Sorted
         ComboBoxProductName.Visible = False
     End Sub
-    Private Sub FormStockInProductReceiveMulty_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormStockInProductReceiveMulty_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         frmshown = 1
     End Sub
     Private Sub ComboBoxProductName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxProductName.LostFocus

@@ -6,7 +6,7 @@ dotnet build tests/AlnoLia.Tests/AlnoLia.Tests.vbproj -c Release -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=tests/AlnoLia.Tests/bin/Release/net48
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
+MONO_IOMAP=all timeout 1800 xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
 code=$?
 set -e
 python3 - <<'PY'

@@ -9,3 +9,9 @@ SELECT p.*, i.Item, i.Weight, i.Quantity, i.Amount, i.VAT AS ItemVAT, a.ItemName
 FROM Airline_Mail_Parcel p JOIN Airline_Mail_Parcel_Items i ON i.ParcelID = p.ParcelID
     LEFT JOIN Airline_Items a ON a.ItemCode = i.Item LEFT JOIN Airline_City o ON o.CityCode = p.ORG LEFT JOIN Airline_City d ON d.CityCode = p.DEST
 WHERE p.ParcelID = @ID;
+
+-- when @ReportName = 'Collection Payment Receipt'
+-- Money receipt @ReceiptNumber with the collector's name; ReceiptNoBarCode is left for the form
+-- to fill with the receipt number's barcode.
+SELECT p.*, (SELECT MemberName FROM Members WHERE LoginName = p.EntryBy LIMIT 1) AS MemberName, CAST(NULL AS BLOB) AS ReceiptNoBarCode
+FROM Airline_Payment_Collection p WHERE p.ReceiptNo = @ReceiptNumber;
