@@ -334,4 +334,61 @@ Partial Public Class PMS_TestReportGenerate3
             DataGridViewTrackImages("Included", r).Value = False
         Next
     End Sub
+
+    ''' <summary>
+    ''' A track number typed or picked from the pending list: its patient, reports and images are shown.
+    ''' </summary>
+    Private Sub TextBoxTrackNumber_TextChanged(sender As Object, e As EventArgs) Handles TextBoxTrackNumber.TextChanged
+        SqlText = "select r.PatientID, PatientName, PatientSex, PatientPhone2, PatientAddressLine1, PatientCity, PatientTrackAge, Ward, Bed, Cabin from Registration r inner join Patient p on r.PatientID=p.PatientId where r.TrackNumber=?"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("?", TextBoxTrackNumber.Text)
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("TrackPatient") IsNot Nothing Then dsTestReportGenerate.Tables("TrackPatient").Clear()
+        da.Fill(dsTestReportGenerate, "TrackPatient")
+        Dim Row As DataRow = If(dsTestReportGenerate.Tables("TrackPatient").Rows.Count > 0, dsTestReportGenerate.Tables("TrackPatient").Rows(0), dsTestReportGenerate.Tables("TrackPatient").NewRow())
+        TextBoxPatientId.Text = Row("PatientID") & ""
+        TextBoxPatientName.Text = Row("PatientName") & ""
+        ComboBoxSex.Text = Row("PatientSex") & ""
+        TextBoxMobile.Text = Row("PatientPhone2") & ""
+        TextBoxPatientAddress.Text = Row("PatientAddressLine1") & ""
+        TextBoxPatientCity.Text = Row("PatientCity") & ""
+        Dim TrackAge As String = Row("PatientTrackAge") & ""
+        ComboBoxPatientAgeYear.Text = Val(Microsoft.VisualBasic.Left(TrackAge, 3))
+        ComboBoxPatientAgeMonth.Text = Val(Mid(TrackAge, 4, 2))
+        ComboBoxPatientAgeDay.Text = Val(Mid(TrackAge, 6, 2))
+        TextBoxWard.Text = Row("Ward") & "" : TextBoxBed.Text = Row("Bed") & "" : TextBoxCabin.Text = Row("Cabin") & ""
+        ShowReportList(TextBoxTrackNumber.Text)
+        getTrackReportImageList()
+        ShowTrackTests()
+    End Sub
+
+    Private Sub ComboBoxReportName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxReportName.SelectedIndexChanged
+        ' While the combo is being bound its value is still the list row, not a code.
+        ReportCode = If(TypeOf ComboBoxReportName.SelectedValue Is String, ComboBoxReportName.SelectedValue, "")
+        ShowTrackTests()
+        getData("Existing Record")
+    End Sub
+
+    ''' <summary>
+    ''' Lists the tests of the chosen report that the track was registered for (its test items keep the
+    ''' test code in Description), with the results saved so far, for the results to be typed in.
+    ''' </summary>
+    Private Sub ShowTrackTests()
+        DataGridView1.Rows.Clear()
+        If TextBoxTrackNumber.Text = "" Or ReportCode = "" Then Exit Sub
+        SqlText = "select t.TEST_CODE as TestCode, t.TEST_TITLE as TestName, t.TEST_TYPE, r.EstimatedValue, t.TEST_NORMAL_RANGE as NormalRange, t.TEST_MIN_VALUE as TestMinValue, t.TEST_MAX_VALUE as TestMaxValue, i.Description as ServiceCode from RegistrationItems i inner join TestSetup t on t.TEST_CODE=i.Description left join TestResult r on r.TrackNumber=i.TrackNumber and r.TestCode=t.TEST_CODE where i.TrackNumber=? and i.JobType='T' and t.TEST_REPORTS like '%' + ? + '%' order by t.TestDisplayOrder"
+        cmd = New OleDbCommand(SqlText, Conn)
+        cmd.Parameters.AddWithValue("?", TextBoxTrackNumber.Text)
+        cmd.Parameters.AddWithValue("?", ReportCode)
+        da.SelectCommand = cmd
+        If dsTestReportGenerate.Tables("TrackTests") IsNot Nothing Then dsTestReportGenerate.Tables("TrackTests").Clear()
+        da.Fill(dsTestReportGenerate, "TrackTests")
+        For Each Row As DataRow In dsTestReportGenerate.Tables("TrackTests").Rows
+            Dim r As Integer = DataGridView1.Rows.Add()
+            For Each Column As DataColumn In dsTestReportGenerate.Tables("TrackTests").Columns
+                DataGridView1(Column.ColumnName, r).Value = Row(Column)
+            Next
+            DataGridView1("ShowTest", r).Value = True
+        Next
+    End Sub
 End Class

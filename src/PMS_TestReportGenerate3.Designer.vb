@@ -790,6 +790,7 @@ Partial Class PMS_TestReportGenerate3
         Me.RichTextBoxStudyName1.Name = "RichTextBoxStudyName1"
         Me.LayoutPanel.Controls.Add(Me.RichTextBoxStudyName1)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.RichTextBoxFindings.Name = "RichTextBoxFindings"
         Me.LayoutPanel.Controls.Add(Me.RichTextBoxFindings)

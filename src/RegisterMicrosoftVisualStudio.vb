@@ -159,7 +159,8 @@ Namespace Global.ClassLibraryMicrosoftVisualStudio
             Dim writer As New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.CODE_128,
                 .Options = New ZXing.Common.EncodingOptions With {.Height = BarHeight, .PureBarcode = True}}
             writer.Options.Width = writer.Write(Text).Width * BarWidth
-            pb.Image = writer.Write(Text)
+            ' A copy: the writer's bitmap sits on a buffer libgdiplus doesn't own (RotateFlip frees it).
+            pb.Image = New Bitmap(writer.Write(Text))
         End Sub
 
         ''' <summary>Ctrl+B, Ctrl+I and Ctrl+U switch bold, italic and underline of the selected text.</summary>
