@@ -12,10 +12,10 @@ Partial Public Class EmployeeSalarySetup
 
     ''' <summary>
     ''' Dim at class level declares Private instance fields, so each open form has its own copies.
-    ''' col and FormShown start at 0 and DSEmployeeSetup starts as Nothing, so any code reading them
-    ''' before assigning them gets those defaults.
+    ''' col and FormShown start at 0, so any code reading them before assigning them gets 0.
+    ''' DSEmployeeSetup is made with the form, as Load clears its tables first.
     ''' </summary>
     Dim col As Integer
-    Dim DSEmployeeSetup As DataSet
+    Dim DSEmployeeSetup As New DataSet
     Dim FormShown As Integer
 End Class

@@ -6,7 +6,7 @@ Partial Public Class StockOutProductTransfer
     ''' Transfer From is fixed to the company's own branch, so the combo is filled from Company and
     ''' then disabled.
     ''' </summary>
-    Private Sub StockOutProductTransfer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockOutProductTransfer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         WindowState = FormWindowState.Maximized
 
         ds.Tables.Clear()

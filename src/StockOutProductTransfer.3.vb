@@ -273,7 +273,7 @@ Partial Public Class StockOutProductTransfer
         ComboBoxProductName.Visible = False
     End Sub
 
-    Private Sub FormStockInProductReceiveMulty_Shown(sender As Object, e As EventArgs)
+    Private Sub FormStockInProductReceiveMulty_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         frmshown = 1
     End Sub
     Private Sub ComboBoxProductName_LostFocus(sender As Object, e As EventArgs) Handles ComboBoxProductName.LostFocus

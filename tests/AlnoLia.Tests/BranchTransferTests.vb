@@ -1,0 +1,40 @@
+Imports System.Reflection
+
+''' <summary>Stock transferred to a branch (StockOutProductTransfer): pick the branch and an item, save.</summary>
+Public Class BranchTransferTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub HeadOfficeTransfersThreeUnitsToUttara()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 50, 30, 0, 1, 6, 2, 1)")
+        For i As Integer = 1 To 6
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-01-0" & If(i > 4, 2, 1) & "', '2028-01-01')")
+        Next
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_NAME) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_EMAIL) values ('Uttara', 'uttara@example.com')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransfer
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal("Head Office", Part(Of ComboBox)(form, "ComboBoxTransferFrom").Text)
+            Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Uttara"
+            Assert.Equal("uttara@example.com", Part(Of TextBox)(form, "TextBoxEmailTo").Text)
+            Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = False
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.Rows.Add()
+            grid("ProductCodeSearch", 0).Value = "P001"
+            Assert.Equal("Green Tea", grid("dgvProductName", 0).Value)
+            grid("Qty", 0).Value = "3"
+            Assert.Equal("90", Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Are you sure to transfer?", "Record saved properly."}, prompts.Messages.ToArray())
+            Assert.Equal("Uttara", Part(Of DataGridView)(form, "DataGridViewMaterialReceive")("TRANSFER_TO", 0).Value)
+        End Using
+        Assert.Equal("Uttara Head Office 90 150 admin", TestDatabase.Scalar("select TRANSFER_TO || ' ' || TRANSFER_FROM || ' ' || TotalCostPrice || ' ' || TotalPrice || ' ' || ENTRY_BY from STOCK_OUT_PRODUCT_TRANSFER_MASTER"))
+        Assert.Equal("P001 3 50 30", TestDatabase.Scalar("select t.PRODUCT_CODE || ' ' || t.QUANTITY || ' ' || t.PRICE || ' ' || t.UNIT_COST from STOCK_OUT_PRODUCT_TRANSFER t join STOCK_OUT_PRODUCT_TRANSFER_MASTER m on m.CHALLAN_NUMBER = t.CHALLAN_NUMBER"))
+        Assert.Equal(3L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Receive_Date = '2026-01-01'"))
+    End Sub
+End Class

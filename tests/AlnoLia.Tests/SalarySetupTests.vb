@@ -1,0 +1,40 @@
+Imports System.Reflection
+
+''' <summary>HRM: an employee's salary structure is set up on EmployeeSalarySetup and saved.</summary>
+Public Class SalarySetupTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub ASalaryStructureIsSaved()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("update DefaultSettingOMS set OtherAllowanceHead = 'Mobile', OtherDeductionHead = 'Canteen';" &
+            "insert into Members (LoginName, MemberName) values ('E1', 'Rahim Uddin');" &
+            "insert into EmployeeData (EmployeeID, JobID, JoiningDateTime, HRStatus, EmployeePosition, DepartmentName, Active) values ('E1', 'J1', '2020-01-01', 'Permanent', 'Officer', 'Accounts', 1);" &
+            "insert into EmployeeSalaryAutoCalculationSetting (SalaryAutoCalculation, Active, SalaryAutoCalculationName) values ('B60H30M6T4', 1, 'Basic 60%')")
+        ' Opened as Main's Settings > HRM > Salary Setup does (MenuItemSettingHRMSalarySetup_Click), without Main.
+        Using prompts As New Prompts(DialogResult.Yes), form As New EmployeeSalarySetup
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal("Mobile", Part(Of Label)(form, "LabelOtherAllowance").Text)
+            Assert.Contains("E1", Part(Of ComboBox)(form, "ComboBoxEmployeeID").Items.Cast(Of DataRowView).Select(Function(r) CStr(r("EmployeeID"))))
+            ' Load already shows E1; the user clears the ID and types it, which looks the employee up.
+            Part(Of ComboBox)(form, "ComboBoxEmployeeID").Text = ""
+            Part(Of ComboBox)(form, "ComboBoxEmployeeID").Text = "E1"
+            Assert.Equal("Rahim Uddin", Part(Of Label)(form, "LabelEmployeeName").Text)
+            Part(Of ComboBox)(form, "ComboBoxAutoCalculation").Text = "B60H30M6T4"
+            Part(Of TextBox)(form, "TextBoxGrossSalaryEntry").Text = "20000"
+            Assert.Equal("12000 6000 800 1200 20000", String.Join(" ", {"BasicSalary", "HouseRent", "ConvAllowance", "MedicalAllowance", "GrossSalary"}.Select(Function(n) Part(Of TextBox)(form, "TextBox" & n).Text)))
+            Part(Of TextBox)(form, "TextBoxOtherAllowance").Text = "300"
+            Part(Of TextBox)(form, "TextBoxOtherDeduction").Text = "150"
+            Part(Of TextBox)(form, "TextBoxOTRate").Text = "115.38"
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Record saved properly."}, prompts.Messages.ToArray())
+            Assert.Equal("E1 12000 6000 800 1200 0 300 150 115.38 20000 B60H30M6T4", TestDatabase.Scalar("select EmployeeID || ' ' || BasicSalary || ' ' || HouseRent || ' ' || ConvAllowance || ' ' || MedicalAllowance || ' ' || FoodAllowance || ' ' || OtherAllowance || ' ' || OtherDeduction || ' ' || OTRate || ' ' || GrossSalary || ' ' || AutoCalculation from EmployeeSalarySetup"))
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("E1 Rahim Uddin Officer 20000", list("EmployeeID", 0).Value & " " & list("EmployeeName", 0).Value & " " & list("EmployeePosition", 0).Value & " " & list("GrossSalary", 0).Value)
+        End Using
+    End Sub
+End Class
