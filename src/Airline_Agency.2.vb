@@ -6,7 +6,7 @@ Partial Public Class Airline_Agency
     ''' <summary>
     ''' Maximises the form, loads agencies and e-mail settings, then defaults the report start date.
     ''' </summary>
-    Private Sub Airline_Agency_Load(sender As Object, e As EventArgs)
+    Private Sub Airline_Agency_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Me.WindowState = FormWindowState.Maximized
 

@@ -72,7 +72,7 @@ Public Class PMS_Medicine
                 treatments = treatments & "# " & DataGridViewTreatments("Treatment", i).Value
             End If
         Next
-        If NoRecordExists("Medicine", "MedicineName", TextBoxMedicineName.Text.Replace("'", "''"), "", "") Then
+        If NoRecordExists("Medicine", "MedicineName", TextBoxMedicineName.Text, "", "") Then
 
             '' Record does not exist, insert the record
             If MessageBox.Show("do you want enter new medicine?", mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.No Then
