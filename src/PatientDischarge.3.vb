@@ -201,6 +201,36 @@ Partial Public Class PatientDischarge
 
 
     ''' <summary>
+    ''' Saves the discharge record of the track with the columns ShowPatientDischargeRecords reads
+    ''' back: advice and treatment in the layouts GetAdviceList and GetTreatmentList write.
+    ''' </summary>
+    Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
+        If TextBoxPatientId.Text = "" Then
+            MessageBox.Show("Enter an admitted patient's track number", belnelor)
+            Exit Sub
+        End If
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        SetDatagridvalue(DataGridViewDoctorAdvice)
+        SetDatagridvalue(DataGridViewDoctorPrescription)
+        Try
+            Conn.Open()
+            SqlText = "insert into PatientDischarge (DischargeTime, TrackNumber, AdmissionTime, Diagnosis, Physician, Treatment, CaseSummary, OperationNote, Advice, Remarks, EntryBy, AdmitUnder, AdmitFor, Followup, MedicalOfficer, Admission_GCS, Admission_BP, Discharge_GCS, Discharge_BP, CTScanReport, MRIReport, EventTime, Department) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            For Each Value As Object In New Object() {DateTimePickerPatientDischargeDate.Value.Date + DateTimePickerPatientDischargeTime.Value.TimeOfDay, TextBoxTrackNumber.Text, DateTimePickerAdmissionDate.Value.Date + DateTimePickerAdmissionTime.Value.TimeOfDay, RichTextBoxDiagnosis.Text, ComboBoxPhysician.Text, GetTreatmentList(), RichTextBoxCaseSummary.Text, RichTextBoxOperationNote.Text, GetAdviceList(), RichTextBoxRemarks.Text, UserName, ComboBoxAdmitUnder.Text, ComboBoxPatientAdmitFor.Text, ComboBoxNextFollowup.Text, ComboBoxMedicalOfficer.Text, TextBoxAdmission_GCS.Text, TextBoxAdmission_BP.Text, TextBoxDischarge_GCS.Text, TextBoxDischarge_BP.Text, RichTextBoxCTScanReport.Text, RichTextBoxMRIReport.Text, DateTimePickerEventDate.Value.Date + DateTimePickerEventTime.Value.TimeOfDay, ComboBoxDepartment.Text}
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+            Exit Sub
+        Finally
+            Conn.Close()
+        End Try
+        MessageBox.Show("Saved", belnelor)
+        ShowPatientDischargeRecords()
+    End Sub
+
+    ''' <summary>
     ''' Lists the saved discharge record of the track in DataGridView1 and loads it back into the
     ''' form: advice and treatment in the layouts GetAdviceList and GetTreatmentList write. With no
     ''' record the grid stays empty.
@@ -237,6 +267,7 @@ Partial Public Class PatientDischarge
             RichTextBoxCTScanReport.Text = .Item("CTScanReport") & ""
             RichTextBoxMRIReport.Text = .Item("MRIReport") & ""
             ComboBoxDepartment.Text = .Item("DepartmentName") & ""
+            DataGridViewDoctorAdvice.Rows.Clear() : DataGridViewDoctorPrescription.Rows.Clear()
             For Each Advice As String In (.Item("Advice1") & "").Split("#")
                 If Advice.Trim <> "" Then DataGridViewDoctorAdvice("Advice", DataGridViewDoctorAdvice.Rows.Add()).Value = Advice.Trim
             Next

@@ -336,6 +336,7 @@ Partial Class PatientDischarge
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
         Me.DataGridView1.Columns.Add(Me.CalendarColumn1)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.RichTextBoxDiagnosis.Name = "RichTextBoxDiagnosis"
         Me.LayoutPanel.Controls.Add(Me.RichTextBoxDiagnosis)
@@ -485,6 +486,7 @@ Partial Class PatientDischarge
         Me.LabelUnselectAll.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.LabelUnselectAll)
         Me.DataGridViewDoctorPrescription.Name = "DataGridViewDoctorPrescription"
+        Me.DataGridViewDoctorPrescription.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridViewDoctorPrescription)
         Me.ButtonRowDown.Name = "ButtonRowDown"
         Me.ButtonRowDown.Text = "Row Down"
@@ -520,6 +522,7 @@ Partial Class PatientDischarge
         Me.ButtonAdviceRowDown.Text = "Advice Row Down"
         Me.LayoutPanel.Controls.Add(Me.ButtonAdviceRowDown)
         Me.DataGridViewDoctorAdvice.Name = "DataGridViewDoctorAdvice"
+        Me.DataGridViewDoctorAdvice.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridViewDoctorAdvice)
         Me.ComboBoxDoctorAdvice.Name = "ComboBoxDoctorAdvice"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxDoctorAdvice)
@@ -774,7 +777,7 @@ Partial Class PatientDischarge
         Me.DataGridView1.Columns.Add(Me.Physician)
         Me.Treatment.Name = "Treatment"
         Me.Treatment.HeaderText = "Treatment"
-        Me.DataGridViewDoctorAdvice.Columns.Add(Me.Treatment)
+        Me.DataGridView1.Columns.Add(Me.Treatment)
         Me.CaseSummary.Name = "CaseSummary"
         Me.CaseSummary.HeaderText = "Case Summary"
         Me.DataGridView1.Columns.Add(Me.CaseSummary)

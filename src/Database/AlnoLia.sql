@@ -1750,7 +1750,28 @@ CREATE TABLE PatientDeathRecord (
 
 CREATE TABLE PatientDischarge (
     TrackNumber TEXT COLLATE NOCASE,
-    DischargeTime DATETIME
+    DischargeTime DATETIME,
+    AdmissionTime DATETIME,
+    EventTime DATETIME,
+    Diagnosis TEXT COLLATE NOCASE,
+    Physician TEXT COLLATE NOCASE,
+    Treatment TEXT COLLATE NOCASE,
+    CaseSummary TEXT COLLATE NOCASE,
+    OperationNote TEXT COLLATE NOCASE,
+    Advice TEXT COLLATE NOCASE,
+    Remarks TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    AdmitUnder TEXT COLLATE NOCASE,
+    AdmitFor TEXT COLLATE NOCASE,
+    Followup TEXT COLLATE NOCASE,
+    MedicalOfficer TEXT COLLATE NOCASE,
+    Admission_GCS TEXT COLLATE NOCASE,
+    Admission_BP TEXT COLLATE NOCASE,
+    Discharge_GCS TEXT COLLATE NOCASE,
+    Discharge_BP TEXT COLLATE NOCASE,
+    CTScanReport TEXT COLLATE NOCASE,
+    MRIReport TEXT COLLATE NOCASE,
+    Department TEXT COLLATE NOCASE
 );
 
 CREATE TABLE PatientFileUploadForDoctorFeedback (
