@@ -3,7 +3,7 @@ Imports ClassLibraryMicrosoftVisualStudio
 Partial Public Class PMS_TestSetup
     Inherits System.Windows.Forms.Form
 
-    Private Sub Branches_Load(sender As Object, e As EventArgs)
+    Private Sub Branches_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         WindowState = FormWindowState.Maximized
 
@@ -92,4 +92,20 @@ Partial Public Class PMS_TestSetup
             Next
         End With
     End Sub
+    ''' <summary>Saves the test over its old row of the same code.</summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        Conn.Open()
+        cmd = New OleDb.OleDbCommand("delete from TestSetup where TEST_CODE=?", Conn)
+        cmd.Parameters.AddWithValue("@TEST_CODE", TextBoxCode.Text)
+        cmd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand("insert into TestSetup (TEST_CODE,TEST_TITLE,TEST_NAME,TEST_TYPE,TEST_FEE,TEST_DESCRIPTION,TEST_NORMAL_RANGE,TEST_UNIT,TEST_MIN_VALUE,TEST_MAX_VALUE) values (?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, TextBoxTestName.Text, ComboBoxTestType.Text, Val(TextBoxTestFee.Text), TextBoxDescription.Text, TextBoxNormalRange.Text, RichTextBoxTestUnit.Text, TextBoxTestMinValue.Text, TextBoxTestMaxValue.Text}
+            cmd.Parameters.AddWithValue("@Value", Value)
+        Next
+        cmd.ExecuteNonQuery()
+        Conn.Close()
+        MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
 End Class

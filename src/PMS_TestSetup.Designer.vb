@@ -282,15 +282,15 @@ Partial Class PMS_TestSetup
         Me.DataGridViewTextBoxColumn29.HeaderText = "Data Grid View Text Box Column29"
         Me.DescriptionPreparation.Name = "DescriptionPreparation"
         Me.DescriptionPreparation.HeaderText = "Description Preparation"
-        Me.DataGridView1.Columns.Add(Me.DescriptionPreparation)
+        Me.DataGridView4.Columns.Add(Me.DescriptionPreparation)
         Me.NamePreparation.Name = "NamePreparation"
         Me.NamePreparation.HeaderText = "Name Preparation"
-        Me.DataGridView1.Columns.Add(Me.NamePreparation)
+        Me.DataGridView4.Columns.Add(Me.NamePreparation)
         Me.CodePreparation.Name = "CodePreparation"
         Me.CodePreparation.HeaderText = "Code Preparation"
-        Me.DataGridView1.Columns.Add(Me.CodePreparation)
+        Me.DataGridView4.Columns.Add(Me.CodePreparation)
         Me.ItemSelect.Name = "ItemSelect"
-        Me.DataGridView1.Columns.Add(Me.ItemSelect)
+        Me.DataGridView4.Columns.Add(Me.ItemSelect)
         Me.DataGridView3.Name = "DataGridView3"
         Me.LayoutPanel.Controls.Add(Me.DataGridView3)
         Me.DepartmentSelect.Name = "DepartmentSelect"
