@@ -205,6 +205,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Shared Function Rewrite(t As List(Of SqlToken)) As String
+            ' BACKUP DATABASE x TO DISK = f -> VACUUM INTO f, SQLite's copy of the open database.
+            If t.Count > 6 AndAlso t(0).Up = "BACKUP" AndAlso t(1).Up = "DATABASE" AndAlso t(3).Up = "TO" AndAlso t(4).Up = "DISK" AndAlso t(5).Text = "=" Then
+                t.RemoveRange(0, 6)
+                t.InsertRange(0, Lex("VACUUM INTO"))
+            End If
             ForXml(t)
             Functions(t)
             Literals(t)

@@ -276,4 +276,20 @@ Public Class DatabaseTests
         Assert.Equal(duplicate.GetType(), licence.GetType())
         Assert.Contains("spCheckLicenseSecurity", licence.Message)
     End Sub
+    <Fact>
+    Public Sub DatabaseBackupWritesACopyOfTheDatabase()
+        TestDatabase.Fresh()
+        Dim copy As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "alnolia-backup-" & Guid.NewGuid().ToString("N") & ".bak")
+        Using prompts As New Prompts, form As New FormDatabaseBackup
+            form.Show()
+            Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+            DirectCast(form.GetType().GetProperty("TextBoxBackupFile", flags).GetValue(form), TextBox).Text = copy
+            DirectCast(form.GetType().GetProperty("ButtonBackup", flags).GetValue(form), Button).PerformClick()
+            Assert.Equal({"Backup completed."}, prompts.Messages.ToArray())
+        End Using
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & copy)
+            connection.Open()
+            Assert.Equal("Administrator", New Mono.Data.Sqlite.SqliteCommand("select USER_TYPE from DBUSERS where USER_NAME='admin'", connection).ExecuteScalar())
+        End Using
+    End Sub
 End Class
