@@ -893,22 +893,4 @@ Partial Public Class Main
         Report.MdiParent = Me
         Report.Show()
     End Sub
-
-    Private Sub MenuItemEmployeeSalary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEmployeeSalary.Click
-        Dim Salary As New EmployeeSalary
-        Salary.MdiParent = Me
-        Salary.Show()
-    End Sub
-
-    Private Sub MenuImportAttendanceRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuImportAttendanceRecords.Click
-        Dim ImportAttendanceRecords As New DataImportAttendanceRecords
-        ImportAttendanceRecords.MdiParent = Me
-        ImportAttendanceRecords.Show()
-    End Sub
-
-    Private Sub MenuItemEditAttendance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEditAttendance.Click
-        Dim AttendanceEdit As New EmployeeAttendanceEdit
-        AttendanceEdit.MdiParent = Me
-        AttendanceEdit.Show()
-    End Sub
 End Class

@@ -3601,3 +3601,8 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'SCM_DefaultSetting#StudentDefaultSetting',
     '',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
+
+-- Patient messages: Main counts the unread ones (MessageStatus 0) in its status bar.
+CREATE TABLE PatientMessages (
+    MessageStatus BIT
+);

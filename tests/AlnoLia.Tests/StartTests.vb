@@ -66,8 +66,8 @@ Public Class StartTests
                     {"MenuItemDuplicateInvoice", "SearchInvoice"},
                     {"MenuItemAirline_BankDeposit", "Airline_CollectionBankDeposit"},
                     {"MenuItemInventoryStatusStock", "InventoryStockStatus"},
-                    {"MenuItemStudentInformation", "StudentInformation"},
-                    {"PropertiesToolStripMenuItem", "Hotel_Properties"}}
+                    {"MenuItemSettingStudentAcademicInfo", "SchoolInformation"},
+                    {"ToolStripMenuItemHotelReports", "FilterHotelManagement"}}
                 Part(Of ToolStripMenuItem)(main, item.Key).PerformClick()
                 Assert.Contains(main.MdiChildren, Function(child) child.GetType().Name = item.Value)
             Next

@@ -1,3 +1,0 @@
-Public Class Airline_CollectionFundDeposit
-
-End Class

@@ -1,3 +1,0 @@
-Public Class Airline_MailParcelCreditInvoice_Edit
-
-End Class

@@ -1,3 +1,0 @@
-Public Class CompanyAutoText
-
-End Class

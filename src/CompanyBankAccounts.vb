@@ -1,3 +1,0 @@
-Public Class CompanyBankAccounts
-
-End Class

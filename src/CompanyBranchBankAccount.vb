@@ -1,3 +1,0 @@
-Public Class CompanyBranchBankAccount
-
-End Class

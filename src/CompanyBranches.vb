@@ -1,3 +1,0 @@
-Public Class CompanyBranches
-
-End Class

@@ -1,3 +1,0 @@
-Public Class CompanyDepartments
-
-End Class

@@ -1,3 +1,0 @@
-Public Class CompanyFundIn
-
-End Class

@@ -1,3 +1,0 @@
-Public Class CompanyInformation
-
-End Class

@@ -1,3 +1,0 @@
-Public Class CompanyParty
-
-End Class

@@ -1,3 +1,0 @@
-Public Class DataImportAttendanceRecords
-
-End Class

@@ -1,3 +1,0 @@
-Public Class DefaultSettingAirline
-
-End Class

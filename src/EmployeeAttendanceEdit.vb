@@ -1,3 +1,0 @@
-Public Class EmployeeAttendanceEdit
-
-End Class

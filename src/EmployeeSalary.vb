@@ -1,3 +1,0 @@
-Public Class EmployeeSalary
-
-End Class

@@ -1,3 +1,0 @@
-Public Class FilterInventoryManagement
-
-End Class

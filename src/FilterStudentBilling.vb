@@ -1,3 +1,0 @@
-Public Class FilterStudentBilling
-
-End Class

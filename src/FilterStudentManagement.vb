@@ -1,3 +1,0 @@
-Public Class FilterStudentManagement
-
-End Class

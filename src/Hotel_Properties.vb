@@ -1,3 +1,0 @@
-Public Class Hotel_Properties
-
-End Class

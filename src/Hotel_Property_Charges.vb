@@ -1,3 +1,0 @@
-Public Class Hotel_Property_Charges
-
-End Class

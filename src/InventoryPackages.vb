@@ -1,3 +1,0 @@
-Public Class InventoryPackages
-
-End Class

@@ -1,3 +1,0 @@
-Public Class InventoryPurchaseOrder
-
-End Class

@@ -1,3 +1,0 @@
-Public Class InventoryRequisitionBranch
-
-End Class

@@ -1,3 +1,0 @@
-Public Class InventoryRequisitionUser
-
-End Class

@@ -1,3 +1,0 @@
-Public Class InventoryRequisitionUserEdit
-
-End Class

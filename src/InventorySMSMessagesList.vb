@@ -1,3 +1,0 @@
-Public Class InventorySMSMessagesList
-
-End Class

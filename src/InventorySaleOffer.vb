@@ -1,3 +1,0 @@
-Public Class InventorySaleOffer
-
-End Class

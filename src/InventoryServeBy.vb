@@ -1,3 +1,0 @@
-Public Class InventoryServeBy
-
-End Class

@@ -1,3 +1,0 @@
-Public Class MembersPayments
-
-End Class

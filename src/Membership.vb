@@ -1,3 +1,0 @@
-Public Class Membership
-
-End Class

@@ -1,3 +1,0 @@
-Public Class PMS_Assistants
-
-End Class

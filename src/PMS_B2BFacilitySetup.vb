@@ -1,3 +1,0 @@
-Public Class PMS_B2BFacilitySetup
-
-End Class

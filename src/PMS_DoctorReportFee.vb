@@ -1,3 +1,0 @@
-Public Class PMS_DoctorReportFee
-
-End Class

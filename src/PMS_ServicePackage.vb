@@ -1,3 +1,0 @@
-Public Class PMS_ServicePackage
-
-End Class

@@ -1,3 +1,0 @@
-Public Class PMS_UserDiscountLimit
-
-End Class

@@ -1,3 +1,0 @@
-Public Class PatientKidneyDialysisRoaster
-
-End Class

@@ -1,3 +1,0 @@
-Public Class StockInProductLoan
-
-End Class

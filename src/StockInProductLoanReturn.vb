@@ -1,3 +1,0 @@
-Public Class StockInProductLoanReturn
-
-End Class

@@ -1,3 +1,0 @@
-Public Class StockOutProductLoan
-
-End Class

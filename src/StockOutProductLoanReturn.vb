@@ -1,3 +1,0 @@
-Public Class StockOutProductLoanReturn
-
-End Class

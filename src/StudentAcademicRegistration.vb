@@ -1,3 +1,0 @@
-Public Class StudentAcademicRegistration
-
-End Class

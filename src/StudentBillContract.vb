@@ -1,3 +1,0 @@
-Public Class StudentBillContract
-
-End Class

@@ -1,3 +1,0 @@
-Public Class StudentBillParticulars
-
-End Class

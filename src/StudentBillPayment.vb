@@ -1,3 +1,0 @@
-Public Class StudentBillPayment
-
-End Class

@@ -1,3 +1,0 @@
-Public Class StudentBillPaymentEdit
-
-End Class

@@ -1,3 +1,0 @@
-Public Class StudentInformation
-
-End Class

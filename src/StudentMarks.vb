@@ -1,3 +1,0 @@
-Public Class StudentMarks
-
-End Class

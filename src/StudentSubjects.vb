@@ -1,3 +1,0 @@
-Public Class StudentSubjects
-
-End Class
