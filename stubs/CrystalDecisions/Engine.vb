@@ -147,6 +147,13 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
                 AddHandler document.PrintPage,
                     Sub(sender As Object, e As PrintPageEventArgs)
                         Using font As New Font("Courier New", 9)
+                            If position = 0 Then
+                                ' A line wider than the page wraps onto the next lines. Mono's printer graphics
+                                ' draw a page unit as a point (1/72 inch), so the page ends at 72 % of its bounds.
+                                Dim width As Single = Math.Min(e.MarginBounds.Width, e.PageBounds.Width * 0.72F - e.MarginBounds.Left)
+                                Dim perLine As Integer = Math.Max(10, CInt(Math.Floor(width / e.Graphics.MeasureString("MMMMMMMMMM", font).Width * 10)))
+                                lines = lines.SelectMany(Function(line) Enumerable.Range(0, Math.Max(1, CInt(Math.Ceiling(line.Length / perLine)))).Select(Function(i) line.Substring(i * perLine, Math.Min(perLine, line.Length - i * perLine)))).ToList()
+                            End If
                             Dim y As Single = e.MarginBounds.Top
                             While position < lines.Count AndAlso y + font.Height <= e.MarginBounds.Bottom
                                 e.Graphics.DrawString(lines(position), font, Brushes.Black, e.MarginBounds.Left, y)
