@@ -261,7 +261,20 @@ CREATE TABLE Airline_Invoice (
     EntryOn DATETIME DEFAULT (datetime('now','localtime')),
     InvoiceNote TEXT COLLATE NOCASE,
     Branch TEXT COLLATE NOCASE,
-    Location TEXT COLLATE NOCASE
+    Location TEXT COLLATE NOCASE,
+    InvoiceToType TEXT COLLATE NOCASE,
+    InvoiceToID TEXT COLLATE NOCASE,
+    InvoiceToAddress TEXT COLLATE NOCASE,
+    Attention TEXT COLLATE NOCASE,
+    AttentionDesignation TEXT COLLATE NOCASE,
+    DueDate DATETIME,
+    IssuedBy TEXT COLLATE NOCASE,
+    CheckedBy TEXT COLLATE NOCASE,
+    AuthorizedBy TEXT COLLATE NOCASE,
+    InvoiceStatus BIT DEFAULT 1,
+    StatusUpdateFor TEXT COLLATE NOCASE,
+    StatusUpdateBy TEXT COLLATE NOCASE,
+    StatusUpdateOn DATETIME
 );
 
 CREATE TABLE Airline_InvoiceItems (
@@ -273,7 +286,14 @@ CREATE TABLE Airline_InvoiceItems (
     SettlementAmount NUMERIC,
     SettlementRemarks TEXT COLLATE NOCASE,
     InvoiceNumber TEXT COLLATE NOCASE,
-    TicketNumber TEXT COLLATE NOCASE
+    TicketNumber TEXT COLLATE NOCASE,
+    IssueDate DATETIME,
+    PNR TEXT COLLATE NOCASE,
+    PassengerName TEXT COLLATE NOCASE,
+    Sector TEXT COLLATE NOCASE,
+    PassengerClass TEXT COLLATE NOCASE,
+    Amount NUMERIC,
+    Remarks TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Airline_ItemFlight_Rate (
