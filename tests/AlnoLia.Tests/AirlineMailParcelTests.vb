@@ -1,0 +1,69 @@
+Imports System.Reflection
+
+''' <summary>Airline mail parcel booking (Airline_MailParcel) beyond the plain sale of AirlineTests.</summary>
+Public Class AirlineMailParcelTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return AirlineAgencyTests.Part(Of T)(form, name)
+    End Function
+
+    <Fact>
+    Public Sub AParcelOverAConnectionIsPricedReturnedSavedExportedAndSentForVoid()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Airline_City (CityCode, CityName) values ('DAC', 'Dhaka'), ('CXB', 'Coxsbazar'), ('ZYL', 'Sylhet')")
+        TestDatabase.Scalar("insert into Airline_Branch (Branch, Location) values ('Dhaka Office', 'Dhaka Airport')")
+        TestDatabase.Scalar("insert into Airline_Items (ItemCode, ItemName, ItemNameDisplay, ItemType, ItemUnit, ItemSize, ItemDetails, ItemUnitPrice, ItemVatP, ItemFixedRate, ItemMaxWeightForFixedRate, ItemIncrementRatePerKG, ItemRoundingType, ItemActive) values ('P1', 'Parcel Box', 'Parcel Box', 'Parcel', 'KG', '', '', 0, '15', 0, 0, '0', 'Round', 1)")
+        TestDatabase.Scalar("insert into Airline_ItemFlight_Rate (ItemCode, FlightNo, Rate, MaxQty, IncrRate) values ('P1', 'BG101', 500, 2, 100), ('P1', 'BG201', 300, 2, 50)")
+        IO.Directory.CreateDirectory("D:/Belnelor/ERPReports/OperationReports")
+        IO.File.Delete("D:/Belnelor/ERPReports/OperationReports/Mail Parcel.xls")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Airline_MailParcel
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxBranch").Text = "Dhaka Office"
+            Part(Of ComboBox)(form, "ComboBoxDEST").Text = "CXB"
+            Part(Of TextBox)(form, "TextBoxFlightNo").Text = "BG101"
+            ' The connection starts where the first leg ends.
+            Part(Of TextBox)(form, "TextBoxFlightCon1").Text = "BG201"
+            Assert.Equal("CXB", Part(Of ComboBox)(form, "ComboBoxFlightCon1ORG").Text)
+            Part(Of ComboBox)(form, "ComboBoxFlightCon1DEST").Text = "ZYL"
+            For Each box In {"TextBoxParcelSender", "TextBoxParcelSenderContact", "TextBoxParcelReceiver", "TextBoxParcelReceiverContact"}
+                Part(Of TextBox)(form, box).Text = "x"
+            Next
+            Part(Of ComboBox)(form, "ComboBoxItemName").Text = "Parcel Box"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.EndEdit()
+            ' 3.4 kg rounds to 3: 500 + 100 on BG101, 300 + 50 on BG201; VAT 142.5 rounds to 143.
+            grid("ItemWeight", 0).Value = "3.4"
+            Assert.Equal("950.00", Part(Of TextBox)(form, "TextBoxTotalAmount").Text)
+            Assert.Equal("1,093.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
+            ' A returned amount comes off the due.
+            Part(Of TextBox)(form, "TextBoxReturnAmount").Text = "93"
+            Assert.Equal("1,000.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
+            form.GetType().GetMethod("LabelCashPayment_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Assert.Equal("1000", Part(Of TextBox)(form, "TextBoxCashPayment").Text)
+            Part(Of CheckBox)(form, "CheckBoxDisplayReport").Checked = True
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("950 143 1000 1000 0", TestDatabase.Scalar("select TotalBill || ' ' || VAT || ' ' || NetBill || ' ' || CashPayment || ' ' || Due from Airline_Mail_Parcel where ParcelID='1'"))
+            ' The bill shows the parcel's item.
+            Assert.Equal({"1 P1 3"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "ParcelID", "Item", "Weight"))
+
+            Part(Of DateTimePicker)(form, "DateTimePickerFrom").Value = Date.Today
+            Part(Of DateTimePicker)(form, "DateTimePickerTo").Value = Date.Today
+            Part(Of Button)(form, "ButtonMailParcelinExcel").PerformClick()
+            Assert.Contains("BG101", IO.File.ReadAllText("D:/Belnelor/ERPReports/OperationReports/Mail Parcel.xls"))
+
+            ' Void request: the parcel list opens in request mode; the parcel is picked and sent.
+            Part(Of Button)(form, "ButtonPrepareVoidRequest").PerformClick()
+            Dim list As Airline_MailParcel_Edit = Application.OpenForms.OfType(Of Airline_MailParcel_Edit)().Single()
+            Dim rows As DataGridView = Part(Of DataGridView)(list, "DataGridView1")
+            rows.CurrentCell = rows("ParcelID", 0)
+            list.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {rows, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+            Part(Of TextBox)(list, "TextBoxParcelStatusUpdateFor").Text = "Wrong flight"
+            Part(Of Button)(list, "ButtonVoid").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("MailParcel 1 Wrong flight admin", TestDatabase.Scalar("select RequestForm || ' ' || ID || ' ' || RequestFor || ' ' || EntryBy from AlnoLia_VOID_Requests"))
+            list.Close()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+    End Sub
+End Class
