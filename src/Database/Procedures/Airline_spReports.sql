@@ -15,3 +15,10 @@ WHERE p.ParcelID = @ID;
 -- to fill with the receipt number's barcode.
 SELECT p.*, (SELECT MemberName FROM Members WHERE LoginName = p.EntryBy LIMIT 1) AS MemberName, CAST(NULL AS BLOB) AS ReceiptNoBarCode
 FROM Airline_Payment_Collection p WHERE p.ReceiptNo = @ReceiptNumber;
+
+-- when @ReportName = 'Mail Parcel Payment Receipt'
+-- Due payment receipt @ReceiptNumber: each parcel it paid, with the parcel's sender and bill.
+SELECT a.*, p.ParcelSender, p.ParcelSenderType, p.ParcelReceiver, p.Sector, p.FlightNo, p.NetBill, p.Due,
+    (SELECT MemberName FROM Members WHERE LoginName = a.EntryBy LIMIT 1) AS MemberName
+FROM Airline_PaymentAdjustment a LEFT JOIN Airline_Mail_Parcel p ON p.ParcelID = a.ParcelID
+WHERE a.ReceiptNumber = @ReceiptNumber ORDER BY a.ParcelID;
