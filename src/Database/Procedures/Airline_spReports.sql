@@ -22,3 +22,14 @@ SELECT a.*, p.ParcelSender, p.ParcelSenderType, p.ParcelReceiver, p.Sector, p.Fl
     (SELECT MemberName FROM Members WHERE LoginName = a.EntryBy LIMIT 1) AS MemberName
 FROM Airline_PaymentAdjustment a LEFT JOIN Airline_Mail_Parcel p ON p.ParcelID = a.ParcelID
 WHERE a.ReceiptNumber = @ReceiptNumber ORDER BY a.ParcelID;
+
+-- when @ReportName IN ('Payment Collection User Wise', 'Payment Collection Excess Baggage')
+-- Active receipts of type @ReceiveFromType received between the dates: every user's for an
+-- administrator (@Administrator = 1), else only those @EntryBy entered.
+SELECT p.*, coalesce(p.CashPayment, 0) + coalesce(p.OtherPayment, 0) AS TotalPayment,
+    (SELECT MemberName FROM Members WHERE LoginName = p.EntryBy LIMIT 1) AS MemberName, CAST(NULL AS BLOB) AS ReceiptNoBarCode
+FROM Airline_Payment_Collection p
+WHERE p.PaymentStatus = 1 AND p.ReceiveFromType = @ReceiveFromType
+    AND datetime(p.ReceiveDate) >= datetime(@DateFrom) AND datetime(p.ReceiveDate) <= datetime(@DateTo)
+    AND (@Administrator = 1 OR p.EntryBy = @EntryBy)
+ORDER BY p.EntryBy, p.ReceiptNo;
