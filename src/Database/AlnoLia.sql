@@ -1353,6 +1353,7 @@ CREATE TABLE ListCommonTestResults (
 
 CREATE TABLE MarketingSetup (
     MARKETING_NAME TEXT COLLATE NOCASE,
+    MARKETING_CODE TEXT COLLATE NOCASE,
     MarketingActive BIT
 );
 
@@ -2043,7 +2044,22 @@ CREATE TABLE Registration (
 
 CREATE TABLE RegistrationEvening (
     TrackNumber TEXT COLLATE NOCASE,
-    PatientID TEXT COLLATE NOCASE
+    PatientID TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime')),
+    TrackDate DATETIME,
+    Ward TEXT COLLATE NOCASE,
+    Bed TEXT COLLATE NOCASE,
+    Cabin TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    TotalRegistrationCharge NUMERIC,
+    DiscountAmount NUMERIC,
+    RoomNo TEXT COLLATE NOCASE,
+    PatientTrackAge TEXT COLLATE NOCASE,
+    TemporarySuspended BIT,
+    ReferredBy TEXT COLLATE NOCASE,
+    TotalPayment NUMERIC,
+    CareOf TEXT COLLATE NOCASE,
+    AdmissionTrackNumber TEXT COLLATE NOCASE
 );
 
 CREATE TABLE RegistrationItems (
@@ -2065,7 +2081,13 @@ CREATE TABLE RegistrationItemsEvening (
     TrackNumber TEXT COLLATE NOCASE,
     Description TEXT COLLATE NOCASE,
     AppointmentDate DATETIME,
-    JobType TEXT COLLATE NOCASE
+    JobType TEXT COLLATE NOCASE,
+    Amount NUMERIC,
+    ItemDiscountAmount NUMERIC,
+    AppointmentTime TEXT COLLATE NOCASE,
+    SampleCollection TEXT COLLATE NOCASE,
+    ReportGeneration BIT,
+    ItemNote TEXT COLLATE NOCASE
 );
 
 CREATE TABLE RegistrationPaymentOnServiceType (
@@ -2094,7 +2116,10 @@ CREATE TABLE RegistrationPayments (
 CREATE TABLE RegistrationPaymentsEvening (
     PaymentAmount NUMERIC,
     EntryBy TEXT COLLATE NOCASE,
-    Paymenton DATETIME
+    Paymenton DATETIME,
+    TrackNumber TEXT COLLATE NOCASE,
+    PaymentType TEXT COLLATE NOCASE,
+    TransactionID TEXT COLLATE NOCASE
 );
 
 CREATE TABLE RFPaymentsCareof (

@@ -1,58 +1,121 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Hospital front desk (PMS_AppointmentSinglePage): a new patient registered for one test, paid in
-''' cash. Its Load runs the licence check, which ends the program here, so the form is not shown:
-''' the test fills what the job needs through the form's own pieces and calls SaveRecord.
+''' Hospital front desk: single-page and evening registration, edit appointment, patient master.
+''' Their Load runs the licence check, which ends the program here, so the forms are not shown: the
+''' tests fill what Load would through the forms' own pieces and call their handlers.
 ''' </summary>
 Public Class RegistrationTests
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
     Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
-        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+        Return DirectCast(form.GetType().GetProperty(name, Flags).GetValue(form), T)
     End Function
 
     Private Shared Sub Run(ByVal form As Object, ByVal name As String)
-        form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
+        Dim method As MethodInfo = form.GetType().GetMethod(name, Flags)
+        method.Invoke(form, If(method.GetParameters().Length = 2, New Object() {form, EventArgs.Empty}, Nothing))
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Local(ByVal form As Object) As DataSet
+        Return DirectCast(form.GetType().GetField("datasetLocal", Flags).GetValue(form), DataSet)
+    End Function
+
+    ''' <summary>Keeps a copy of each report table's rows before the form empties it.</summary>
+    Private Shared Function Capture(ByVal data As DataSet, ByVal name As String) As List(Of DataTable)
+        Dim copies As New List(Of DataTable)
+        If data.Tables(name) Is Nothing Then data.Tables.Add(name)
+        AddHandler data.Tables(name).TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then copies.Add(e.Table.Copy())
+        Return copies
+    End Function
+
+    ''' <summary>What Registered_Load fills before and after its licence check, as far as the jobs need.</summary>
+    Private Shared Sub LoadRegistration(ByVal form As Form)
+        Dim data As DataSet = Local(form)
+        data.Tables.Add("DefaultPMS").Columns.AddRange({New DataColumn("PatientAppointmentReportOnTime"), New DataColumn("BarCodeHeight")})
+        data.Tables("DefaultPMS").Rows.Add("19:00:00", "50")
+        data.Tables.Add("CompanyHolyday").Columns.AddRange({New DataColumn("HolydayDate"), New DataColumn("HolydayReason")})
+        data.Tables.Add("CardFacility").Columns.AddRange({New DataColumn("HealthCardType"), New DataColumn("ServiceType")})
+        Run(form, "LoadServices")
+        Run(form, "ShowUserWisePayment")
+        Run(form, "SetCurrentDate")
+        Part(Of ComboBox)(form, "ComboBoxPaymentType").Text = "Cash"
+        Part(Of CheckBox)(form, "CheckBoxShowReport").Checked = True
+        Part(Of CheckBox)(form, "CheckBoxMoneyReceiptPrint").Checked = False
+    End Sub
+
+    Private Shared Sub FillPatient(ByVal form As Form, ByVal name As String)
+        Part(Of TextBox)(form, "TextBoxPatientName").Text = name
+        Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
+        Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
+        Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
+        Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
+        Part(Of TextBox)(form, "TextBoxMobile").Text = "01711000000"
+    End Sub
+
+    Private Shared Sub PickService(ByVal form As Form, ByVal title As String)
+        Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxTests")
+        services.SelectedIndex = services.FindStringExact(title)
+    End Sub
+
+    Private Shared Sub AddServices()
+        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays, ServiceRoom, ServiceMaxLimitPerDay) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567', '101', '20'), ('S002', 'Radiology', 'X-Ray Chest', 800, 1, '0', '1234567', '', '20')")
+        TestDatabase.Scalar("insert into PatientUserDiscountLimit (UserName, ServiceFor, ServiceType, DiscountLimitP, OverallDiscountLimitP) values ('admin', 'Diagnostic', 'Radiology', '20', 10)")
     End Sub
 
     <Fact>
-    Public Sub AReceptionistRegistersANewPatientForATestAndTakesTheCash()
+    Public Sub AReceptionistRegistersAPatientTwiceWithReceiptAndSlip()
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567')")
+        AddServices()
+        Dim year As String = Now.ToString("yy")
         Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
-            ' What Registered_Load fills before and after its licence check, as far as the job needs.
-            Dim local As DataSet = DirectCast(form.GetType().GetField("datasetLocal", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), DataSet)
-            local.Tables.Add("DefaultPMS").Columns.Add("PatientAppointmentReportOnTime")
-            local.Tables("DefaultPMS").Rows.Add("19:00:00")
-            local.Tables.Add("CompanyHolyday").Columns.Add("HolydayDate")
-            local.Tables.Add("CardFacility").Columns.AddRange({New DataColumn("HealthCardType"), New DataColumn("ServiceType")})
-            Run(form, "LoadServices")
-            Run(form, "ShowUserWisePayment")
-            Run(form, "SetCurrentDate")
-            Part(Of ComboBox)(form, "ComboBoxPaymentType").Text = "Cash"
-            Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Begum"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
-            Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
-            Part(Of TextBox)(form, "TextBoxMobile").Text = "01711000000"
-            ' The receptionist picks CBC from the service list: IncludeServiceInList puts it on the bill.
-            Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxTests")
-            services.SelectedIndex = services.FindStringExact("CBC # Charge: 500")
-            Assert.Equal("CBC 500", Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalBill").Text)
+            LoadRegistration(form)
+            Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
+            Dim slips As List(Of DataTable) = Capture(Local(form), "Registration")
+            FillPatient(form, "Rahima Begum")
+            ' CBC and an X-ray go on the bill, 100 off, 1000 received of 1200.
+            PickService(form, "CBC # Charge: 500")
+            PickService(form, "X-Ray Chest # Charge: 800")
+            Assert.Equal("1300 2", Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text & " " & Part(Of DataGridView)(form, "DataGridViewServiceTypeBill").Rows.Count)
+            Part(Of TextBox)(form, "TextBoxDiscountAmount").Text = "100"
+            Dim types As DataGridView = Part(Of DataGridView)(form, "DataGridViewServiceTypeBill")
+            types("Discount", 1).Value = 100
+            Part(Of DataGridView)(form, "DataGridViewItemBill")("ItemDiscountAmount", 1).Value = 100
             Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "1000"
-            Run(form, "SaveRecord")
-            Application.DoEvents()
+            Run(form, "SetServiceTypePaymentAmount") ' as typing the amount does
+            Part(Of CheckBox)(form, "CheckBoxPrintOnAddNew").Checked = True
+            Run(form, "ButtonAddNew_Click")
             Assert.Equal("Do you want to Save?", prompts.Messages.First())
-            Dim track As String = CStr(TestDatabase.Scalar("select TrackNumber from Registration"))
-            Assert.Equal(Now.ToString("yy") & "000001", track)
-            Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
-            Assert.Equal("", Part(Of TextBox)(form, "TextBoxPatientName").Text)
+            Assert.Equal(year & "000001", Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
+            ' The money receipt: one row per item with the bill, the payment and what is due.
+            Assert.Equal({"CBC 500 0 1200 1000 200", "X-Ray Chest 800 100 1200 1000 200"}, receipts.Last().Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r("ServiceTitle"), r("Amount"), r("ItemDiscountAmount"), r("NetBill"), r("TotalPayment"), r("DueAmount"))))
+            Assert.True(TypeOf receipts.Last().Rows(0)("TrackNumberBarCode") Is Byte())
+            ' The appointment slip printed on Add New: the services with their rooms.
+            Assert.Equal({"Rahima Begum CBC 101", "Rahima Begum X-Ray Chest "}, slips.Last().Rows.Cast(Of DataRow).Select(Function(r) r("PatientName") & " " & r("ServiceTitle") & " " & r("ServiceRoom")))
+
+            ' The same patient comes back by ID for another CBC: a new track, no new patient.
+            Part(Of TextBox)(form, "TextBoxPatientId").Text = year & "000001"
+            Assert.Equal("Rahima Begum", Part(Of TextBox)(form, "TextBoxPatientName").Text)
+            PickService(form, "CBC # Charge: 500")
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "500"
+            Run(form, "SetServiceTypePaymentAmount")
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal(year & "000002", Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
+            ' Reprinted from the track number: the receipt and the slip of the second visit.
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = year & "000002"
+            Run(form, "ButtonMoneyReceipt_Click")
+            Assert.Equal(year & "000002 " & year & "000001 CBC 500 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientID"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
+            Run(form, "ButtonAppointmentSlip_Click")
+            Assert.Equal(1, slips.Last().Rows.Count)
+            Assert.DoesNotContain(prompts.Messages, Function(m) m <> "Do you want to Save?")
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
-        Dim patient As String = Now.ToString("yy") & "000001"
-        Assert.Equal(patient & " Rahima Begum F 01711000000 35", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || PatientPhone2 || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) from Patient"))
-        Assert.Equal(patient & " admin 500 0 500 0350000", TestDatabase.Scalar("select PatientID || ' ' || EntryBy || ' ' || TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment || ' ' || PatientTrackAge from Registration"))
-        Assert.Equal("T S001 500 0 " & Now.ToString("yyyy-MM-dd"), TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount || ' ' || ItemDiscountAmount || ' ' || date(AppointmentDate) from RegistrationItems where TrackNumber = (select TrackNumber from Registration)"))
-        Assert.Equal("Pathology 1 500", TestDatabase.Scalar("select ServiceType || ' ' || ServiceQuantity || ' ' || Bill from RegistrationPaymentOnServiceType"))
-        Assert.Equal("500 Cash admin", TestDatabase.Scalar("select PaymentAmount || ' ' || PaymentType || ' ' || EntryBy from RegistrationPayments where TrackNumber = (select TrackNumber from Registration)"))
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient"))
+        Assert.Equal(year & "000001 Rahima Begum F 01711000000 35", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || PatientPhone2 || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) from Patient"))
+        Assert.Equal("1300 100 1000|500 0 500", TestDatabase.Scalar("select group_concat(TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment, '|') from (select * from Registration order by TrackNumber)"))
+        Assert.Equal("T S001 500 0|T S002 800 100|T S001 500 0", TestDatabase.Scalar("select group_concat(JobType || ' ' || Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by TrackNumber, Description)"))
+        Assert.Equal("Pathology 500 0 500|Radiology 800 100 500|Pathology 500 0 500", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by TrackNumber, ServiceType)"))
+        Assert.Equal("1000 Cash|500 Cash", TestDatabase.Scalar("select group_concat(PaymentAmount || ' ' || PaymentType, '|') from (select * from RegistrationPayments order by TrackNumber)"))
     End Sub
 End Class
