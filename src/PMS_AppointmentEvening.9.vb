@@ -328,7 +328,7 @@ Partial Public Class PMS_AppointmentEvening
         f.ShowDialog()
     End Sub
 
-    Private Sub ButtonReportDelivery_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonReportDelivery_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim filter As New FilterPathologyReport
         filter.Text = "Generated Report Filter"
         ' With a track number, only reports already generated for it are listed; without one,

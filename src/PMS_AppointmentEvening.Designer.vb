@@ -495,8 +495,10 @@ Partial Class PMS_AppointmentEvening
         Me.TextBoxWard.Name = "TextBoxWard"
         Me.LayoutPanel.Controls.Add(Me.TextBoxWard)
         Me.ComboBoxPatientAgeDay.Name = "ComboBoxPatientAgeDay"
+        Me.ComboBoxPatientAgeDay.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeDay)
         Me.ComboBoxPatientAgeMonth.Name = "ComboBoxPatientAgeMonth"
+        Me.ComboBoxPatientAgeMonth.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeMonth)
         Me.ComboBoxPatientAgeYear.Name = "ComboBoxPatientAgeYear"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeYear)
@@ -680,6 +682,7 @@ Partial Class PMS_AppointmentEvening
         Me.TextBoxServiceCode.Name = "TextBoxServiceCode"
         Me.LayoutPanel.Controls.Add(Me.TextBoxServiceCode)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.TextBoxCareOfCode.Name = "TextBoxCareOfCode"
         Me.LayoutPanel.Controls.Add(Me.TextBoxCareOfCode)
@@ -810,6 +813,7 @@ Partial Class PMS_AppointmentEvening
         Me.Label36.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label36)
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.Amount.Name = "Amount"
         Me.Amount.HeaderText = "Amount"

@@ -716,4 +716,38 @@ Partial Public Class PMS_AppointmentSinglePage
         LoadServices()
     End Sub
 
+
+    ''' <summary>
+    ''' Button1 opens the delivery of the track's generated reports.
+    ''' </summary>
+    Private Sub ButtonReportDelivery_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim filter As New FilterPathologyReport
+        filter.Text = "Generated Report Filter"
+        ' With a track number, only reports already generated for it are listed; without one,
+        ' every report is listed. The unioned blank row gives the combo an empty choice.
+        SqlText = "select '' as Code, '' as Name union select Code,Name from TestReports where code in (select ReportCode from GeneratedReports where TrackNumber=?)"
+        If TextBoxTrackNumber.Text = "" Then
+            SqlText = "select '' as Code, '' as Name union select Code,Name from TestReports"
+        End If
+        cmd = New OleDbCommand(SqlText, Conn)
+        If TextBoxTrackNumber.Text <> "" Then
+            cmd.Parameters.AddWithValue("@TrackNumber", TextBoxTrackNumber.Text)
+        End If
+        da.SelectCommand = cmd
+        If ds.Tables("TestReportFormatsFilter") IsNot Nothing Then
+            ds.Tables("TestReportFormatsFilter").Clear()
+        End If
+        da.Fill(ds, "TestReportFormatsFilter")
+
+        If ds.Tables("TestReportFormatsFilter").Rows.Count > 0 Then
+            With filter
+                PopulateComboV2(.ComboBoxReportName, ds.Tables("TestReportFormatsFilter"), "Name", "Code")
+                .ComboBoxReportName.SelectedIndex = 0
+                .TextBoxTrackNumber.Text = TextBoxTrackNumber.Text
+            End With
+        End If
+        ' The filter opens even when no rows came back, just without a populated combo.
+        filter.MdiParent = MdiParent
+        filter.Show()
+    End Sub
 End Class

@@ -292,6 +292,7 @@ Partial Class PMS_EditAppointment
         Me.ComboBoxRefferedBy.Name = "ComboBoxRefferedBy"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxRefferedBy)
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.Label17.Name = "Label17"
         Me.Label17.AutoSize = True
@@ -409,6 +410,7 @@ Partial Class PMS_EditAppointment
         Me.TextBoxPatientAge.Name = "TextBoxPatientAge"
         Me.LayoutPanel.Controls.Add(Me.TextBoxPatientAge)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.Label6.Name = "Label6"
         Me.Label6.AutoSize = True

@@ -118,4 +118,29 @@ Public Class RegistrationTests
         Assert.Equal("Pathology 500 0 500|Radiology 800 100 500|Pathology 500 0 500", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by TrackNumber, ServiceType)"))
         Assert.Equal("1000 Cash|500 Cash", TestDatabase.Scalar("select group_concat(PaymentAmount || ' ' || PaymentType, '|') from (select * from RegistrationPayments order by TrackNumber)"))
     End Sub
+    <Fact>
+    Public Sub TheEveningShiftRegistersAPatientWithItsOwnTrackAndReceipt()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentEvening
+            LoadRegistration(form)
+            Run(form, "Appointment_Shown")
+            Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
+            FillPatient(form, "Karim Mia")
+            PickService(form, "X-Ray Chest # Charge: 800")
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "800"
+            Run(form, "SetServiceTypePaymentAmount")
+            Run(form, "ButtonAddNew_Click")
+            Dim track As String = "E" & Now.ToString("yy") & "000001"
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages)
+            Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
+            Assert.Equal(track & " Karim Mia X-Ray Chest 800 800 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientName"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("NetBill"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
+        Assert.Equal("800 0 800", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from RegistrationEvening"))
+        Assert.Equal("T S002 800", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount from RegistrationItemsEvening"))
+        Assert.Equal("800 Cash admin", TestDatabase.Scalar("select PaymentAmount || ' ' || PaymentType || ' ' || EntryBy from RegistrationPaymentsEvening"))
+        Assert.Equal("Radiology 800 800", TestDatabase.Scalar("select ServiceType || ' ' || Bill || ' ' || Payment from RegistrationPaymentOnServiceType"))
+    End Sub
 End Class
