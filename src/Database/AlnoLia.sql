@@ -1745,7 +1745,18 @@ CREATE TABLE PatientCaseRecordsPatients (
 
 CREATE TABLE PatientDeathRecord (
     PatientID TEXT COLLATE NOCASE,
-    DeathDate DATETIME
+    DeathDate DATETIME,
+    AdmissionDate DATETIME, InjuryDate DATETIME, SurgeryDate DATETIME, EntryOn DATETIME DEFAULT (datetime('now','localtime')),
+    AdmissionRegNo TEXT COLLATE NOCASE, Unit TEXT COLLATE NOCASE, Department TEXT COLLATE NOCASE, HospitalName TEXT COLLATE NOCASE,
+    HospitalCode TEXT COLLATE NOCASE, NID TEXT COLLATE NOCASE, NIDOwner TEXT COLLATE NOCASE, FamilyPhone TEXT COLLATE NOCASE,
+    PatientFather TEXT COLLATE NOCASE, PatientMother TEXT COLLATE NOCASE, PatientOccupation TEXT COLLATE NOCASE, PatientReligion TEXT COLLATE NOCASE,
+    DeathCause TEXT COLLATE NOCASE, SignificantCondition TEXT COLLATE NOCASE, DeathManner TEXT COLLATE NOCASE, ExternalCause TEXT COLLATE NOCASE,
+    ExternalCauseDescription TEXT COLLATE NOCASE, ExternalCauseOccurancePlace TEXT COLLATE NOCASE, AnySurgery TEXT COLLATE NOCASE, SurgeryReason TEXT COLLATE NOCASE,
+    AnyAutopsyRequest TEXT COLLATE NOCASE, IsAutopsyResultInCertification TEXT COLLATE NOCASE, IsMultiplePregnancy TEXT COLLATE NOCASE, IsStillborn TEXT COLLATE NOCASE,
+    HoursServived TEXT COLLATE NOCASE, BirthWeight TEXT COLLATE NOCASE, PregnancyWeek TEXT COLLATE NOCASE, MotherAge TEXT COLLATE NOCASE,
+    MotherPerinatalCondition TEXT COLLATE NOCASE, IsPastYearPregnant TEXT COLLATE NOCASE, PregnancyRecord TEXT COLLATE NOCASE, IsDeathForPregnancy TEXT COLLATE NOCASE,
+    CertifyBy TEXT COLLATE NOCASE, CertifyByPosition TEXT COLLATE NOCASE, BMDCRegNo TEXT COLLATE NOCASE, Remarks TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE PatientDischarge (

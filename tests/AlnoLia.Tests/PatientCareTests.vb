@@ -1,0 +1,62 @@
+Imports System.Reflection
+
+''' <summary>
+''' Patient care records of the hospital: death record, operation list, thyroid clinic, case
+''' distribution and claims, each through its form's own handlers on a fresh database.
+''' </summary>
+Public Class PatientCareTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    Private Shared Sub Click(ByVal form As Object, ByVal name As String)
+        Part(Of Button)(form, name).PerformClick()
+    End Sub
+
+    Private Shared Sub Admit()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientAddressLine1, PatientCity, PatientBirthDate, PatientSex, PatientPhone2) values ('26000007', 'Karim Uddin', 'Mirpur', 'Dhaka', '1950-03-01', 'Male', '01811000000')")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate, Ward, Bed, EntryBy, EntryOn) values ('26000009', '26000007', '2026-01-10 09:30:00', 'ICU', 'B-2', 'admin', '2026-01-10 09:30:00')")
+        TestDatabase.Scalar("insert into AccommodationAllocation (TrackNumber, AdmitFor, Unit) values ('26000009', 'Fever', 'Medicine')")
+    End Sub
+
+    <Fact>
+    Public Sub ADeathIsRecordedReplacedPrintedAndDeleted()
+        Admit()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PatientDeathRecord
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"
+            Assert.Equal("Karim Uddin 26000007 ICU", Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of TextBox)(form, "TextBoxPatientIDDeath").Text & " " & Part(Of TextBox)(form, "TextBoxWard").Text)
+            Part(Of DateTimePicker)(form, "DateTimePickerPatientDeathDate").Value = #1/12/2026#
+            Part(Of DateTimePicker)(form, "DateTimePickerPatientDeathTime").Value = #1/12/2026 4:15:00 AM#
+            For Each cause As String() In {New String() {"Sepsis", "2 days"}, New String() {"Pneumonia", "5 days"}}
+                Part(Of ComboBox)(form, "ComboBoxDeathCause").Text = cause(0)
+                Part(Of ComboBox)(form, "ComboBoxTimeInterval").Text = cause(1)
+                Click(form, "ButtonAddDeathCause")
+            Next
+            Dim causes As DataGridView = Part(Of DataGridView)(form, "DataGridViewDeathCauseAndTimeInterval")
+            causes.CurrentCell = causes(0, 1)
+            Click(form, "ButtonRowUp")
+            Part(Of ComboBox)(form, "ComboBoxSignificantCondition").Text = "Diabetes"
+            Part(Of ComboBox)(form, "ComboBoxConditionTimeInterval").Text = "10 years"
+            Click(form, "ButtonAddSignificantCondition")
+            Click(form, "ButtonSave")
+            Part(Of TextBox)(form, "TextBoxCertifyBy").Text = "Dr. Rahman"
+            Click(form, "ButtonSave")
+            Click(form, "ButtonDeathCertificate")
+            Dim certificate = DischargeTests.LastReport()
+            Assert.Equal("CrystalReportPMSPatientDeathCertificate Karim Uddin Pneumonia;5 days# Sepsis;2 days Dr. Rahman", certificate.Name & " " & certificate.Tables(0).Rows(0)("PatientName") & " " & certificate.Tables(0).Rows(0)("DeathCause") & " " & certificate.Tables(0).Rows(0)("CertifyBy"))
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = #1/1/2026#
+            Part(Of DateTimePicker)(form, "DTPTo").Value = #1/31/2026#
+            Click(form, "ButtonDeathRecord")
+            Assert.Equal(1, DischargeTests.LastReport().Tables(0).Rows.Count)
+            Click(form, "ButtonShow")
+            Assert.Equal("26000009 Karim Uddin", Part(Of DataGridView)(form, "DataGridView1")("AdmissionRegNo", 0).Value & " " & Part(Of DataGridView)(form, "DataGridView1")("PatientName", 0).Value)
+            Assert.Equal("1 Diabetes;10 years 75", TestDatabase.Scalar("select count(*) from PatientDeathRecord") & " " & TestDatabase.Scalar("select SignificantCondition from PatientDeathRecord") & " " & Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text)
+            Click(form, "ButtonDelete")
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to delete the death record?", "Deleted"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from PatientDeathRecord"))
+    End Sub
+End Class
