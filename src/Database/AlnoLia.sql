@@ -3612,3 +3612,17 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'SCM_DefaultSetting#StudentDefaultSetting',
     '',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
+
+CREATE TABLE PatientOperationList (
+    OperationID TEXT COLLATE NOCASE,
+    DepartmentName TEXT COLLATE NOCASE, DepartmentUnit TEXT COLLATE NOCASE, UnitHead TEXT COLLATE NOCASE,
+    OperationDateTime DATETIME,
+    CopyTo TEXT COLLATE NOCASE, Team TEXT COLLATE NOCASE, PreparedBy TEXT COLLATE NOCASE, Remarks TEXT COLLATE NOCASE,
+    Void BIT DEFAULT 0, VoidBy TEXT COLLATE NOCASE, VoidOn DATETIME,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE PatientOperationListPatients (
+    OperationID TEXT COLLATE NOCASE, TrackNo TEXT COLLATE NOCASE, PatientName TEXT COLLATE NOCASE, OTNo TEXT COLLATE NOCASE,
+    Diagnosis TEXT COLLATE NOCASE, Operation TEXT COLLATE NOCASE, Anesthesia TEXT COLLATE NOCASE, OperationNote TEXT COLLATE NOCASE
+);

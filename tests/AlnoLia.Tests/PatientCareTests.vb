@@ -60,3 +60,34 @@ Public Class PatientCareTests
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from PatientDeathRecord"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub AnOperationListIsSavedPrintedAndVoided()
+        Admit()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PatientOperationList
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"
+            Part(Of ComboBox)(form, "ComboBoxOTNo").Text = "OT-1"
+            Part(Of ComboBox)(form, "ComboBoxOperation").Text = "Appendectomy"
+            Part(Of ComboBox)(form, "ComboBoxAnesthesia").Text = "General"
+            Click(form, "ButtonAdd")
+            Part(Of ComboBox)(form, "ComboBoxOperation").Text = "Appendectomy"
+            Click(form, "ButtonAdd")
+            Part(Of ComboBox)(form, "ComboBoxTeamMemberName").Text = "Dr. Rahman"
+            Part(Of ComboBox)(form, "ComboBoxTeamMemberRole").Text = "Surgeon"
+            Click(form, "ButtonAddTeamMember")
+            Part(Of ComboBox)(form, "ComboBoxDepartmentName").Text = "Surgery"
+            Part(Of DateTimePicker)(form, "DateTimePickerOperationDate").Value = #1/11/2026#
+            Click(form, "ButtonSave")
+            Assert.Equal("OT20260111-01", Part(Of TextBox)(form, "TextBoxOperationID").Text)
+            Click(form, "ButtonOperationListPrint")
+            Dim list = DischargeTests.LastReport()
+            Assert.Equal("Karim Uddin Appendectomy General Dr. Rahman;Surgeon Surgery", String.Join(" ", {"PatientName", "Operation", "Anesthesia", "Team", "DepartmentName"}.Select(Function(c) list.Tables(0).Rows(0)(c))))
+            Click(form, "ButtonVoid")
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved OT20260111-01", "This patient is in the list already", "Do you want to void operation list OT20260111-01?", "Voided"}.OrderBy(Function(m) m), prompts.Messages.OrderBy(Function(m) m))
+        End Using
+        Assert.Equal("1 True 1", TestDatabase.Scalar("select count(*) from PatientOperationListPatients") & " " & TestDatabase.Scalar("select Void from PatientOperationList") & " " & TestDatabase.Scalar("select count(*) from PatientOperationList"))
+    End Sub
+End Class
