@@ -39,10 +39,25 @@ Public Class DrawRichTextBoxToBitmap
     Private Shared Function SendMessageA(ByVal hWnd As System.IntPtr, ByVal msg As Integer, ByVal wp As Boolean, ByVal lp As IntPtr) As Integer
     End Function
 
+    Private Shared Function User32Missing() As Boolean
+        Try
+            GetScrollRange(IntPtr.Zero, 1, 0, 0)
+            Return False
+        Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
+            Return True
+        End Try
+    End Function
+
     Public Shared Function DrawRTB(ByRef RTB As RichTextBox, ByVal PicWidth As Integer, ByVal PicHeight As Integer) As Bitmap
         Dim bmp As Bitmap = New Bitmap(PicWidth, PicHeight)
         Dim g As Graphics = Graphics.FromImage(bmp)
         g.Clear(RTB.BackColor)
+        If User32Missing() Then
+            ' The box draws itself by the platform's own means.
+            g.Dispose()
+            RTB.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+            Return bmp
+        End If
 
         Dim Fmt As FORMATRANGE
         With Fmt
@@ -73,6 +88,12 @@ Public Class DrawRichTextBoxToBitmap
         Dim bmp As Bitmap = New Bitmap(RTB.Width, RTB.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
         g.Clear(RTB.BackColor)
+        If User32Missing() Then
+            ' The box draws itself by the platform's own means.
+            g.Dispose()
+            RTB.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+            Return bmp
+        End If
 
         Dim Fmt As FORMATRANGE
         With Fmt
@@ -130,6 +151,8 @@ Public Class DrawRichTextBoxToBitmap
         rchTxtMain.Height = 10
         rchTxtMain.ScrollBars = RichTextBoxScrollBars.Vertical
 
+        ' Where USER32 is missing: the bottom of the last character plus a line.
+        If User32Missing() Then Return rchTxtMain.GetPositionFromCharIndex(rchTxtMain.TextLength).Y + rchTxtMain.Font.Height + 10
         Dim rc As Integer = GetScrollBarInfo(rchTxtMain.Handle, -5, sbi)
 
         Dim Stateresult As Integer = sbi.rgstate(0)

@@ -105,7 +105,10 @@ Partial Public Class PMS_TestReportGenerate3
             rtbCreatePng.Rtf = dt.Rows(0)("PF_Findings")
             rtbCreatePng.Height = DrawRichTextBoxToBitmap.CalculateRichTextHeight(dt.Rows(0)("PF_Findings"))
             rtbCreatePng.Width = 700
-            DrawRichTextBoxToBitmap.DrawRTB(rtbCreatePng).Save("D:\Belnelor\ERPReports\PatientReports\" & dt.Rows(0)("TrackNumber") & "_" & dt.Rows(0)("ReportCode") & ".png", Imaging.ImageFormat.Png)
+            ' Written through a file stream: the picture's own Save takes the path as it stands.
+            Using Png As New FileStream("D:\Belnelor\ERPReports\PatientReports\" & dt.Rows(0)("TrackNumber") & "_" & dt.Rows(0)("ReportCode") & ".png", FileMode.Create)
+                DrawRichTextBoxToBitmap.DrawRTB(rtbCreatePng).Save(Png, Imaging.ImageFormat.Png)
+            End Using
 
             ' Culture rows for the same track number and report code go into their own table,
             ' which is cleared first so that rows from an earlier call are not kept.

@@ -1,0 +1,63 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>Pathology: result entry and reports, report status, delivery, report filter, report setup, screening samples.</summary>
+Public Class PathologyTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    Private Shared Sub Run(ByVal form As Object, ByVal name As String, ParamArray args As Object())
+        form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(form, args)
+    End Sub
+
+    ''' <summary>The form's report table; the form clears it once the report is out.</summary>
+    Private Shared Function Shown(ByVal form As Object, ByVal table As String) As DataTable
+        Dim data As DataSet = DirectCast(form.GetType().GetField("dsTestReportGenerate", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), DataSet)
+        Return If(data.Tables(table), data.Tables.Add(table))
+    End Function
+
+    ''' <summary>A registered track T100 of patient P1 with glucose (3.9-5.6) and urea (2.5-7.1) in report R1 "Biochemistry".</summary>
+    Private Shared Sub Registered()
+        TestDatabase.Fresh()
+        ' The report folder beside the program, as README's start steps make it.
+        If Directory.Exists("D:/Belnelor") Then Directory.Delete("D:/Belnelor", True)
+        Directory.CreateDirectory("D:/Belnelor/ERPReports/PatientReports")
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex, PatientPhone2) values ('P1', 'Rina Das', 'Female', '0170000');" &
+            "insert into Registration (TrackNumber, PatientID, TrackDate, PatientTrackAge, ReferredBy) values ('T100', 'P1', '2026-12-14 09:00:00', '035', 'D1');" &
+            "insert into DoctorSetup (DOCTOR_CODE, DOCTOR_NAME, DOCTOR_STATUS) values ('D1', 'Dr Amin', 'Internal');" &
+            "insert into RegistrationItems (TrackNumber, JobType, Description, Amount) values ('T100', 'T', 'G1', 300), ('T100', 'T', 'U1', 250);" &
+            "insert into TestReports (Code, Name, ReportActive, Department) values ('R1', 'Biochemistry', 1, 'Lab');" &
+            "insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_TYPE, TEST_NORMAL_RANGE, TEST_MIN_VALUE, TEST_MAX_VALUE, TEST_REPORTS, TEST_UNIT, TestDisplayOrder) values " &
+            "('G1', 'Glucose', 'Biochemistry', '3.9 - 5.6', '3.9', '5.6', 'R1', 'mmol/L', '1'), ('U1', 'Urea', 'Biochemistry', '2.5 - 7.1', '2.5', '7.1', 'R1', 'mmol/L', '2')")
+    End Sub
+
+    <Fact>
+    Public Sub ResultsAreEnteredAndTheReportGenerated()
+        Registered()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal(2, grid.Rows.Count)
+            grid("EstimatedValue", 0).Value = "4.8"
+            grid("EstimatedValue", 1).Value = "9.0"
+            Assert.Equal(Color.Red, grid("EstimatedValue", 1).Style.ForeColor)
+            Assert.NotEqual(Color.Red, grid("EstimatedValue", 0).Style.ForeColor)
+            Dim report As DataTable = Shown(form, "GeneratedReports"), rows As DataTable = Nothing
+            AddHandler report.TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Application.DoEvents()
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("4.8 9.0", TestDatabase.Scalar("select group_concat(EstimatedValue, ' ') from (select EstimatedValue from TestResult where TrackNumber = 'T100' order by TestCode)"))
+            Assert.Equal(1L, TestDatabase.Scalar("select count(*) from GeneratedReports where TrackNumber = 'T100' and ReportCode = 'R1' and ReportFormat = 'auto'"))
+            Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+            Assert.Same(report, DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables(0))
+            Assert.Equal({"Glucose 4.8", "Urea 9.0"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("Test_Title") & " " & r("EstimatedValue")))
+            viewer.Close()
+            Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100-Biochemistry.pdf"))
+            Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100_R1.png"))
+        End Using
+    End Sub
+End Class
