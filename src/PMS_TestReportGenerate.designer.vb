@@ -491,6 +491,7 @@ Partial Class PMS_TestReportGenerate
         Me.CheckBoxChart.Text = "Chart"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxChart)
         Me.Chart1.Name = "Chart1"
+        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea With {.Name = "ChartArea1"})
         Me.LayoutPanel.Controls.Add(Me.Chart1)
         Me.TextBoxTestName.Name = "TextBoxTestName"
         Me.LayoutPanel.Controls.Add(Me.TextBoxTestName)

@@ -802,6 +802,7 @@ Partial Class PMS_TestReportGenerate3
         Me.GroupBoxFortmat.Text = "Fortmat"
         Me.LayoutPanel.Controls.Add(Me.GroupBoxFortmat)
         Me.Chart1.Name = "Chart1"
+        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea With {.Name = "ChartArea1"})
         Me.LayoutPanel.Controls.Add(Me.Chart1)
         Me.CheckBoxChart.Name = "CheckBoxChart"
         Me.CheckBoxChart.Text = "Chart"

@@ -328,6 +328,7 @@ Partial Class PMS_TestReportGenerateAnyID
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
         Me.Chart1.Name = "Chart1"
+        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea With {.Name = "ChartArea1"})
         Me.LayoutPanel.Controls.Add(Me.Chart1)
         Me.ComboBoxReportFormat.Name = "ComboBoxReportFormat"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxReportFormat)

@@ -60,4 +60,37 @@ Public Class PathologyTests
             Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100_R1.png"))
         End Using
     End Sub
+    <Fact>
+    Public Sub CultureReportAndChartImagesGoWithTheReport()
+        Registered()
+        ' The analyser's histogram of WBC (ten points, base64) and its HbA1c peaks (time:area).
+        TestDatabase.Scalar("insert into DataImportDataChart (SampleID, TrackNumber, TestName, ChartValue) values ('T100', 'T100', 'WBC', 'ChQeKDI8RlBaZA=='), ('T100', 'T100', 'A1c', '2.5:30'), ('T100', 'T100', 'A0', '1.2:12');" &
+            "insert into Antibiotics (AntibioticName) values ('Amikacin'), ('Ceftriaxone'); insert into Bacteria (BacteriaName) values ('E. coli')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Part(Of CheckBox)(form, "CheckBoxCulture").Checked = True
+            Assert.True(Part(Of GroupBox)(form, "GroupBoxCulture").Visible)
+            Part(Of ComboBox)(form, "ComboBoxBacteriaA").Text = "E. coli"
+            Dim culture As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            culture("A", 0).Value = "S"
+            culture("A", 1).Value = "R"
+            Part(Of CheckBox)(form, "CheckBoxChart").Checked = True
+            Dim images As DataTable = Shown(form, "TrackTestImages"), charts As DataTable = Nothing
+            AddHandler Shown(form, "GeneratedReports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then charts = images.Copy()
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("Amikacin E. coli S|Ceftriaxone E. coli R", TestDatabase.Scalar("select group_concat(AntibioticName || ' ' || BacteriaA || ' ' || ResultA, '|') from CultureTestResult where TrackNumber = 'T100' and ReportCode = 'R1'"))
+            ' The histogram and the first peak row, each drawn as a chart picture.
+            Assert.Equal({"A1c", "WBC"}, charts.Rows.Cast(Of DataRow).Select(Function(r) r("ImageName").ToString()).OrderBy(Function(n) n))
+            Assert.All(charts.Rows.Cast(Of DataRow), Sub(r) Assert.True(DirectCast(r("TrackImages"), Byte()).Length > 100))
+            Dim chart = Part(Of DataVisualization.Charting.Chart)(form, "Chart1")
+            Run(form, "ShowChart", "T100", "WBC")
+            Assert.Equal({10.0, 20, 30, 40, 50, 60, 70, 80, 90}, chart.Series(0).Points.Select(Function(p) CDbl(p.XValue)))
+            Run(form, "ShowAreaChart", "T100", "#PeakArea")
+            Assert.Equal({1.2, 2.5}, chart.Series(0).Points.Where(Function(p) p.YValues(0) > 0).Select(Function(p) p.XValue))
+        End Using
+    End Sub
 End Class

@@ -1,0 +1,34 @@
+-- params: @RecordName, @DateFrom, @DateTo, @Administrator, @EntryBy, @TrackNo, @ID, @ReceiptNumber, @DepartmentName
+-- Patient management records, picked by @RecordName.
+
+-- when @RecordName = 'PMS_DiagnosticReportStatus'
+-- Generated reports of the department (TestReports.Department; all when @DepartmentName is empty)
+-- made from @DateFrom to @DateTo, with their status and patient (PMS_TestReportStatus).
+SELECT t.Name AS ReportName, g.TrackNumber, coalesce(g.ReportStatus, '') AS ReportStatus, coalesce(g.StatusBy, '') AS StatusBy,
+    coalesce(g.StatusNote, '') AS StatusNote, g.StatusOn, coalesce(d.DOCTOR_NAME, g.TransferTo, '') AS TransferTo,
+    g.PatientID, p.PatientName, g.ReportFormat, coalesce(g.ServiceList, '') AS ServiceList, p.PatientSex, p.PatientPhone2,
+    p.PatientAddressLine1, p.PatientCity, CAST(substr(coalesce(r.PatientTrackAge, ''), 1, 3) AS INTEGER) || ' Y' AS PatientAge, g.ReportCode
+FROM GeneratedReports g
+INNER JOIN TestReports t ON t.Code = g.ReportCode
+LEFT JOIN Registration r ON r.TrackNumber = g.TrackNumber
+LEFT JOIN Patient p ON p.PatientId = g.PatientID
+LEFT JOIN DoctorSetup d ON d.DOCTOR_CODE = g.TransferTo
+WHERE coalesce(g.PF_ReportDateTime, g.entryon) >= @DateFrom AND coalesce(g.PF_ReportDateTime, g.entryon) <= @DateTo
+    AND (coalesce(@DepartmentName, '') = '' OR t.Department = @DepartmentName)
+ORDER BY g.TrackNumber, t.Name;
+
+-- when @RecordName IN ('PMS_NotApprovedReports', 'PMS_RejectedReports', 'PMS_TransferredReports')
+-- Reports of the department generated on @DateFrom to the end of @DateTo that are not yet
+-- approved, rejected, or transferred to a doctor (PMS_TestReportGenerate3's lists; the track
+-- number comes first, as the form takes it from the picked row).
+SELECT g.TrackNumber, t.Name AS ReportName, g.PatientID, p.PatientName, coalesce(g.ReportStatus, '') AS ReportStatus,
+    coalesce(g.StatusNote, '') AS StatusNote, coalesce(g.PF_ReportDateTime, g.entryon) AS ReportDateTime
+FROM GeneratedReports g
+INNER JOIN TestReports t ON t.Code = g.ReportCode
+LEFT JOIN Patient p ON p.PatientId = g.PatientID
+WHERE date(coalesce(g.PF_ReportDateTime, g.entryon)) BETWEEN date(@DateFrom) AND date(@DateTo)
+    AND (coalesce(@DepartmentName, '') = '' OR t.Department = @DepartmentName)
+    AND CASE @RecordName WHEN 'PMS_RejectedReports' THEN coalesce(g.ReportStatus, '') = 'Rejected'
+        WHEN 'PMS_TransferredReports' THEN coalesce(g.ReportStatus, '') = 'Transfered'
+        ELSE coalesce(g.ReportStatus, '') NOT IN ('Approved', 'Rejected', 'Transfered') END
+ORDER BY g.TrackNumber, t.Name;
