@@ -367,6 +367,14 @@ Partial Public Class PMS_TestReportGenerate3
         ReportCode = If(TypeOf ComboBoxReportName.SelectedValue Is String, ComboBoxReportName.SelectedValue, "")
         ShowTrackTests()
         getData("Existing Record")
+        ' A report kept as a Word document is fetched from the file server and filled in.
+        If ReportCode <> "" AndAlso TextBoxPatientId.Text <> "" AndAlso GetSingleData("TestReports", "WordFileIncluded", "select coalesce(WordFileIncluded,0) as WordFileIncluded from TestReports where Code='" & ReportCode.Replace("'", "''") & "'") <> "0" Then
+            Try
+                WordFileHandling1()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, belnelor)
+            End Try
+        End If
     End Sub
 
     ''' <summary>

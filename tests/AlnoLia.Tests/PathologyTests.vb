@@ -93,4 +93,42 @@ Public Class PathologyTests
             Assert.Equal({1.2, 2.5}, chart.Series(0).Points.Where(Function(p) p.YValues(0) > 0).Select(Function(p) p.XValue))
         End Using
     End Sub
+    <Fact>
+    Public Sub TheWordReportIsFetchedFromTheFileServerAndFilledIn()
+        Registered()
+        ' The file server: a peer on this machine that keeps the report templates under /Images/.
+        Dim port As Integer = New Random().Next(20000, 40000), asked As New List(Of String)
+        Using server As New System.Net.HttpListener
+            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            server.Start()
+            server.BeginGetContext(AddressOf Serve, Tuple.Create(server, asked))
+            TestDatabase.Scalar("update DefaultSettingPMS set ServerName = '127.0.0.1', UploadPortNo = '" & port & "', UploadUserName = 'lab', UploadUserPassword = 'x';" &
+                "update TestReports set WordFileIncluded = 1, WordFileName = 'Biochem.rtf' where Code = 'R1'")
+            If Directory.Exists("C:") Then Directory.Delete("C:", True)
+            Directory.CreateDirectory("C:/Users/Public/Downloads")
+            Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+                form.Show()
+                Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+                Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            End Using
+        End Using
+        ' The track's own document first (none yet), then the report's template, filled in.
+        Assert.Equal({"/Images/T100-Biochemistry.doc", "/Images/Biochem.rtf"}, asked)
+        Assert.Equal("{\rtf1 Rina Das (P1), track T100}", File.ReadAllText("C:/Users/Public/Downloads/WordReportFile.doc"))
+    End Sub
+
+    Private Shared Sub Serve(ByVal result As IAsyncResult)
+        Dim state = DirectCast(result.AsyncState, Tuple(Of System.Net.HttpListener, List(Of String)))
+        If Not state.Item1.IsListening Then Exit Sub
+        Dim context = state.Item1.EndGetContext(result)
+        state.Item2.Add(context.Request.Url.AbsolutePath)
+        If context.Request.Url.AbsolutePath = "/Images/Biochem.rtf" Then
+            Dim body As Byte() = Text.Encoding.ASCII.GetBytes("{\rtf1 <PatientName> (<PatientID>), track <TrackNumber>}")
+            context.Response.OutputStream.Write(body, 0, body.Length)
+        Else
+            context.Response.StatusCode = 404
+        End If
+        context.Response.Close()
+        state.Item1.BeginGetContext(AddressOf Serve, state)
+    End Sub
 End Class
