@@ -99,8 +99,8 @@ Partial Public Class PMS_TestSetup
         cmd = New OleDb.OleDbCommand("delete from TestSetup where TEST_CODE=?", Conn)
         cmd.Parameters.AddWithValue("@TEST_CODE", TextBoxCode.Text)
         cmd.ExecuteNonQuery()
-        cmd = New OleDb.OleDbCommand("insert into TestSetup (TEST_CODE,TEST_TITLE,TEST_NAME,TEST_TYPE,TEST_FEE,TEST_DESCRIPTION,TEST_NORMAL_RANGE,TEST_UNIT,TEST_MIN_VALUE,TEST_MAX_VALUE) values (?,?,?,?,?,?,?,?,?,?)", Conn)
-        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, TextBoxTestName.Text, ComboBoxTestType.Text, Val(TextBoxTestFee.Text), TextBoxDescription.Text, TextBoxNormalRange.Text, RichTextBoxTestUnit.Text, TextBoxTestMinValue.Text, TextBoxTestMaxValue.Text}
+        cmd = New OleDb.OleDbCommand("insert into TestSetup (TEST_CODE,TEST_TITLE,TEST_NAME,TEST_TYPE,TEST_FEE,TEST_DESCRIPTION,TEST_NORMAL_RANGE,TEST_UNIT,TEST_MIN_VALUE,TEST_MAX_VALUE,TEST_MIN_VALUE_FEMALE,TEST_MAX_VALUE_FEMALE,TEST_MIN_VALUE_CHILD,TEST_MAX_VALUE_CHILD,ReportFormatFileName) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, TextBoxTestName.Text, ComboBoxTestType.Text, Val(TextBoxTestFee.Text), TextBoxDescription.Text, TextBoxNormalRange.Text, RichTextBoxTestUnit.Text, TextBoxTestMinValue.Text, TextBoxTestMaxValue.Text, TextBoxTestMinValueFemale.Text, TextBoxTestMaxValueFemale.Text, TextBoxTestMinValueChild.Text, TextBoxTestMaxValueChild.Text, TextBoxReportFormatFileName.Text}
             cmd.Parameters.AddWithValue("@Value", Value)
         Next
         cmd.ExecuteNonQuery()

@@ -131,4 +131,47 @@ Public Class PathologyTests
         context.Response.Close()
         state.Item1.BeginGetContext(AddressOf Serve, state)
     End Sub
+    <Fact>
+    Public Sub ATestWithItsLimitsAndAReportTemplateAreSaved()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Department (Code, Name, Active) values ('01', 'Lab', 1); insert into PatientReportFormat (ReportFormatName, Active) values ('Biochemistry Format 1', 1)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportSetUp
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "R01"
+            Part(Of TextBox)(form, "TextBoxName").Text = "Lipid Profile"
+            Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Lab"
+            Part(Of ComboBox)(form, "ComboBoxDefaultReportFormat").Text = "Biochemistry Format 1"
+            Part(Of CheckBox)(form, "CheckBoxReportActive").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxTestNormalRange").Checked = True
+            Part(Of TextBox)(form, "TextBoxNormalRange").Text = "Reference"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages)
+            Assert.Equal("Lipid Profile|Lab|Biochemistry Format 1|1|1|Reference", TestDatabase.Scalar("select Name || '|' || Department || '|' || DefaultReportFormat || '|' || ReportActive || '|' || TestNormalRange || '|' || TestNormalRangeHead from TestReports where Code = 'R01'"))
+            ' Listed again, and shown in full from the list.
+            Assert.Equal("Lipid Profile", Part(Of DataGridView)(form, "DataGridView1")("BrandName", 0).Value)
+            Assert.True(Part(Of CheckBox)(form, "CheckBoxTestNormalRange").Checked)
+            ' A code that is not three characters is refused.
+            Part(Of TextBox)(form, "TextBoxCode").Text = "R1"
+            prompts.Messages.Clear()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Provide 3 digits"}, prompts.Messages)
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestSetup
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "T301"
+            Part(Of TextBox)(form, "TextBoxTestTitle").Text = "Hemoglobin"
+            Part(Of TextBox)(form, "TextBoxTestFee").Text = "200"
+            Part(Of TextBox)(form, "TextBoxTestMinValue").Text = "13"
+            Part(Of TextBox)(form, "TextBoxTestMaxValue").Text = "17"
+            Part(Of TextBox)(form, "TextBoxTestMinValueFemale").Text = "12"
+            Part(Of TextBox)(form, "TextBoxTestMaxValueFemale").Text = "15"
+            Part(Of TextBox)(form, "TextBoxReportFormatFileName").Text = "/srv/formats/HB.P01"
+            Assert.Equal("HB.P01", Part(Of TextBox)(form, "TextBoxReportFormatFileName").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal("13-17 12-15 HB.P01", TestDatabase.Scalar("select TEST_MIN_VALUE || '-' || TEST_MAX_VALUE || ' ' || TEST_MIN_VALUE_FEMALE || '-' || TEST_MAX_VALUE_FEMALE || ' ' || ReportFormatFileName from TestSetup where TEST_CODE = 'T301'"))
+            ' Offered among the services under the same code.
+            Part(Of Button)(form, "ButtonTestInServices").PerformClick()
+            Assert.Equal("Hemoglobin 200 T", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceFee || ' ' || ServiceType from ServiceSetup where ServiceCode = 'T301'"))
+        End Using
+    End Sub
 End Class
