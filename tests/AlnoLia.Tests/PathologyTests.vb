@@ -174,4 +174,40 @@ Public Class PathologyTests
             Assert.Equal("Hemoglobin 200 T", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceFee || ' ' || ServiceType from ServiceSetup where ServiceCode = 'T301'"))
         End Using
     End Sub
+    <Fact>
+    Public Sub AScreeningSampleIsSavedFoundAndListed()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New SCHNB_Samples
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxSampletId").Text = "S0001"
+            Part(Of TextBox)(form, "TextBoxID").Text = "7"
+            Part(Of TextBox)(form, "TextBoxName").Text = "Baby of Mina"
+            Part(Of TextBox)(form, "TextBoxPhone").Text = "0181111"
+            Part(Of ComboBox)(form, "ComboBoxDistrict").Text = "Dhaka"
+            Part(Of TextBox)(form, "TextBoxSampleCollectionFrom").Text = "City Hospital"
+            Part(Of DateTimePicker)(form, "DateTimePickerSampleCollectionDate").Value = New Date(2026, 12, 10, 9, 30, 0)
+            Part(Of DataGridView)(form, "DataGridView2")("Result", 0).Value = "24.5"
+            Assert.Equal("Positive", Part(Of ComboBox)(form, "ComboBoxResult").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages)
+            Assert.Equal("7 Baby of Mina Dhaka City Hospital 24.5 Positive 2026-12-10 09:30:00", TestDatabase.Scalar("select ID || ' ' || Name || ' ' || City || ' ' || SampleCollectionFrom || ' ' || TSHResult || ' ' || Result || ' ' || SampleCollectionDate from SCHNB_Sample_Collection where SampleID = 'S0001'"))
+            ' Searched by name, picked from the list, brought back.
+            Run(form, "ClearAllFields")
+            Part(Of TextBox)(form, "TextBoxSearchByName").Text = "Mina"
+            Part(Of Button)(form, "ButtonSearch").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("S0001 Baby of Mina", list("SampleID", 0).Value & " " & list("SampleName", 0).Value)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", list, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Assert.Equal("Baby of Mina|City Hospital|24.5", Part(Of TextBox)(form, "TextBoxName").Text & "|" & Part(Of TextBox)(form, "TextBoxSampleCollectionFrom").Text & "|" & Part(Of DataGridView)(form, "DataGridView2")("Result", 0).Value)
+            ' The patient collection records of the days chosen.
+            Dim records As DataTable = Nothing
+            If ds.Tables("CollectionRecords") Is Nothing Then ds.Tables.Add("CollectionRecords")
+            AddHandler ds.Tables("CollectionRecords").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then records = e.Table.Copy()
+            Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = New Date(2026, 12, 1)
+            Part(Of DateTimePicker)(form, "DateTimePickerDateTo").Value = New Date(2026, 12, 14)
+            Part(Of Button)(form, "ButtonPatientCollectionRecords").PerformClick()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Equal({"S0001"}, records.Rows.Cast(Of DataRow).Select(Function(r) r("SampleID").ToString()))
+        End Using
+    End Sub
 End Class
