@@ -1,0 +1,213 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>Pathology: result entry and reports, report status, delivery, report filter, report setup, screening samples.</summary>
+Public Class PathologyTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    Private Shared Sub Run(ByVal form As Object, ByVal name As String, ParamArray args As Object())
+        form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(form, args)
+    End Sub
+
+    ''' <summary>The form's report table; the form clears it once the report is out.</summary>
+    Private Shared Function Shown(ByVal form As Object, ByVal table As String) As DataTable
+        Dim data As DataSet = DirectCast(form.GetType().GetField("dsTestReportGenerate", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), DataSet)
+        Return If(data.Tables(table), data.Tables.Add(table))
+    End Function
+
+    ''' <summary>A registered track T100 of patient P1 with glucose (3.9-5.6) and urea (2.5-7.1) in report R1 "Biochemistry".</summary>
+    Private Shared Sub Registered()
+        TestDatabase.Fresh()
+        ' The report folder beside the program, as README's start steps make it.
+        If Directory.Exists("D:/Belnelor") Then Directory.Delete("D:/Belnelor", True)
+        Directory.CreateDirectory("D:/Belnelor/ERPReports/PatientReports")
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex, PatientPhone2) values ('P1', 'Rina Das', 'Female', '0170000');" &
+            "insert into Registration (TrackNumber, PatientID, TrackDate, PatientTrackAge, ReferredBy) values ('T100', 'P1', '2026-12-14 09:00:00', '035', 'D1');" &
+            "insert into DoctorSetup (DOCTOR_CODE, DOCTOR_NAME, DOCTOR_STATUS) values ('D1', 'Dr Amin', 'Internal');" &
+            "insert into RegistrationItems (TrackNumber, JobType, Description, Amount) values ('T100', 'T', 'G1', 300), ('T100', 'T', 'U1', 250);" &
+            "insert into TestReports (Code, Name, ReportActive, Department) values ('R1', 'Biochemistry', 1, 'Lab');" &
+            "insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_TYPE, TEST_NORMAL_RANGE, TEST_MIN_VALUE, TEST_MAX_VALUE, TEST_REPORTS, TEST_UNIT, TestDisplayOrder) values " &
+            "('G1', 'Glucose', 'Biochemistry', '3.9 - 5.6', '3.9', '5.6', 'R1', 'mmol/L', '1'), ('U1', 'Urea', 'Biochemistry', '2.5 - 7.1', '2.5', '7.1', 'R1', 'mmol/L', '2')")
+    End Sub
+
+    <Fact>
+    Public Sub ResultsAreEnteredAndTheReportGenerated()
+        Registered()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal(2, grid.Rows.Count)
+            grid("EstimatedValue", 0).Value = "4.8"
+            grid("EstimatedValue", 1).Value = "9.0"
+            Assert.Equal(Color.Red, grid("EstimatedValue", 1).Style.ForeColor)
+            Assert.NotEqual(Color.Red, grid("EstimatedValue", 0).Style.ForeColor)
+            Dim report As DataTable = Shown(form, "GeneratedReports"), rows As DataTable = Nothing
+            AddHandler report.TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Application.DoEvents()
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("4.8 9.0", TestDatabase.Scalar("select group_concat(EstimatedValue, ' ') from (select EstimatedValue from TestResult where TrackNumber = 'T100' order by TestCode)"))
+            Assert.Equal(1L, TestDatabase.Scalar("select count(*) from GeneratedReports where TrackNumber = 'T100' and ReportCode = 'R1' and ReportFormat = 'auto'"))
+            Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+            Assert.Same(report, DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables(0))
+            Assert.Equal({"Glucose 4.8", "Urea 9.0"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("Test_Title") & " " & r("EstimatedValue")))
+            viewer.Close()
+            Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100-Biochemistry.pdf"))
+            Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100_R1.png"))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub CultureReportAndChartImagesGoWithTheReport()
+        Registered()
+        ' The analyser's histogram of WBC (ten points, base64) and its HbA1c peaks (time:area).
+        TestDatabase.Scalar("insert into DataImportDataChart (SampleID, TrackNumber, TestName, ChartValue) values ('T100', 'T100', 'WBC', 'ChQeKDI8RlBaZA=='), ('T100', 'T100', 'A1c', '2.5:30'), ('T100', 'T100', 'A0', '1.2:12');" &
+            "insert into Antibiotics (AntibioticName) values ('Amikacin'), ('Ceftriaxone'); insert into Bacteria (BacteriaName) values ('E. coli')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Part(Of CheckBox)(form, "CheckBoxCulture").Checked = True
+            Assert.True(Part(Of GroupBox)(form, "GroupBoxCulture").Visible)
+            Part(Of ComboBox)(form, "ComboBoxBacteriaA").Text = "E. coli"
+            Dim culture As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            culture("A", 0).Value = "S"
+            culture("A", 1).Value = "R"
+            Part(Of CheckBox)(form, "CheckBoxChart").Checked = True
+            Dim images As DataTable = Shown(form, "TrackTestImages"), charts As DataTable = Nothing
+            AddHandler Shown(form, "GeneratedReports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then charts = images.Copy()
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("Amikacin E. coli S|Ceftriaxone E. coli R", TestDatabase.Scalar("select group_concat(AntibioticName || ' ' || BacteriaA || ' ' || ResultA, '|') from CultureTestResult where TrackNumber = 'T100' and ReportCode = 'R1'"))
+            ' The histogram and the first peak row, each drawn as a chart picture.
+            Assert.Equal({"A1c", "WBC"}, charts.Rows.Cast(Of DataRow).Select(Function(r) r("ImageName").ToString()).OrderBy(Function(n) n))
+            Assert.All(charts.Rows.Cast(Of DataRow), Sub(r) Assert.True(DirectCast(r("TrackImages"), Byte()).Length > 100))
+            Dim chart = Part(Of DataVisualization.Charting.Chart)(form, "Chart1")
+            Run(form, "ShowChart", "T100", "WBC")
+            Assert.Equal({10.0, 20, 30, 40, 50, 60, 70, 80, 90}, chart.Series(0).Points.Select(Function(p) CDbl(p.XValue)))
+            Run(form, "ShowAreaChart", "T100", "#PeakArea")
+            Assert.Equal({1.2, 2.5}, chart.Series(0).Points.Where(Function(p) p.YValues(0) > 0).Select(Function(p) p.XValue))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub TheWordReportIsFetchedFromTheFileServerAndFilledIn()
+        Registered()
+        ' The file server: a peer on this machine that keeps the report templates under /Images/.
+        Dim port As Integer = New Random().Next(20000, 40000), asked As New List(Of String)
+        Using server As New System.Net.HttpListener
+            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            server.Start()
+            server.BeginGetContext(AddressOf Serve, Tuple.Create(server, asked))
+            TestDatabase.Scalar("update DefaultSettingPMS set ServerName = '127.0.0.1', UploadPortNo = '" & port & "', UploadUserName = 'lab', UploadUserPassword = 'x';" &
+                "update TestReports set WordFileIncluded = 1, WordFileName = 'Biochem.rtf' where Code = 'R1'")
+            If Directory.Exists("C:") Then Directory.Delete("C:", True)
+            Directory.CreateDirectory("C:/Users/Public/Downloads")
+            Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+                form.Show()
+                Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+                Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            End Using
+        End Using
+        ' The track's own document first (none yet), then the report's template, filled in.
+        Assert.Equal({"/Images/T100-Biochemistry.doc", "/Images/Biochem.rtf"}, asked)
+        Assert.Equal("{\rtf1 Rina Das (P1), track T100}", File.ReadAllText("C:/Users/Public/Downloads/WordReportFile.doc"))
+    End Sub
+
+    Private Shared Sub Serve(ByVal result As IAsyncResult)
+        Dim state = DirectCast(result.AsyncState, Tuple(Of System.Net.HttpListener, List(Of String)))
+        If Not state.Item1.IsListening Then Exit Sub
+        Dim context = state.Item1.EndGetContext(result)
+        state.Item2.Add(context.Request.Url.AbsolutePath)
+        If context.Request.Url.AbsolutePath = "/Images/Biochem.rtf" Then
+            Dim body As Byte() = Text.Encoding.ASCII.GetBytes("{\rtf1 <PatientName> (<PatientID>), track <TrackNumber>}")
+            context.Response.OutputStream.Write(body, 0, body.Length)
+        Else
+            context.Response.StatusCode = 404
+        End If
+        context.Response.Close()
+        state.Item1.BeginGetContext(AddressOf Serve, state)
+    End Sub
+    <Fact>
+    Public Sub ATestWithItsLimitsAndAReportTemplateAreSaved()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Department (Code, Name, Active) values ('01', 'Lab', 1); insert into PatientReportFormat (ReportFormatName, Active) values ('Biochemistry Format 1', 1)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportSetUp
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "R01"
+            Part(Of TextBox)(form, "TextBoxName").Text = "Lipid Profile"
+            Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Lab"
+            Part(Of ComboBox)(form, "ComboBoxDefaultReportFormat").Text = "Biochemistry Format 1"
+            Part(Of CheckBox)(form, "CheckBoxReportActive").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxTestNormalRange").Checked = True
+            Part(Of TextBox)(form, "TextBoxNormalRange").Text = "Reference"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages)
+            Assert.Equal("Lipid Profile|Lab|Biochemistry Format 1|1|1|Reference", TestDatabase.Scalar("select Name || '|' || Department || '|' || DefaultReportFormat || '|' || ReportActive || '|' || TestNormalRange || '|' || TestNormalRangeHead from TestReports where Code = 'R01'"))
+            ' Listed again, and shown in full from the list.
+            Assert.Equal("Lipid Profile", Part(Of DataGridView)(form, "DataGridView1")("BrandName", 0).Value)
+            Assert.True(Part(Of CheckBox)(form, "CheckBoxTestNormalRange").Checked)
+            ' A code that is not three characters is refused.
+            Part(Of TextBox)(form, "TextBoxCode").Text = "R1"
+            prompts.Messages.Clear()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Provide 3 digits"}, prompts.Messages)
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestSetup
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "T301"
+            Part(Of TextBox)(form, "TextBoxTestTitle").Text = "Hemoglobin"
+            Part(Of TextBox)(form, "TextBoxTestFee").Text = "200"
+            Part(Of TextBox)(form, "TextBoxTestMinValue").Text = "13"
+            Part(Of TextBox)(form, "TextBoxTestMaxValue").Text = "17"
+            Part(Of TextBox)(form, "TextBoxTestMinValueFemale").Text = "12"
+            Part(Of TextBox)(form, "TextBoxTestMaxValueFemale").Text = "15"
+            Part(Of TextBox)(form, "TextBoxReportFormatFileName").Text = "/srv/formats/HB.P01"
+            Assert.Equal("HB.P01", Part(Of TextBox)(form, "TextBoxReportFormatFileName").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal("13-17 12-15 HB.P01", TestDatabase.Scalar("select TEST_MIN_VALUE || '-' || TEST_MAX_VALUE || ' ' || TEST_MIN_VALUE_FEMALE || '-' || TEST_MAX_VALUE_FEMALE || ' ' || ReportFormatFileName from TestSetup where TEST_CODE = 'T301'"))
+            ' Offered among the services under the same code.
+            Part(Of Button)(form, "ButtonTestInServices").PerformClick()
+            Assert.Equal("Hemoglobin 200 T", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceFee || ' ' || ServiceType from ServiceSetup where ServiceCode = 'T301'"))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub AScreeningSampleIsSavedFoundAndListed()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New SCHNB_Samples
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxSampletId").Text = "S0001"
+            Part(Of TextBox)(form, "TextBoxID").Text = "7"
+            Part(Of TextBox)(form, "TextBoxName").Text = "Baby of Mina"
+            Part(Of TextBox)(form, "TextBoxPhone").Text = "0181111"
+            Part(Of ComboBox)(form, "ComboBoxDistrict").Text = "Dhaka"
+            Part(Of TextBox)(form, "TextBoxSampleCollectionFrom").Text = "City Hospital"
+            Part(Of DateTimePicker)(form, "DateTimePickerSampleCollectionDate").Value = New Date(2026, 12, 10, 9, 30, 0)
+            Part(Of DataGridView)(form, "DataGridView2")("Result", 0).Value = "24.5"
+            Assert.Equal("Positive", Part(Of ComboBox)(form, "ComboBoxResult").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages)
+            Assert.Equal("7 Baby of Mina Dhaka City Hospital 24.5 Positive 2026-12-10 09:30:00", TestDatabase.Scalar("select ID || ' ' || Name || ' ' || City || ' ' || SampleCollectionFrom || ' ' || TSHResult || ' ' || Result || ' ' || SampleCollectionDate from SCHNB_Sample_Collection where SampleID = 'S0001'"))
+            ' Searched by name, picked from the list, brought back.
+            Run(form, "ClearAllFields")
+            Part(Of TextBox)(form, "TextBoxSearchByName").Text = "Mina"
+            Part(Of Button)(form, "ButtonSearch").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("S0001 Baby of Mina", list("SampleID", 0).Value & " " & list("SampleName", 0).Value)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", list, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Assert.Equal("Baby of Mina|City Hospital|24.5", Part(Of TextBox)(form, "TextBoxName").Text & "|" & Part(Of TextBox)(form, "TextBoxSampleCollectionFrom").Text & "|" & Part(Of DataGridView)(form, "DataGridView2")("Result", 0).Value)
+            ' The patient collection records of the days chosen.
+            Dim records As DataTable = Nothing
+            If ds.Tables("CollectionRecords") Is Nothing Then ds.Tables.Add("CollectionRecords")
+            AddHandler ds.Tables("CollectionRecords").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then records = e.Table.Copy()
+            Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = New Date(2026, 12, 1)
+            Part(Of DateTimePicker)(form, "DateTimePickerDateTo").Value = New Date(2026, 12, 14)
+            Part(Of Button)(form, "ButtonPatientCollectionRecords").PerformClick()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Equal({"S0001"}, records.Rows.Cast(Of DataRow).Select(Function(r) r("SampleID").ToString()))
+        End Using
+    End Sub
+End Class
