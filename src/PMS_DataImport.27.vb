@@ -149,7 +149,7 @@ Partial Public Class PMS_DataImport
         LISDataFormat = ComboBoxFormat.Text
     End Sub
 
-    Private Sub ButtonTrackTests_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonTrackTests_Click(sender As Object, e As EventArgs) Handles ButtonTrackTests.Click
         Try
             Dim fgs As New FormGeneralSearch
             Dim FromDate As Date = Now.Date

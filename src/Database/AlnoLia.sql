@@ -3601,3 +3601,9 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'SCM_DefaultSetting#StudentDefaultSetting',
     '',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
+
+-- The import sources of the LIS console (PMS_DataImport): 1 Access file, 2 text file, 3 Abbott
+-- machine file, 4 Excel file.
+INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
+    ('1', '', '', '', '', '', '', '', '', '', '', '', 1), ('2', '', '', '', '', '', '', '', '', '', '', '', 1),
+    ('3', '', '', '', '', '', '', '', '', '', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
