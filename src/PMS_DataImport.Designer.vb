@@ -375,6 +375,7 @@ Partial Class PMS_DataImport
         Me.TextBoxSearchValue.Name = "TextBoxSearchValue"
         Me.LayoutPanel.Controls.Add(Me.TextBoxSearchValue)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
@@ -737,6 +738,7 @@ Partial Class PMS_DataImport
         Me.ComboBoxPortList.Name = "ComboBoxPortList"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPortList)
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.FieldEx1.Name = "FieldEx1"
         Me.FieldEx1.HeaderText = "Field Ex1"

@@ -3605,5 +3605,5 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
 -- The import sources of the LIS console (PMS_DataImport): 1 Access file, 2 text file, 3 Abbott
 -- machine file, 4 Excel file.
 INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
-    ('1', '', '', '', '', '', '', '', '', '', '', '', 1), ('2', '', '', '', '', '', '', '', '', '', '', '', 1),
-    ('3', '', '', '', '', '', '', '', '', '', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
+    ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
+    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);

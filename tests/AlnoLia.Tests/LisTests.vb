@@ -23,7 +23,7 @@ Public Class LisTests
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('26000001', 'P1', '2026-12-14')")
         TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description) values ('26000001', 'T', 'T1'), ('26000001', 'T', 'T2')")
         TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_NAME, TEST_TITLE, TEST_DEPARTMENTS, TEST_NAME_SEQUENCE, TestResultRoundTo) values ('T1', 'GLU', 'Glucose', 'Biochemistry', '1', 2), ('T2', 'NA', 'Sodium', 'Biochemistry', '1', 1), ('T3', 'WBC', 'White cells', 'Haematology', '1', 1)")
-        TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ARCHITECT', '101', 'GLU', 1), ('ARCHITECT', '102', 'NA', 1), ('SIEMENS DIMENSION', 'NA', 'NA', 1), ('VITROS', 'GLU', 'GLU', 1), ('LAB HL7', 'NA', 'NA', 1)")
+        TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ARCHITECT', '101', 'GLU', 1), ('ARCHITECT', '102', 'NA', 1), ('SIEMENS DIMENSION', 'NA', 'NA', 1), ('VITROS', 'GLU', 'GLU', 1), ('LAB HL7', 'NA', 'NA', 1), ('Cell Dyn Rubi', 'WBC', 'WBC', 1)")
         Dim form As New PMS_DataImport
         Run(form, "PMS_DataImport_Load", form, EventArgs.Empty)
         Part(Of TextBox)(form, "TextBoxSleepTime").Text = "20"
@@ -83,6 +83,61 @@ Public Class LisTests
             Assert.Equal("138", AnalyserPeer.WaitFor("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T2'"))
             Part(Of CheckBox)(form, "CheckBoxLIS").Checked = False
             Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>A one-sheet Excel workbook (.xlsx) holding the rows given.</summary>
+    Private Shared Sub WriteWorkbook(ByVal file As String, ParamArray rows As String()())
+        Dim sheet As String = String.Join("", rows.Select(Function(r, i) "<row r=""" & (i + 1) & """>" & String.Join("", r.Select(Function(v) "<c t=""inlineStr""><is><t>" & v & "</t></is></c>")) & "</row>"))
+        Dim rels As String = "<Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/"
+        Dim parts As New Dictionary(Of String, String) From {
+            {"[Content_Types].xml", "<Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.sheet.main+xml""/><Override PartName=""/xl/worksheets/sheet1.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.worksheet+xml""/></Types>"},
+            {"_rels/.rels", rels & "officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
+            {"xl/workbook.xml", "<workbook xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"" xmlns:r=""http://schemas.openxmlformats.org/officeDocument/2006/relationships""><sheets><sheet name=""Plate"" sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
+            {"xl/_rels/workbook.xml.rels", rels & "worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
+            {"xl/worksheets/sheet1.xml", "<worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" & sheet & "</sheetData></worksheet>"}}
+        Using zip As New IO.Compression.ZipArchive(IO.File.Create(file), IO.Compression.ZipArchiveMode.Create)
+            For Each entry In parts
+                Using w As New IO.StreamWriter(zip.CreateEntry(entry.Key).Open())
+                    w.Write(entry.Value)
+                End Using
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExcelAndTextResultFilesAreImported()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console()
+            ' An ELISA plate sheet: track, test and result columns, data from row 2.
+            Dim excel As String = IO.Path.Combine(IO.Path.GetTempPath(), "plate-" & Guid.NewGuid().ToString("N") & ".xlsx")
+            WriteWorkbook(excel, {"Track", "Test", "Result"}, {"26000001", "GLU", "7.2"}, {"26000001", "UNKNOWN", "1"})
+            Part(Of RadioButton)(form, "RadioButtonExcelFile").Checked = True
+            Part(Of TextBox)(form, "TextBoxExcelFile").Text = excel
+            Part(Of ComboBox)(form, "ComboBoxExcelSheetNo").Text = "0"
+            Part(Of ComboBox)(form, "ComboBoxExcelTrackColumnNo").Text = "1"
+            Part(Of ComboBox)(form, "ComboBoxExcelTestColumnNo").Text = "2"
+            Part(Of ComboBox)(form, "ComboBoxExcelResultColumnNo").Text = "3"
+            Part(Of ComboBox)(form, "ComboBoxExcelDataRowNo").Text = "2"
+            Run(form, "ButtonShowData_Click", form, EventArgs.Empty)
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("26000001 GLU 7.2 T1", grid("Field3", 0).Value & " " & grid("Field6", 0).Value & " " & grid("Field5", 0).Value & " " & grid("Field16", 0).Value)
+            Assert.Equal(1, grid.Rows.Count)
+            Run(form, "ButtonImportData_Click", form, EventArgs.Empty)
+            Assert.Equal("7.2", TestDatabase.Scalar("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T1'"))
+            IO.File.Delete(excel)
+
+            ' A Cell Dyn CBC export: four leading columns, one column per test, four trailing ones.
+            Dim text As String = IO.Path.GetTempFileName()
+            IO.File.WriteAllText(text, "Seq,Track,Mode,Time,WBC,A,B,C,D" & vbCrLf & "1,26000001,CBC,0900,6.84,,,," & vbCrLf)
+            Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = "Cell Dyn Rubi"
+            Part(Of ComboBox)(form, "ComboBoxTestFileTestName").Text = "CBC"
+            Part(Of RadioButton)(form, "RadioButtonTextFile").Checked = True
+            Part(Of TextBox)(form, "TextBoxTextFile").Text = text
+            Run(form, "ButtonShowData_Click", form, EventArgs.Empty)
+            Run(form, "ButtonImportData_Click", form, EventArgs.Empty)
+            Assert.Equal("6.8", TestDatabase.Scalar("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T3'"))
+            Assert.Equal({"Record saved properly.", "Record saved properly."}, prompts.Messages.ToArray())
+            IO.File.Delete(text)
         End Using
     End Sub
 End Class
