@@ -23,7 +23,38 @@ Public Class AnalyserPeer
             waited += 50
         End While
         line = New FileStream(Path.Combine(folder, "analyser"), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        Dim reader As New Threading.Thread(AddressOf Listen) With {.IsBackground = True}
+        reader.Start()
     End Sub
+
+    Private ReadOnly written As New StringBuilder
+
+    ' Keeps what the program writes on the line.
+    Private Sub Listen()
+        Dim buffer(1023) As Byte
+        Try
+            Do
+                Dim n As Integer = line.Read(buffer, 0, buffer.Length)
+                If n <= 0 Then Exit Do
+                SyncLock written
+                    written.Append(Encoding.ASCII.GetString(buffer, 0, n))
+                End SyncLock
+            Loop
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>What the program has written on the line, once it holds the text (or after 10 s).</summary>
+    Public Function Received(ByVal until As String) As String
+        For i As Integer = 1 To 200
+            Application.DoEvents()
+            SyncLock written
+                If written.ToString().Contains(until) Then Return written.ToString()
+            End SyncLock
+            Threading.Thread.Sleep(50)
+        Next
+        Return written.ToString()
+    End Function
 
     ''' <summary>The end the program opens (typed in its port list).</summary>
     Public ReadOnly Property PortName As String

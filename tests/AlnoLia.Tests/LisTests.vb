@@ -140,4 +140,35 @@ Public Class LisTests
             IO.File.Delete(text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheOrderListOfATrackIsShownAndSentToTheAnalyser()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console(), peer As New AnalyserPeer, closer As New Timer With {.Interval = 50}
+            Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = "ARCHITECT"
+            Part(Of ComboBox)(form, "ComboBoxPortList").Text = peer.PortName
+            Part(Of CheckBox)(form, "CheckBoxLIS").Checked = True
+            Part(Of TextBox)(form, "TextBoxTrackForTestOrder").Text = "0126000001"
+            ' Track Tests lists the track's tests the machine runs, with the patient, in the search window.
+            Dim shown As New List(Of String)
+            AddHandler closer.Tick, Sub()
+                                        For Each search As FormGeneralSearch In Application.OpenForms.OfType(Of FormGeneralSearch)().ToList()
+                                            For Each row As DataRow In DirectCast(Part(Of DataGridView)(search, "DataGridView1").DataSource, DataTable).Rows
+                                                shown.Add(row("TEST_CODE") & " " & row("TEST_NAME") & " " & row("PatientName") & " " & row("PatientBirthdate") & " " & row("PatientSex"))
+                                            Next
+                                            search.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            Run(form, "ButtonTrackTests_Click", form, EventArgs.Empty)
+            Assert.Equal({"101 GLU Rahim Uddin 19900203 M", "102 NA Rahim Uddin 19900203 M"}, shown.ToArray())
+            ' Send Test Order answers the track as a host query: ENQ, header, patient, order and terminator frames, EOT.
+            Run(form, "ButtonSendTestOrder_Click", form, EventArgs.Empty)
+            Dim order As String = peer.Received(Chr(4))
+            Assert.Contains(Chr(2) & "2P|1|0126000001|||Rahim||19900203|M" & vbCr & Chr(3), order)
+            Assert.Contains(Chr(2) & "3O|1|0126000001||^^^101\^^^102|R||||||N||||Serum||||||||||Q" & vbCr & Chr(3), order)
+            Assert.EndsWith(Chr(4), order)
+            Part(Of CheckBox)(form, "CheckBoxLIS").Checked = False
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
 End Class
