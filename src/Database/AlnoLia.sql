@@ -3676,3 +3676,9 @@ CREATE TABLE PatientOperationListPatients (
     OperationID TEXT COLLATE NOCASE, TrackNo TEXT COLLATE NOCASE, PatientName TEXT COLLATE NOCASE, OTNo TEXT COLLATE NOCASE,
     Diagnosis TEXT COLLATE NOCASE, Operation TEXT COLLATE NOCASE, Anesthesia TEXT COLLATE NOCASE, OperationNote TEXT COLLATE NOCASE
 );
+
+-- The import sources of the LIS console (PMS_DataImport): 1 Access file, 2 text file, 3 Abbott
+-- machine file, 4 Excel file.
+INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
+    ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
+    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
