@@ -9,7 +9,7 @@ Partial Public Class scm_Items
     ''' Fills every pick-list from the database, loads the item grid, then sets the window and the
     ''' default selections.
     ''' </summary>
-    Private Sub scm_Items_Load(sender As Object, e As EventArgs)
+    Private Sub scm_Items_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Runs before any list loads, so tables left from an earlier load are dropped and those
         ' added below by the two loaders survive.
         ds.Tables.Clear()

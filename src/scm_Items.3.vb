@@ -389,4 +389,45 @@ Partial Class scm_Items
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
     End Sub
+
+    ''' <summary>
+    ''' Saves the item under the typed code: a new code adds the item, a known one updates it. Its
+    ''' details row (scm_ItemsDetail) is written anew, then the list shows the saved item.
+    ''' </summary>
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Dim Code As String = Trim(TextBoxItemCode.Text)
+        If Code = "" Or Trim(TextBoxItemName.Text) = "" Then
+            MessageBox.Show("Provide Item Code and Item Name", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        Dim Values As New Dictionary(Of String, Object) From {{"ItemName", TextBoxItemName.Text}, {"ItemNameDisplay", TextBoxItemNameDisplay.Text}, {"ItemType", ComboBoxItemType.Text}, {"ItemDescription", TextBoxItemDescription.Text}, {"ItemCategory", ComboBoxItemCategory.Text}, {"ItemStyle", ComboBoxItemStyle.Text}, {"ItemThickness", ComboBoxItemThickness.Text}, {"ItemUnit", ComboBoxItemUnit.Text}, {"ItemUnitCost", Val(TextBoxUnitCost.Text)}, {"ItemUnitVatP", TextBoxItemUnitVatP.Text}, {"ItemSalesPrice", Val(TextBoxItemSalesPrice.Text)}, {"ItemActive", CheckBoxItemActive.Checked}, {"ItemSupplier", ComboBoxItemSupplier.Text},
+            {"ItemBeginingStock", Val(TextBoxItemBeginingStock.Text)}, {"ItemBeginingStockWarehouse2", TextBoxItemBeginingStockWarehouse2.Text}, {"ItemBeginingStockWarehouse3", TextBoxItemBeginingStockWarehouse3.Text}, {"ItemBeginingWeight", Val(TextBoxItemBeginingWeight.Text)}, {"ItemBeginingWeightWarehouse2", TextBoxItemBeginingWeightWarehouse2.Text}, {"ItemBeginingWeightWarehouse3", TextBoxItemBeginingWeightWarehouse3.Text}, {"ItemBeginingSize", Val(TextBoxItemBeginingSize.Text)}, {"ItemBeginingSizeWarehouse2", TextBoxItemBeginingSizeWarehouse2.Text}, {"ItemBeginingSizeWarehouse3", TextBoxItemBeginingSizeWarehouse3.Text},
+            {"ItemWarehouse", ComboBoxItemWarehouse.Text}, {"ItemDepartment", ComboBoxItemDepartment.Text}, {"ItemGrade", ComboBoxItemGrade.Text}, {"ItemCostCalculationType", ComboBoxItemCostCalculationType.Text}, {"ItemTotalUnitCost", Val(TextBoxItemTotalUnitCost.Text)}, {"ItemChartofAccounts", ComboBoxItemChartofAccounts.Text}, {"ItemBeginingPrice", Val(TextBoxItemBeginingPrice.Text)}}
+        Dim Details As New Dictionary(Of String, Object) From {{"ItemSubType", ComboBoxItemSubType.Text}, {"ItemColor", ComboBoxItemColor.Text}, {"ItemBrand", ComboBoxItemBrand.Text}, {"ItemModel", ComboBoxItemModel.Text}, {"ItemSize", ComboBoxItemSize.Text}, {"ItemLocation", ComboBoxItemLocation.Text}, {"ItemCount", Val(ComboBoxItemCount.Text)}, {"ItemAccountsGroup", ComboBoxItemAccountsGroup.Text}, {"ItemSourceType", ComboBoxItemSourceType.Text}, {"ReOrderLevel1", TextBoxReOrderLevel1.Text}, {"ReOrderLevel2", TextBoxReOrderLevel2.Text}, {"ItemGroup", ComboBoxItemGroup.Text}, {"ItemSubGroup", ComboBoxItemSubGroup.Text},
+            {"ItemSerialNo", TextBoxItemSerialNo.Text}, {"ItemManufacturer", ComboBoxItemManufacturer.Text}, {"ItemOrigin", ComboBoxItemOrigin.Text}, {"ItemLength", Val(TextBoxItemLength.Text)}, {"ItemLengthType", ComboBoxItemLengthType.Text}, {"ItemWidth", Val(TextBoxItemWidth.Text)}, {"ItemWidthType", ComboBoxItemWidthType.Text}, {"ItemHeight", Val(TextBoxItemHeight.Text)}, {"ItemHeightType", ComboBoxItemHeightType.Text}, {"ItemWeight", Val(TextBoxItemWeight.Text)}, {"ItemWeightType", ComboBoxItemWeightType.Text}}
+        If NoRecordExists("scm_Items", "ItemCode", Code, "", "") Then
+            SqlText = "INSERT INTO scm_Items (" & String.Join(",", Values.Keys) & ",ItemCode) VALUES (" & String.Join(",", Values.Keys.Select(Function(k) "?")) & ",?);"
+        Else
+            SqlText = "UPDATE scm_Items SET " & String.Join(",", Values.Keys.Select(Function(k) k & "=?")) & " WHERE ItemCode=?;"
+        End If
+        SqlText &= " DELETE FROM scm_ItemsDetail WHERE ItemCode=?; INSERT INTO scm_ItemsDetail (" & String.Join(",", Details.Keys) & ",ItemCode) VALUES (" & String.Join(",", Details.Keys.Select(Function(k) "?")) & ",?)"
+        cmd = New OleDb.OleDbCommand(SqlText, Conn)
+        ' OleDb binds "?" by position: the item's values and code, the code to delete by, the details and code.
+        For Each v As Object In Values.Values.Concat({Code, Code}).Concat(Details.Values).Concat({Code})
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        Conn.Open()
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
+            Conn.Close()
+            Exit Sub
+        End Try
+        Conn.Close()
+        MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        TextBoxItemCode.Text = ""
+        TextBoxItemCode.Text = Code
+    End Sub
 End Class

@@ -3156,6 +3156,13 @@ CREATE TABLE scm_SalesOrderItems (
 );
 
 CREATE TABLE scm_StyleItems (
+    ItemCode TEXT COLLATE NOCASE,
+    QtyUnit TEXT COLLATE NOCASE,
+    ActualConsumptionQty NUMERIC,
+    Wastage NUMERIC,
+    WeightUnit TEXT COLLATE NOCASE,
+    UnitCost NUMERIC,
+    TotalCost NUMERIC,
     RequiredQty NUMERIC,
     StyleNo TEXT COLLATE NOCASE,
     Item TEXT COLLATE NOCASE,
@@ -3164,6 +3171,19 @@ CREATE TABLE scm_StyleItems (
 );
 
 CREATE TABLE scm_Styles (
+    StyleNoDisplay TEXT COLLATE NOCASE,
+    SerialNo TEXT COLLATE NOCASE,
+    StyleCode TEXT COLLATE NOCASE,
+    Warranty TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    UnitCost NUMERIC,
+    UnitVat NUMERIC,
+    UnitTax NUMERIC,
+    TotalCost NUMERIC,
+    Measurement TEXT COLLATE NOCASE,
+    StyleBeginingBalance NUMERIC,
+    StyleType TEXT COLLATE NOCASE,
+    StyleSize TEXT COLLATE NOCASE,
     WagesRate NUMERIC,
     StyleNo TEXT COLLATE NOCASE,
     ProductName TEXT COLLATE NOCASE,

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>SCM warehouse item receive (scm_ItemReceive): items from a supplier saved as draft, then into the central store.</summary>
+''' <summary>SCM: item receive into the central store; items and styles.</summary>
 Public Class ScmTests
     Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
         Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
@@ -35,5 +35,52 @@ Public Class ScmTests
         Assert.Equal("S01 5 40 0 5 200 200", TestDatabase.Scalar("select m.SUPPLIER || ' ' || r.QUANTITY || ' ' || r.PRICE || ' ' || r.VAT || ' ' || r.RemainQuantity || ' ' || m.TotalTradePrice || ' ' || m.NetInvoiceAmount from scm_ItemReceive r join scm_ItemReceiveMaster m on m.CHALLAN_NUMBER = r.CHALLAN_NUMBER where r.PRODUCT_CODE = 'I001' and m.WarehouseNo = ''"))
         Assert.Equal(15L, TestDatabase.Scalar("select ItemStockInHand from scm_Items where ItemCode = 'I001'"))
         Assert.Equal(0L, TestDatabase.Scalar("select (select count(*) from scm_ItemReceiveDraft) + (select count(*) from scm_ItemReceiveMasterDraft)"))
+    End Sub
+
+    <Fact>
+    Public Sub AStyleIsCostedFromItsRawAndSewingItems()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes)
+            ' The items come from the item master first.
+            For Each item In {({"I010", "Denim Fabric", "Raw Material", "120"}), ({"I020", "Metal Button", "Accessories", "2.5"})}
+                Using form As New scm_Items
+                    form.Show()
+                    Application.DoEvents()
+                    Part(Of TextBox)(form, "TextBoxItemCode").Text = item(0)
+                    Part(Of TextBox)(form, "TextBoxItemName").Text = item(1)
+                    Part(Of ComboBox)(form, "ComboBoxItemType").Text = item(2)
+                    Part(Of ComboBox)(form, "ComboBoxItemUnit").Text = "PCS"
+                    Part(Of TextBox)(form, "TextBoxUnitCost").Text = item(3)
+                    Part(Of ComboBox)(form, "ComboBoxItemColor").Text = "Blue"
+                    Part(Of Button)(form, "btnSave").PerformClick()
+                End Using
+            Next
+            Assert.Equal("Denim Fabric Raw Material PCS 120 Blue", TestDatabase.Scalar("select i.ItemName || ' ' || i.ItemType || ' ' || i.ItemUnit || ' ' || i.ItemUnitCost || ' ' || d.ItemColor from scm_Items i join scm_ItemsDetail d on d.ItemCode = i.ItemCode where i.ItemCode = 'I010'"))
+            Using form As New scm_Styles
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxStyleNo").Text = "ST-7"
+                Part(Of ComboBox)(form, "ComboBoxProductName").Text = "Jeans"
+                For Each line In {({"Raw", "Denim", "1.5"}), ({"Sewing", "Button", "6"})}
+                    Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView" & line(0))
+                    grid.Rows.Add()
+                    grid(line(0) & "ItemSearch", 0).Value = line(1)
+                    Dim names As DataGridViewComboBoxCell = grid(line(0) & "ItemName", 0)
+                    names.Value = names.Items(0)
+                    grid(line(0) & "ItemRequiredQty", 0).Value = line(2)
+                Next
+                Assert.Equal("195", Part(Of TextBox)(form, "TextBoxUnitCost").Text)
+                Part(Of TextBox)(form, "TextBoxUnitVat").Text = "29.25"
+                Part(Of TextBox)(form, "TextBoxUnitTax").Text = "5"
+                Assert.Equal("229.25", Part(Of TextBox)(form, "TextBoxTotalCost").Text)
+                Part(Of Button)(form, "btnSave").PerformClick()
+                ' A second save of the same style is refused; the style shows again with its items.
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Assert.Equal("Style No already exists. Use Update.", prompts.Messages.Last())
+                Assert.Equal("Metal Button", Part(Of DataGridView)(form, "DataGridViewSewing")("SewingItemName", 0).Value)
+            End Using
+        End Using
+        Assert.Equal("Jeans 195 29.25 5 229.25", TestDatabase.Scalar("select ProductName || ' ' || UnitCost || ' ' || UnitVat || ' ' || UnitTax || ' ' || TotalCost from scm_Styles where StyleNo = 'ST-7'"))
+        Assert.Equal("Raw I010 Denim Fabric 1.5 180; Sewing I020 Metal Button 6 15", TestDatabase.Scalar("select group_concat(ItemType || ' ' || ItemCode || ' ' || Item || ' ' || RequiredQty || ' ' || TotalCost, '; ') from (select * from scm_StyleItems where StyleNo = 'ST-7' order by ItemType)"))
     End Sub
 End Class
