@@ -982,7 +982,9 @@ CREATE TABLE EmailCommunication (
 
 CREATE TABLE EmployeeDailyDutyRoster (
     RosterType TEXT COLLATE NOCASE,
-    RosterDate DATETIME
+    RosterDate DATETIME,
+    EmployeeID TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE EmployeeData (
