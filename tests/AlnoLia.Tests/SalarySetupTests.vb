@@ -37,4 +37,27 @@ Public Class SalarySetupTests
             Assert.Equal("E1 Rahim Uddin Officer 20000", list("EmployeeID", 0).Value & " " & list("EmployeeName", 0).Value & " " & list("EmployeePosition", 0).Value & " " & list("GrossSalary", 0).Value)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SalarySetupsAreInsertedByHRStatusAndByPosition()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into EmployeeData (EmployeeID, JoiningDateTime, HRStatus, EmployeePosition, GrossSalary, Active) values " &
+            "('E1', '2020-01-01', 'Permanent', 'Officer', 20000, 1), ('E2', '2020-01-01', 'Permanent', 'Clerk', 10000, 1), ('E3', '2020-01-01', 'Casual', 'Driver', 5000, 1), ('E4', '2020-01-01', 'Permanent', 'Clerk', 9000, 0);" &
+            "insert into EmployeeSalaryAutoCalculationSetting (SalaryAutoCalculation, Active, SalaryAutoCalculationName) values ('B60H30M6T4', 1, 'Basic 60%')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New EmployeeSalarySetup
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxAutoCalculationRule").Text = "B60H30M6T4"
+            Part(Of TextBox)(form, "TextBoxOTRate").Text = "50"
+            Part(Of ComboBox)(form, "ComboBoxHRStatus").Text = "Permanent"
+            Part(Of Button)(form, "ButtonHRStatusWiseInsert").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxEmployeePosition").Text = "Driver"
+            Part(Of Button)(form, "ButtonPositionWiseInsert").PerformClick()
+            ' Nobody of that status is left without a setup.
+            Part(Of Button)(form, "ButtonHRStatusWiseInsert").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Insert salary setup for 2 employee(s)?", "Record saved properly.", "Insert salary setup for 1 employee(s)?", "Record saved properly.", "There is no employee."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("E1 12000 6000 20000 50,E2 6000 3000 10000 50,E3 3000 1500 5000 50", TestDatabase.Scalar("select group_concat(EmployeeID || ' ' || BasicSalary || ' ' || HouseRent || ' ' || GrossSalary || ' ' || OTRate, ',') from (select * from EmployeeSalarySetup order by EmployeeID)"))
+    End Sub
 End Class
