@@ -14,7 +14,7 @@ Partial Public Class MemberDetails
     ''' per section in a fixed order. The first exception ends the load. Sections already filled
     ''' stay filled, and later grids keep whatever rows they had before.
     ''' </summary>
-    Private Sub MemberDetails_Load(sender As Object, e As EventArgs)
+    Private Sub MemberDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' The cursor is reset to the default on both the success path and in the Catch. Any new

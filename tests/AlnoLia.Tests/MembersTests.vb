@@ -39,4 +39,43 @@ Public Class MembersTests
             Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AMemberIsSavedWithPictureAndSignatureAndItsDetailsSaved()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into MemberStatus (Status, Description) values ('A', 'Active')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Members
+            form.Show()
+            Part(Of CheckBox)(form, "CheckBoxAutoCode").Checked = True
+            Assert.False(Part(Of ComboBox)(form, "ComboBoxMemberID").Enabled)
+            Part(Of TextBox)(form, "TextBoxMemberName").Text = "Nasima Akter"
+            Part(Of ComboBox)(form, "ComboBoxStatus").Text = "Active"
+            ' What Add/Update Photo and Signature put in the boxes from the chosen files.
+            Part(Of PictureBox)(form, "PictureBoxMember").Image = New Bitmap(8, 10)
+            Part(Of PictureBox)(form, "PictureBoxSignature").Image = New Bitmap(20, 4)
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal(2L, TestDatabase.Scalar("select (MemberImage is not null) + (MemberSignature is not null) from Members where LoginName = '1'"))
+            Part(Of Button)(form, "ButtonDeleteSignature").PerformClick()
+            Part(Of TextBox)(form, "TextBoxMobile").Text = "01700000001"
+            Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            Assert.Equal("1 0 01700000001", TestDatabase.Scalar("select (MemberImage is not null) || ' ' || (MemberSignature is not null) || ' ' || MobileNumber from Members where LoginName = '1'"))
+
+            Part(Of Button)(form, "ButtonShowMemberDetials").PerformClick()
+            Dim details As MemberDetails = Application.OpenForms.OfType(Of MemberDetails)().Single()
+            Assert.Equal("1", Part(Of Label)(details, "LabelMemberID").Text)
+            Part(Of TextBox)(details, "TextBoxFathersName").Text = "Abdul Karim"
+            Part(Of ComboBox)(details, "ComboBoxBloodGroup").Text = "B+"
+            Part(Of TextBox)(details, "TextBoxNationalID").Text = "1990123"
+            Part(Of Button)(details, "ButtonSavePersonal").PerformClick()
+            details.Close()
+            Assert.Equal("Abdul Karim B+ 1990123", TestDatabase.Scalar("select FathersName || ' ' || BloodGroup || ' ' || NationalID from MemberDetails where MemberID = '1'"))
+            ' Opened again, the details come back.
+            Part(Of Button)(form, "ButtonShowMemberDetials").PerformClick()
+            details = Application.OpenForms.OfType(Of MemberDetails)().Single()
+            Assert.Equal("Abdul Karim", Part(Of TextBox)(details, "TextBoxFathersName").Text)
+            details.Close()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+    End Sub
 End Class
