@@ -64,4 +64,40 @@ Public Class UsersTests
         Assert.Empty(TryLogIn("admin", "s3cret"))
         Assert.Equal("Administrator", TestDatabase.Scalar("select USER_TYPE from DBUSERS where USER_NAME = 'admin'"))
     End Sub
+
+    <Fact>
+    Public Sub AUserIsMadeAdministratorWithAScheduleAndLogsInWithTheNewRights()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("update AdminPage set UserScheduleCheck = 1; insert into Members (LoginName, MemberName) values ('clerk', 'Rina Das');" &
+            "insert into DBUSERS (USER_NAME, USER_PASSWORD, USER_TYPE, USER_SYSTEM_ENTRY_STATUS, USER_SYSTEM_ENTRY_TILL, USER_SYSTEM_ENTRY_SCHEDULE_NO, USER_SYSTEM_ENTRY_FROM_1, USER_SYSTEM_ENTRY_TO_1, USER_SYSTEM_ENTRY_FROM_2, USER_SYSTEM_ENTRY_TO_2, USER_SYSTEM_ENTRY_FROM_3, USER_SYSTEM_ENTRY_TO_3, CreditSale) " &
+            "values ('clerk', 'c1', 'Normal User', 1, '2099-01-01', '1', '12:00 AM', '12:00 AM', '12:00 AM', '12:00 AM', '12:00 AM', '12:00 AM', 0)")
+        Assert.Equal({"You are not in your Schedule time."}, TryLogIn("clerk", "c1").ToArray())
+        UserName = "admin"
+        UserType = "Administrator"
+        Using prompts As New Prompts, form As New FormUsers
+            form.Text = "Office Management - Users"
+            form.Show()
+            ' Load lists the user; picked from the grid, the form shows the stored settings.
+            Part(Of DataGridView)(form, "DataGridView1").Rows(0).Cells(0).Selected = True
+            form.GetType().GetMethod("DataGridView1_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
+            Assert.Equal("clerk Normal User Rina Das", Part(Of TextBox)(form, "txtUserName").Text & " " & Part(Of ComboBox)(form, "cboUserType").Text & " " & Part(Of Label)(form, "LabelMemberName").Text)
+            Part(Of Button)(form, "ButtonAdmin").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxUSER_SYSTEM_ENTRY_SCHEDULE_NO").Text = "1"
+            Part(Of DateTimePicker)(form, "DateTimePickerUSER_SYSTEM_ENTRY_FROM_1").Value = Today
+            Part(Of DateTimePicker)(form, "DateTimePickerUSER_SYSTEM_ENTRY_TO_1").Value = Today.AddMinutes(1439)
+            Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Record saved properly."}, prompts.Messages.ToArray())
+            Assert.Equal("1", Part(Of Label)(form, "LabelNumberofAdmin").Text)
+            ' The signature the chosen file gives is stored on the user's row, and removed again.
+            form.GetType().GetMethod("SaveSignature", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New Bitmap(30, 10)})
+            Assert.Equal("blob", TestDatabase.Scalar("select typeof(USER_SIGN) from DBUSERS where USER_NAME = 'clerk'"))
+            Part(Of Button)(form, "ButtonDeleteSignature").PerformClick()
+            Assert.Equal("null", TestDatabase.Scalar("select typeof(USER_SIGN) from DBUSERS where USER_NAME = 'clerk'"))
+            Part(Of Button)(form, "ButtonClearAll").PerformClick()
+            Assert.Equal("", Part(Of TextBox)(form, "txtUserName").Text)
+        End Using
+        Assert.Empty(TryLogIn("clerk", "c1"))
+        Assert.Equal("Administrator Rina Das", UserType & " " & UserFullName)
+    End Sub
 End Class
