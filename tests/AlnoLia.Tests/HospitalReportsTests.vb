@@ -70,14 +70,40 @@ Public Class HospitalReportsTests
         TestDatabase.Scalar("insert into Department (Name, Active) values ('Laboratory', 1), ('Imaging', 1)")
     End Sub
 
-    <Fact>
-    Public Sub RegistrationReportsListCountAndGroupTheDaysVisits()
+    ''' <summary>
+    ''' Two visits of the day: Rahima (35, F) in the morning for a CBC, paid in full, sent by the care-of
+    ''' C01 with a health card; Karim (8, M) in the evening for a consultation and an X-ray, referred by
+    ''' D01, 100 off and 300 of 900 still due. Each payment is dated with its visit.
+    ''' </summary>
+    Private Shared Function Visits() As (Rahima As String, Karim As String)
         Seed()
         Dim rahima As String = Register("Rahima Begum", "F", "0350000", 500, 0, {("T", "S001", 500D)}, careOf:="C01", healthCard:="HC-17")
         Dim karim As String = Register("Karim Mia", "M", "0080000", 600, 100, {("C", "D01", 300D), ("T", "S002", 700D)}, referredBy:="D01")
-        ' Rahima came in the morning, Karim in the evening.
         TestDatabase.Scalar("update Registration set EntryOn = '" & Day & " 09:00:00' where TrackNumber = '" & rahima & "'")
         TestDatabase.Scalar("update Registration set EntryOn = '" & Day & " 15:30:00' where TrackNumber = '" & karim & "'")
+        TestDatabase.Scalar("update RegistrationPayments set PaymentOn = (select EntryOn from Registration r where r.TrackNumber = RegistrationPayments.TrackNumber)")
+        TestDatabase.Scalar("update RegistrationPaymentOnServiceType set EntryOn = (select EntryOn from Registration r where r.TrackNumber = RegistrationPaymentOnServiceType.TrackNumber)")
+        Return (rahima, karim)
+    End Function
+
+    ''' <summary>After the visits: Karim pays 200 more by card to the cashier, Rahima is refunded 100, Karim is
+    ''' admitted to Surgery and pays his bed and medicine, D01 is paid his fee and the store is paid.</summary>
+    Private Shared Function Payments() As (Rahima As String, Karim As String)
+        Dim v = Visits()
+        TestDatabase.Scalar("insert into RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, EntryBy) values ('" & v.Karim & "', '" & Day & " 16:00:00', 200, 'Card', 'cashier'), ('" & v.Rahima & "', '" & Day & " 17:00:00', -100, 'Cash', 'admin')")
+        TestDatabase.Scalar("insert into PatientManagementCharges (ItemStatus, ItemChargeType, ItemName) values (1, 'Accommodation', 'Bed Charge'), (1, 'Medicine', 'Paracetamol')")
+        TestDatabase.Scalar("insert into AccommodationAllocation (TrackNumber, EntryOn, Unit) values ('" & v.Karim & "', '" & Day & " 16:30:00', 'Surgery')")
+        TestDatabase.Scalar("insert into AccommodationPaymentMaster (TrackNumber, EntryBy, EntryOn, AccommodationFrom, TotalPayment, PaymentType) values ('" & v.Karim & "', 'admin', '" & Day & " 18:00:00', 'A1', 1200, 'Cash')")
+        TestDatabase.Scalar("insert into AccommodationPayment (ReceivedOn, TrackNumber, AccommodationFrom, Amount, ReceivedBy, ChargeItem) values ('" & Day & " 18:00:00', '" & v.Karim & "', 'A1', 1000, 'admin', 'Bed Charge'), ('" & Day & " 18:00:00', '" & v.Karim & "', 'A1', 200, 'admin', 'Paracetamol')")
+        TestDatabase.Scalar("insert into RFPaymentsDoctor (TrackNumber, PaymentDate, RFAmountPaid, ServiceCode) values ('" & v.Karim & "', '" & Day & " 19:00:00', 50, 'S002')")
+        TestDatabase.Scalar("insert into PatientManagementExpenses (ExpenseFor, ExpenseAmount, ExpenseDate, ExpenseBy, ExpenseDescription, EntryBy) values ('Stationery', 80, '" & Day & " 12:00:00', 'Store', 'Paper', 'admin')")
+        Return v
+    End Function
+
+    <Fact>
+    Public Sub RegistrationReportsListCountAndGroupTheDaysVisits()
+        Dim v = Visits()
+        Dim rahima As String = v.Rahima, karim As String = v.Karim
         TestDatabase.Scalar("insert into AlnoLiaReports values ('Patient Registration', 'Patient Registration', 1, '1', 'Patient Management', 'Normal User'), " &
             "('Department Lab Work Sheet', 'Lab Work Sheet', 1, '2', 'Patient Management', 'Normal User'), ('PMS Refund', 'Refund', 1, '3', 'Patient Management', 'Administrator'), " &
             "('Hotel Sales', 'Hotel Sales', 1, '4', 'Hotel Management', 'Normal User')")
@@ -95,6 +121,7 @@ Public Class HospitalReportsTests
             Assert.Equal("Department Lab Work Sheet", form.Text)
             Assert.Equal({"Imaging", "Laboratory"}, Part(Of ComboBox)(form, "ComboBoxParty").Items.Cast(Of Object)().Select(Function(i) CStr(i)))
         End Using
+        UserReportAccess = ""
         ' :73 Patient Registration, :63 Registration Dues Only.
         Assert.Equal({rahima & " Rahima Begum 500 0 500 500 0 Green Pharmacy", karim & " Karim Mia 1000 100 900 600 300 "},
                      Rows(Report("exec spPatientRegistration '{F}','{T}'"), "TrackNumber", "PatientName", "TotalRegistrationCharge", "DiscountAmount", "NetBill", "TotalPayment", "DueAmount", "CareOfName"))
@@ -113,5 +140,110 @@ Public Class HospitalReportsTests
         ' :108 health cards with their care-of; :103 new and returning patients.
         Assert.Equal({"HC-17 Green Pharmacy 500"}, Rows(Report("exec spPatientHealthCardWithCareOf '{F}','{T}'"), "HealthCard", "CareOfName", "NetBill"))
         Assert.Equal({"2 2 0"}, Rows(Report("exec spAnalysisNumberofPatient '{F}','{T}'"), "NumberOfPatient", "NewPatient", "OldPatient"))
+    End Sub
+    <Fact>
+    Public Sub PaymentReportsTotalWhatWasTakenRefundedAndPaidOut()
+        Dim v = Payments()
+        ' :30 Registration Payments, detailed and (Summary ticked) per receiver.
+        Assert.Equal({v.Rahima & " 500 admin", v.Karim & " 600 admin", v.Karim & " 200 cashier", v.Rahima & " -100 admin"},
+                     Rows(Report("exec spPatientPayment '{F}','{T}'," & CBool(False)), "TrackNumber", "PaymentAmount", "EntryBy"))
+        Assert.Equal({"admin 3 1000", "cashier 1 200"}, Rows(Report("exec spPatientPayment '{F}','{T}'," & CBool(True)), "EntryBy", "NumberOfPayment", "PaymentAmount"))
+        ' :123 payments and refunds of every user; :124 a user other than the administrator sees his own.
+        Assert.Equal({"500 0", "600 0", "0 100", "200 0"}, Rows(Report("exec spPatientPaymentAndRefund '{F}','{T}'"), "Payment", "Refund"))
+        Assert.Equal({v.Karim & " 200 Card"}, Rows(Report("exec spPatientPaymentAndRefund '{F}','{T}','cashier'"), "TrackNumber", "Payment", "PaymentType"))
+        ' :127 PMS Refund (PMS_spRecords).
+        Assert.Equal({"Rahima Begum 100"}, Rows(Report("Exec PMS_spRecords @RecordName='PMS_PatientRefund', @DateFrom='{F}', @DateTo='{T}', @Administrator=1, @EntryBy='Asd', @TrackNo='', @ID='', @ReceiptNumber=''"), "PatientName", "RefundAmount"))
+        ' :104 charge collection book, detailed and summary; :106 distribution book.
+        Assert.Equal({"Bed Charge Accommodation Surgery 1000", "Paracetamol Medicine Surgery 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}'," & CBool(False)), "ChargeItem", "ChargeType", "Department", "Amount"))
+        Assert.Equal({"Bed Charge 1 1000", "Paracetamol 1 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}'," & CBool(True)), "ChargeItem", "NumberOfCharge", "Amount"))
+        Assert.Equal({"Karim Mia D01 Doctor RF X-Ray Chest 50"}, Rows(Report("exec spPatientChargeDistribution '{F}','{T}'"), "PatientName", "ChargeItem", "ChargeType", "Department", "Amount"))
+        ' :91 discounts; :77 accommodation payments; :462 the accommodation invoices of Registration Payments.
+        Assert.Equal({v.Karim & " 1000 100 900"}, Rows(Report("exec spPatientDiscount @DateFrom='" & DayFrom & "',@DateTo='" & DayTo & "'"), "TrackNumber", "TotalRegistrationCharge", "DiscountAmount", "NetBill"))
+        Assert.Equal({"Karim Mia A1 1200 Cash"}, Rows(Report("exec spAccommodationPayments @DateFrom='{F}',@DateTo='{T}'"), "PatientName", "AccommodationFrom", "TotalPayment", "PaymentType"))
+        Assert.Equal({"Bed Charge 1000 1200", "Paracetamol 200 1200"}, Rows(Report("exec spPatientRegistrationAccommodationInv '','all','{F}','{T}'"), "ChargeItem", "Amount", "TotalPayment"))
+        ' :40 user-wise sale; :120 user-wise revenue and expense; :119 bills received and discounts per user.
+        Assert.Equal({"CBC 500", "Dr. Hasan 300", "X-Ray Chest 700"}, Rows(Report("exec spUserWiseSale '{F}','{T}','admin'"), "ServiceTitle", "Amount"))
+        Assert.Equal({"admin 2200 80 2120", "cashier 200 0 200"}, Rows(Report("exec spPMSUserWiseRevenueExpense '{F}','{T}'"), "UserName", "Revenue", "Expense", "NetAmount"))
+        Assert.Equal({"admin 500 0", "admin 600 100", "admin -100 0", "cashier 200 0"}, Rows(Report("exec spPatientRegistrationPayments '{F}','{T}'"), "EntryBy", "BillReceived", "DiscountAmount"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountsBooksCarryTheOpeningBalanceAndSplitCashFromBank()
+        Dim v = Payments()
+        TestDatabase.Scalar("insert into RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, EntryBy) values ('" & v.Rahima & "', '" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 50, 'Cash', 'admin')")
+        TestDatabase.Scalar("insert into PatientFundInCareOf (FundFor, FundReceiveDate, FundBy, CashAmount, ChequeAmount, ChequeDetails, EntryBy) values ('Camp', '" & Day & " 13:00:00', 'C01', 300, 500, 'CHQ-9', 'admin')")
+        TestDatabase.Scalar("insert into AlnoLia_VOID_Requests (Module, RequestForm, ID, Date, RequestFor, EntryBy, EntryOn, VoidOn, VoidBy, RequestStatus) values ('PMS', 'Registration', '" & v.Karim & "', '" & Day & "', 'Wrong test', 'admin', '" & Day & " 20:00:00', '" & Day & " 20:30:00', 'admin', 'C')")
+        ' :139 cash book: yesterday's 50 opens it; :140 bank book: the card payment and the cheque.
+        Dim cash As DataTable = Report("exec [spPMSCashBook] '{F}','{T}'")
+        Assert.Equal({"Opening Balance 0 0 50", "Registration Payment 500 0 550", "Expense: Stationery 0 80 470", "Care Of Fund In 300 0 770", "Registration Payment 600 0 1370",
+                      "Registration Refund 0 100 1270", "Accommodation Payment 1200 0 2470", "Doctor RF Payment 0 50 2420"}, Rows(cash, "Head", "Debit", "Credit", "Balance"))
+        Assert.Equal({"Opening Balance 0 0", "Care Of Fund In 500 500", "Registration Payment 200 700"}, Rows(Report("exec [spPMSBankBook] '{F}','{T}'"), "Head", "Debit", "Balance"))
+        ' :137 the ledger holds both; :138 receipts and payments per head.
+        Assert.Equal(10, Report("exec [spPMSJournal] '{F}','{T}'").Rows.Count)
+        Assert.Equal({"Receipts Accommodation Payment Cash 1200 0", "Receipts Care Of Fund In Cash 300 0", "Receipts Care Of Fund In Cheque 500 0", "Receipts Registration Payment Card 200 0",
+                      "Receipts Registration Payment Cash 1100 0", "Payments Doctor RF Payment Cash 0 50", "Payments Expense: Stationery Cash 0 80", "Payments Registration Refund Cash 0 100"},
+                     Rows(Report("exec [spPMSReceiptPayments] '{F}','{T}'"), "Side", "Head", "PaymentType", "Receipt", "Payment"))
+        ' :94 income statement; :97/:99 the month's statement, diagnostic only and all.
+        Assert.Equal({"Income Accommodation Payment 1200 0", "Income Care Of Fund In 800 0", "Income Registration Payment 1300 0", "Expense Doctor RF Payment 0 50",
+                      "Expense Expense: Stationery 0 80", "Expense Registration Refund 0 100"}, Rows(Report("exec [spIncomeStatementPatientManagement] @DateFrom='{F}',@DateTo='{T}'"), "HeadType", "Head", "Income", "Expense"))
+        Dim onTheDay As Func(Of DataTable, String()) = Function(t) Rows(t, "IncomeDate", "RegistrationIncome", "AccommodationIncome", "FundIn", "Expense", "RFPayment", "NetIncome").Where(Function(r) r.StartsWith(Day)).ToArray()
+        Assert.Equal({Day & " 1200 0 800 80 50 1870"}, onTheDay(Report("exec spMonthlyIncomeStatement @DateFrom='{F}',@AreaCover=0")))
+        Assert.Equal({Day & " 1200 1200 800 80 50 3070"}, onTheDay(Report("exec spMonthlyIncomeStatement @DateFrom='{F}',@AreaCover=2")))
+        ' :141 voids.
+        Assert.Equal({v.Karim & " Karim Mia C Wrong test"}, Rows(Report("exec [spPMSVoid] '{F}','{T}'"), "ID", "PatientName", "RequestStatus", "RequestFor"))
+    End Sub
+
+    <Fact>
+    Public Sub ClinicalCountsFollowTheResultsReportsAndReferralFees()
+        Dim v = Payments()
+        TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_NAME, TEST_TITLE_DISPLAY, TEST_TYPE, TEST_DEPARTMENTS, TEST_UNIT) values ('T01', 'HB', 'Haemoglobin', 'Blood', 'Haematology', 'g/dL')")
+        TestDatabase.Scalar("insert into TestResult (TrackNumber, TestCode, EstimatedValue, TestBy, TestDate) values ('" & v.Rahima & "', 'T01', '12.5', 'lab', '" & Day & " 11:00:00')")
+        TestDatabase.Scalar("insert into TestReports (Code, Name, Department) values ('R1', 'CBC Report', 'Haematology')")
+        TestDatabase.Scalar("insert into GeneratedReports (ReportCode, TrackNumber, PatientID, EntryBy, entryon, ReportStatus) values ('R1', '" & v.Rahima & "', (select PatientID from Registration where TrackNumber = '" & v.Rahima & "'), 'lab', '" & Day & " 12:00:00', 'Approved')")
+        TestDatabase.Scalar("insert into PatientHealthCardFacility (HealthCardType, ServiceType, AgentCommissionPercent) values ('', 'Pathology', 10), ('', 'Admission', 5)")
+        TestDatabase.Scalar("insert into AccommodationAllocation (TrackNumber, EntryOn, Unit) values ('" & v.Rahima & "', '" & Day & " 10:00:00', 'Medicine')")
+        TestDatabase.Scalar("insert into AccommodationPayment (ReceivedOn, TrackNumber, AccommodationFrom, Amount, ChargeItem) values ('" & Day & " 18:00:00', '" & v.Rahima & "', 'A2', 800, 'Bed Charge')")
+        ' :85 department services; :86 with the results of the department's tests.
+        Assert.Equal({"Laboratory CBC Rahima Begum 500"}, Rows(Report("exec [spDepartmentServices] @DateFrom='{F}',@DateTo='{T}', @Department='Laboratory'"), "Department", "ServiceTitle", "PatientName", "NetAmount"))
+        Assert.Equal({"Haematology Haemoglobin 12.5 g/dL"}, Rows(Report("exec [spDepartmentServicesWithTestResult] @DateFrom='{F}',@DateTo='{T}', @Department='Haematology'"), "Department", "TestName", "EstimatedValue", "TEST_UNIT"))
+        ' :128/:129 tests and service reports made; :44 number of tests; :84 pathological data per test and sex.
+        Assert.Equal({"Rahima Begum Haemoglobin 12.5"}, Rows(Report("exec spPatientTestList '{F}','{T}'"), "PatientName", "TestName", "EstimatedValue"))
+        Assert.Equal({"Rahima Begum CBC Report Approved"}, Rows(Report("exec spPatientTestList '{F}','{T}','Service'"), "PatientName", "ReportName", "ReportStatus"))
+        Assert.Equal({"Haemoglobin 1 1"}, Rows(Report("exec spPatientTestCount '{F}','{T}'"), "TestName", "NumberOfTest", "NumberOfPatient"))
+        Assert.Equal({"T01 F 1 12.5"}, Rows(Report("exec [spPatientPathologicalData] @DateFrom='{F}',@DateTo='{T}', @Option=2"), "TestCode", "PatientSex", "NumberOfResult", "AverageValue"))
+        ' :110 diagnostic report records.
+        Assert.Equal({v.Rahima & " CBC Report Haematology lab"}, Rows(Report("exec spPatientGenerateReport '{F}','{T}'"), "TrackNumber", "ReportName", "Department", "EntryBy"))
+        ' :118 care-of commission on the net bill by area; :117 on the admission (IPD).
+        Assert.Equal({"Dhaka Green Pharmacy Pathology 500 10 50"}, Rows(Report("exec spPatientRFCareOfAreaWiseOnNetBill '{F}','{T}'"), "Area", "CareOfName", "ServiceType", "NetBill", "CommissionPercent", "Commission"))
+        Assert.Equal({"Dhaka C01 800 5 40"}, Rows(Report("exec spPatientRFCareofIPD '{F}','{T}',''"), "Area", "CareOf", "TotalBill", "CommissionPercent", "Commission"))
+    End Sub
+
+    <Fact>
+    Public Sub TheMailToListIsSavedAndSendingNeedsTheMailModuleAndAnAccount()
+        TestDatabase.Fresh()
+        Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.Yes), form As New FilterPatientManagement
+            TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailTo, MailFrom, SMTPHost, SMTPPort, NetworkCredentialUserName, NetworkCredentialPassword) values ('Patient Management Report', 'old@example.com', 'reports@example.com', '127.0.0.1', " & peer.Port & ", 'u', 'p')")
+            Handler(form, "FilterPatientManagement_Load")
+            Dim mailTo As TextBox = Part(Of TextBox)(form, "TextBoxEmailTo")
+            Assert.Equal("old@example.com", mailTo.Text)
+            ' Save keeps the addresses for the next time.
+            mailTo.Text = "owner@example.com,accounts@example.com"
+            Handler(form, "ButtonEmailSave_Click")
+            Assert.Equal("owner@example.com,accounts@example.com", TestDatabase.Scalar("select MailTo from EmailCommunication"))
+            Assert.Equal({"Do you want to update mail to records?", "Record saved properly."}, prompts.Messages)
+            ' Without the mail module nothing is sent.
+            EMailModule = False
+            Handler(form, "ButtonSendEmail_Click")
+            Assert.Equal("You have to purchase mail server and domain space from Example Software Ltd.", prompts.Messages.Last())
+            ' With it, the account is read from EmailCommunication; with no report ticked no mail goes out.
+            EMailModule = True
+            Handler(form, "ButtonSendEmail_Click")
+            Assert.Equal(3, prompts.Messages.Count)
+            TestDatabase.Scalar("delete from EmailCommunication")
+            Handler(form, "ButtonSendEmail_Click")
+            Assert.Equal("Please contact with belnelor for email credential setting.", prompts.Messages.Last())
+            Assert.Empty(peer.Messages)
+        End Using
+        EMailModule = False
     End Sub
 End Class

@@ -9,4 +9,4 @@ FROM AccommodationPaymentMaster m LEFT JOIN AccommodationPayment a ON a.TrackNum
     LEFT JOIN Registration r ON r.TrackNumber = m.TrackNumber LEFT JOIN Patient p ON p.PatientId = r.PatientID
 WHERE (coalesce(@TrackNumber, '') = '' OR m.TrackNumber = @TrackNumber) AND (coalesce(@AccommodationFrom, 'all') = 'all' OR m.AccommodationFrom = @AccommodationFrom)
     AND (@DateFrom IS NULL OR m.EntryOn >= @DateFrom) AND (@DateTo IS NULL OR m.EntryOn <= @DateTo)
-ORDER BY m.EntryOn, m.TrackNumber;
+ORDER BY m.EntryOn, m.TrackNumber, a.rowid;
