@@ -140,6 +140,19 @@ Public Class HospitalReportsTests
         ' :108 health cards with their care-of; :103 new and returning patients.
         Assert.Equal({"HC-17 Green Pharmacy 500"}, Rows(Report("exec spPatientHealthCardWithCareOf '{F}','{T}'"), "HealthCard", "CareOfName", "NetBill"))
         Assert.Equal({"2 2 0"}, Rows(Report("exec spAnalysisNumberofPatient '{F}','{T}'"), "NumberOfPatient", "NewPatient", "OldPatient"))
+        ' :39 one service's sales (a test, a doctor); :41 per service; :82 the day's bills and payments.
+        Assert.Equal({"CBC 1 500"}, Rows(Report("exec spReportWiseDateWisePaymentReport '{F}','{T}','S001','Test'"), "ServiceTitle", "NumberOfService", "NetAmount"))
+        Assert.Equal({"Dr. Hasan 1 300"}, Rows(Report("exec spReportWiseDateWisePaymentReport '{F}','{T}','D01','Consultency'"), "ServiceTitle", "NumberOfService", "NetAmount"))
+        Assert.Equal({"Consultancy 1 300", "Pathology 1 500", "Radiology 1 700"}, Rows(Report("exec spPatientServiceWiseSummary '{F}','{T}'"), "ServiceType", "NumberOfService", "Amount"))
+        Assert.Equal({"2 1500 100 1400 1100 300"}, Rows(Report("exec [spAnalysisPatientPayment] @DateFrom='{F}',@DateTo='{T}'"), "NumberOfPatient", "TotalRegistrationCharge", "DiscountAmount", "NetBill", "TotalPayment", "DueAmount"))
+        ' :111/:113 the service-type bills, per bill and per type; :114 the health services record per visit.
+        Assert.Equal(3, Report("exec spPatientRegistrationPaymentOnServiceType '{F}','{T}','',1").Rows.Count)
+        Assert.Equal({"Consultancy 1 300", "Pathology 1 500", "Radiology 1 700"}, Rows(Report("exec spPatientRegistrationPaymentOnServiceType '{F}','{T}','',3"), "ServiceType", "NumberOfPatient", "Bill"))
+        Assert.Equal({"Rahima Begum Pathology 500", "Karim Mia Consultancy, Radiology 1000"}, Rows(Report("exec spPatientRegistrationPaymentOnServiceType '{F}','{T}','',4"), "PatientName", "ServiceType", "Bill"))
+        ' :152 OPD summary of the user; :144 B2B registrations.
+        Assert.Equal({"admin 2 1400 1100"}, Rows(Report("exec [spPatientRegistration] '{F}','{T}','113','admin'"), "EntryBy", "NumberOfPatient", "NetBill", "TotalPayment"))
+        TestDatabase.Scalar("insert into PatientB2BTrackNumber (TrackNumber, B2BClient) values ('" & karim & "', 'Acme Ltd')")
+        Assert.Equal({karim & " Acme Ltd"}, Rows(Report("exec spPatientRegistration '{F}','{T}','4'"), "TrackNumber", "B2BClient"))
     End Sub
     <Fact>
     Public Sub PaymentReportsTotalWhatWasTakenRefundedAndPaidOut()
@@ -165,6 +178,15 @@ Public Class HospitalReportsTests
         Assert.Equal({"CBC 500", "Dr. Hasan 300", "X-Ray Chest 700"}, Rows(Report("exec spUserWiseSale '{F}','{T}','admin'"), "ServiceTitle", "Amount"))
         Assert.Equal({"admin 2200 80 2120", "cashier 200 0 200"}, Rows(Report("exec spPMSUserWiseRevenueExpense '{F}','{T}'"), "UserName", "Revenue", "Expense", "NetAmount"))
         Assert.Equal({"admin 500 0", "admin 600 100", "admin -100 0", "cashier 200 0"}, Rows(Report("exec spPatientRegistrationPayments '{F}','{T}'"), "EntryBy", "BillReceived", "DiscountAmount"))
+        ' :76/:78/:130/:131/:132/:135 the admitted patient's records: admission, charges, per charge type, medicine, total bill, per item.
+        Assert.Equal({"Karim Mia Surgery 1200"}, Rows(Report("exec spPatientAccommodationRecords @DateFrom='{F}',@DateTo='{T}',@TrackNumber='',@ReportOption=0"), "PatientName", "Department", "TotalPayment"))
+        Assert.Equal({"Bed Charge Accommodation Surgery 1000", "Paracetamol Medicine Surgery 200"}, Rows(Report("exec spPatientAccommodationRecords @DateFrom='{F}',@DateTo='{T}',@TrackNumber='',@ReportOption=1"), "ChargeItem", "ItemChargeType", "Department", "Amount"))
+        Assert.Equal({"[Accommodation] 1000", "[Medicine] 200"}, Rows(Report("exec spPatientAccommodationRecords @DateFrom='{F}',@DateTo='{T}',@TrackNumber='',@ReportOption=2"), "ServiceType", "Amount"))
+        Assert.Equal({"Paracetamol 200"}, Rows(Report("exec spPatientAccommodationRecords @DateFrom='{F}',@DateTo='{T}',@TrackNumber='',@ReportOption=3"), "ChargeItem", "Amount"))
+        Assert.Equal({"Karim Mia 2 1200 1200"}, Rows(Report("exec spPatientAccommodationRecords @DateFrom='{F}',@DateTo='{T}',@TrackNumber='',@ReportOption=4"), "PatientName", "NumberOfCharge", "TotalBill", "TotalPayment"))
+        Assert.Equal({"Bed Charge 1000", "Paracetamol 200"}, Rows(Report("exec spPatientAccommodationRecords '{F}','{T}','',5"), "ChargeItem", "Amount"))
+        ' :136 hospital revenue: registration and accommodation payments.
+        Assert.Equal({"Registration 500", "Registration 600", "Registration 200", "Registration -100", "Accommodation 1200"}, Rows(Report("exec [spPatientPayment] '{F}','{T}',0,2"), "Source", "PaymentAmount"))
     End Sub
 
     <Fact>
