@@ -207,7 +207,8 @@ Partial Public Class Product
                 ComboBoxColor.Text = .Item("PRODUCT_COLOR", i).Value
                 ComboBoxBrand.Text = .Item("PRODUCT_BRAND", i).Value
                 ComboBoxModel.Text = .Item("PRODUCT_MODEL", i).Value
-                DateTimePickerExpiryDate.Value = CDate(.Item("PRODUCT_EXPIRY_DATE", i).Value)
+                ' A row being added to the list (SelectionChanged) holds no date yet; a stored one is shown.
+                If IsDate(.Item("PRODUCT_EXPIRY_DATE", i).Value) Then DateTimePickerExpiryDate.Value = CDate(.Item("PRODUCT_EXPIRY_DATE", i).Value)
                 TextBoxSerialNumber.Text = .Item("PRODUCT_SERIAL_NUMBER", i).Value
                 ComboBoxProductDepartment.Text = .Item("ProductDepartment", i).Value
             End With
@@ -274,8 +275,8 @@ Partial Public Class Product
                 TextBoxBeginingStockCostPrice.Text = .Item("BeginingStockCostPrice")
                 TextBoxBeginingStockSalesPrice.Text = .Item("BeginingStockSalesPrice")
                 TextBoxProductLabel.Text = .Item("ProductLabel")
-                ' This column is not coalesced, so a NULL manufacturing date throws here.
-                DateTimePickerManufacture.Value = .Item("PRODUCT_MANUFACTURING_DATE")
+                ' A product saved without a manufacturing date keeps the picker's date.
+                If Not IsDBNull(.Item("PRODUCT_MANUFACTURING_DATE")) Then DateTimePickerManufacture.Value = .Item("PRODUCT_MANUFACTURING_DATE")
                 TextBoxMotherProduct.Text = .Item("MOTHER_PRODUCT")
                 TextBoxProductQuantity1.Text = Val(.Item("ProductQuantity1"))
                 ' The box shows the line total, quantity times the stored unit price: a quantity
@@ -304,7 +305,7 @@ Partial Public Class Product
             MessageBox.Show(exp.Message(), RegisterMicrosoftVisualStudio.belnelor)
         End Try
     End Sub
-    Private Sub DataGridView1_RowHeaderMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGridView1_RowHeaderMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseDoubleClick
         Dim mycell As DataGridViewCell
         mycell = DataGridView1.CurrentCell
         ' Rows whose code is DBNull leave txtProductCode unchanged.
