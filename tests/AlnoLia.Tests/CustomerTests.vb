@@ -45,4 +45,39 @@ Public Class CustomerTests
             Assert.Equal("Sonali Bank", Part(Of TextBox)(form, "TextBoxBank1Name").Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACustomerGetsAQrCodeACardAndTheGuaranteeMailSettings()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailTo, MailSubject, MailBody) values ('Customer Bank Guarantee Expire', 'old@example.com', 'Expiry', 'List')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Customer
+            form.Show()
+            Part(Of TextBox)(form, "txtCompanyName").Text = "Rahim Traders"
+            Part(Of TextBox)(form, "txtCompanyTitle").Text = "Mr"
+            Part(Of TextBox)(form, "txtAddress").Text = "Dhaka"
+            Part(Of TextBox)(form, "txtMobile").Text = "01711000000"
+            Part(Of TextBox)(form, "TextBoxGeneralLimit").Text = "5000"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("101", Part(Of TextBox)(form, "TextBoxCode").Text)
+            Part(Of Button)(form, "ButtonGenerateQR").PerformClick()
+            Part(Of Button)(form, "ButtonAddQR").PerformClick()
+            Part(Of Button)(form, "ButtonCustomerCard").PerformClick()
+            Dim shown As Report = Application.OpenForms.OfType(Of Report)().Single()
+            Dim card As DataTable = DirectCast(Part(Of Object)(shown, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+            shown.Close()
+            Assert.Equal("101 Rahim Traders 01711000000 5000", card.Rows(0)("CUSTOMER_CODE") & " " & card.Rows(0)("CUSTOMER_NAME") & " " & card.Rows(0)("CUSTOMER_MOBILE") & " " & card.Rows(0)("TotalCreditLimit"))
+            Assert.NotNull(card.Rows(0)("QR_Image"))
+            Assert.NotNull(card.Rows(0)("Barcode"))
+            Part(Of TextBox)(form, "TextBoxEmailTo").Text = "credit@example.com"
+            form.GetType().GetMethod("ButtonEmailSave_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved", "Record saved properly.", "Do you want to update mail to records?", "Record saved properly."}, prompts.Messages.ToArray())
+            ' A new customer starts from empty boxes.
+            Part(Of Button)(form, "ButtonNewCustomer").PerformClick()
+            Assert.Equal("", Part(Of TextBox)(form, "txtCompanyName").Text & Part(Of TextBox)(form, "TextBoxCode").Text)
+        End Using
+        Assert.True(CLng(TestDatabase.Scalar("select length(QR_Image) from Customer where CUSTOMER_CODE = '101'")) > 100)
+        Assert.Equal("credit@example.com", TestDatabase.Scalar("select MailTo from EmailCommunication"))
+    End Sub
 End Class
