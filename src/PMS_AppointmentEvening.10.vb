@@ -112,12 +112,6 @@ Partial Public Class PMS_AppointmentEvening
         f.Show()
     End Sub
 
-    Private Sub ButtonPackage_Click(sender As Object, e As EventArgs) Handles ButtonPackage.Click
-        Dim ServicePackage As New PMS_ServicePackage
-        ServicePackage.MdiParent = MdiParent
-        ServicePackage.Show()
-    End Sub
-
     Private Sub ButtonPrePrescription_Click(sender As Object, e As EventArgs) Handles ButtonPrePrescription.Click
         ShowPrePrescriptionForm(TextBoxTrackNumber.Text)
     End Sub

@@ -17,9 +17,6 @@ WHERE i.JobType = 'T' AND coalesce(i.ReportGeneration, 0) = 0
     AND (@Administrator = 1 OR r.EntryBy = @EntryBy)
 ORDER BY r.TrackNumber, i.Description;
 
--- params: @RecordName, @DateFrom, @DateTo, @Administrator, @EntryBy, @TrackNo, @ID, @ReceiptNumber, @DepartmentName
--- Patient management records, picked by @RecordName.
-
 -- when @RecordName = 'PMS_DiagnosticReportStatus'
 -- Generated reports of the department (TestReports.Department; all when @DepartmentName is empty)
 -- made from @DateFrom to @DateTo, with their status and patient (PMS_TestReportStatus).
@@ -51,9 +48,6 @@ WHERE date(coalesce(g.PF_ReportDateTime, g.entryon)) BETWEEN date(@DateFrom) AND
         WHEN 'PMS_TransferredReports' THEN coalesce(g.ReportStatus, '') = 'Transfered'
         ELSE coalesce(g.ReportStatus, '') NOT IN ('Approved', 'Rejected', 'Transfered') END
 ORDER BY g.TrackNumber, t.Name;
-
--- params: @RecordName, @DateFrom, @DateTo, @Administrator, @EntryBy, @TrackNo, @ID, @ReceiptNumber, @DepartmentName
--- Patient management records, picked by @RecordName.
 
 -- when @RecordName = 'PMS_PatientRefund'
 -- Refunds (registration payments below zero) from @DateFrom to @DateTo, of every user when
