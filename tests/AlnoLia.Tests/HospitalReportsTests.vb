@@ -248,11 +248,14 @@ Public Class HospitalReportsTests
             Handler(form, "FilterPatientManagement_Load")
             Dim mailTo As TextBox = Part(Of TextBox)(form, "TextBoxEmailTo")
             Assert.Equal("old@example.com", mailTo.Text)
+            ' No report is listed for the user, so Show Report has nothing to run.
+            Handler(form, "Button1_Click")
+            Assert.Equal({"No Report To Show."}, prompts.Messages)
             ' Save keeps the addresses for the next time.
             mailTo.Text = "owner@example.com,accounts@example.com"
             Handler(form, "ButtonEmailSave_Click")
             Assert.Equal("owner@example.com,accounts@example.com", TestDatabase.Scalar("select MailTo from EmailCommunication"))
-            Assert.Equal({"Do you want to update mail to records?", "Record saved properly."}, prompts.Messages)
+            Assert.Equal({"Do you want to update mail to records?", "Record saved properly."}, prompts.Messages.Skip(1))
             ' Without the mail module nothing is sent.
             EMailModule = False
             Handler(form, "ButtonSendEmail_Click")
@@ -260,7 +263,7 @@ Public Class HospitalReportsTests
             ' With it, the account is read from EmailCommunication; with no report ticked no mail goes out.
             EMailModule = True
             Handler(form, "ButtonSendEmail_Click")
-            Assert.Equal(3, prompts.Messages.Count)
+            Assert.Equal(4, prompts.Messages.Count)
             TestDatabase.Scalar("delete from EmailCommunication")
             Handler(form, "ButtonSendEmail_Click")
             Assert.Equal("Please contact with belnelor for email credential setting.", prompts.Messages.Last())
