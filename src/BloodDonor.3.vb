@@ -289,6 +289,11 @@ Partial Public Class BloodDonor
             cmd.Parameters.AddWithValue("@Value", Value)
         Next
         cmd.ExecuteNonQuery()
+        bytImage = ConvertImagetoBytes(PictureBoxDonor.Image)
+        cmd = New OleDbCommand("update BloodDonor set DonorImage=? where DonorId=?", Conn)
+        cmd.Parameters.AddWithValue("@DonorImage", bytImage)
+        cmd.Parameters.AddWithValue("@DonorId", TextBoxDonorId.Text)
+        cmd.ExecuteNonQuery()
         Conn.Close()
         MessageBox.Show("Saved", mazedatech, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
     End Sub
@@ -299,5 +304,6 @@ Partial Public Class BloodDonor
 
     Private Sub TextBoxDonorId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxDonorId.TextChanged
         LoadDataFromGrid(TextBoxDonorId.Text)
+        LoadDonorImage(TextBoxDonorId.Text)
     End Sub
 End Class

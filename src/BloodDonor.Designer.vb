@@ -463,6 +463,7 @@ Partial Class BloodDonor
         Me.Label2.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label2)
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.PictureBoxDefaultImage.Name = "PictureBoxDefaultImage"
         Me.LayoutPanel.Controls.Add(Me.PictureBoxDefaultImage)

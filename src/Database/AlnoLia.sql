@@ -547,7 +547,8 @@ CREATE TABLE BloodDonor (
     MaritalStatus TEXT COLLATE NOCASE,
     DonorSpouse TEXT COLLATE NOCASE,
     HealthCardType TEXT COLLATE NOCASE,
-    DonorBirthDate DATETIME
+    DonorBirthDate DATETIME,
+    DonorImage BLOB
 );
 
 CREATE TABLE Branches (

@@ -70,4 +70,52 @@ Public Class BloodBankTests
             Assert.Equal(New Date(2026, 3, 5), CDate(history("CollectionDate", 0).Value).Date)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ADonorIsRegisteredWithAutoCodeAndPhotoAndGetsAnIDCard()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into BloodDonor (DonorId, DonorName) values ('7', 'Older Donor')")
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main
+            main.Text = "Patient Management"
+            Dim form As Form = Open(main, "BloodDonorToolStripMenuItem")
+            Part(Of CheckBox)(form, "CheckBoxAutoCode").Checked = True
+            Assert.Equal("8", Part(Of TextBox)(form, "TextBoxDonorId").Text)
+            Part(Of TextBox)(form, "TextBoxDonorName").Text = "Rahim Uddin"
+            Part(Of ComboBox)(form, "ComboBoxDonorAgeYear").Text = "30"
+            Part(Of ComboBox)(form, "ComboBoxDonorBloodGroup").Text = "O+"
+            Part(Of TextBox)(form, "TextBoxDonorPhone2").Text = "01711000000"
+            Part(Of ComboBox)(form, "ComboBoxSex").Text = "Male"
+            Part(Of PictureBox)(form, "PictureBoxDonor").Image = New Bitmap(6, 4)
+            Click(form, "btnSave")
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+            Assert.Equal("Rahim Uddin", TestDatabase.Scalar("select DonorName from BloodDonor where DonorId = '8' and length(DonorImage) > 0"))
+
+            ' Found again by the search box; picked in the list, the donor comes back with the photo.
+            form.GetType().GetMethod("LabelClear_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Part(Of CheckBox)(form, "CheckBoxAutoCode").Checked = False
+            Part(Of TextBox)(form, "TextBoxSearchValue").Text = "rahim"
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("8 01711000000", list("DonorID", 0).Value & " " & list("DonorPhone2", 0).Value)
+            form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {list, New DataGridViewCellEventArgs(1, 0)})
+            Assert.Equal("Rahim Uddin", Part(Of TextBox)(form, "TextBoxDonorName").Text)
+            Assert.Equal(6, Part(Of PictureBox)(form, "PictureBoxDonor").Image.Width)
+
+            ' Donation records between two dates.
+            TestDatabase.Scalar("insert into BloodCollection (DonorID, CollectionDate, DonateTo) values ('8', '2026-03-05 10:00:00', 'Karim'), ('8', '2025-01-05 10:00:00', 'Jamal')")
+            Part(Of DateTimePicker)(form, "DateTimePickerFrom").Value = New Date(2026, 1, 1)
+            Part(Of DateTimePicker)(form, "DateTimePickerTo").Value = New Date(2026, 12, 31)
+            Click(form, "ButtonDonorDonationRecords")
+            Dim history As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            Assert.Equal(1, history.Rows.Count)
+            Assert.Equal("Karim", history("DonateTo", 0).Value)
+
+            ' The ID card: the donor's row with the photo; the items ticked as parameters.
+            Part(Of CheckBox)(form, "CheckBoxBloodGroup").Checked = True
+            Click(form, "ButtonDonorIDCard")
+            Dim card = DirectCast(Part(Of Object)(main.MdiChildren.Last(), "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            Assert.Equal("Rahim Uddin O+", card.Tables(0).Rows(0)("DonorName") & " " & card.Tables(0).Rows(0)("DonorBloodGroup"))
+            Assert.NotNull(card.Tables(0).Rows(0)("DonorImage"))
+            Assert.Equal({True, False}, {CBool(card.ParameterValueList("BloodGroup")), CBool(card.ParameterValueList("Phone"))})
+        End Using
+    End Sub
 End Class
