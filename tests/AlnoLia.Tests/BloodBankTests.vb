@@ -118,4 +118,40 @@ Public Class BloodBankTests
             Assert.Equal({True, False}, {CBool(card.ParameterValueList("BloodGroup")), CBool(card.ParameterValueList("Phone"))})
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ADonationIsCollectedAndItsReceiptAndFormArePrinted()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into BloodDonor (DonorId, DonorName, DonorBloodGroup, DonorSex, DonorPhone2) values ('1', 'Rahim Uddin', 'B+', 'Male', '01711000000')")
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main
+            main.Text = "Patient Management"
+            Dim form As Form = Open(main, "BloodDonationToolStripMenuItem")
+            ' The donor picked by code brings the blood group on record.
+            Part(Of TextBox)(form, "TextBoxDonorID").Text = "1"
+            Assert.Equal("B+", Part(Of ComboBox)(form, "ComboBoxDonorBloodGroup").Text)
+            Part(Of TextBox)(form, "TextBoxDonateTo").Text = "Karim"
+            Part(Of DateTimePicker)(form, "DateTimePickerCollectionDate").Value = New Date(2026, 3, 5)
+            Part(Of CheckBox)(form, "CheckBoxHIVReactive").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxFeelingWell").Checked = True
+            Part(Of TextBox)(form, "TextBoxHemoglobin").Text = "13.5"
+            Click(form, "btnSave")
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+
+            Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = New Date(2026, 3, 1)
+            Part(Of DateTimePicker)(form, "DateTimePickerDateTo").Value = New Date(2026, 3, 31)
+            Click(form, "ButtonShow")
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("1 Karim B+ True", list("DonorID", 0).Value & " " & list("DonateTo", 0).Value & " " & list("BloodGroup", 0).Value & " " & list("HIVReactive", 0).Value)
+
+            Click(form, "ButtonPrintDonationReceipt")
+            Dim receipt = DirectCast(Part(Of Object)(main.MdiChildren.Last(), "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            Assert.Equal("Rahim Uddin Karim B+", receipt.Tables(0).Rows(0)("DonorName") & " " & receipt.Tables(0).Rows(0)("DonateTo") & " " & receipt.Tables(0).Rows(0)("BloodGroup"))
+
+            Click(form, "ButtonFormPrint")
+            Dim sheet = DirectCast(Part(Of Object)(main.MdiChildren.Last(), "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            Dim row As DataRow = sheet.Tables(0).Rows(0)
+            Assert.Equal("Rahim Uddin 13.5 True True False", row("DonorName") & " " & row("Hemoglobin") & " " & row("HIVReactive") & " " & row("FeelingWell") & " " & row("HBsAgReactive"))
+            Assert.Equal(2, prompts.Messages.Count)
+        End Using
+    End Sub
 End Class
