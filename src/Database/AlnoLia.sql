@@ -3480,7 +3480,7 @@ CREATE TABLE TestSetup (
     TEST_THURSDAY_MAX TEXT COLLATE NOCASE,
     TEST_FRIDAY_MAX TEXT COLLATE NOCASE,
     TEST_SATURDAY_MAX TEXT COLLATE NOCASE,
-    TEST_MACHINE_1_EN TEXT COLLATE NOCASE,
+    TEST_MACHINE_1_EN BIT,
     TestDisplayOrder TEXT COLLATE NOCASE,
     TEST_UNIT TEXT COLLATE NOCASE,
     TEST_DEPARTMENTS TEXT COLLATE NOCASE,
@@ -3604,7 +3604,8 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
 
 -- The import sources of the LIS console (PMS_DataImport): 1 Access file, 2 text file, 3 Abbott
--- machine file, 4 Excel file.
+-- machine file, 4 Excel file; the export files of PMS_DataExport: 5 File 1, 6 File 2.
 INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
     ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
-    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
+    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2),
+    ('5', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('6', '', '', '', '', '', '', '0', '0', '0', '', '', 1);

@@ -171,4 +171,79 @@ Public Class LisTests
             Assert.Empty(prompts.Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TracksAreExportedAndAFileAndAnImageSent()
+        Console().Dispose()
+        TestDatabase.Scalar("update Registration set EntryOn = datetime('now', 'localtime')")
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "alnolia-export-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Using prompts As New Prompts(), main As New Main
+            main.Text = "Patient Management"
+            GetType(Main).GetMethod("OpenFromTree", Flags).Invoke(main, {"MenuItemPatientManagementExportData"})
+            Dim form As PMS_DataExport = main.MdiChildren.OfType(Of PMS_DataExport)().Single()
+            If Part(Of DataGridView)(form, "DataGridView2").Rows.Count = 0 Then Run(form, "PMS_DataExport_Load", form, EventArgs.Empty)
+            ' Setup: the tests the machine runs are ticked and saved with the files.
+            Dim tests As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            tests("TEST_MACHINE_1_EN", 0).Value = True
+            tests("TEST_MACHINE_1_EN", 1).Value = True
+            Part(Of TextBox)(form, "TextBoxFile1").Text = IO.Path.Combine(folder, "orders.txt")
+            Part(Of TextBox)(form, "TextBoxFile2").Text = IO.Path.Combine(folder, "details.txt")
+            Run(form, "ButtonSave_Click", form, EventArgs.Empty)
+            Assert.Equal("T1 T2", TestDatabase.Scalar("select group_concat(TEST_CODE, ' ') from TestSetup where TEST_MACHINE_1_EN = 1"))
+            Assert.Equal(IO.Path.Combine(folder, "orders.txt"), TestDatabase.Scalar("select FileName from DataImport where FileNo = '5'"))
+
+            ' A track is added with its tests for the machine and exported with the patient's details.
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000001"
+            Run(form, "ButtonAddTrack_Click", form, EventArgs.Empty)
+            Assert.Equal("Rahim Uddin", Part(Of TextBox)(form, "TextBoxPatientName").Text)
+            Assert.Equal(2, Part(Of DataGridView)(form, "DataGridView1").Rows.Count)
+            Part(Of CheckBox)(form, "CheckBoxPatientDetails").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxIndividualTest").Checked = False
+            Run(form, "ButtonExportWithDetails_Click", form, EventArgs.Empty)
+            Assert.StartsWith("26000001|P1|Rahim Uddin|", IO.File.ReadAllText(IO.Path.Combine(folder, "details.txt")))
+            Assert.EndsWith("|T1^T2" & vbCr, IO.File.ReadAllText(IO.Path.Combine(folder, "details.txt")))
+
+            ' Automatic export: each tick lists the day's tracks into File 1, a record per test.
+            Part(Of TextBox)(form, "TextBoxFile1Col1").Text = "TrackNumber"
+            Part(Of TextBox)(form, "TextBoxFile1Col2").Text = "TestCode"
+            Part(Of CheckBox)(form, "CheckBoxFile1CRLF").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxAutoExport").Checked = True
+            Assert.True(Part(Of Timer)(form, "Timer1").Enabled)
+            Part(Of CheckBox)(form, "CheckBoxAutoExport").Checked = False
+            Run(form, "Timer1_Tick", form, EventArgs.Empty)
+            Assert.Equal("26000001|T1" & vbCrLf & "26000001|T2" & vbCrLf, IO.File.ReadAllText(IO.Path.Combine(folder, "orders.txt")))
+
+            ' A file and a picture go to the file receiver on 127.0.0.1.
+            Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            free.Start()
+            RegisterMicrosoftVisualStudio.port = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+            free.Stop()
+            Dim receiver As New FileReceiver With {.IMAGE_DIR = IO.Path.Combine(folder, "in") & IO.Path.DirectorySeparatorChar}
+            IO.Directory.CreateDirectory(receiver.IMAGE_DIR)
+            Try
+                Dim picture As String = IO.Path.Combine(folder, "film.png")
+                Using image As New Bitmap(3, 2)
+                    image.Save(picture, Drawing.Imaging.ImageFormat.Png)
+                End Using
+                Part(Of TextBox)(form, "TextBoxPort").Text = RegisterMicrosoftVisualStudio.port
+                For Each sent As String In {IO.Path.Combine(folder, "orders.txt"), picture}
+                    Part(Of TextBox)(form, "TextBoxFile").Text = sent
+                    Run(form, "ButtonSendImage_Click", form, EventArgs.Empty)
+                    Dim copy As String = IO.Path.Combine(receiver.IMAGE_DIR, IO.Path.GetFileName(sent))
+                    For i As Integer = 1 To 100
+                        If IO.File.Exists(copy) AndAlso IO.File.ReadAllBytes(copy).SequenceEqual(IO.File.ReadAllBytes(sent)) Then Exit For
+                        Threading.Thread.Sleep(50)
+                    Next
+                    Assert.Equal(IO.File.ReadAllBytes(sent), IO.File.ReadAllBytes(copy))
+                Next
+                Assert.Equal(3, Part(Of PictureBox)(form, "PictureBoxDicom").Image.Width)
+            Finally
+                receiver.IsListining = False
+                receiver.Server.Stop()
+            End Try
+            Assert.Equal({"Saved", "1 records exported", "File Sent", "File Sent"}, prompts.Messages.ToArray())
+        End Using
+        IO.Directory.Delete(folder, True)
+    End Sub
 End Class
