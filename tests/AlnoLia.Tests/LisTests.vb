@@ -246,4 +246,60 @@ Public Class LisTests
         End Using
         IO.Directory.Delete(folder, True)
     End Sub
+
+    <Fact>
+    Public Sub LisRulesAndErrorPaths()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console(), closer As New Timer With {.Interval = 50}
+            ' No machine chosen, or a port that can't be opened: LIS is not started.
+            RegisterMicrosoftVisualStudio.MachineName = ""
+            Part(Of CheckBox)(form, "CheckBoxLIS").Checked = True
+            Assert.False(Part(Of CheckBox)(form, "CheckBoxLIS").Checked)
+            Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = "ARCHITECT"
+            Part(Of ComboBox)(form, "ComboBoxPortList").Text = "/nonexistent/ttyLIS"
+            Part(Of CheckBox)(form, "CheckBoxLIS").Checked = True
+            Assert.False(Part(Of CheckBox)(form, "CheckBoxLIS").Checked)
+            Application.DoEvents()
+            Assert.Equal("Please select machine", prompts.Messages.First())
+            Assert.StartsWith("The port '/nonexistent/ttyLIS' does not exist", prompts.Messages.Last())
+            prompts.Messages.Clear()
+
+            ' With "Check Test In DBResult" the order list leaves out the tests that have a result.
+            TestDatabase.Scalar("insert into TestResult (TrackNumber, TestCode, EstimatedValue) values ('26000001', 'T1', '5.0')")
+            Part(Of CheckBox)(form, "CheckBoxCheckTestInDBResult").Checked = True
+            Part(Of TextBox)(form, "TextBoxTrackForTestOrder").Text = "0126000001"
+            Dim shown As New List(Of String)
+            AddHandler closer.Tick, Sub()
+                                        For Each search As FormGeneralSearch In Application.OpenForms.OfType(Of FormGeneralSearch)().ToList()
+                                            shown.AddRange(DirectCast(Part(Of DataGridView)(search, "DataGridView1").DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("TEST_CODE"))))
+                                            search.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            Run(form, "ButtonTrackTests_Click", form, EventArgs.Empty)
+            Assert.Equal({"102"}, shown.ToArray())
+
+            ' Exception rows: a result given for two tests ("T1,T2") replaces the one on record and
+            ' adds the other; a track that is not registered gets no result.
+            Dim exceptions As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            exceptions.Rows.Add(2)
+            For Each cell In {(0, "FieldEx3", "26000001"), (0, "FieldEx5", "9.9"), (0, "FieldEx16", "T1,T2"), (1, "FieldEx3", "99999999"), (1, "FieldEx5", "1.1"), (1, "FieldEx16", "T1")}
+                exceptions(cell.Item2, cell.Item1).Value = cell.Item3
+            Next
+            Part(Of RadioButton)(form, "RadioButtonTextFile").Checked = True
+            Run(form, "ButtonImportException_Click", form, EventArgs.Empty)
+            Assert.Equal(3L, TestDatabase.Scalar("select count(*) from DataImportData"))
+            Assert.Equal("T1 9.9 admin, T2 9.9 admin", TestDatabase.Scalar("select group_concat(TestCode || ' ' || EstimatedValue || ' ' || TestBy, ', ') from (select * from TestResult order by TestCode)"))
+            Assert.Equal(0L, TestDatabase.Scalar("select count(*) from TestResult where TrackNumber = '99999999'"))
+
+            ' The file settings are kept and come back when the console opens.
+            Part(Of TextBox)(form, "TextBoxExcelFile").Text = "plate.xlsx"
+            Part(Of ComboBox)(form, "ComboBoxExcelDataRowNo").Text = "3"
+            Run(form, "ButtonSave_Click", form, EventArgs.Empty)
+            Using again As New PMS_DataImport
+                Run(again, "PMS_DataImport_Load", again, EventArgs.Empty)
+                Assert.Equal("plate.xlsx 3", Part(Of TextBox)(again, "TextBoxExcelFile").Text & " " & Part(Of ComboBox)(again, "ComboBoxExcelDataRowNo").Text)
+            End Using
+            Assert.Equal({"Record saved properly.", "Saved"}, prompts.Messages.ToArray())
+        End Using
+    End Sub
 End Class
