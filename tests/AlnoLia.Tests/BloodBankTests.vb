@@ -154,4 +154,32 @@ Public Class BloodBankTests
             Assert.Equal(2, prompts.Messages.Count)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub BloodBankPrintsNeedADonorAndTheListIsSearchedByTheColumnClicked()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into BloodDonor (DonorId, DonorName, DonorBloodGroup) values ('1', 'Rahim Uddin', 'B+'), ('2', 'Jamal Mia', 'A+')")
+        TestDatabase.Scalar("insert into BloodCollection (DonorID, CollectionDate, DonateTo, BloodGroup) values ('1', '2026-03-05 10:00:00', 'Karim', 'B+'), ('1', '2026-03-06 10:00:00', 'Salma', 'B+')")
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main
+            main.Text = "Patient Management"
+            Dim donor As Form = Open(main, "BloodDonorToolStripMenuItem")
+            Click(donor, "ButtonDonorIDCard")
+            Dim collection As Form = Open(main, "BloodDonationToolStripMenuItem")
+            Click(collection, "ButtonFormPrint")
+            Part(Of TextBox)(collection, "TextBoxDonorID").Text = "2"
+            Click(collection, "ButtonPrintDonationReceipt")
+            Application.DoEvents()
+            Assert.Equal({"Select a donor", "Provide Donor ID", "No donation of this donor is saved"}, prompts.Messages.ToArray())
+            Assert.Equal(2, main.MdiChildren.Length)
+
+            Part(Of DateTimePicker)(collection, "DateTimePickerDateFrom").Value = New Date(2026, 3, 1)
+            Part(Of DateTimePicker)(collection, "DateTimePickerDateTo").Value = New Date(2026, 3, 31)
+            Dim list As DataGridView = Part(Of DataGridView)(collection, "DataGridView1")
+            collection.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(collection, {list, New DataGridViewCellEventArgs(2, -1)})
+            Assert.Equal("Search by - Donate To", Part(Of GroupBox)(collection, "GroupBoxSearch").Text)
+            Part(Of TextBox)(collection, "TextBoxSearchValue").Text = "sal"
+            Assert.Equal(1, list.Rows.Count)
+            Assert.Equal(New Date(2026, 3, 6, 10, 0, 0), CDate(list("CollectionDate", 0).Value))
+        End Using
+    End Sub
 End Class
