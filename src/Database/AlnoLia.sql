@@ -567,7 +567,8 @@ CREATE TABLE BloodDonor (
     MaritalStatus TEXT COLLATE NOCASE,
     DonorSpouse TEXT COLLATE NOCASE,
     HealthCardType TEXT COLLATE NOCASE,
-    DonorBirthDate DATETIME
+    DonorBirthDate DATETIME,
+    DonorImage BLOB
 );
 
 CREATE TABLE Branches (
@@ -3584,7 +3585,7 @@ CREATE TABLE TestSetup (
     TEST_THURSDAY_MAX TEXT COLLATE NOCASE,
     TEST_FRIDAY_MAX TEXT COLLATE NOCASE,
     TEST_SATURDAY_MAX TEXT COLLATE NOCASE,
-    TEST_MACHINE_1_EN TEXT COLLATE NOCASE,
+    TEST_MACHINE_1_EN BIT,
     TestDisplayOrder TEXT COLLATE NOCASE,
     TEST_UNIT TEXT COLLATE NOCASE,
     TEST_DEPARTMENTS TEXT COLLATE NOCASE,
@@ -3727,7 +3728,8 @@ CREATE TABLE PatientOperationListPatients (
 );
 
 -- The import sources of the LIS console (PMS_DataImport): 1 Access file, 2 text file, 3 Abbott
--- machine file, 4 Excel file.
+-- machine file, 4 Excel file; the export files of PMS_DataExport: 5 File 1, 6 File 2.
 INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
     ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
-    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
+    ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2),
+    ('5', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('6', '', '', '', '', '', '', '0', '0', '0', '', '', 1);
