@@ -391,6 +391,7 @@ Partial Public Class Main
 
     Private Sub DeletePropertyRentToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeletePropertyRentToolStripMenuItem.Click
         Dim PropertyRentSearch As New Hotel_Property_Rent_Search
+        PropertyRentSearch.ButtonDelete.Visible = True
         PropertyRentSearch.MdiParent = Me
         PropertyRentSearch.Show()
     End Sub

@@ -1158,17 +1158,61 @@ CREATE TABLE GeneratedReports (
 CREATE TABLE Hotel_Properties (
     PropertyDisplayName TEXT COLLATE NOCASE,
     PropertyActive BIT,
-    PropertyCode TEXT COLLATE NOCASE
+    PropertyCode TEXT COLLATE NOCASE,
+    PropertyDescription TEXT COLLATE NOCASE,
+    PropertyFacilities TEXT COLLATE NOCASE,
+    PropertyLocation TEXT COLLATE NOCASE,
+    PropertyUnitCharge NUMERIC
 );
 
 CREATE TABLE Hotel_Property_Rent (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    RentTo DATETIME,
+    CustomerList TEXT COLLATE NOCASE,
+    Comments TEXT COLLATE NOCASE,
+    RentDuration NUMERIC,
+    RentDurationUnit TEXT COLLATE NOCASE,
+    UnitCharge NUMERIC,
+    TotalRent NUMERIC,
+    SecurityDeposit NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    VATPercent NUMERIC,
+    VatAmount NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalBill NUMERIC,
+    RentStatus TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Property_Rent_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
     RentFrom DATETIME,
+    RentTo DATETIME,
+    CustomerList TEXT COLLATE NOCASE,
+    Comments TEXT COLLATE NOCASE,
+    RentDuration NUMERIC,
+    RentDurationUnit TEXT COLLATE NOCASE,
+    UnitCharge NUMERIC,
+    TotalRent NUMERIC,
+    SecurityDeposit NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    VATPercent NUMERIC,
+    VatAmount NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalBill NUMERIC,
+    RentStatus TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    EntryBy TEXT COLLATE NOCASE,
     DeleteFor TEXT COLLATE NOCASE,
     DeleteOn DATETIME,
     DeleteBy TEXT COLLATE NOCASE
@@ -1176,23 +1220,51 @@ CREATE TABLE Hotel_Property_Rent_Deleted (
 
 CREATE TABLE Hotel_Property_Rent_Payment (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ReceiptNumber NUMERIC,
+    PaymentOn DATETIME,
+    PaymentAmount NUMERIC,
+    VATAmount NUMERIC,
+    DiscountAmount NUMERIC,
+    PaymentType TEXT COLLATE NOCASE,
+    PaymentDetails TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
     RentFrom DATETIME,
+    ReceiptNumber NUMERIC,
+    PaymentOn DATETIME,
+    PaymentAmount NUMERIC,
+    VATAmount NUMERIC,
+    DiscountAmount NUMERIC,
+    PaymentType TEXT COLLATE NOCASE,
+    PaymentDetails TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
     DeleteOn DATETIME
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Details (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ItemName TEXT COLLATE NOCASE,
+    ItemUnitCharge NUMERIC,
+    ItemUnitQuantity NUMERIC,
+    ItemCharge NUMERIC,
+    ItemChargeDescription TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Details_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ItemName TEXT COLLATE NOCASE,
+    ItemUnitCharge NUMERIC,
+    ItemUnitQuantity NUMERIC,
+    ItemCharge NUMERIC,
+    ItemChargeDescription TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Reservation_deleted (
@@ -3603,3 +3675,13 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'SCM_DefaultSetting#StudentDefaultSetting',
     '',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
+
+-- Reminders of the hotel's rooms (Hotel_Reservation) and properties (Hotel_Property_Rent).
+CREATE TABLE Hotel_Reminders (
+    ReminderFor TEXT COLLATE NOCASE,
+    ReminderOn DATETIME,
+    RoomCode TEXT COLLATE NOCASE,
+    PropertyCode TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
