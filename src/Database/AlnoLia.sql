@@ -1324,7 +1324,19 @@ CREATE TABLE Hotel_Restaurant_SalesItems (
 );
 
 CREATE TABLE Hotel_Rooms (
-    RoomDisplayName TEXT COLLATE NOCASE
+    RoomDisplayName TEXT COLLATE NOCASE,
+    RoomCode TEXT COLLATE NOCASE,
+    RoomFloor TEXT COLLATE NOCASE,
+    RoomDescription TEXT COLLATE NOCASE,
+    RoomFacilities TEXT COLLATE NOCASE,
+    SingleBed NUMERIC,
+    DoubleBed NUMERIC,
+    ExtraBed NUMERIC,
+    RoomRatePerNight NUMERIC,
+    RateOfAdult NUMERIC,
+    RateOf15to18 NUMERIC,
+    RateOf10to15 NUMERIC,
+    RateOf6to10 NUMERIC
 );
 
 CREATE TABLE InventoryPurchaseOrderItems (
@@ -3682,6 +3694,42 @@ CREATE TABLE Hotel_Reminders (
     ReminderOn DATETIME,
     RoomCode TEXT COLLATE NOCASE,
     PropertyCode TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+-- A room reserved from CheckedInDate (its key with RoomCode) to CheckedOutDate; payments in
+-- Hotel_Reservation_Payments.
+CREATE TABLE Hotel_Reservation (
+    RoomCode TEXT COLLATE NOCASE,
+    CheckedInDate DATETIME,
+    CheckedOutDate DATETIME,
+    NoOfNights NUMERIC,
+    CustomerList TEXT COLLATE NOCASE,
+    NoOfAdult NUMERIC,
+    NoOf15to18 NUMERIC,
+    NoOf10to15 NUMERIC,
+    NoOf6to10 NUMERIC,
+    RatePerNight BIT,
+    RoomRatePerNight NUMERIC,
+    RateOfAdult NUMERIC,
+    RateOf15to18 NUMERIC,
+    RateOf10to15 NUMERIC,
+    RateOf6to10 NUMERIC,
+    PriceFor1Night NUMERIC,
+    TotalAccommodationAmount NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    MealPrice NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    VATPercent NUMERIC,
+    VATAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalAmount NUMERIC,
+    Comments TEXT COLLATE NOCASE,
+    ReservationStatus TEXT COLLATE NOCASE,
     EntryBy TEXT COLLATE NOCASE,
     EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );

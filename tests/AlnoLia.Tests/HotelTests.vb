@@ -81,4 +81,42 @@ Public Class HotelTests
         End Using
         Assert.Equal("0 1 Entered twice 1 1", TestDatabase.Scalar("select (select count(*) from Hotel_Property_Rent) || ' ' || count(*) || ' ' || max(DeleteFor) || ' ' || (select count(*) from Hotel_Property_Rent_Payment_Deleted) || ' ' || (select count(*) from Hotel_Property_Rent_Payment_Details_Deleted) from Hotel_Property_Rent_Deleted"))
     End Sub
+
+    <Fact>
+    Public Sub ARoomIsReservedPerPersonPaidForAndLogged()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Hotel_Rooms (RoomCode, RoomDisplayName, RoomRatePerNight, RateOfAdult, RateOf15to18) values ('R101', 'Deluxe 101', 3000, 1500, 1000);" &
+            "insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_MOBILE) values ('5', 'Tareq Ahmed', '01555000000')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Hotel_Reservation
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxRoomNumber").Text = "R101 # Deluxe 101"
+            Part(Of TextBox)(form, "TextBoxCustomerPhone").Text = "01555000000"
+            form.GetType().GetMethod("TextBoxCustomerPhone_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, New KeyEventArgs(Keys.Enter)})
+            Assert.Equal("5 Tareq Ahmed", Part(Of TextBox)(form, "TextBoxCustomerID").Text & " " & Part(Of TextBox)(form, "TextBoxCustomerName").Text)
+            Part(Of Button)(form, "ButtonAddCustomer").PerformClick()
+            Part(Of DateTimePicker)(form, "DateTimePickerCheckedIn").Value = New Date(2026, 7, 10, 14, 0, 0)
+            Part(Of NumericUpDown)(form, "NumericUpDownDays").Value = 3
+            Assert.Equal(New Date(2026, 7, 13, 14, 0, 0), Part(Of DateTimePicker)(form, "DateTimePickerCheckedOut").Value)
+            Assert.Equal("9000", Part(Of TextBox)(form, "TextBoxTotalAccommodationAmount").Text)
+            Part(Of RadioButton)(form, "RadioButtonRatePerPerson").Checked = True
+            Part(Of ComboBox)(form, "ComboBoxNoOfAdult").Text = "2"
+            Part(Of ComboBox)(form, "ComboBoxNoOf15to18").Text = "1"
+            Part(Of TextBox)(form, "TextBoxMealPrice").Text = "600"
+            Part(Of TextBox)(form, "TextBoxVATPercent").Text = "10"
+            Part(Of TextBox)(form, "TextBoxDiscountAmount").Text = "260"
+            Assert.Equal("4000 12000 1260 13600", String.Join(" ", {"PriceFor1Night", "TotalAccommodationAmount", "VATAmount", "TotalAmount"}.Select(Function(n) Part(Of TextBox)(form, "TextBox" & n).Text)))
+            Part(Of Button)(form, "ButtonReserve").PerformClick()
+            Assert.Equal("5 3 0 13600 2026-07-13 14:00:00", TestDatabase.Scalar("select CustomerList || ' ' || NoOfNights || ' ' || RatePerNight || ' ' || TotalAmount || ' ' || CheckedOutDate from Hotel_Reservation where RoomCode = 'R101' and CheckedInDate = '2026-07-10 14:00:00'"))
+            Part(Of TextBox)(form, "TextBoxPaymentAmount").Text = "5000"
+            Part(Of Button)(form, "ButtonMakePayment").PerformClick()
+            Part(Of Button)(form, "ButtonReceiptPrint").PerformClick()
+            Dim receipt As DataTable = LastReport().Tables(0)
+            Assert.Equal("R101 5000 Cash admin", receipt.Rows(0)("RoomCode") & " " & receipt.Rows(0)("PaymentAmount") & " " & receipt.Rows(0)("PaymentType") & " " & receipt.Rows(0)("EntryBy"))
+            Part(Of ComboBox)(form, "ComboBoxReservationStatus").Text = "Checked In"
+            Part(Of Button)(form, "ButtonUpdateLog").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to reserve?", "Record saved properly.", "Do you want to make the payment?", "Payment saved.", "Log updated."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("Checked In", TestDatabase.Scalar("select ReservationStatus from Hotel_Reservation"))
+    End Sub
 End Class
