@@ -3733,3 +3733,64 @@ CREATE TABLE Hotel_Reservation (
     EntryBy TEXT COLLATE NOCASE,
     EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );
+
+-- Budget bills (BudgetBillGenerate): the accounts of bill and deduction heads, the bills, their
+-- deductions and the phrases kept for the bill-for and remarks boxes.
+CREATE TABLE BudgetAccounts (
+    HeadType TEXT COLLATE NOCASE,
+    Head TEXT COLLATE NOCASE,
+    FinancialCode TEXT COLLATE NOCASE,
+    AccountName TEXT COLLATE NOCASE,
+    AccountNameDisplay TEXT COLLATE NOCASE
+);
+
+CREATE TABLE BudgetBill (
+    BillNo TEXT COLLATE NOCASE,
+    BillDate DATETIME,
+    BudgetBillReceiveNo TEXT COLLATE NOCASE,
+    SupplierID TEXT COLLATE NOCASE,
+    SupplierName TEXT COLLATE NOCASE,
+    InvoiceNo TEXT COLLATE NOCASE,
+    ReferenceNo TEXT COLLATE NOCASE,
+    Particulars TEXT COLLATE NOCASE,
+    BillAmount NUMERIC,
+    NetAmount NUMERIC,
+    Remarks TEXT COLLATE NOCASE,
+    Remarks2 TEXT COLLATE NOCASE,
+    FinancialYear TEXT COLLATE NOCASE,
+    TokenNo TEXT COLLATE NOCASE,
+    TokenDate DATETIME,
+    VoucherNo TEXT COLLATE NOCASE,
+    VoucherDate DATETIME,
+    TINNo TEXT COLLATE NOCASE,
+    BINNo TEXT COLLATE NOCASE,
+    BillFor TEXT COLLATE NOCASE,
+    BillRefNo TEXT COLLATE NOCASE,
+    ProcessPaidReward NUMERIC,
+    LastBill NUMERIC,
+    LastBillBalance NUMERIC,
+    ExcessAllocation NUMERIC,
+    ExcessAllocationLetterNo TEXT COLLATE NOCASE,
+    ReducedAllocation NUMERIC,
+    ReducedAllocationLetterNo TEXT COLLATE NOCASE,
+    BillStatus BIT,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    UpdateOn DATETIME,
+    UpdateBy TEXT COLLATE NOCASE,
+    UpdateFor TEXT COLLATE NOCASE
+);
+
+CREATE TABLE BudgetBillDeductions (
+    BillNo TEXT COLLATE NOCASE,
+    DeductionHead TEXT COLLATE NOCASE,
+    DeductionFinancialCode TEXT COLLATE NOCASE,
+    DeductionAccountName TEXT COLLATE NOCASE,
+    DeductionAccountNameDisplay TEXT COLLATE NOCASE,
+    DeductionAmount NUMERIC
+);
+
+CREATE TABLE BudgetBillPhrases (
+    PhraseFor TEXT COLLATE NOCASE,
+    Phrase TEXT COLLATE NOCASE
+);
