@@ -353,7 +353,7 @@ Public Class FilterOfficeManagement
     Private Sub PopulateRosterDate()
         FromDateTime = CDate(DTPFrom.Value.Date & " " & DateTimePickerTimeFrom.Value.ToLongTimeString)
         ToDateTime = CDate(DTPTo.Value.Date & " " & DateTimePickerTimeTo.Value.ToLongTimeString)
-        SqlText = "select convert(varchar(30),RosterDate,109) + '#'+RosterType as Roster from EmployeeDailyDutyRoster where RosterDate between '" & FromDateTime & "' and '" & ToDateTime & "'"
+        SqlText = "select convert(varchar(30),RosterDate,100) + '#'+RosterType as Roster from EmployeeDailyDutyRoster where RosterDate between '" & FromDateTime & "' and '" & ToDateTime & "'"
         cmd = New OleDbCommand(SqlText, Conn)
         da.SelectCommand = cmd
         If ds.Tables("RosterDate") IsNot Nothing Then
@@ -361,7 +361,7 @@ Public Class FilterOfficeManagement
         End If
         da.Fill(ds, "RosterDate")
         If ds.Tables("RosterDate").Rows.Count > 0 Then
-            PopulateComboV2(ComboBoxRosterDate, ds.Tables("RosterDate"), "RosterDate", "Roster")
+            PopulateComboV2(ComboBoxRosterDate, ds.Tables("RosterDate"), "Roster", "Roster")
         End If
     End Sub
     Private Sub PopulateEmployeeList()

@@ -74,6 +74,17 @@ Public Class LogIn
                 End If
             End If
 
+            ' With login records on, the login and the machine it came from are kept (the office
+            ' management report "OMS USER Machine Access").
+            If Not IsDBNull(ds.Tables("SystemStatus").Rows(0)("LoginRecord")) AndAlso CBool(ds.Tables("SystemStatus").Rows(0)("LoginRecord")) Then
+                cmd = New OleDbCommand("Insert into UserLoginRecords (UserName, MachineName, MacAddress, LoginOn) values (?,?,?,getdate())", Conn)
+                cmd.Parameters.AddWithValue("@UserName", ds.Tables("DBUserSetting").Rows(0)("USER_NAME").ToString)
+                cmd.Parameters.AddWithValue("@MachineName", Environment.MachineName)
+                cmd.Parameters.AddWithValue("@MacAddress", ExistMacAddress())
+                Conn.Open()
+                cmd.ExecuteNonQuery()
+                Conn.Close()
+            End If
             With ds.Tables("DBUserSetting").Rows(0)
                 UserName = .Item("USER_NAME").ToString
                 UserType = .Item("USER_TYPE").ToString

@@ -3794,3 +3794,40 @@ CREATE TABLE BudgetBillPhrases (
     PhraseFor TEXT COLLATE NOCASE,
     Phrase TEXT COLLATE NOCASE
 );
+
+-- Office and other management records the reports read (FilterOfficeManagement,
+-- FilterOtherManagement): attendance punches of employees, users' logins with the machine
+-- (written by LogIn when AdminPage.LoginRecord is set), membership payments and company fund in.
+CREATE TABLE EmployeeAttendance (
+    EmployeeID TEXT COLLATE NOCASE,
+    AttendanceDate DATETIME,
+    InTime DATETIME,
+    OutTime DATETIME
+);
+
+CREATE TABLE UserLoginRecords (
+    UserName TEXT COLLATE NOCASE,
+    MachineName TEXT COLLATE NOCASE,
+    MacAddress TEXT COLLATE NOCASE,
+    LoginOn DATETIME
+);
+
+CREATE TABLE MembershipPayments (
+    MemberID TEXT COLLATE NOCASE,
+    ReceiptNo TEXT COLLATE NOCASE,
+    PaymentOn DATETIME,
+    PaymentFor TEXT COLLATE NOCASE,
+    Amount NUMERIC,
+    EntryBy TEXT COLLATE NOCASE
+);
+
+CREATE TABLE CompanyFundIn (
+    OwnerName TEXT COLLATE NOCASE,
+    FundDate DATETIME,
+    Capital NUMERIC,
+    AccountNo TEXT COLLATE NOCASE,
+    VoucherNo TEXT COLLATE NOCASE,
+    Remarks TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);

@@ -101,4 +101,111 @@ Public Class OfficeTests
             setup.Close()
         End Using
     End Sub
+
+    ''' <summary>Runs a report's command as ButtonShowReport builds it (the licence check that follows its fill would end the program here).</summary>
+    Private Shared Function Report(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        cmd = Conn.CreateCommand()
+        cmd.CommandText = sql
+        For Each value As Object In values
+            cmd.Parameters.AddWithValue("?", value)
+        Next
+        da.SelectCommand = cmd
+        Dim result As New DataSet
+        da.Fill(result, "Report")
+        Return result.Tables("Report")
+    End Function
+
+    Private Shared Function Cells(ByVal table As DataTable, ByVal ParamArray columns() As String) As String
+        Return String.Join("|", table.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", columns.Select(Function(c) Convert.ToString(r(c))))))
+    End Function
+
+    <Fact>
+    Public Sub OfficeAndOtherReportsReturnTheRecords()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("update AdminPage set LoginRecord = 1;" &
+            "insert into Members (LoginName, MemberName, Status) values ('E1', 'Rahim Uddin', 'A'), ('E2', 'Karim Ali', 'A'), ('M9', 'Jamal Hossain', 'A');" &
+            "insert into EmployeeData (EmployeeID, JobID, JoiningDateTime, EmployeePosition, DepartmentName, HRStatus, OfficeTimeFrom, OfficeTimeTo, OT, Active, LA_Sick, JobArea) values " &
+            "('E1', 'J1', '2020-01-01 00:00:00', 'Officer', 'Accounts', 'Permanent', '2026-01-01 09:00:00', '2026-01-01 17:00:00', 1, 1, 14, 'Head Office'), ('E2', 'J2', '2021-01-01 00:00:00', 'Clerk', 'Stores', 'Permanent', '2026-01-01 09:00:00', '2026-01-01 17:00:00', 0, 1, 0, 'Store');" &
+            "insert into EmployeeAttendance values ('E1', '2026-05-04', '2026-05-04 09:20:00', '2026-05-04 18:00:00'), ('E1', '2026-05-05', '2026-05-05 08:55:00', '2026-05-05 17:00:00'), ('E2', '2026-05-04', '2026-05-04 09:00:00', '2026-05-04 16:30:00');" &
+            "insert into EmployeeDailyDutyRoster (RosterDate, RosterType, EmployeeID) values ('2026-05-04 00:00:00', 'Morning', 'E1'), ('2026-05-04 00:00:00', 'Morning', 'E2');" &
+            "insert into EmployeeSalarySetup (EmployeeID, GrossSalary, BasicSalary, HouseRent, OtherAllowance, Tax) values ('E1', 20000, 12000, 6000, 500, 1000);" &
+            "insert into EmployeeSalary (SalaryOn, Remarks, EmployeeID) values ('2026-05-31 00:00:00', 'May', 'E1');" &
+            "insert into SALES (INVOICE_NUMBER, SALES_DATE, CustomerId, SALE_AMOUNT, TOTAL_AMOUNT, SALES_STATUS) values (1, '2026-05-10 10:00:00', 'M9', 500, 480, 'A'), (2, '2026-05-11 10:00:00', 'M9', 300, 300, 'A'), (3, '2026-05-12 10:00:00', 'M9', 900, 900, 'V');" &
+            "insert into MembershipPayments (MemberID, ReceiptNo, PaymentOn, PaymentFor, Amount) values ('M9', '7', '2026-05-02 11:00:00', 'May', 300);" &
+            "insert into CompanyFundIn (OwnerName, FundDate, Capital, VoucherNo) values ('Director A', '2026-05-03 12:00:00', 500000, 'V-1');" &
+            "insert into AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) values ('OtherManagement Members Payments', 'Members Payments', 1, '1', 'Other Management', 'Normal User'), ('OtherManagement Company Fund In', 'Company Fund In', 1, '2', 'Other Management', 'Normal User')")
+        ' E1 logs in: with login records on, the machine is kept.
+        Using prompts As New Prompts, login As New LogIn
+            TestDatabase.Scalar("insert into DBUSERS (USER_NAME, USER_PASSWORD, USER_TYPE, USER_SYSTEM_ENTRY_STATUS, USER_SYSTEM_ENTRY_TILL, USER_COMPUTER_ACCESS) values ('E1', 'e1', 'Normal User', 1, '2099-01-01', 'PC-7')")
+            login.Show()
+            Part(Of TextBox)(login, "txtUserName").Text = "E1"
+            Part(Of TextBox)(login, "txtPassword").Text = "e1"
+            Part(Of Button)(login, "ButtonLogin").PerformClick()
+            Application.OpenForms.OfType(Of ERPForm)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        TestDatabase.Scalar("update UserLoginRecords set LoginOn = '2026-05-06 08:00:00'")
+        UserName = "admin"
+        UserType = "Administrator"
+
+        Using prompts As New Prompts, form As New FilterOfficeManagement
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 5, 1)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 5, 31)
+            Part(Of DateTimePicker)(form, "DateTimePickerTimeTo").Value = New Date(2026, 5, 31, 23, 59, 59)
+            Dim f As String = CStr(form.GetType().GetField("FromDateTime", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form))
+            Dim t As String = CStr(form.GetType().GetField("ToDateTime", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form))
+            Assert.Equal("E1 2026-05-04 20 0 1|E2 2026-05-04 0 30 0", Cells(Report("exec [spEmployeeDailyAttendanceRecords] '" & f & "','" & t & "'"), "EmployeeID", "AttendanceDate", "LateMinutes", "EarlyLeaveMinutes", "OTHours"))
+            Assert.Equal("2026-05-04 09:20:00 18:00:00 8.67|2026-05-05 08:55:00 17:00:00 8.08", Cells(Report("exec [spEmployeeDailyAttendanceRecords] '" & f & "','" & t & "',3,?", "E1"), "AttendanceDate", "InTime", "OutTime", "WorkedHours"))
+            Assert.Equal("E1 2 1 20000|E2 1 0 ", Cells(Report("exec [spEmployeeTotalAttendanceAndSalarySetup] '" & f & "','" & t & "'"), "EmployeeID", "PresentDays", "LateDays", "GrossSalary"))
+            Assert.Equal("E1 Sick 14", Cells(Report("Exec Employee_spRecords @RecordName='OMS_EmployeeLeaveDetails', @DateFrom='" & f & "', @DateTo='" & t & "', @Administrator=1, @EntryBy='Support',@InvoiceNo='', @ID='', @ReceiptNumber=''"), "EmployeeID", "LeaveType", "LeaveAllocated"))
+            ' The roster and salary lists the form fills for the range, passed back as the report does.
+            Dim roster As String = Part(Of ComboBox)(form, "ComboBoxRosterDate").Text
+            Assert.Equal("E1 Rahim Uddin Accounts|E2 Karim Ali Stores", Cells(Report("exec spEmployeeRoster '" & CDate(roster.Split("#")(0)) & "',?", roster.Split("#")(1)), "EmployeeID", "EmployeeName", "DepartmentName"))
+            Dim salaryOn As String = Part(Of ComboBox)(form, "ComboBoxSalaryOn").Text.Split("#")(0).Trim
+            Assert.Equal("E1 May 20000 19500", Cells(Report("exec spEmployeeSalary ?", salaryOn), "EmployeeID", "Remarks", "GrossSalary", "NetPayable"))
+            Assert.Equal("E1 500 1000", Cells(Report("exec [spEmployeeSalary] '" & f & "',?,'" & t & "'", "E1"), "EmployeeID", "OtherAllowances", "Deductions"))
+            Assert.Equal("E1 Officer Head Office|E2 Clerk Store", Cells(Report("exec spActiveDutyMembers @ReportOption=1,@Active=1"), "EmployeeID", "EmployeePosition", "JobArea"))
+            Assert.Equal("E1 Rahim Uddin PC-7", Cells(Report("exec [spUserLoginMachineRecords] '" & f & "','" & t & "',?", "E1"), "UserName", "MemberName", "ComputerAccess"))
+            Assert.Empty(prompts.Messages)
+        End Using
+        ' POS member utilization (SalesLotWise): the void sale is left out.
+        Assert.Equal("M9 Jamal Hossain 2 780", Cells(Report("Exec Employee_spRecords @RecordName='OMS_MemberUtilizationReport', @DateFrom='" & New Date(2026, 5, 1) & "', @DateTo='" & New Date(2026, 5, 31, 23, 59, 59) & "', @Administrator=1, @EntryBy='', @InvoiceNo='', @ID='', @ReceiptNumber=''"), "MemberID", "MemberName", "Invoices", "TotalAmount"))
+
+        ' Others > Reports runs no licence check: each report is shown.
+        Using prompts As New Prompts, form As New FilterOtherManagement
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 5, 1)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 5, 31)
+            ' The handler clears its table once the report is shown: its rows are read as it does.
+            Dim rows As DataTable = Nothing
+            If ds.Tables("Reports") Is Nothing Then ds.Tables.Add("Reports")
+            AddHandler ds.Tables("Reports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
+            For Each name As String In {"OtherManagement Members Payments", "OtherManagement Company Fund In"}
+                form.Text = name
+                Part(Of Button)(form, "ButtonShowReport").PerformClick()
+                Assert.Same(ds.Tables("Reports"), LastReport().Tables(0))
+                Assert.Equal(If(name.EndsWith("Payments"), "M9 Jamal Hossain 300", "Director A 500000 V-1"), If(name.EndsWith("Payments"), Cells(rows, "MemberID", "MemberName", "Amount"), Cells(rows, "OwnerName", "Capital", "VoucherNo")))
+            Next
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccountStatusShowsReceiptsAndPaymentsOfTheModule()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into CompanyFundIn (OwnerName, FundDate, Capital, EntryBy) values ('Director A', '2026-04-20 12:00:00', 1000, 'admin'), ('Director B', '2026-05-03 12:00:00', 5000, 'admin');" &
+            "insert into BudgetBill (BillNo, BillDate, BillFor, NetAmount, BillStatus, EntryBy) values ('1', '2026-05-10 00:00:00', 'Cleaning', 1200, 1, 'admin'), ('2', '2026-05-11 00:00:00', 'Void one', 800, 0, 'admin')")
+        ' Opened as mainHRMIS's account status of the office does (TextBoxModule "HR").
+        Using prompts As New Prompts, form As New AlnoLiaAccountStatus
+            Part(Of TextBox)(form, "TextBoxModule").Text = "HR"
+            form.Show()
+            Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = New Date(2026, 5, 1)
+            Part(Of DateTimePicker)(form, "DateTimePickerDateTo").Value = New Date(2026, 5, 31)
+            Part(Of Button)(form, "ButtonReceiptPayment").PerformClick()
+            Assert.Equal("5000 1200", Part(Of TextBox)(form, "TextBoxTotalAmount1").Text & " " & Part(Of TextBox)(form, "TextBoxTotalAmount2").Text)
+            Assert.Equal("Fund In Director B", Part(Of DataGridView)(form, "DataGridView1")("AccountName1", 0).Value)
+            Assert.Empty(prompts.Messages)
+        End Using
+        Assert.Equal("1000", Cells(Report("exec [spAlnoLiaAccountsReceiptPayments] ?,?,?", New Date(2026, 5, 1), New Date(2026, 5, 31), "HR"), "DebitAmount").Split("|"c)(0))
+    End Sub
 End Class
