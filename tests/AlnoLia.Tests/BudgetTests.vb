@@ -59,4 +59,19 @@ Public Class BudgetTests
         End Using
         Assert.Equal("0 Amount typed wrong admin", TestDatabase.Scalar("select BillStatus || ' ' || UpdateFor || ' ' || UpdateBy from BudgetBill"))
     End Sub
+
+    <Fact>
+    Public Sub ABillNeedsAnAmountAndOnlyASavedBillIsVoided()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New BudgetBillGenerate
+            form.Show()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Part(Of TextBox)(form, "TextBoxBillNo").Text = "9"
+            Part(Of Button)(form, "ButtonVoid").PerformClick()
+            Part(Of Button)(form, "ButtonExpenseBill").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Provide Bill Amount", "Provide Bill No.", "There is no record"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from BudgetBill"))
+    End Sub
 End Class

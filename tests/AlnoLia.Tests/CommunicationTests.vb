@@ -115,4 +115,24 @@ Public Class CommunicationTests
             Assert.Equal("karim@example.org", TestDatabase.Scalar("select EmailAddress from Members where LoginName = 'M2'"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub NothingIsSentWithoutRecipientsAModemOrAMailServer()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Members (LoginName, MemberName, MobileNumber, EmailAddress) values ('M1', 'Rahim', '01711111111', 'rahim@example.org')")
+        Using prompts As New Prompts, form As New CommunicationSMSEmail
+            form.Show()
+            Part(Of Button)(form, "btnSendSMS").PerformClick()
+            form.GetType().GetMethod("LabelSelectAl_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
+            Part(Of TextBox)(form, "TextBoxMessage").Text = "Hello"
+            Part(Of ComboBox)(form, "cboPortName").Text = "/dev/no-such-modem"
+            Part(Of Button)(form, "btnSendSMS").PerformClick()
+            Part(Of Button)(form, "ButtonSendMail").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(4, prompts.Messages.Count)
+            Assert.Equal("Select recipients and write the message.", prompts.Messages(0))
+            Assert.Contains("/dev/no-such-modem", prompts.Messages(1))
+            Assert.Equal({"0 of 1 SMS sent.", "E-mail is not set up."}, prompts.Messages.Skip(2).ToArray())
+        End Using
+    End Sub
 End Class

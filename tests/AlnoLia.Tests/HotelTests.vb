@@ -119,4 +119,25 @@ Public Class HotelTests
         End Using
         Assert.Equal("Checked In", TestDatabase.Scalar("select ReservationStatus from Hotel_Reservation"))
     End Sub
+
+    <Fact>
+    Public Sub PaymentsWaitForASavedRentOrReservation()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Hotel_Properties (PropertyCode, PropertyDisplayName, PropertyActive) values ('P1', 'Flat', 1); insert into Hotel_Rooms (RoomCode, RoomDisplayName) values ('R1', 'Single')")
+        Using prompts As New Prompts(DialogResult.Yes), rent As New Hotel_Property_Rent, room As New Hotel_Reservation
+            rent.Show()
+            Part(Of Button)(rent, "ButtonReserve").PerformClick()
+            Part(Of ComboBox)(rent, "ComboBoxProperty").Text = "P1 # Flat"
+            Part(Of Button)(rent, "ButtonReserve").PerformClick()
+            Part(Of TextBox)(rent, "TextBoxPaymentAmount").Text = "100"
+            Part(Of Button)(rent, "ButtonMakePayment").PerformClick()
+            room.Show()
+            Part(Of ComboBox)(room, "ComboBoxRoomNumber").Text = "R1 # Single"
+            Part(Of Button)(room, "ButtonReserve").PerformClick()
+            Part(Of Button)(room, "ButtonMakePayment").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Select Property", "Add Customer", "Save the rent first", "Select room and add customer", "Reserve the room first"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select (select count(*) from Hotel_Property_Rent_Payment) + count(*) from Hotel_Reservation_Payments"))
+    End Sub
 End Class

@@ -78,4 +78,21 @@ Public Class MembersTests
             Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to save?", "Saved"}, prompts.Messages.ToArray())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub OnlyAMemberOnFileIsUpdatedOrDetailed()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New Members
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxMemberID").Text = "404"
+            Part(Of TextBox)(form, "TextBoxMemberName").Text = "Someone"
+            Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxMemberID").Text = ""
+            Part(Of Button)(form, "ButtonShowMemberDetials").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Select Member", "Select Member"}, prompts.Messages.ToArray())
+            Assert.Empty(Application.OpenForms.OfType(Of MemberDetails)())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Members"))
+    End Sub
 End Class

@@ -208,4 +208,20 @@ Public Class OfficeTests
         End Using
         Assert.Equal("1000", Cells(Report("exec [spAlnoLiaAccountsReceiptPayments] ?,?,?", New Date(2026, 5, 1), New Date(2026, 5, 31), "HR"), "DebitAmount").Split("|"c)(0))
     End Sub
+
+    <Fact>
+    Public Sub EmployeeRecordsNeedAnIDANewJoiningTimeAndARosterType()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New EmployeeData
+            form.Show()
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            AddEmployee(form, "E7", "Accounts", New Date(2022, 2, 1))
+            ' Still adding: the same ID and joining time again is refused.
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Part(Of Button)(form, "ButtonSaveDutyRoster").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Provide Employee ID", "Do you Want to add new record.", "Record saved properly.", "Change Joining Date or time", "Provide Roster Type"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from EmployeeData"))
+    End Sub
 End Class

@@ -100,4 +100,19 @@ Public Class UsersTests
         Assert.Empty(TryLogIn("clerk", "c1"))
         Assert.Equal("Administrator Rina Das", UserType & " " & UserFullName)
     End Sub
+
+    <Fact>
+    Public Sub OnlyAUserOnFileIsUpdatedOrGivenASignature()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts, form As New FormUsers
+            form.Text = "Office Management - Users"
+            form.Show()
+            Part(Of TextBox)(form, "txtUserName").Text = "nobody"
+            Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            Part(Of Button)(form, "ButtonDeleteSignature").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Select user to update", "Select user first"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from DBUSERS where USER_NAME = 'nobody'"))
+    End Sub
 End Class
