@@ -7,6 +7,26 @@ Partial Public Class EmployeeData
     ''' <summary>The employees' records shown in the grid, as the reload after a save reads them.</summary>
     Private Const EmployeeList As String = "SELECT [EmployeeID],Active,GrossSalary, coalesce((select MemberName from members where LoginName=EmployeeID),'') as EmployeeName,[JobID],[JoiningDateTime],[SalaryGrade],[HRStatus],[EmployeePosition],[DepartmentName],[SectionName],[JobArea], coalesce(BranchName,'') as BranchName, coalesce(LastIncreamentDate,getdate()) as LastIncreamentDate,coalesce(IncreamentAmount,0) as IncreamentAmount,coalesce(NextIncreamentDate,getdate()) as NextIncreamentDate , coalesce(OTHour,2) as OTHour, JobDuration, JobEndDate, coalesce(OT,0) as OT,Coalesce(Line,'') as Line FROM [EmployeeData] "
 
+    ''' <summary>The lists the boxes offer: members for the ID, the departments, and what the job records hold.</summary>
+    Private Sub EmployeeData_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        For Each List As KeyValuePair(Of ComboBox, String) In {New KeyValuePair(Of ComboBox, String)(ComboBoxEmployeeID, "select LoginName as Item from Members order by LoginName"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxDepartmentName, "select Name as Item from Department where Active=1 order by Name"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxFilterDepartment, "select '' as Item union select Name from Department where Active=1"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxFilterSection, "select '' as Item union select distinct SectionName from EmployeeData"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxFilterLine, "select '' as Item union select distinct Line from EmployeeData"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxFilterHRStatus, "select '' as Item union select distinct HRStatus from EmployeeData"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxFilterJobID, "select '' as Item union select distinct JobID from EmployeeData"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxEmployeePosition, "select distinct EmployeePosition as Item from EmployeeData where EmployeePosition is not null"),
+                New KeyValuePair(Of ComboBox, String)(ComboBoxHRStatus, "select distinct HRStatus as Item from EmployeeData where HRStatus is not null")}
+            da.SelectCommand = New OleDbCommand(List.Value, Conn)
+            If Not ds.Tables("EmployeeDataList") Is Nothing Then ds.Tables("EmployeeDataList").Clear()
+            da.Fill(ds, "EmployeeDataList")
+            PopulateCombo(List.Key, ds, "EmployeeDataList", "Item")
+        Next
+        ds.Tables.Remove("EmployeeDataList")
+        FormShown = 1
+    End Sub
+
     ''' <summary>Fills the grid with the records the condition picks; the edit boxes are left as they are.</summary>
     Private Sub ShowEmployees(ByVal WhereCond As String, ByVal ParamArray Values() As Object)
         FormShown = 0
