@@ -165,6 +165,8 @@ Public Class OfficeTests
             Assert.Equal("E1 May 20000 19500", Cells(Report("exec spEmployeeSalary ?", salaryOn), "EmployeeID", "Remarks", "GrossSalary", "NetPayable"))
             Assert.Equal("E1 500 1000", Cells(Report("exec [spEmployeeSalary] '" & f & "',?,'" & t & "'", "E1"), "EmployeeID", "OtherAllowances", "Deductions"))
             Assert.Equal("E1 Officer Head Office|E2 Clerk Store", Cells(Report("exec spActiveDutyMembers @ReportOption=1,@Active=1"), "EmployeeID", "EmployeePosition", "JobArea"))
+            TestDatabase.Scalar("insert into MemberStatus values ('D', 'Deceased'); update Members set Status = 'D', StatusDate = '2026-05-20 00:00:00' where LoginName = 'M9'")
+            Assert.Equal("M9 Jamal Hossain Deceased", Cells(Report("exec spEmployeeReports 'LisOfDeceasedMember','" & f & "','" & t & "',?", ""), "LoginName", "MemberName", "StatusDescription"))
             Assert.Equal("E1 Rahim Uddin PC-7", Cells(Report("exec [spUserLoginMachineRecords] '" & f & "','" & t & "',?", "E1"), "UserName", "MemberName", "ComputerAccess"))
             Assert.Empty(prompts.Messages)
         End Using
