@@ -1179,17 +1179,61 @@ CREATE TABLE GeneratedReports (
 CREATE TABLE Hotel_Properties (
     PropertyDisplayName TEXT COLLATE NOCASE,
     PropertyActive BIT,
-    PropertyCode TEXT COLLATE NOCASE
+    PropertyCode TEXT COLLATE NOCASE,
+    PropertyDescription TEXT COLLATE NOCASE,
+    PropertyFacilities TEXT COLLATE NOCASE,
+    PropertyLocation TEXT COLLATE NOCASE,
+    PropertyUnitCharge NUMERIC
 );
 
 CREATE TABLE Hotel_Property_Rent (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    RentTo DATETIME,
+    CustomerList TEXT COLLATE NOCASE,
+    Comments TEXT COLLATE NOCASE,
+    RentDuration NUMERIC,
+    RentDurationUnit TEXT COLLATE NOCASE,
+    UnitCharge NUMERIC,
+    TotalRent NUMERIC,
+    SecurityDeposit NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    VATPercent NUMERIC,
+    VatAmount NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalBill NUMERIC,
+    RentStatus TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Property_Rent_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
     RentFrom DATETIME,
+    RentTo DATETIME,
+    CustomerList TEXT COLLATE NOCASE,
+    Comments TEXT COLLATE NOCASE,
+    RentDuration NUMERIC,
+    RentDurationUnit TEXT COLLATE NOCASE,
+    UnitCharge NUMERIC,
+    TotalRent NUMERIC,
+    SecurityDeposit NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    VATPercent NUMERIC,
+    VatAmount NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalBill NUMERIC,
+    RentStatus TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    EntryBy TEXT COLLATE NOCASE,
     DeleteFor TEXT COLLATE NOCASE,
     DeleteOn DATETIME,
     DeleteBy TEXT COLLATE NOCASE
@@ -1197,23 +1241,51 @@ CREATE TABLE Hotel_Property_Rent_Deleted (
 
 CREATE TABLE Hotel_Property_Rent_Payment (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ReceiptNumber NUMERIC,
+    PaymentOn DATETIME,
+    PaymentAmount NUMERIC,
+    VATAmount NUMERIC,
+    DiscountAmount NUMERIC,
+    PaymentType TEXT COLLATE NOCASE,
+    PaymentDetails TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
     RentFrom DATETIME,
+    ReceiptNumber NUMERIC,
+    PaymentOn DATETIME,
+    PaymentAmount NUMERIC,
+    VATAmount NUMERIC,
+    DiscountAmount NUMERIC,
+    PaymentType TEXT COLLATE NOCASE,
+    PaymentDetails TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
     DeleteOn DATETIME
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Details (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ItemName TEXT COLLATE NOCASE,
+    ItemUnitCharge NUMERIC,
+    ItemUnitQuantity NUMERIC,
+    ItemCharge NUMERIC,
+    ItemChargeDescription TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Property_Rent_Payment_Details_Deleted (
     PropertyCode TEXT COLLATE NOCASE,
-    RentFrom DATETIME
+    RentFrom DATETIME,
+    ItemName TEXT COLLATE NOCASE,
+    ItemUnitCharge NUMERIC,
+    ItemUnitQuantity NUMERIC,
+    ItemCharge NUMERIC,
+    ItemChargeDescription TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Hotel_Reservation_deleted (
@@ -1273,7 +1345,19 @@ CREATE TABLE Hotel_Restaurant_SalesItems (
 );
 
 CREATE TABLE Hotel_Rooms (
-    RoomDisplayName TEXT COLLATE NOCASE
+    RoomDisplayName TEXT COLLATE NOCASE,
+    RoomCode TEXT COLLATE NOCASE,
+    RoomFloor TEXT COLLATE NOCASE,
+    RoomDescription TEXT COLLATE NOCASE,
+    RoomFacilities TEXT COLLATE NOCASE,
+    SingleBed NUMERIC,
+    DoubleBed NUMERIC,
+    ExtraBed NUMERIC,
+    RoomRatePerNight NUMERIC,
+    RateOfAdult NUMERIC,
+    RateOf15to18 NUMERIC,
+    RateOf10to15 NUMERIC,
+    RateOf6to10 NUMERIC
 );
 
 CREATE TABLE InventoryPurchaseOrderItems (
@@ -3733,3 +3817,147 @@ INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchF
     ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
     ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2),
     ('5', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('6', '', '', '', '', '', '', '0', '0', '0', '', '', 1);
+
+-- Reminders of the hotel's rooms (Hotel_Reservation) and properties (Hotel_Property_Rent).
+CREATE TABLE Hotel_Reminders (
+    ReminderFor TEXT COLLATE NOCASE,
+    ReminderOn DATETIME,
+    RoomCode TEXT COLLATE NOCASE,
+    PropertyCode TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+-- A room reserved from CheckedInDate (its key with RoomCode) to CheckedOutDate; payments in
+-- Hotel_Reservation_Payments.
+CREATE TABLE Hotel_Reservation (
+    RoomCode TEXT COLLATE NOCASE,
+    CheckedInDate DATETIME,
+    CheckedOutDate DATETIME,
+    NoOfNights NUMERIC,
+    CustomerList TEXT COLLATE NOCASE,
+    NoOfAdult NUMERIC,
+    NoOf15to18 NUMERIC,
+    NoOf10to15 NUMERIC,
+    NoOf6to10 NUMERIC,
+    RatePerNight BIT,
+    RoomRatePerNight NUMERIC,
+    RateOfAdult NUMERIC,
+    RateOf15to18 NUMERIC,
+    RateOf10to15 NUMERIC,
+    RateOf6to10 NUMERIC,
+    PriceFor1Night NUMERIC,
+    TotalAccommodationAmount NUMERIC,
+    Extra TEXT COLLATE NOCASE,
+    ExtraPrice NUMERIC,
+    MealPrice NUMERIC,
+    Charges TEXT COLLATE NOCASE,
+    ChargesAmount NUMERIC,
+    VATPercent NUMERIC,
+    VATAmount NUMERIC,
+    Discount TEXT COLLATE NOCASE,
+    DiscountAmount NUMERIC,
+    TotalAmount NUMERIC,
+    Comments TEXT COLLATE NOCASE,
+    ReservationStatus TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+-- Budget bills (BudgetBillGenerate): the accounts of bill and deduction heads, the bills, their
+-- deductions and the phrases kept for the bill-for and remarks boxes.
+CREATE TABLE BudgetAccounts (
+    HeadType TEXT COLLATE NOCASE,
+    Head TEXT COLLATE NOCASE,
+    FinancialCode TEXT COLLATE NOCASE,
+    AccountName TEXT COLLATE NOCASE,
+    AccountNameDisplay TEXT COLLATE NOCASE
+);
+
+CREATE TABLE BudgetBill (
+    BillNo TEXT COLLATE NOCASE,
+    BillDate DATETIME,
+    BudgetBillReceiveNo TEXT COLLATE NOCASE,
+    SupplierID TEXT COLLATE NOCASE,
+    SupplierName TEXT COLLATE NOCASE,
+    InvoiceNo TEXT COLLATE NOCASE,
+    ReferenceNo TEXT COLLATE NOCASE,
+    Particulars TEXT COLLATE NOCASE,
+    BillAmount NUMERIC,
+    NetAmount NUMERIC,
+    Remarks TEXT COLLATE NOCASE,
+    Remarks2 TEXT COLLATE NOCASE,
+    FinancialYear TEXT COLLATE NOCASE,
+    TokenNo TEXT COLLATE NOCASE,
+    TokenDate DATETIME,
+    VoucherNo TEXT COLLATE NOCASE,
+    VoucherDate DATETIME,
+    TINNo TEXT COLLATE NOCASE,
+    BINNo TEXT COLLATE NOCASE,
+    BillFor TEXT COLLATE NOCASE,
+    BillRefNo TEXT COLLATE NOCASE,
+    ProcessPaidReward NUMERIC,
+    LastBill NUMERIC,
+    LastBillBalance NUMERIC,
+    ExcessAllocation NUMERIC,
+    ExcessAllocationLetterNo TEXT COLLATE NOCASE,
+    ReducedAllocation NUMERIC,
+    ReducedAllocationLetterNo TEXT COLLATE NOCASE,
+    BillStatus BIT,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME,
+    UpdateOn DATETIME,
+    UpdateBy TEXT COLLATE NOCASE,
+    UpdateFor TEXT COLLATE NOCASE
+);
+
+CREATE TABLE BudgetBillDeductions (
+    BillNo TEXT COLLATE NOCASE,
+    DeductionHead TEXT COLLATE NOCASE,
+    DeductionFinancialCode TEXT COLLATE NOCASE,
+    DeductionAccountName TEXT COLLATE NOCASE,
+    DeductionAccountNameDisplay TEXT COLLATE NOCASE,
+    DeductionAmount NUMERIC
+);
+
+CREATE TABLE BudgetBillPhrases (
+    PhraseFor TEXT COLLATE NOCASE,
+    Phrase TEXT COLLATE NOCASE
+);
+
+-- Office and other management records the reports read (FilterOfficeManagement,
+-- FilterOtherManagement): attendance punches of employees, users' logins with the machine
+-- (written by LogIn when AdminPage.LoginRecord is set), membership payments and company fund in.
+CREATE TABLE EmployeeAttendance (
+    EmployeeID TEXT COLLATE NOCASE,
+    AttendanceDate DATETIME,
+    InTime DATETIME,
+    OutTime DATETIME
+);
+
+CREATE TABLE UserLoginRecords (
+    UserName TEXT COLLATE NOCASE,
+    MachineName TEXT COLLATE NOCASE,
+    MacAddress TEXT COLLATE NOCASE,
+    LoginOn DATETIME
+);
+
+CREATE TABLE MembershipPayments (
+    MemberID TEXT COLLATE NOCASE,
+    ReceiptNo TEXT COLLATE NOCASE,
+    PaymentOn DATETIME,
+    PaymentFor TEXT COLLATE NOCASE,
+    Amount NUMERIC,
+    EntryBy TEXT COLLATE NOCASE
+);
+
+CREATE TABLE CompanyFundIn (
+    OwnerName TEXT COLLATE NOCASE,
+    FundDate DATETIME,
+    Capital NUMERIC,
+    AccountNo TEXT COLLATE NOCASE,
+    VoucherNo TEXT COLLATE NOCASE,
+    Remarks TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
