@@ -126,6 +126,8 @@ Public Class RegistrationTests
             LoadRegistration(form)
             Run(form, "Appointment_Shown")
             Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
+            Dim slips As List(Of DataTable) = Capture(Local(form), "Registration")
+            Part(Of CheckBox)(form, "CheckBoxPrintOnAddNew").Checked = True
             FillPatient(form, "Karim Mia")
             PickService(form, "X-Ray Chest # Charge: 800")
             Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "800"
@@ -135,6 +137,7 @@ Public Class RegistrationTests
             Assert.Equal({"Do you want to Save?"}, prompts.Messages)
             Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
             Assert.Equal(track & " Karim Mia X-Ray Chest 800 800 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientName"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("NetBill"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
+            Assert.Equal(track & " Karim Mia X-Ray Chest", String.Join(" ", slips.Last().Rows(0)("TrackNumber"), slips.Last().Rows(0)("PatientName"), slips.Last().Rows(0)("ServiceTitle")))
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
@@ -142,5 +145,49 @@ Public Class RegistrationTests
         Assert.Equal("T S002 800", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount from RegistrationItemsEvening"))
         Assert.Equal("800 Cash admin", TestDatabase.Scalar("select PaymentAmount || ' ' || PaymentType || ' ' || EntryBy from RegistrationPaymentsEvening"))
         Assert.Equal("Radiology 800 800", TestDatabase.Scalar("select ServiceType || ' ' || Bill || ' ' || Payment from RegistrationPaymentOnServiceType"))
+    End Sub
+    <Fact>
+    Public Sub ARegistrationWithoutNameOrServiceOrOverTheDiscountLimitIsRefused()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            PickService(form, "CBC # Charge: 500")
+            Run(form, "ButtonAddNew_Click")
+            FillPatient(form, "Rahima Begum")
+            Part(Of DataGridView)(form, "DataGridViewItemBill").Rows.Clear()
+            Run(form, "ButtonAddNew_Click")
+            PickService(form, "X-Ray Chest # Charge: 800")
+            Part(Of TextBox)(form, "TextBoxDiscountAmount").Text = "200"
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal({"Please provide patient name", "Please add a job", "You can provide maximum 10 % discount"}, prompts.Messages)
+            Assert.True(Part(Of Button)(form, "ButtonAddNew").Enabled)
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Patient"))
+    End Sub
+
+    <Fact>
+    Public Sub ServiceRemainListsTheDaysTestsWithoutReport()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName) values ('26000001', 'Rahima Begum')")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, EntryBy) values ('26000001', '26000001', 'admin')")
+        TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, AppointmentDate, SampleCollection, ReportGeneration) values ('26000001', 'T', 'S001', datetime('now', 'localtime'), '1', 0), ('26000001', 'T', 'S002', datetime('now', 'localtime'), '0', 1), ('26000001', 'T', 'S002', datetime('now', '-3 days'), '0', 0)")
+        Dim rows As New List(Of String)
+        Using closer As New Timer With {.Interval = 100}, form As New PMS_AppointmentSinglePage
+            AddHandler closer.Tick, Sub()
+                                        For Each search As FormGeneralSearchWithOrder In Application.OpenForms.OfType(Of FormGeneralSearchWithOrder)().ToList()
+                                            For Each row As DataGridViewRow In Part(Of DataGridView)(search, "DataGridView1").Rows
+                                                rows.Add(String.Join(" ", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)) & " " & row.Cells(6).Value)
+                                            Next
+                                            search.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            LoadRegistration(form)
+            Run(form, "ButtonServiceRemain_Click")
+        End Using
+        Assert.Equal({"26000001 26000001 Rahima Begum S001 CBC Yes"}, rows)
     End Sub
 End Class
