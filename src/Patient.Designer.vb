@@ -301,6 +301,7 @@ Partial Class Patient
         Me.Label14.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label14)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView1)
         Me.Label9.Name = "Label9"
         Me.Label9.AutoSize = True
@@ -342,6 +343,7 @@ Partial Class Patient
         Me.CheckBoxAutoCode.Text = "Auto Code"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxAutoCode)
         Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.LayoutPanel.Controls.Add(Me.DataGridView2)
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.HeaderText = "Data Grid View Text Box Column14"

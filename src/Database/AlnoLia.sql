@@ -1630,7 +1630,25 @@ CREATE TABLE Patient (
     PatientBirthDate DATETIME,
     PatientEmailAddress TEXT COLLATE NOCASE,
     PatientBloodGroup TEXT COLLATE NOCASE,
-    PatientUnion TEXT COLLATE NOCASE
+    PatientUnion TEXT COLLATE NOCASE,
+    PatientZipCode TEXT COLLATE NOCASE,
+    PatientCountry TEXT COLLATE NOCASE,
+    PatientPhone1 TEXT COLLATE NOCASE,
+    PatientMother TEXT COLLATE NOCASE,
+    PatientReligion TEXT COLLATE NOCASE,
+    PatientEducation TEXT COLLATE NOCASE,
+    PatientOccupation TEXT COLLATE NOCASE,
+    PatientMaritalStatus TEXT COLLATE NOCASE,
+    PatientOtherAddress TEXT COLLATE NOCASE,
+    PatientPostOffice TEXT COLLATE NOCASE,
+    PatientWardNo TEXT COLLATE NOCASE,
+    PatientStatus BIT,
+    HealthCardIssueDate DATETIME,
+    HealthCardExpireDate DATETIME,
+    HealthCardAllowed NUMERIC,
+    PatientImage BLOB,
+    AppsPassword TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE PatientAmbulance (

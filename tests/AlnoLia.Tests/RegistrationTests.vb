@@ -190,4 +190,47 @@ Public Class RegistrationTests
         End Using
         Assert.Equal({"26000001 26000001 Rahima Begum S001 CBC Yes"}, rows)
     End Sub
+    <Fact>
+    Public Sub ThePatientMasterCreatesFindsAndHandsBackAPatient()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PatientHealthCardFacility (HealthCardType, ServiceType, DiscountPercent) values ('Gold', 'Pathology', 10)")
+        Dim caller As New TextBox
+        Dim id As String = Now.ToString("yy") & "000001"
+        Using prompts As New Prompts(DialogResult.Yes), form As New Patient
+            ' Opened from a registration form (ButtonNewPatient): the saved ID goes back to its box.
+            form.PassTextbox(caller, 1)
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Begum"
+            Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
+            Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
+            Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
+            Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
+            Part(Of TextBox)(form, "TextBoxPatientPhone2").Text = "01711000000"
+            Part(Of ComboBox)(form, "ComboBoxHealthCardType").SelectedIndex = Part(Of ComboBox)(form, "ComboBoxHealthCardType").FindStringExact("Gold")
+            Part(Of PictureBox)(form, "PictureBoxPatient").Image = New Bitmap(8, 8)
+            Run(form, "ButtonSave_Click")
+            Assert.Equal({"Do you want to save?"}, prompts.Messages)
+            Assert.True(form.IsDisposed Or Not form.Visible)
+        End Using
+        Assert.Equal(id, caller.Text)
+        Assert.Equal(id & " Rahima Begum F Gold 1 35 1", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || HealthCardType || ' ' || HealthCardAllowed || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) || ' ' || (length(PatientImage) > 0) from Patient"))
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('" & id & "', '" & id & "', datetime('now'))")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Patient
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxSearchByPatientName").Text = "rahima"
+            Run(form, "ButtonSearch_Click")
+            Assert.Equal("Rahima Begum", Part(Of DataGridView)(form, "DataGridView1")("PatientName", 0).Value)
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = id
+            Run(form, "ButtonSearchByTrackNo_Click")
+            Assert.Equal(id & " Rahima Begum 01711000000 35", Part(Of TextBox)(form, "TextBoxPatientId").Text & " " & Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of TextBox)(form, "TextBoxPatientPhone2").Text & " " & Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text)
+            ' An edit updates the same patient; the ID card carries it with its barcode.
+            Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Khatun"
+            Run(form, "ButtonSave_Click")
+            Run(form, "ButtonPatientIDCard_Click")
+            Dim card As CrystalDecisions.CrystalReports.Engine.ReportDocument = Part(Of Object)(Application.OpenForms.OfType(Of Report)().Last(), "CrystalReportViewer1").ReportSource
+            Assert.Equal("CrystalReportPMSPatientIDCard Rahima Khatun True", card.Name & " " & card.Tables(0).Rows(0)("PatientName") & " " & (TypeOf card.Tables(0).Rows(0)("PatientIDBarCode") Is Byte()))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient where PatientName = 'Rahima Khatun'"))
+    End Sub
 End Class
