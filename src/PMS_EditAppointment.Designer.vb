@@ -203,6 +203,7 @@ Partial Class PMS_EditAppointment
         Me.Label7.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label7)
         Me.ComboBoxJobType.Name = "ComboBoxJobType"
+        Me.ComboBoxJobType.Items.AddRange(New Object() {"Test", "Consultency"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxJobType)
         Me.ButtonAdd.Name = "ButtonAdd"
         Me.ButtonAdd.Text = "Add"
@@ -302,6 +303,7 @@ Partial Class PMS_EditAppointment
         Me.PictureBoxLastEntryTrackNumberBarcode.Name = "PictureBoxLastEntryTrackNumberBarcode"
         Me.LayoutPanel.Controls.Add(Me.PictureBoxLastEntryTrackNumberBarcode)
         Me.ComboBoxDoctorStatus.Name = "ComboBoxDoctorStatus"
+        Me.ComboBoxDoctorStatus.Items.AddRange(New Object() {"Internal", "External"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxDoctorStatus)
         Me.CheckBoxShowRegistration.Name = "CheckBoxShowRegistration"
         Me.CheckBoxShowRegistration.Text = "Show Registration"
@@ -320,7 +322,6 @@ Partial Class PMS_EditAppointment
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
         Me.CalendarColumn1.Name = "CalendarColumn1"
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
-        Me.DataGridView2.Columns.Add(Me.CalendarColumn1)
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
@@ -339,7 +340,6 @@ Partial Class PMS_EditAppointment
         Me.LayoutPanel.Controls.Add(Me.Label27)
         Me.CalendarColumn2.Name = "CalendarColumn2"
         Me.CalendarColumn2.HeaderText = "Calendar Column2"
-        Me.DataGridView2.Columns.Add(Me.CalendarColumn2)
         Me.TextBoxDetailRemarks.Name = "TextBoxDetailRemarks"
         Me.LayoutPanel.Controls.Add(Me.TextBoxDetailRemarks)
         Me.Label21.Name = "Label21"
@@ -440,6 +440,7 @@ Partial Class PMS_EditAppointment
         Me.ComboBoxPatientAgeYear.Name = "ComboBoxPatientAgeYear"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxPatientAgeYear)
         Me.ComboBoxSex.Name = "ComboBoxSex"
+        Me.ComboBoxSex.Items.AddRange(New Object() {"M", "F", "O"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxSex)
         Me.ButtonUpdatePatientInfo.Name = "ButtonUpdatePatientInfo"
         Me.ButtonUpdatePatientInfo.Text = "Update Patient Info"
@@ -531,31 +532,31 @@ Partial Class PMS_EditAppointment
         Me.LayoutPanel.Controls.Add(Me.TextBoxTransactionID)
         Me.Jobtype.Name = "Jobtype"
         Me.Jobtype.HeaderText = "Jobtype"
-        Me.DataGridView1.Columns.Add(Me.Jobtype)
+        Me.DataGridView2.Columns.Add(Me.Jobtype)
         Me.Description.Name = "Description"
         Me.Description.HeaderText = "Description"
-        Me.DataGridView1.Columns.Add(Me.Description)
+        Me.DataGridView2.Columns.Add(Me.Description)
         Me.ServiceType1.Name = "ServiceType1"
         Me.ServiceType1.HeaderText = "Service Type1"
-        Me.DataGridView1.Columns.Add(Me.ServiceType1)
+        Me.DataGridView2.Columns.Add(Me.ServiceType1)
         Me.Amount.Name = "Amount"
         Me.Amount.HeaderText = "Amount"
-        Me.DataGridView1.Columns.Add(Me.Amount)
+        Me.DataGridView2.Columns.Add(Me.Amount)
         Me.ItemDiscountAmount.Name = "ItemDiscountAmount"
         Me.ItemDiscountAmount.HeaderText = "Item Discount Amount"
-        Me.DataGridView1.Columns.Add(Me.ItemDiscountAmount)
+        Me.DataGridView2.Columns.Add(Me.ItemDiscountAmount)
         Me.AppointmentDate.Name = "AppointmentDate"
         Me.AppointmentDate.HeaderText = "Appointment Date"
-        Me.DataGridView1.Columns.Add(Me.AppointmentDate)
+        Me.DataGridView2.Columns.Add(Me.AppointmentDate)
         Me.AppointmentTime.Name = "AppointmentTime"
         Me.AppointmentTime.HeaderText = "Appointment Time"
-        Me.DataGridView1.Columns.Add(Me.AppointmentTime)
+        Me.DataGridView2.Columns.Add(Me.AppointmentTime)
         Me.ServiceCode.Name = "ServiceCode"
         Me.ServiceCode.HeaderText = "Service Code"
-        Me.DataGridView1.Columns.Add(Me.ServiceCode)
+        Me.DataGridView2.Columns.Add(Me.ServiceCode)
         Me.SupportingItemParent.Name = "SupportingItemParent"
         Me.SupportingItemParent.HeaderText = "Supporting Item Parent"
-        Me.DataGridView1.Columns.Add(Me.SupportingItemParent)
+        Me.DataGridView2.Columns.Add(Me.SupportingItemParent)
         Me.ButtonVoid.Name = "ButtonVoid"
         Me.ButtonVoid.Text = "Void"
         Me.LayoutPanel.Controls.Add(Me.ButtonVoid)

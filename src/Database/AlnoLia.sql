@@ -2057,7 +2057,10 @@ CREATE TABLE Registration (
     TotalPayment NUMERIC,
     CareOf TEXT COLLATE NOCASE,
     AdmissionTrackNumber TEXT COLLATE NOCASE,
-    PatientRegistrationType TEXT COLLATE NOCASE
+    PatientRegistrationType TEXT COLLATE NOCASE,
+    MarketingBy TEXT COLLATE NOCASE,
+    Department TEXT COLLATE NOCASE,
+    ReportDeliveryDateTime DATETIME
 );
 
 CREATE TABLE RegistrationEvening (

@@ -233,4 +233,40 @@ Public Class RegistrationTests
         End Using
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient where PatientName = 'Rahima Khatun'"))
     End Sub
+    <Fact>
+    Public Sub AnAppointmentIsEditedPaidReprintedAndVoided()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex, PatientPhone2, PatientBirthDate) values ('26000001', 'Rahima Begum', 'F', '01711000000', date('now', '-35 years'))")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate, EntryBy, TotalRegistrationCharge, DiscountAmount, TotalPayment) values ('26000001', '26000001', datetime('now'), 'admin', 500, 0, 300)")
+        TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, Amount, ItemDiscountAmount, AppointmentDate) values ('26000001', 'T', 'S001', 500, 0, date('now'))")
+        TestDatabase.Scalar("insert into RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, EntryBy) values ('26000001', datetime('now'), 300, 'Cash', 'admin')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_EditAppointment
+            form.Show()
+            Run(form, "PMS_EditAppointment_Shown")
+            Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text = "26000001"
+            Assert.Equal("Rahima Begum 1 300 500 -200", Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of DataGridView)(form, "DataGridView2").Rows.Count & " " & Part(Of TextBox)(form, "TextBoxAdvance").Text & " " & Part(Of TextBox)(form, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(form, "TextBoxChangeAmount").Text)
+            ' An X-ray is added, 100 off, and the rest is paid.
+            Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxDescription")
+            services.SelectedIndex = services.FindStringExact("X-Ray Chest")
+            Run(form, "ButtonAdd_Click")
+            Assert.Equal("1300 2", Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text & " " & Part(Of DataGridView)(form, "DataGridView1").Rows.Count)
+            Part(Of DataGridView)(form, "DataGridView1")("Discount", 1).Value = 100
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "900"
+            Assert.Equal("1200 0", Part(Of TextBox)(form, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(form, "TextBoxChangeAmount").Text)
+            Part(Of CheckBox)(form, "CheckBoxShowRegistration").Checked = True
+            Run(form, "ButtonAddNew_Click")
+            Run(form, "ButtonShowReceipt_Click")
+            Assert.Equal({"Money Recipt - Before Edit", "Money Recipt - After Edit", "Money Receipt"}, Application.OpenForms.OfType(Of Report)().Select(Function(f) f.Text))
+            Assert.Equal("1300 100 1200", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from Registration"))
+            Assert.Equal("S001 500 0|S002 800 0", TestDatabase.Scalar("select group_concat(Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by Description)"))
+            Assert.Equal("Pathology 500 0|Radiology 800 100", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
+            Assert.Equal("300|900", TestDatabase.Scalar("select group_concat(PaymentAmount, '|') from (select * from RegistrationPayments order by PaymentAmount)"))
+            Run(form, "ButtonVoid_Click")
+            Assert.Equal({"Do you want to update?", "Do you want to void this registration?"}, prompts.Messages)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("0 0 1", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TemporarySuspended from Registration"))
+        Assert.Equal("0 VOID|0 VOID", TestDatabase.Scalar("select group_concat(Amount || ' ' || ItemNote, '|') from RegistrationItems"))
+    End Sub
 End Class
