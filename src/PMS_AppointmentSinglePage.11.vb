@@ -430,7 +430,7 @@ Partial Public Class PMS_AppointmentSinglePage
             ComboBoxDepartment.Text = DoctorInfo(0)("Doctor_Department")
 
             DoctorCode = DoctorInfo(0)("Doctor_Code")
-            LabelMaxTestPerDay.Text = DoctorInfo(0)("AppointmentMaxLimitPerDay")
+            LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE='" & CStr(DoctorCode).Replace("'", "''") & "'"))
             If DoctorInfo(0)("DoctorRoomNo") <> "" Then
                 ' The previous room text is kept, any occurrence of this doctor's room is removed
                 ' from it, and the room is appended once at the end. Reselecting the doctor with

@@ -74,6 +74,10 @@ Public Class RegistrationTests
             Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
             Dim slips As List(Of DataTable) = Capture(Local(form), "Registration")
             FillPatient(form, "Rahima Begum")
+            ' Referred by a doctor picked by code (the referrer list as Load fills it).
+            Local(form).Tables.Add("DoctorSetupRef").Columns.AddRange({New DataColumn("Doctor_Name"), New DataColumn("DOCTOR_CODE")})
+            Local(form).Tables("DoctorSetupRef").Rows.Add("Dr. Karim (Internal)", "D01")
+            Part(Of TextBox)(form, "TextBoxDoctorCode").Text = "D01"
             ' CBC and an X-ray go on the bill, 100 off, 1000 received of 1200.
             PickService(form, "CBC # Charge: 500")
             PickService(form, "X-Ray Chest # Charge: 800")
@@ -113,7 +117,7 @@ Public Class RegistrationTests
         End Using
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient"))
         Assert.Equal(year & "000001 Rahima Begum F 01711000000 35", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || PatientPhone2 || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) from Patient"))
-        Assert.Equal("1300 100 1000|500 0 500", TestDatabase.Scalar("select group_concat(TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment, '|') from (select * from Registration order by TrackNumber)"))
+        Assert.Equal("1300 100 1000 D01|500 0 500 D01", TestDatabase.Scalar("select group_concat(TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment || ' ' || ReferredBy, '|') from (select * from Registration order by TrackNumber)"))
         Assert.Equal("T S001 500 0|T S002 800 100|T S001 500 0", TestDatabase.Scalar("select group_concat(JobType || ' ' || Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by TrackNumber, Description)"))
         Assert.Equal("Pathology 500 0 500|Radiology 800 100 500|Pathology 500 0 500", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by TrackNumber, ServiceType)"))
         Assert.Equal("1000 Cash|500 Cash", TestDatabase.Scalar("select group_concat(PaymentAmount || ' ' || PaymentType, '|') from (select * from RegistrationPayments order by TrackNumber)"))
