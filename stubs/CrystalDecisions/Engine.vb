@@ -27,14 +27,15 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Me.Name = System.IO.Path.GetFileNameWithoutExtension(filename.Replace("\", "/"))
         End Sub
 
+        ''' <summary>Reads the data in, as Crystal does: emptying the table afterwards leaves the report's rows.</summary>
         Public Sub SetDataSource(ByVal dataSource As Object)
             dataTables.Clear()
             If TypeOf dataSource Is DataSet Then
                 For Each table As DataTable In DirectCast(dataSource, DataSet).Tables
-                    dataTables.Add(table)
+                    dataTables.Add(table.Copy())
                 Next
             ElseIf TypeOf dataSource Is DataTable Then
-                dataTables.Add(DirectCast(dataSource, DataTable))
+                dataTables.Add(DirectCast(dataSource, DataTable).Copy())
             ElseIf TypeOf dataSource Is DataView Then
                 dataTables.Add(DirectCast(dataSource, DataView).ToTable())
             End If

@@ -59,6 +59,12 @@ Public Class RegistrationTests
         services.SelectedIndex = services.FindStringExact(title)
     End Sub
 
+    ''' <summary>A receipt shown: its title, items, net bill and payment.</summary>
+    Private Shared Function Receipt(ByVal report As Report) As String
+        Dim rows As DataRowCollection = Part(Of Object)(report, "CrystalReportViewer1").ReportSource.Tables(0).Rows
+        Return report.Text & ": " & String.Join(" ", rows.Cast(Of DataRow).Select(Function(r) r("ServiceTitle"))) & " " & rows(0)("NetBill") & " " & rows(0)("TotalPayment")
+    End Function
+
     Private Shared Sub AddServices()
         TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays, ServiceRoom, ServiceMaxLimitPerDay) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567', '101', '20'), ('S002', 'Radiology', 'X-Ray Chest', 800, 1, '0', '1234567', '', '20')")
         TestDatabase.Scalar("insert into PatientUserDiscountLimit (UserName, ServiceFor, ServiceType, DiscountLimitP, OverallDiscountLimitP) values ('admin', 'Diagnostic', 'Radiology', '20', 10)")
@@ -261,13 +267,15 @@ Public Class RegistrationTests
             Part(Of CheckBox)(form, "CheckBoxShowRegistration").Checked = True
             Run(form, "ButtonAddNew_Click")
             Run(form, "ButtonShowReceipt_Click")
-            Assert.Equal({"Money Recipt - Before Edit", "Money Recipt - After Edit", "Money Receipt"}, Application.OpenForms.OfType(Of Report)().Select(Function(f) f.Text))
+            ' The receipts as they were and as they are: items, net bill, paid.
+            Assert.Equal({"Money Recipt - Before Edit: CBC 500 300", "Money Recipt - After Edit: CBC X-Ray Chest 1200 1200", "Money Receipt: CBC X-Ray Chest 1200 1200"}, Application.OpenForms.OfType(Of Report)().Select(Function(f) Receipt(f)))
             Assert.Equal("1300 100 1200", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from Registration"))
             Assert.Equal("S001 500 0|S002 800 0", TestDatabase.Scalar("select group_concat(Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by Description)"))
             Assert.Equal("Pathology 500 0|Radiology 800 100", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
             Assert.Equal("300|900", TestDatabase.Scalar("select group_concat(PaymentAmount, '|') from (select * from RegistrationPayments order by PaymentAmount)"))
             Run(form, "ButtonVoid_Click")
             Assert.Equal({"Do you want to update?", "Do you want to void this registration?"}, prompts.Messages)
+            Assert.Equal("Money Receipt - Void: CBC X-Ray Chest 0 1200", Receipt(Application.OpenForms.OfType(Of Report)().Last()))
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
         Assert.Equal("0 0 1", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TemporarySuspended from Registration"))
