@@ -167,7 +167,7 @@ L0:     Return ReturnValue
                 DataGridView1.Item("PatientID", j).Value = .Rows(i).Item("PatientID")
                 DataGridView1.Item("PatientName", j).Value = .Rows(i).Item("PatientName")
                 DataGridView1.Item("PatientAddressLine2", j).Value = .Rows(i).Item("PatientAddressLine2")
-                DataGridView1.Item("PatientPhone2", j).Value = "*******" & Microsoft.VisualBasic.Right(.Rows(i).Item("PatientPhone2"), 4)
+                DataGridView1.Item("PatientPhone2", j).Value = "*******" & Microsoft.VisualBasic.Right(.Rows(i).Item("PatientPhone2") & "", 4)
                 If .Columns.Contains("PatientCareOf") Then DataGridView1.Item("PatientCareOf", j).Value = .Rows(i).Item("PatientCareOf")
                 j += 1
             Next i

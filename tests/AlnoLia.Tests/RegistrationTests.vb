@@ -225,11 +225,12 @@ Public Class RegistrationTests
         Assert.Equal(id, caller.Text)
         Assert.Equal(id & " Rahima Begum F Gold 1 35 1", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || HealthCardType || ' ' || HealthCardAllowed || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) || ' ' || (length(PatientImage) > 0) from Patient"))
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('" & id & "', '" & id & "', datetime('now'))")
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName) values ('" & Now.ToString("yy") & "000002', 'Rahim Uddin')")
         Using prompts As New Prompts(DialogResult.Yes), form As New Patient
             form.Show()
-            Part(Of TextBox)(form, "TextBoxSearchByPatientName").Text = "rahima"
+            Part(Of TextBox)(form, "TextBoxSearchByPatientName").Text = "rahim"
             Run(form, "ButtonSearch_Click")
-            Assert.Equal("Rahima Begum", Part(Of DataGridView)(form, "DataGridView1")("PatientName", 0).Value)
+            Assert.Equal({"Rahim Uddin", "Rahima Begum"}, Part(Of DataGridView)(form, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("PatientName").Value))
             Part(Of TextBox)(form, "TextBoxTrackNumber").Text = id
             Run(form, "ButtonSearchByTrackNo_Click")
             Assert.Equal(id & " Rahima Begum 01711000000 35", Part(Of TextBox)(form, "TextBoxPatientId").Text & " " & Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of TextBox)(form, "TextBoxPatientPhone2").Text & " " & Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text)
