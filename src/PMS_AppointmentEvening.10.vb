@@ -146,7 +146,7 @@ Partial Public Class PMS_AppointmentEvening
             MessageBox.Show("Service already exists", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        Dim NewCode As String = "S" & Microsoft.VisualBasic.Right("000" & (Val(GetSingleData("ServiceSetup", "Code", "select max(cast(substr(ServiceCode, 2) as integer)) as Code from ServiceSetup where ServiceCode like 'S%'")) + 1), 3)
+        Dim NewCode As String = "S" & Microsoft.VisualBasic.Right("000" & (Val(GetSingleData("ServiceSetup", "Code", "select max(cast(substring(ServiceCode, 2, 10) as integer)) as Code from ServiceSetup where ServiceCode like 'S%'")) + 1), 3)
         SqlText = "insert into ServiceSetup (ServiceCode, ServiceTitle, ServiceType, ServiceGroup, ServiceFee, RF, IrregularService, ServiceStatus, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, ReportAfterDays) values (?,?,?,?,?,?,?,1,'1234567','0','',1)"
         cmd = New OleDbCommand(SqlText, Conn)
         For Each Value As Object In New Object() {NewCode, TextBoxNewServiceName.Text.Trim, ComboBoxNewServiceGroup.Text.Trim, ComboBoxNewServiceGroup.Text.Trim, Val(TextBoxNewServiceAmount.Text), Val(TextBoxNewServiceRF.Text).ToString, CheckBoxIrregularService.Checked}

@@ -410,7 +410,7 @@ Partial Public Class PMS_EditAppointment
     Private Sub ButtonNewRefferedBy_Click(sender As Object, e As EventArgs) Handles ButtonNewRefferedBy.Click
         Dim DoctorName As String = ComboBoxRefferedBy.Text.Trim
         If DoctorName = "" Or ComboBoxRefferedBy.FindStringExact(DoctorName) >= 0 Then Exit Sub
-        Dim Code As String = Val(GetSingleData("DoctorSetup", "Code", "select max(cast(DOCTOR_CODE as integer)) as Code from DoctorSetup where DOCTOR_CODE not glob '*[^0-9]*'")) + 1
+        Dim Code As String = Val(GetSingleData("DoctorSetup", "Code", "select max(cast(DOCTOR_CODE as numeric)) as Code from DoctorSetup where isnumeric(DOCTOR_CODE)=1")) + 1
         If Val(Code) < 100 Then Code = "100"
         If Not RunAll(New List(Of OleDbCommand) From {Command("INSERT INTO DoctorSetup (DOCTOR_CODE, Doctor_Name, Doctor_Status, Doctor_Fee, DoctorActive, DefaultReferredBy, ServiceAvailableDays, RefName) VALUES (?,?,?,0,'True','False','1234567',?)", Code, DoctorName, ComboBoxDoctorStatus.Text, DoctorName)}) Then Exit Sub
         getInitialValues()

@@ -15,7 +15,7 @@ Partial Public Class Patient
         If MessageBox.Show(IIf(NewPatient, "Do you want to save?", "Do you want to update?"), mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         If NewPatient And (CheckBoxAutoCode.Checked Or TextBoxPatientId.Text.Trim = "") Then
             Dim Year As String = Now.ToString("yy")
-            TextBoxPatientId.Text = Year & Microsoft.VisualBasic.Right("000000" & (Val(GetSingleData("Patient", "Serial", "select max(cast(substr(PatientId, 3) as integer)) as Serial from Patient where PatientId like '" & Year & "%'")) + 1), 6)
+            TextBoxPatientId.Text = Year & Microsoft.VisualBasic.Right("000000" & (Val(GetSingleData("Patient", "Serial", "select max(cast(substring(PatientId, 3, 6) as integer)) as Serial from Patient where PatientId like '" & Year & "%'")) + 1), 6)
         End If
         Dim BirthDate As Date = Now.Date.AddYears(-Val(ComboBoxPatientAgeYear.Text)).AddMonths(-Val(ComboBoxPatientAgeMonth.Text)).AddDays(-Val(ComboBoxPatientAgeDay.Text))
         bytImage = IIf(PictureBoxPatient.Image Is Nothing, Nothing, ConvertImagetoBytes(PictureBoxPatient.Image))

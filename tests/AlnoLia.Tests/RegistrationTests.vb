@@ -178,6 +178,22 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub ANewServiceTypedAtTheDeskIsSetUpAndBilled()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            Part(Of TextBox)(form, "TextBoxNewServiceName").Text = "Lipid Profile"
+            Part(Of ComboBox)(form, "ComboBoxNewServiceGroup").Text = "Biochemistry"
+            Part(Of TextBox)(form, "TextBoxNewServiceAmount").Text = "1200"
+            Run(form, "ButtonAddNewService_Click")
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("S003 Lipid Profile 1200", Part(Of DataGridView)(form, "DataGridViewItemBill")("ServiceCode", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text)
+        End Using
+        Assert.Equal("Biochemistry 1200 1", TestDatabase.Scalar("select ServiceType || ' ' || ServiceFee || ' ' || ServiceStatus from ServiceSetup where ServiceCode = 'S003'"))
+    End Sub
+
+    <Fact>
     Public Sub ServiceRemainListsTheDaysTestsWithoutReport()
         TestDatabase.Fresh()
         AddServices()
