@@ -220,25 +220,30 @@ Public Class RegistrationTests
     Public Sub ThePatientMasterCreatesFindsAndHandsBackAPatient()
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into PatientHealthCardFacility (HealthCardType, ServiceType, DiscountPercent) values ('Gold', 'Pathology', 10)")
-        Dim caller As New TextBox
         Dim id As String = Now.ToString("yy") & "000001"
-        Using prompts As New Prompts(DialogResult.Yes), form As New Patient
-            ' Opened from a registration form (ButtonNewPatient): the saved ID goes back to its box.
-            form.PassTextbox(caller, 1)
-            form.Show()
-            Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Begum"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
-            Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
-            Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
-            Part(Of TextBox)(form, "TextBoxPatientPhone2").Text = "01711000000"
-            Part(Of ComboBox)(form, "ComboBoxHealthCardType").SelectedIndex = Part(Of ComboBox)(form, "ComboBoxHealthCardType").FindStringExact("Gold")
-            Part(Of PictureBox)(form, "PictureBoxPatient").Image = New Bitmap(8, 8)
-            Run(form, "ButtonSave_Click")
+        Using prompts As New Prompts(DialogResult.Yes), desk As New PMS_AppointmentSinglePage, filler As New Timer With {.Interval = 100}
+            LoadRegistration(desk)
+            ' New Patient on the registration form opens the patient master as a dialog; the
+            ' receptionist fills it and saves, and the dialog hands the new ID back.
+            AddHandler filler.Tick, Sub()
+                                        Dim form As Patient = Application.OpenForms.OfType(Of Patient)().FirstOrDefault()
+                                        If form Is Nothing OrElse Not form.Visible Then Exit Sub
+                                        filler.Stop()
+                                        Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Begum"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
+                                        Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
+                                        Part(Of TextBox)(form, "TextBoxPatientPhone2").Text = "01711000000"
+                                        Part(Of ComboBox)(form, "ComboBoxHealthCardType").SelectedIndex = Part(Of ComboBox)(form, "ComboBoxHealthCardType").FindStringExact("Gold")
+                                        Part(Of PictureBox)(form, "PictureBoxPatient").Image = New Bitmap(8, 8)
+                                        Run(form, "ButtonSave_Click")
+                                    End Sub
+            filler.Start()
+            Run(desk, "ButtonNewPatient_Click")
             Assert.Equal({"Do you want to save?"}, prompts.Messages)
-            Assert.True(form.IsDisposed Or Not form.Visible)
+            Assert.Equal(id & " Rahima Begum 01711000000", Part(Of TextBox)(desk, "TextBoxPatientId").Text & " " & Part(Of TextBox)(desk, "TextBoxPatientName").Text & " " & Part(Of TextBox)(desk, "TextBoxMobile").Text)
         End Using
-        Assert.Equal(id, caller.Text)
         Assert.Equal(id & " Rahima Begum F Gold 1 35 1", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || HealthCardType || ' ' || HealthCardAllowed || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) || ' ' || (length(PatientImage) > 0) from Patient"))
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('" & id & "', '" & id & "', datetime('now'))")
         TestDatabase.Scalar("insert into Patient (PatientId, PatientName) values ('" & Now.ToString("yy") & "000002', 'Rahim Uddin')")
