@@ -9,6 +9,14 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Partial Public Class PMS_EditAppointment
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The table of a track: an evening track (E and nine characters) lives in the evening tables.
+    ''' </summary>
+    Private Function T(ByVal Table As String) As String
+        Dim Track As String = TextBoxTrackNumber.Text.Trim
+        Return Table & IIf(Track.Length = 9 And Track.StartsWith("E"), "Evening", "")
+    End Function
+
     Private Sub PMS_EditAppointment_Load(sender As Object, e As EventArgs) Handles Me.Load
         getInitialValues()
         ComboBoxJobType.SelectedIndex = 0
@@ -25,7 +33,7 @@ Partial Public Class PMS_EditAppointment
     End Sub
 
     Private Sub TextBoxLastTrackNumber_TextChanged(sender As Object, e As EventArgs) Handles TextBoxLastTrackNumber.TextChanged
-        If Len(TextBoxLastTrackNumber.Text.Trim) <> 8 Then Exit Sub
+        If Len(TextBoxLastTrackNumber.Text.Trim) < 8 Then Exit Sub
         DrawBarCode(TextBoxLastTrackNumber.Text.Trim, PictureBoxLastEntryTrackNumberBarcode, 1, 18)
         TextBoxTrackNumber.Text = TextBoxLastTrackNumber.Text.Trim
     End Sub
@@ -43,7 +51,7 @@ Partial Public Class PMS_EditAppointment
     ''' referrer, care-of and the rest.
     ''' </summary>
     Private Sub LoadRegistration(ByVal Track As String)
-        SqlText = "select r.*, coalesce((select sum(PaymentAmount) from RegistrationPayments where TrackNumber=r.TrackNumber),0) as Paid, (select Doctor_Name + ' (' + Doctor_Status + ')' from DoctorSetup where DOCTOR_CODE=r.ReferredBy) as ReferredByName, (select CAREOf_NAME from CareofSetup where CAREOF_CODE=r.CareOf) as CareOfName, (select MARKETING_NAME from MarketingSetup where MARKETING_CODE=r.MarketingBy) as MarketingName from Registration r where TrackNumber=?"
+        SqlText = "select r.*, coalesce((select sum(PaymentAmount) from " & T("RegistrationPayments") & " where TrackNumber=r.TrackNumber),0) as Paid, (select Doctor_Name + ' (' + Doctor_Status + ')' from DoctorSetup where DOCTOR_CODE=r.ReferredBy) as ReferredByName, (select CAREOf_NAME from CareofSetup where CAREOF_CODE=r.CareOf) as CareOfName, (select MARKETING_NAME from MarketingSetup where MARKETING_CODE=r.MarketingBy) as MarketingName from " & T("Registration") & " r where TrackNumber=?"
         cmd = New OleDbCommand(SqlText, Conn)
         cmd.Parameters.AddWithValue("@TrackNumber", Track)
         da.SelectCommand = cmd
@@ -75,7 +83,7 @@ Partial Public Class PMS_EditAppointment
     End Sub
 
     Private Sub LoadItems(ByVal Track As String)
-        SqlText = "select i.*, case when i.JobType='C' then (select Doctor_Name from DoctorSetup where DOCTOR_CODE=i.Description) else (select ServiceTitle from ServiceSetup where ServiceCode=i.Description) end as Title, case when i.JobType='C' then 'Consultency' else (select ServiceType from ServiceSetup where ServiceCode=i.Description) end as ServiceType from RegistrationItems i where TrackNumber=?"
+        SqlText = "select i.*, case when i.JobType='C' then (select Doctor_Name from DoctorSetup where DOCTOR_CODE=i.Description) else (select ServiceTitle from ServiceSetup where ServiceCode=i.Description) end as Title, case when i.JobType='C' then 'Consultency' else (select ServiceType from ServiceSetup where ServiceCode=i.Description) end as ServiceType from " & T("RegistrationItems") & " i where TrackNumber=?"
         cmd = New OleDbCommand(SqlText, Conn)
         cmd.Parameters.AddWithValue("@TrackNumber", Track)
         da.SelectCommand = cmd
@@ -278,7 +286,7 @@ Partial Public Class PMS_EditAppointment
     ''' </summary>
     Private Sub ButtonAddNew_Click(sender As Object, e As EventArgs) Handles ButtonAddNew.Click
         Dim Track As String = TextBoxTrackNumber.Text.Trim
-        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from Registration where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then
+        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then
             MessageBox.Show("Please provide track number.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -293,18 +301,18 @@ Partial Public Class PMS_EditAppointment
         If MessageBox.Show("Do you want to update?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         If CheckBoxShowRegistration.Checked Then ShowReceipt(1, "Money Recipt - Before Edit")
         Dim Statements As New List(Of OleDbCommand)
-        Statements.Add(Command("DELETE FROM RegistrationItems WHERE TrackNumber=?", Track))
+        Statements.Add(Command("DELETE FROM " & T("RegistrationItems") & " WHERE TrackNumber=?", Track))
         For r As Integer = 0 To DataGridView2.Rows.Count - 1
-            Statements.Add(Command("INSERT INTO RegistrationItems (TrackNumber, JobType, Description, Amount, ItemDiscountAmount, AppointmentDate, AppointmentTime, SampleCollection, ReportGeneration, ItemNote) VALUES (?,?,?,?,?,?,?,'0',0,'')", Track, IIf(DataGridView2.Item("Jobtype", r).Value = "Test", "T", "C"), DataGridView2.Item("ServiceCode", r).Value & "", Val(DataGridView2.Item("Amount", r).Value), Val(DataGridView2.Item("ItemDiscountAmount", r).Value), CDate(DataGridView2.Item("AppointmentDate", r).Value).Date, DataGridView2.Item("AppointmentTime", r).Value & ""))
+            Statements.Add(Command("INSERT INTO " & T("RegistrationItems") & " (TrackNumber, JobType, Description, Amount, ItemDiscountAmount, AppointmentDate, AppointmentTime, SampleCollection, ReportGeneration, ItemNote) VALUES (?,?,?,?,?,?,?,'0',0,'')", Track, IIf(DataGridView2.Item("Jobtype", r).Value = "Test", "T", "C"), DataGridView2.Item("ServiceCode", r).Value & "", Val(DataGridView2.Item("Amount", r).Value), Val(DataGridView2.Item("ItemDiscountAmount", r).Value), CDate(DataGridView2.Item("AppointmentDate", r).Value).Date, DataGridView2.Item("AppointmentTime", r).Value & ""))
         Next
         Statements.Add(Command("DELETE FROM RegistrationPaymentOnServiceType WHERE TrackNumber=?", Track))
         For r As Integer = 0 To DataGridView1.Rows.Count - 1
             Statements.Add(Command("INSERT INTO RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment, PaymentOn, EntryBy, CareOf, PaymentType) VALUES (?,?,?,?,?,?,getdate(),?,?,?)", Track, DataGridView1.Item("ServiceType", r).Value & "", Val(DataGridView1.Item("ServiceQuantity", r).Value), Val(DataGridView1.Item("Bill", r).Value), Val(DataGridView1.Item("Discount", r).Value), Val(DataGridView1.Item("Payment", r).Value), UserName, TextBoxCareOfCode.Text, ComboBoxPaymentType.Text))
         Next
         Dim ReferredBy As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup where Doctor_Name + ' (' + Doctor_Status + ')'='" & ComboBoxRefferedBy.Text.Replace("'", "''") & "'")
-        Statements.Add(Command("UPDATE Registration SET PatientID=?, TotalRegistrationCharge=?, DiscountAmount=?, TotalPayment=?, ReferredBy=?, CareOf=?, RoomNo=?, Ward=?, Bed=?, Cabin=? WHERE TrackNumber=?", TextBoxPatientId.Text.Trim, Val(TextBoxTotalRegistrationCharge.Text), Val(TextBoxDiscountAmount.Text), Val(TextBoxAdvance.Text) + Val(TextBoxReceivedAmount.Text), ReferredBy, TextBoxCareOfCode.Text, TextBoxRoomNumber.Text, TextBoxWard.Text, TextBoxBed.Text, TextBoxCabin.Text, Track))
+        Statements.Add(Command("UPDATE " & T("Registration") & " SET PatientID=?, TotalRegistrationCharge=?, DiscountAmount=?, TotalPayment=?, ReferredBy=?, CareOf=?, RoomNo=?, Ward=?, Bed=?, Cabin=? WHERE TrackNumber=?", TextBoxPatientId.Text.Trim, Val(TextBoxTotalRegistrationCharge.Text), Val(TextBoxDiscountAmount.Text), Val(TextBoxAdvance.Text) + Val(TextBoxReceivedAmount.Text), ReferredBy, TextBoxCareOfCode.Text, TextBoxRoomNumber.Text, TextBoxWard.Text, TextBoxBed.Text, TextBoxCabin.Text, Track))
         If Val(TextBoxReceivedAmount.Text) <> 0 Then
-            Statements.Add(Command("INSERT INTO RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, TransactionID, EntryBy) VALUES (?,?,?,?,?,?)", Track, DateTimePickerPaymentDate.Value.Date + DateTimePickerPaymentTime.Value.TimeOfDay, Val(TextBoxReceivedAmount.Text), ComboBoxPaymentType.Text, TextBoxTransactionID.Text, UserName))
+            Statements.Add(Command("INSERT INTO " & T("RegistrationPayments") & " (TrackNumber, PaymentOn, PaymentAmount, PaymentType, TransactionID, EntryBy) VALUES (?,?,?,?,?,?)", Track, DateTimePickerPaymentDate.Value.Date + DateTimePickerPaymentTime.Value.TimeOfDay, Val(TextBoxReceivedAmount.Text), ComboBoxPaymentType.Text, TextBoxTransactionID.Text, UserName))
         End If
         If Not RunAll(Statements) Then Exit Sub
         LoadRegistration(Track)
@@ -361,11 +369,11 @@ Partial Public Class PMS_EditAppointment
     ''' </summary>
     Private Sub ButtonVoid_Click(sender As Object, e As EventArgs) Handles ButtonVoid.Click
         Dim Track As String = TextBoxTrackNumber.Text.Trim
-        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from Registration where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then Exit Sub
+        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then Exit Sub
         If MessageBox.Show("Do you want to void this registration?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         Dim Statements As New List(Of OleDbCommand)
-        Statements.Add(Command("UPDATE Registration SET TotalRegistrationCharge=0, DiscountAmount=0, TemporarySuspended=1 WHERE TrackNumber=?", Track))
-        Statements.Add(Command("UPDATE RegistrationItems SET Amount=0, ItemDiscountAmount=0, ItemNote='VOID' WHERE TrackNumber=?", Track))
+        Statements.Add(Command("UPDATE " & T("Registration") & " SET TotalRegistrationCharge=0, DiscountAmount=0, TemporarySuspended=1 WHERE TrackNumber=?", Track))
+        Statements.Add(Command("UPDATE " & T("RegistrationItems") & " SET Amount=0, ItemDiscountAmount=0, ItemNote='VOID' WHERE TrackNumber=?", Track))
         Statements.Add(Command("UPDATE RegistrationPaymentOnServiceType SET Bill=0, Discount=0 WHERE TrackNumber=?", Track))
         If Not RunAll(Statements) Then Exit Sub
         LoadRegistration(Track)
@@ -471,7 +479,7 @@ Partial Public Class PMS_EditAppointment
     Private Sub ChangeRegistration(ByVal What As String, ByVal Column As String, ByVal Value As Object)
         If TextBoxTrackNumber.Text.Trim = "" Then Exit Sub
         If MessageBox.Show("Do you want to change " & What & "?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
-        RunAll(New List(Of OleDbCommand) From {Command("UPDATE Registration SET " & Column & "=? WHERE TrackNumber=?", Value, TextBoxTrackNumber.Text.Trim)})
+        RunAll(New List(Of OleDbCommand) From {Command("UPDATE " & T("Registration") & " SET " & Column & "=? WHERE TrackNumber=?", Value, TextBoxTrackNumber.Text.Trim)})
     End Sub
 
     Private Sub ButtonChangeCareOf_Click(sender As Object, e As EventArgs) Handles ButtonChangeCareOf.Click

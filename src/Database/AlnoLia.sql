@@ -2080,7 +2080,10 @@ CREATE TABLE RegistrationEvening (
     ReferredBy TEXT COLLATE NOCASE,
     TotalPayment NUMERIC,
     CareOf TEXT COLLATE NOCASE,
-    AdmissionTrackNumber TEXT COLLATE NOCASE
+    AdmissionTrackNumber TEXT COLLATE NOCASE,
+    MarketingBy TEXT COLLATE NOCASE,
+    Department TEXT COLLATE NOCASE,
+    ReportDeliveryDateTime DATETIME
 );
 
 CREATE TABLE RegistrationItems (

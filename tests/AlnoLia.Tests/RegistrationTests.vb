@@ -148,6 +148,12 @@ Public Class RegistrationTests
             Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
             Assert.Equal(track & " Karim Mia X-Ray Chest 800 800 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientName"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("NetBill"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
             Assert.Equal(track & " Karim Mia X-Ray Chest", String.Join(" ", slips.Last().Rows(0)("TrackNumber"), slips.Last().Rows(0)("PatientName"), slips.Last().Rows(0)("ServiceTitle")))
+            ' Add Service opens the edit form on the evening track.
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = track
+            Run(form, "ButtonAddService_Click")
+            Dim edit As PMS_EditAppointment = Application.OpenForms.OfType(Of PMS_EditAppointment)().Single()
+            Assert.Equal("Karim Mia X-Ray Chest 800 800", Part(Of TextBox)(edit, "TextBoxPatientName").Text & " " & Part(Of DataGridView)(edit, "DataGridView2")("Description", 0).Value & " " & Part(Of TextBox)(edit, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(edit, "TextBoxAdvance").Text)
+            edit.Close()
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
