@@ -330,7 +330,7 @@ Partial Public Class PMS_AppointmentEvening
     End Sub
 
     Private Sub DataGridView2_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView2.EditingControlShowing
-        If DataGridView2.CurrentCell.ColumnIndex = DataGridView2.Columns("AppointmentDate").Index Then
+        If DataGridView2.CurrentCell.ColumnIndex = DataGridView2.Columns("AppointmentDate").Index AndAlso TypeOf e.Control Is DateTimePicker Then
             Dim dtp As DateTimePicker = CType(e.Control, DateTimePicker)
             dtp.Format = DateTimePickerFormat.Custom
             dtp.CustomFormat = "dd/MM/yyyy"

@@ -359,7 +359,7 @@ Partial Public Class PMS_AppointmentSinglePage
     End Sub
 
     Private Sub DataGridViewItemBill_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridViewItemBill.EditingControlShowing
-        If DataGridViewItemBill.CurrentCell.ColumnIndex = DataGridViewItemBill.Columns("AppointmentDate").Index Then
+        If DataGridViewItemBill.CurrentCell.ColumnIndex = DataGridViewItemBill.Columns("AppointmentDate").Index AndAlso TypeOf e.Control Is DateTimePicker Then
             Dim dtp As DateTimePicker = CType(e.Control, DateTimePicker)
             dtp.Format = DateTimePickerFormat.Custom
             dtp.CustomFormat = "dd/MM/yyyy"
