@@ -200,6 +200,34 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub AnOPDConsultationIsBilledAtTheFeeOfItsConsultancyType()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into DoctorSetup (DOCTOR_CODE, Doctor_Name, Doctor_Status, Doctor_Fee, DoctorActive, ServiceAvailableDays, DoctorRoomNo, Doctor_Department) values ('D01', 'Dr. Karim', 'Internal', 700, 'True', '1234567', '201', 'Medicine')")
+        TestDatabase.Scalar("insert into DoctorConsultancyFees (DoctorCode, ConsultancyType, DurationInDays, ConsultancyFees, ConsultancyStatus) values ('D01', 'New', 0, 700, '1'), ('D01', 'Follow-up', 15, 400, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            form.Text = "OPD Registration"
+            LoadRegistration(form)
+            Run(form, "Appointment_Shown")
+            ' The consultants as Load lists them: "Name (Status) # Charge: Fee".
+            Local(form).Tables.Add("DoctorSetupConsultancy").Columns.AddRange({New DataColumn("Doctor_Name"), New DataColumn("DOCTOR_CODE"), New DataColumn("Doctor_Fee"), New DataColumn("ServiceAvailableDays"), New DataColumn("DoctorRoomNo"), New DataColumn("Doctor_Department")})
+            Local(form).Tables("DoctorSetupConsultancy").Rows.Add("", "", "0", "", "", "")
+            Local(form).Tables("DoctorSetupConsultancy").Rows.Add("Dr. Karim (Internal) # Charge: 700", "D01", "700", "1234567", "201", "Medicine")
+            PopulateComboV2(Part(Of ComboBox)(form, "ComboBoxConsultency"), Local(form).Tables("DoctorSetupConsultancy"), "Doctor_Name", "DOCTOR_CODE")
+            FillPatient(form, "Karim Mia")
+            Part(Of TextBox)(form, "TextBoxConsultantCode").Text = "D01"
+            Dim types As ComboBox = Part(Of ComboBox)(form, "ComboBoxConsultancyTypeWithFee")
+            types.SelectedIndex = types.FindStringExact("Follow-up # 15 # 400")
+            Assert.Equal("Dr. Karim (Internal) 400 201", Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text & " " & Part(Of TextBox)(form, "TextBoxRoomNumber").Text)
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "400"
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("C D01 400 Follow-up", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount || ' ' || ItemNote from RegistrationItems"))
+        Assert.Equal("400 400", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || TotalPayment from Registration"))
+    End Sub
+
+    <Fact>
     Public Sub ServiceRemainListsTheDaysTestsWithoutReport()
         TestDatabase.Fresh()
         AddServices()
