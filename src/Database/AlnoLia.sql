@@ -1737,7 +1737,25 @@ CREATE TABLE Patient (
     PatientBirthDate DATETIME,
     PatientEmailAddress TEXT COLLATE NOCASE,
     PatientBloodGroup TEXT COLLATE NOCASE,
-    PatientUnion TEXT COLLATE NOCASE
+    PatientUnion TEXT COLLATE NOCASE,
+    PatientZipCode TEXT COLLATE NOCASE,
+    PatientCountry TEXT COLLATE NOCASE,
+    PatientPhone1 TEXT COLLATE NOCASE,
+    PatientMother TEXT COLLATE NOCASE,
+    PatientReligion TEXT COLLATE NOCASE,
+    PatientEducation TEXT COLLATE NOCASE,
+    PatientOccupation TEXT COLLATE NOCASE,
+    PatientMaritalStatus TEXT COLLATE NOCASE,
+    PatientOtherAddress TEXT COLLATE NOCASE,
+    PatientPostOffice TEXT COLLATE NOCASE,
+    PatientWardNo TEXT COLLATE NOCASE,
+    PatientStatus BIT,
+    HealthCardIssueDate DATETIME,
+    HealthCardExpireDate DATETIME,
+    HealthCardAllowed NUMERIC,
+    PatientImage BLOB,
+    AppsPassword TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE
 );
 
 CREATE TABLE PatientAmbulance (
@@ -2184,7 +2202,10 @@ CREATE TABLE Registration (
     TotalPayment NUMERIC,
     CareOf TEXT COLLATE NOCASE,
     AdmissionTrackNumber TEXT COLLATE NOCASE,
-    PatientRegistrationType TEXT COLLATE NOCASE
+    PatientRegistrationType TEXT COLLATE NOCASE,
+    MarketingBy TEXT COLLATE NOCASE,
+    Department TEXT COLLATE NOCASE,
+    ReportDeliveryDateTime DATETIME
 );
 
 CREATE TABLE RegistrationEvening (
@@ -2204,7 +2225,10 @@ CREATE TABLE RegistrationEvening (
     ReferredBy TEXT COLLATE NOCASE,
     TotalPayment NUMERIC,
     CareOf TEXT COLLATE NOCASE,
-    AdmissionTrackNumber TEXT COLLATE NOCASE
+    AdmissionTrackNumber TEXT COLLATE NOCASE,
+    MarketingBy TEXT COLLATE NOCASE,
+    Department TEXT COLLATE NOCASE,
+    ReportDeliveryDateTime DATETIME
 );
 
 CREATE TABLE RegistrationItems (

@@ -59,6 +59,12 @@ Public Class RegistrationTests
         services.SelectedIndex = services.FindStringExact(title)
     End Sub
 
+    ''' <summary>A receipt shown: its title, items, net bill and payment.</summary>
+    Private Shared Function Receipt(ByVal report As Report) As String
+        Dim rows As DataRowCollection = Part(Of Object)(report, "CrystalReportViewer1").ReportSource.Tables(0).Rows
+        Return report.Text & ": " & String.Join(" ", rows.Cast(Of DataRow).Select(Function(r) r("ServiceTitle"))) & " " & rows(0)("NetBill") & " " & rows(0)("TotalPayment")
+    End Function
+
     Private Shared Sub AddServices()
         TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays, ServiceRoom, ServiceMaxLimitPerDay) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567', '101', '20'), ('S002', 'Radiology', 'X-Ray Chest', 800, 1, '0', '1234567', '', '20')")
         TestDatabase.Scalar("insert into PatientUserDiscountLimit (UserName, ServiceFor, ServiceType, DiscountLimitP, OverallDiscountLimitP) values ('admin', 'Diagnostic', 'Radiology', '20', 10)")
@@ -74,6 +80,10 @@ Public Class RegistrationTests
             Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
             Dim slips As List(Of DataTable) = Capture(Local(form), "Registration")
             FillPatient(form, "Rahima Begum")
+            ' Referred by a doctor picked by code (the referrer list as Load fills it).
+            Local(form).Tables.Add("DoctorSetupRef").Columns.AddRange({New DataColumn("Doctor_Name"), New DataColumn("DOCTOR_CODE")})
+            Local(form).Tables("DoctorSetupRef").Rows.Add("Dr. Karim (Internal)", "D01")
+            Part(Of TextBox)(form, "TextBoxDoctorCode").Text = "D01"
             ' CBC and an X-ray go on the bill, 100 off, 1000 received of 1200.
             PickService(form, "CBC # Charge: 500")
             PickService(form, "X-Ray Chest # Charge: 800")
@@ -113,7 +123,7 @@ Public Class RegistrationTests
         End Using
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient"))
         Assert.Equal(year & "000001 Rahima Begum F 01711000000 35", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || PatientPhone2 || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) from Patient"))
-        Assert.Equal("1300 100 1000|500 0 500", TestDatabase.Scalar("select group_concat(TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment, '|') from (select * from Registration order by TrackNumber)"))
+        Assert.Equal("1300 100 1000 D01|500 0 500 D01", TestDatabase.Scalar("select group_concat(TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment || ' ' || ReferredBy, '|') from (select * from Registration order by TrackNumber)"))
         Assert.Equal("T S001 500 0|T S002 800 100|T S001 500 0", TestDatabase.Scalar("select group_concat(JobType || ' ' || Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by TrackNumber, Description)"))
         Assert.Equal("Pathology 500 0 500|Radiology 800 100 500|Pathology 500 0 500", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by TrackNumber, ServiceType)"))
         Assert.Equal("1000 Cash|500 Cash", TestDatabase.Scalar("select group_concat(PaymentAmount || ' ' || PaymentType, '|') from (select * from RegistrationPayments order by TrackNumber)"))
@@ -126,6 +136,8 @@ Public Class RegistrationTests
             LoadRegistration(form)
             Run(form, "Appointment_Shown")
             Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
+            Dim slips As List(Of DataTable) = Capture(Local(form), "Registration")
+            Part(Of CheckBox)(form, "CheckBoxPrintOnAddNew").Checked = True
             FillPatient(form, "Karim Mia")
             PickService(form, "X-Ray Chest # Charge: 800")
             Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "800"
@@ -135,6 +147,13 @@ Public Class RegistrationTests
             Assert.Equal({"Do you want to Save?"}, prompts.Messages)
             Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
             Assert.Equal(track & " Karim Mia X-Ray Chest 800 800 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientName"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("NetBill"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
+            Assert.Equal(track & " Karim Mia X-Ray Chest", String.Join(" ", slips.Last().Rows(0)("TrackNumber"), slips.Last().Rows(0)("PatientName"), slips.Last().Rows(0)("ServiceTitle")))
+            ' Add Service opens the edit form on the evening track.
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = track
+            Run(form, "ButtonAddService_Click")
+            Dim edit As PMS_EditAppointment = Application.OpenForms.OfType(Of PMS_EditAppointment)().Single()
+            Assert.Equal("Karim Mia X-Ray Chest 800 800", Part(Of TextBox)(edit, "TextBoxPatientName").Text & " " & Part(Of DataGridView)(edit, "DataGridView2")("Description", 0).Value & " " & Part(Of TextBox)(edit, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(edit, "TextBoxAdvance").Text)
+            edit.Close()
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
@@ -142,5 +161,180 @@ Public Class RegistrationTests
         Assert.Equal("T S002 800", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount from RegistrationItemsEvening"))
         Assert.Equal("800 Cash admin", TestDatabase.Scalar("select PaymentAmount || ' ' || PaymentType || ' ' || EntryBy from RegistrationPaymentsEvening"))
         Assert.Equal("Radiology 800 800", TestDatabase.Scalar("select ServiceType || ' ' || Bill || ' ' || Payment from RegistrationPaymentOnServiceType"))
+    End Sub
+    <Fact>
+    Public Sub ARegistrationWithoutNameOrServiceOrOverTheDiscountLimitIsRefused()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            PickService(form, "CBC # Charge: 500")
+            Run(form, "ButtonAddNew_Click")
+            FillPatient(form, "Rahima Begum")
+            Part(Of DataGridView)(form, "DataGridViewItemBill").Rows.Clear()
+            Run(form, "ButtonAddNew_Click")
+            PickService(form, "X-Ray Chest # Charge: 800")
+            Part(Of TextBox)(form, "TextBoxDiscountAmount").Text = "200"
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal({"Please provide patient name", "Please add a job", "You can provide maximum 10 % discount"}, prompts.Messages)
+            Assert.True(Part(Of Button)(form, "ButtonAddNew").Enabled)
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Registration"))
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Patient"))
+    End Sub
+
+    <Fact>
+    Public Sub ANewServiceTypedAtTheDeskIsSetUpAndBilled()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            Part(Of TextBox)(form, "TextBoxNewServiceName").Text = "Lipid Profile"
+            Part(Of ComboBox)(form, "ComboBoxNewServiceGroup").Text = "Biochemistry"
+            Part(Of TextBox)(form, "TextBoxNewServiceAmount").Text = "1200"
+            Run(form, "ButtonAddNewService_Click")
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("S003 Lipid Profile 1200", Part(Of DataGridView)(form, "DataGridViewItemBill")("ServiceCode", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text)
+        End Using
+        Assert.Equal("Biochemistry 1200 1", TestDatabase.Scalar("select ServiceType || ' ' || ServiceFee || ' ' || ServiceStatus from ServiceSetup where ServiceCode = 'S003'"))
+    End Sub
+
+    <Fact>
+    Public Sub AnOPDConsultationIsBilledAtTheFeeOfItsConsultancyType()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into DoctorSetup (DOCTOR_CODE, Doctor_Name, Doctor_Status, Doctor_Fee, DoctorActive, ServiceAvailableDays, DoctorRoomNo, Doctor_Department) values ('D01', 'Dr. Karim', 'Internal', 700, 'True', '1234567', '201', 'Medicine')")
+        TestDatabase.Scalar("insert into DoctorConsultancyFees (DoctorCode, ConsultancyType, DurationInDays, ConsultancyFees, ConsultancyStatus) values ('D01', 'New', 0, 700, '1'), ('D01', 'Follow-up', 15, 400, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            form.Text = "OPD Registration"
+            LoadRegistration(form)
+            Run(form, "Appointment_Shown")
+            ' The consultants as Load lists them: "Name (Status) # Charge: Fee".
+            Local(form).Tables.Add("DoctorSetupConsultancy").Columns.AddRange({New DataColumn("Doctor_Name"), New DataColumn("DOCTOR_CODE"), New DataColumn("Doctor_Fee"), New DataColumn("ServiceAvailableDays"), New DataColumn("DoctorRoomNo"), New DataColumn("Doctor_Department")})
+            Local(form).Tables("DoctorSetupConsultancy").Rows.Add("", "", "0", "", "", "")
+            Local(form).Tables("DoctorSetupConsultancy").Rows.Add("Dr. Karim (Internal) # Charge: 700", "D01", "700", "1234567", "201", "Medicine")
+            PopulateComboV2(Part(Of ComboBox)(form, "ComboBoxConsultency"), Local(form).Tables("DoctorSetupConsultancy"), "Doctor_Name", "DOCTOR_CODE")
+            FillPatient(form, "Karim Mia")
+            Part(Of TextBox)(form, "TextBoxConsultantCode").Text = "D01"
+            Dim types As ComboBox = Part(Of ComboBox)(form, "ComboBoxConsultancyTypeWithFee")
+            types.SelectedIndex = types.FindStringExact("Follow-up # 15 # 400")
+            Assert.Equal("Dr. Karim (Internal) 400 201", Part(Of DataGridView)(form, "DataGridViewItemBill")("Description", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text & " " & Part(Of TextBox)(form, "TextBoxRoomNumber").Text)
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "400"
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("C D01 400 Follow-up", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount || ' ' || ItemNote from RegistrationItems"))
+        Assert.Equal("400 400", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || TotalPayment from Registration"))
+    End Sub
+
+    <Fact>
+    Public Sub ServiceRemainListsTheDaysTestsWithoutReport()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName) values ('26000001', 'Rahima Begum')")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, EntryBy) values ('26000001', '26000001', 'admin')")
+        TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, AppointmentDate, SampleCollection, ReportGeneration) values ('26000001', 'T', 'S001', datetime('now', 'localtime'), '1', 0), ('26000001', 'T', 'S002', datetime('now', 'localtime'), '0', 1), ('26000001', 'T', 'S002', datetime('now', '-3 days'), '0', 0)")
+        Dim rows As New List(Of String)
+        Using closer As New Timer With {.Interval = 100}, form As New PMS_AppointmentSinglePage
+            AddHandler closer.Tick, Sub()
+                                        For Each search As FormGeneralSearchWithOrder In Application.OpenForms.OfType(Of FormGeneralSearchWithOrder)().ToList()
+                                            For Each row As DataGridViewRow In Part(Of DataGridView)(search, "DataGridView1").Rows
+                                                rows.Add(String.Join(" ", row.Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) c.Value)) & " " & row.Cells(6).Value)
+                                            Next
+                                            search.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            LoadRegistration(form)
+            Run(form, "ButtonServiceRemain_Click")
+        End Using
+        Assert.Equal({"26000001 26000001 Rahima Begum S001 CBC Yes"}, rows)
+    End Sub
+    <Fact>
+    Public Sub ThePatientMasterCreatesFindsAndHandsBackAPatient()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PatientHealthCardFacility (HealthCardType, ServiceType, DiscountPercent) values ('Gold', 'Pathology', 10)")
+        Dim id As String = Now.ToString("yy") & "000001"
+        Using prompts As New Prompts(DialogResult.Yes), desk As New PMS_AppointmentSinglePage, filler As New Timer With {.Interval = 100}
+            LoadRegistration(desk)
+            ' New Patient on the registration form opens the patient master as a dialog; the
+            ' receptionist fills it and saves, and the dialog hands the new ID back.
+            AddHandler filler.Tick, Sub()
+                                        Dim form As Patient = Application.OpenForms.OfType(Of Patient)().FirstOrDefault()
+                                        If form Is Nothing OrElse Not form.Visible Then Exit Sub
+                                        filler.Stop()
+                                        Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Begum"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
+                                        Part(Of ComboBox)(form, "ComboBoxPatientAgeDay").Text = "0"
+                                        Part(Of ComboBox)(form, "ComboBoxSex").Text = "F"
+                                        Part(Of TextBox)(form, "TextBoxPatientPhone2").Text = "01711000000"
+                                        Part(Of ComboBox)(form, "ComboBoxHealthCardType").SelectedIndex = Part(Of ComboBox)(form, "ComboBoxHealthCardType").FindStringExact("Gold")
+                                        Part(Of PictureBox)(form, "PictureBoxPatient").Image = New Bitmap(8, 8)
+                                        Run(form, "ButtonSave_Click")
+                                    End Sub
+            filler.Start()
+            Run(desk, "ButtonNewPatient_Click")
+            Assert.Equal({"Do you want to save?"}, prompts.Messages)
+            Assert.Equal(id & " Rahima Begum 01711000000", Part(Of TextBox)(desk, "TextBoxPatientId").Text & " " & Part(Of TextBox)(desk, "TextBoxPatientName").Text & " " & Part(Of TextBox)(desk, "TextBoxMobile").Text)
+        End Using
+        Assert.Equal(id & " Rahima Begum F Gold 1 35 1", TestDatabase.Scalar("select PatientId || ' ' || PatientName || ' ' || PatientSex || ' ' || HealthCardType || ' ' || HealthCardAllowed || ' ' || (strftime('%Y', 'now') - strftime('%Y', PatientBirthDate)) || ' ' || (length(PatientImage) > 0) from Patient"))
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('" & id & "', '" & id & "', datetime('now'))")
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName) values ('" & Now.ToString("yy") & "000002', 'Rahim Uddin')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Patient
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxSearchByPatientName").Text = "rahim"
+            Run(form, "ButtonSearch_Click")
+            Assert.Equal({"Rahim Uddin", "Rahima Begum"}, Part(Of DataGridView)(form, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("PatientName").Value))
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = id
+            Run(form, "ButtonSearchByTrackNo_Click")
+            Assert.Equal(id & " Rahima Begum 01711000000 35", Part(Of TextBox)(form, "TextBoxPatientId").Text & " " & Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of TextBox)(form, "TextBoxPatientPhone2").Text & " " & Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text)
+            ' An edit updates the same patient; the ID card carries it with its barcode.
+            Part(Of TextBox)(form, "TextBoxPatientName").Text = "Rahima Khatun"
+            Run(form, "ButtonSave_Click")
+            Run(form, "ButtonPatientIDCard_Click")
+            Dim card As CrystalDecisions.CrystalReports.Engine.ReportDocument = Part(Of Object)(Application.OpenForms.OfType(Of Report)().Last(), "CrystalReportViewer1").ReportSource
+            Assert.Equal("CrystalReportPMSPatientIDCard Rahima Khatun True", card.Name & " " & card.Tables(0).Rows(0)("PatientName") & " " & (TypeOf card.Tables(0).Rows(0)("PatientIDBarCode") Is Byte()))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient where PatientName = 'Rahima Khatun'"))
+    End Sub
+    <Fact>
+    Public Sub AnAppointmentIsEditedPaidReprintedAndVoided()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex, PatientPhone2, PatientBirthDate) values ('26000001', 'Rahima Begum', 'F', '01711000000', date('now', '-35 years'))")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate, EntryBy, TotalRegistrationCharge, DiscountAmount, TotalPayment) values ('26000001', '26000001', datetime('now'), 'admin', 500, 0, 300)")
+        TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, Amount, ItemDiscountAmount, AppointmentDate) values ('26000001', 'T', 'S001', 500, 0, date('now'))")
+        TestDatabase.Scalar("insert into RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, EntryBy) values ('26000001', datetime('now'), 300, 'Cash', 'admin')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_EditAppointment
+            form.Show()
+            Run(form, "PMS_EditAppointment_Shown")
+            Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text = "26000001"
+            Assert.Equal("Rahima Begum 1 300 500 -200", Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of DataGridView)(form, "DataGridView2").Rows.Count & " " & Part(Of TextBox)(form, "TextBoxAdvance").Text & " " & Part(Of TextBox)(form, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(form, "TextBoxChangeAmount").Text)
+            ' An X-ray is added, 100 off, and the rest is paid.
+            Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxDescription")
+            services.SelectedIndex = services.FindStringExact("X-Ray Chest")
+            Run(form, "ButtonAdd_Click")
+            Assert.Equal("1300 2", Part(Of TextBox)(form, "TextBoxTotalRegistrationCharge").Text & " " & Part(Of DataGridView)(form, "DataGridView1").Rows.Count)
+            Part(Of DataGridView)(form, "DataGridView1")("Discount", 1).Value = 100
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "900"
+            Assert.Equal("1200 0", Part(Of TextBox)(form, "TextBoxTotalBill").Text & " " & Part(Of TextBox)(form, "TextBoxChangeAmount").Text)
+            Part(Of CheckBox)(form, "CheckBoxShowRegistration").Checked = True
+            Run(form, "ButtonAddNew_Click")
+            Run(form, "ButtonShowReceipt_Click")
+            ' The receipts as they were and as they are: items, net bill, paid.
+            Assert.Equal({"Money Recipt - Before Edit: CBC 500 300", "Money Recipt - After Edit: CBC X-Ray Chest 1200 1200", "Money Receipt: CBC X-Ray Chest 1200 1200"}, Application.OpenForms.OfType(Of Report)().Select(Function(f) Receipt(f)))
+            Assert.Equal("1300 100 1200", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from Registration"))
+            Assert.Equal("S001 500 0|S002 800 0", TestDatabase.Scalar("select group_concat(Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by Description)"))
+            Assert.Equal("Pathology 500 0|Radiology 800 100", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
+            Assert.Equal("300|900", TestDatabase.Scalar("select group_concat(PaymentAmount, '|') from (select * from RegistrationPayments order by PaymentAmount)"))
+            Run(form, "ButtonVoid_Click")
+            Assert.Equal({"Do you want to update?", "Do you want to void this registration?"}, prompts.Messages)
+            Assert.Equal("Money Receipt - Void: CBC X-Ray Chest 0 1200", Receipt(Application.OpenForms.OfType(Of Report)().Last()))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("0 0 1", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TemporarySuspended from Registration"))
+        Assert.Equal("0 VOID|0 VOID", TestDatabase.Scalar("select group_concat(Amount || ' ' || ItemNote, '|') from RegistrationItems"))
     End Sub
 End Class
