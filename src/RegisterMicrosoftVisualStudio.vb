@@ -79,11 +79,14 @@ Namespace Global.ClassLibraryMicrosoftVisualStudio
         ''' <summary>
         ''' Runs the query WhereCond and returns FieldToReturn of its first row as text, or "" when
         ''' there is no row or the value is NULL. Uses its own adapter and table, so the caller's
-        ''' ds, da, cmd and SqlText stay as they were.
+        ''' ds, da, cmd and SqlText stay as they were. Values, when given, are bound to its ? markers in order.
         ''' </summary>
-        Public Function GetSingleData(ByVal TableName As String, ByVal FieldToReturn As String, ByVal WhereCond As String) As String
+        Public Function GetSingleData(ByVal TableName As String, ByVal FieldToReturn As String, ByVal WhereCond As String, ByVal ParamArray Values() As Object) As String
             Dim dt As New DataTable(TableName)
             Using adapter As New OleDbDataAdapter(New OleDbCommand(WhereCond, Conn))
+                For Each v As Object In Values
+                    adapter.SelectCommand.Parameters.AddWithValue("?", v)
+                Next
                 adapter.Fill(dt)
             End Using
             If dt.Rows.Count = 0 Then Return ""
