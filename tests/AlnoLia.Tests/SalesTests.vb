@@ -40,4 +40,58 @@ Public Class SalesTests
         Assert.Equal(7L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
         Assert.Equal(2L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Receive_Date = '2026-01-01'"))
     End Sub
+
+    Private Shared Sub Stock(ByVal code As String, ByVal name As String, ByVal price As Integer, ByVal vat As Integer, ByVal units As Integer, ByVal hot As Integer)
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_NAME_DISPLAY, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_BEGINING_STOCK, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL, IsHotItem, HotItemQuantity) values ('" & code & "', '" & name & "', '" & name & "', " & price & ", 30, " & vat & ", 1, " & units & ", " & units & ", 2, 1, " & hot & ", 2)")
+        For i As Integer = 1 To units
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('" & code & "', '1', 30, '2026-01-01', '2028-01-01')")
+        Next
+    End Sub
+
+    Private Shared Function Shown() As DataTable
+        Dim viewer As Report = Application.OpenForms.OfType(Of Report)().First()
+        viewer.Close()
+        Return DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+    End Function
+
+    <Fact>
+    Public Sub ACustomerBuysASearchedItemAndAHotItemWithInvoiceAndChallan()
+        TestDatabase.Fresh()
+        Stock("P001", "Green Tea", 100, 5, 5, 0)
+        Stock("P002", "Milk Powder", 50, 0, 5, 1)
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_ADDRESS_1, CUSTOMER_ADDRESS_2, CUSTOMER_ADDRESS_CITY) values ('101', 'Rahim Traders', 'Lake Road', '', 'Dhaka')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New SalesLotWise
+            form.Show()
+            Part(Of TextBox)(form, "txtUserName").Text = "admin"
+            Part(Of TextBox)(form, "txtPassword").Text = "admin"
+            Part(Of Button)(form, "ButtonLogin").PerformClick()
+            Part(Of Button)(form, "ButtonRefreshSaleList").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxCustomer").SelectedIndex = 1
+            ' A product picked through the search keeps its VAT.
+            Part(Of TextBox)(form, "TextBoxSearchValue").Text = "green"
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            list.CurrentCell = list("PRODUCT_NAME", 0)
+            form.GetType().GetMethod("DataGridView2_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {list, New DataGridViewCellEventArgs(list.CurrentCell.ColumnIndex, 0)})
+            ' The hot item's button adds its preset quantity.
+            Part(Of Button)(form, "ButtonInventoryHotItems").PerformClick()
+            Dim hot As InventoryHotItems = Application.OpenForms.OfType(Of InventoryHotItems)().Single()
+            Part(Of Panel)(hot, "PanelTools").Controls.OfType(Of Button)().Single(Function(b) CStr(b.Tag) = "P002").PerformClick()
+            Dim sale As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            sale.EndEdit()
+            Assert.Equal("P001 1 5 P002 2 0", String.Join(" ", sale.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("ITEM_CODE").Value & " " & r.Cells("QTY").Value & " " & r.Cells("VAT").Value)))
+            Part(Of CheckBox)(form, "CheckBoxPrintChallan").Checked = True
+            Part(Of TextBox)(form, "TextBoxChallanNumber").Text = "CH-9"
+            Part(Of TextBox)(form, "TextBoxCashAmount").Text = "300"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?"}, prompts.Messages.ToArray())
+            Dim challan As DataTable = Shown()
+            Dim invoice As DataTable = Shown()
+            Assert.Equal("Rahim Traders Green Tea 1 100, Rahim Traders Milk Powder 2 50", String.Join(", ", invoice.Rows.Cast(Of DataRow).Select(Function(r) r("CustomerName") & " " & r("ITEM_NAME") & " " & r("QTY") & " " & r("AMT"))))
+            Assert.Equal("CH-9 Green Tea, CH-9 Milk Powder", String.Join(", ", challan.Rows.Cast(Of DataRow).Select(Function(r) r("BILL_NUMBER") & " " & r("ITEM_NAME"))))
+        End Using
+        Assert.Equal("101 CH-9 205", TestDatabase.Scalar("select CustomerId || ' ' || BILL_NUMBER || ' ' || SALE_AMOUNT from SALES"))
+        Assert.Equal(5.0, CDbl(TestDatabase.Scalar("select VAT from SALES_ITEMS where ITEM_CODE = 'P001'")))
+        Assert.Equal("4 3", TestDatabase.Scalar("select group_concat(PRODUCT_STOCK_IN_HAND, ' ') from PRODUCT"))
+    End Sub
 End Class
