@@ -94,4 +94,39 @@ Public Class SalesTests
         Assert.Equal(5.0, CDbl(TestDatabase.Scalar("select VAT from SALES_ITEMS where ITEM_CODE = 'P001'")))
         Assert.Equal("4 3", TestDatabase.Scalar("select group_concat(PRODUCT_STOCK_IN_HAND, ' ') from PRODUCT"))
     End Sub
+
+    <Fact>
+    Public Sub ASaleIsEditedDownToOneUnitAndThenVoided()
+        TestDatabase.Fresh()
+        Stock("P001", "Green Tea", 100, 0, 3, 0)
+        TestDatabase.Scalar("update PRODUCT set PRODUCT_BEGINING_STOCK = 5")
+        Dim sold As String = Now.ToString("yyyy-MM-dd") & " 09:30:00"
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALES_PERSON, VAT, SERVICE_CHARGE, DISCOUNT_AMOUNT, CustomerDiscountAmount, TOTAL_AMOUNT, AMOUNT_GIVEN, RETURN_AMOUNT, ENTRY_BY, SALES_STATUS, SALE_AMOUNT, VAT_AMOUNT, SERVICE_CHARGE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CardAmountDetails, CheckAmountDetails, CustomerId, CustomerName, CustomerAddress, SalesNote) values (1, '" & sold & "', '', 0, 0, 0, 0, 200, 200, 0, 'admin', 'A', 200, 0, 0, 200, 0, 0, '', '', '1100001', '', '', '')")
+        TestDatabase.Scalar("insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount, ReceiveDate, ExpireDate, VAT, BATCH) values (1, '" & sold & "', 'P001', 2, 100, 30, '2026-01-01 00:00:00', '2028-01-01 00:00:00', 0, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), list As New SalesEdit
+            list.Show()
+            Dim sales As DataGridView = Part(Of DataGridView)(list, "DataGridView1")
+            sales.CurrentCell = sales("INVOICE_NUMBER", 0)
+            list.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {sales, Nothing})
+            Part(Of Button)(list, "ButtonEditSale").PerformClick()
+            Using edit As SalesLotWise = Application.OpenForms.OfType(Of SalesLotWise)().Single()
+                Dim items As DataGridView = Part(Of DataGridView)(edit, "DataGridView1")
+                items("QTY", 0).Value = 1
+                Part(Of TextBox)(edit, "TextBoxCashAmount").Text = "100"
+                Part(Of Button)(edit, "btnSave").PerformClick()
+                Application.DoEvents()
+            End Using
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Equal("1 100", TestDatabase.Scalar("select QTY || ' ' || AMT from SALES_ITEMS"))
+            Assert.Equal(4L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+            Assert.Equal(4L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN"))
+            ' The void takes the sale out of the stock records: the unit goes back.
+            Part(Of Button)(list, "ButtonVoid").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Do you want to void? Once you void can not unvoid?", "Record saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("V", TestDatabase.Scalar("select SALES_STATUS from SALES"))
+        Assert.Equal(5L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+        Assert.Equal(5L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN"))
+    End Sub
 End Class
