@@ -27,14 +27,16 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Me.Name = System.IO.Path.GetFileNameWithoutExtension(filename.Replace("\", "/"))
         End Sub
 
+        ' The report keeps a copy of the rows it is given, as the engine does: clearing the caller's
+        ' table after SetDataSource leaves the report's data in place.
         Public Sub SetDataSource(ByVal dataSource As Object)
             dataTables.Clear()
             If TypeOf dataSource Is DataSet Then
                 For Each table As DataTable In DirectCast(dataSource, DataSet).Tables
-                    dataTables.Add(table)
+                    dataTables.Add(table.Copy())
                 Next
             ElseIf TypeOf dataSource Is DataTable Then
-                dataTables.Add(DirectCast(dataSource, DataTable))
+                dataTables.Add(DirectCast(dataSource, DataTable).Copy())
             ElseIf TypeOf dataSource Is DataView Then
                 dataTables.Add(DirectCast(dataSource, DataView).ToTable())
             End If
