@@ -38,4 +38,57 @@ Public Class DepartmentTransferTests
         Assert.Equal(6L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Receive_Date = '2026-01-01'"))
     End Sub
+
+    <Fact>
+    Public Sub AKitchenRequisitionIsTransferredWithADataFileAndReceivedFromIt()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 50, 30, 0, 1, 5, 2, 1)")
+        For i As Integer = 1 To 5
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-01-01', '2028-01-01')")
+        Next
+        TestDatabase.Scalar("insert into Department (Name, Active) values ('Store', 1), ('Kitchen', 1)")
+        TestDatabase.Scalar("insert into InventoryRequisitionMasterDepartment (RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionPreparedBy, AuthorizationApproveDate) values ('R-1', 'Kitchen', '2026-12-01', 'chef', '2026-12-02'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-1', 'Kitchen', 1, 'P001', 2)")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "transfer-" & Guid.NewGuid().ToString("N") & ".xml")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransferDepartment
+            ModUpdateDatabase.GetDepartmentList(Part(Of ComboBox)(form, "ComboBoxTransferFrom"), UserType)
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxTransferFrom").Text = "Store"
+            Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Kitchen"
+            Part(Of TextBox)(form, "TextBoxRequisitionNo").Text = "R-1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("P001 2 2 60", grid("ProductCode", 0).Value & " " & grid("Requisition", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            Part(Of TextBox)(form, "TextBoxFile").Text = file
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Dim transfers As DataGridView = Part(Of DataGridView)(form, "DataGridViewMaterialReceive")
+            transfers.CurrentCell = transfers("CHALLAN_NUMBER", 0)
+            form.GetType().GetMethod("DataGridViewMaterialReceive_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {transfers, EventArgs.Empty})
+            Part(Of Button)(form, "ButtonCreateDataFile").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Are you sure to transfer?", "Record saved properly.", "Successful"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(True, TestDatabase.Scalar("select IsTransfered from InventoryRequisitionMasterDepartment"))
+        Assert.Equal(3L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN"))
+
+        ' The kitchen takes the lines from the data file and sees the transfer in its list.
+        Using prompts As New Prompts(DialogResult.Yes), receive As New StockInProductTransferDepartment
+            ModUpdateDatabase.GetDepartmentList(Part(Of ComboBox)(receive, "ComboBoxDepartment"), UserType)
+            receive.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(receive, "ComboBoxDepartment").Text = "Kitchen"
+            receive.GetType().GetMethod("ImportDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {file})
+            Dim grid As DataGridView = Part(Of DataGridView)(receive, "DataGridView1")
+            Assert.Equal("P001 Green Tea 2 100", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
+            Dim sent As DataGridView = Part(Of DataGridView)(receive, "DataGridViewMaterialReceive")
+            Assert.Equal("Store R-1", sent("TRANSFER_FROM", 0).Value & " " & sent("RequisitionNo", 0).Value)
+            Part(Of TextBox)(receive, "TextBoxChallanNo").Text = sent("CHALLAN_NUMBER", 0).Value
+            Part(Of Button)(receive, "ButtonPrintBill").PerformClick()
+            Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+            viewer.Close()
+            Dim challan As DataTable = DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+            Assert.Equal("Kitchen Green Tea 2", challan.Rows(0)("TRANSFER_TO") & " " & challan.Rows(0)("ProductName") & " " & challan.Rows(0)("QUANTITY"))
+        End Using
+        IO.File.Delete(file)
+    End Sub
 End Class

@@ -37,8 +37,12 @@ ORDER BY p.PRODUCT_NAME;
 
 -- when @ReportName = 'CurrentItemStock'
 -- The remaining lots of item @ItemCode: one row per batch, price, receipt and expiry.
-SELECT r.Product_Code AS ITEM, coalesce(r.BATCH, '1') AS BATCH, count(*) AS QTY, r.Price AS PRICE, count(*) * r.Price AS TOTAL,
-    r.ExpireDate AS EXPIRE_DATE, r.Receive_Date AS RECEIVE_DATE
+-- ID is the lot's first unit; Supplier, CHALLAN_NUMBER and GRN are of the receipt it came in on.
+SELECT min(r.rowid) AS ID, r.Product_Code AS ITEM, coalesce(r.BATCH, '1') AS BATCH, count(*) AS QTY, r.Price AS PRICE, count(*) * r.Price AS TOTAL,
+    r.ExpireDate AS EXPIRE_DATE, r.Receive_Date AS RECEIVE_DATE,
+    coalesce((SELECT p.PARTY_NAME FROM STOCK_IN_PRODUCT_RECEIVE s LEFT JOIN PARTY p ON p.PARTY_CODE = s.SUPPLIER WHERE s.PRODUCT_CODE = r.Product_Code AND s.RECEIVE_DATE = r.Receive_Date LIMIT 1), '') AS Supplier,
+    coalesce((SELECT s.CHALLAN_NUMBER FROM STOCK_IN_PRODUCT_RECEIVE s WHERE s.PRODUCT_CODE = r.Product_Code AND s.RECEIVE_DATE = r.Receive_Date LIMIT 1), '') AS CHALLAN_NUMBER,
+    coalesce((SELECT m.GRN FROM STOCK_IN_PRODUCT_RECEIVE s JOIN STOCK_IN_PRODUCT_RECEIVE_MASTER m ON m.CHALLAN_NUMBER = s.CHALLAN_NUMBER AND m.SUPPLIER = s.SUPPLIER WHERE s.PRODUCT_CODE = r.Product_Code AND s.RECEIVE_DATE = r.Receive_Date LIMIT 1), '') AS GRN
 FROM STOCK_IN_PRODUCT_RECEIVE_REMAIN r
 WHERE r.Product_Code = @ItemCode
 GROUP BY r.Product_Code, coalesce(r.BATCH, '1'), r.Price, r.ExpireDate, r.Receive_Date
