@@ -37,4 +37,35 @@ Public Class BranchTransferTests
         Assert.Equal(3L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Receive_Date = '2026-01-01'"))
     End Sub
+
+    <Fact>
+    Public Sub AScannedItemIsIssuedFromItsOlderLot()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 50, 30, 0, 1, 4, 2, 1)")
+        For i As Integer = 1 To 4
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '" & If(i > 2, "B", "A") & "', 30, '2026-01-0" & If(i > 2, 2, 1) & "', '2028-01-01')")
+        Next
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_NAME) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_EMAIL) values ('Uttara', 'uttara@example.com')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransfer
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Uttara"
+            Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = False
+            Dim code As TextBox = Part(Of TextBox)(form, "TextBoxItemCode")
+            code.Text = "P001"
+            form.GetType().GetMethod("TextBoxItemCode_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {code, New KeyEventArgs(Keys.Enter)})
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.CurrentCell = grid("Qty", 0)
+            form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {grid, New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, 0)})
+            Dim lots As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            Assert.Equal("A 2, B 2", String.Join(", ", lots.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("dgvBATCH").Value & " " & r.Cells("dgvQTY").Value)))
+            lots("dgvIssueQuantity", 1).Value = 1
+            Assert.Equal("B 1 1", grid("Batch", 0).Value & " " & grid("BatchQuantity", 0).Value & " " & grid("Qty", 0).Value)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Are you sure to transfer?", "Record saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("A A B", TestDatabase.Scalar("select group_concat(BATCH, ' ') from (select BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN order by BATCH)"))
+        Assert.Equal(3L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+    End Sub
 End Class
