@@ -59,4 +59,47 @@ Public Class InventoryTests
         Assert.Equal("Black Tea Box Beverage Ispahani Tea Traders Tea 80 90 10 10 admin", TestDatabase.Scalar("select PRODUCT_NAME || ' ' || PRODUCT_SALES_UNIT || ' ' || PRODUCT_CATEGORY || ' ' || PRODUCT_BRAND || ' ' || PRODUCT_SUPPLIER || ' ' || PRODUCT_GROUP || ' ' || PRODUCT_UNIT_COST || ' ' || PRODUCT_SALES_PRICE || ' ' || PRODUCT_DISCOUNT_AMOUNT || ' ' || PRODUCT_DISCOUNT_PERCENT || ' ' || PRODUCT_ENTRY_BY from PRODUCT where PRODUCT_CODE = 'P100'"))
         Assert.Equal("Tea", TestDatabase.Scalar("select NAME from PRODUCT_GROUP where CODE = '101'"))
     End Sub
+
+    <Fact>
+    Public Sub ReturnsToTheSupplierAndWastageEachLowerTheStock()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 50, 30, 0, 1, 6); insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Tea Traders', 1)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_MASTER (CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, NetInvoiceAmount) values ('INV-1', 'S01', '2026-12-01 10:00:00', 180); insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, VAT, BATCH, ExpireDate, SLNO, UnitSalePrice, NetUnitCost) values ('P001', 'INV-1', 'S01', '2026-12-01 10:00:00', 6, 30, 0, '1', '2028-01-01 00:00:00', '1', 50, 30)")
+        For i As Integer = 1 To 6
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-12-01 10:00:00', '2028-01-01 00:00:00')")
+        Next
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductPartyReturn
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxSupplierName").Text = "Tea Traders"
+            Part(Of DateTimePicker)(form, "DateTimePickerSaleDateFrom").Value = New Date(2026, 11, 30)
+            Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+            Dim received As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            received.CurrentCell = received("RECEIVED_PRODUCT_NAME", 0)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", received, Nothing)
+            Dim lines As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            lines("RETURN_QUANTITY", 0).Value = 2
+            Assert.Equal("60", Part(Of TextBox)(form, "TextBoxTotalAmount").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Record saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("INV-1 Tea Traders P001 2 30 1", TestDatabase.Scalar("select CHALLAN_NUMBER || ' ' || SUPPLIER || ' ' || PRODUCT_CODE || ' ' || QUANTITY || ' ' || PRICE || ' ' || BATCH from STOCK_OUT_PRODUCT_PARTY_RETURN"))
+        Assert.Equal("4 4", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) from PRODUCT"))
+
+        ' One of the four left is found spoilt: the lot is written down to three.
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductWastage
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Tea Traders"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "INV-1"
+            Part(Of Button)(form, "ButtonLoadRecord").PerformClick()
+            Dim lots As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("P001 1 4", lots("ITEM_CODE1", 0).Value & " " & lots("BatchNo", 0).Value & " " & lots("QUANTITY", 0).Value)
+            lots("QUANTITY", 0).Value = 3
+            Part(Of Button)(form, "ButtonAdjustRemainItem").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to adjust the remaining items?", "Record saved properly."}, prompts.Messages.ToArray())
+            Assert.Equal("3", lots("QUANTITY", 0).Value.ToString())
+        End Using
+        Assert.Equal("3 3", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) from PRODUCT"))
+    End Sub
 End Class
