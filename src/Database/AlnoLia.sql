@@ -1898,7 +1898,12 @@ CREATE TABLE PaymentAdjustment (
     PaymentAmount NUMERIC,
     SalesDate DATETIME,
     AdjustmentType TEXT COLLATE NOCASE,
-    InvoiceNumber TEXT COLLATE NOCASE
+    InvoiceNumber TEXT COLLATE NOCASE,
+    ReceiptNumber TEXT COLLATE NOCASE,
+    AdjustmentDate DATETIME,
+    PaymentDetails TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );
 
 CREATE TABLE Preparation (

@@ -102,4 +102,36 @@ Public Class InventoryTests
         End Using
         Assert.Equal("3 3", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) from PRODUCT"))
     End Sub
+
+    <Fact>
+    Public Sub ACustomerPaysTwoCreditInvoicesUnderOneReceipt()
+        TestDatabase.Fresh()
+        For Each sale In {New With {.No = 1, .Day = -3, .Amount = 100}, New With {.No = 2, .Day = -1, .Amount = 80}}
+            TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CashBack, CustomerId, CustomerName, SALES_STATUS, TrackNumber) values (" & sale.No & ", '" & Now.Date.AddDays(sale.Day).ToString("yyyy-MM-dd") & " 10:00:00', " & sale.Amount & ", 0, 0, 0, -" & sale.Amount & ", '101', 'Rahim Traders', 'A', 'T-1')")
+        Next
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, CashBack, SALES_STATUS) values (3, '" & Now.Date.AddDays(-1).ToString("yyyy-MM-dd") & " 11:00:00', 50, 60, 10, 'A')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Inventory_PaymentAdjustmentMultiInvoice
+            form.Show()
+            Application.DoEvents()
+            Dim due As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("1 100, 2 80", String.Join(", ", due.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Invoice").Value & " " & r.Cells("Credit").Value)))
+            Assert.Equal(1, Part(Of DataGridView)(form, "DataGridViewNoDue").Rows.Count)
+            Run(form, "LabelSelectAll_Click", form, EventArgs.Empty)
+            Assert.Equal("1,2 180", Part(Of TextBox)(form, "TextBoxInvoiceNo").Text & " " & Part(Of TextBox)(form, "TextBoxCreditAmount").Text)
+            Part(Of TextBox)(form, "TextBoxSpecialDiscount").Text = "10"
+            Part(Of TextBox)(form, "TextBoxPayment").Text = "150"
+            Assert.Equal("New Credit: 20.00", Part(Of Label)(form, "LabelNewCredit").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Amount Received"}, prompts.Messages.ToArray())
+            Assert.Equal("2 20", String.Join(", ", due.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Invoice").Value & " " & r.Cells("Credit").Value)))
+            Assert.Equal(3, Part(Of DataGridView)(form, "DataGridView2").Rows.Count)
+            Part(Of Button)(form, "ButtonPrintMoneyReceipt").PerformClick()
+            Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+            viewer.Close()
+            Dim receipt As DataTable = DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+            Assert.Equal("1 Special Discount 10, 1 Cash 90, 2 Cash 60", String.Join(", ", receipt.Rows.Cast(Of DataRow).Select(Function(r) r("InvoiceNumber") & " " & r("AdjustmentType") & " " & r("PaymentAmount"))))
+        End Using
+        Assert.Equal("1 1 admin", TestDatabase.Scalar("select min(ReceiptNumber) || ' ' || max(ReceiptNumber) || ' ' || min(EntryBy) from PaymentAdjustment"))
+    End Sub
 End Class
