@@ -134,4 +134,46 @@ Public Class InventoryTests
         End Using
         Assert.Equal("1 1 admin", TestDatabase.Scalar("select min(ReceiptNumber) || ' ' || max(ReceiptNumber) || ' ' || min(EntryBy) from PaymentAdjustment"))
     End Sub
+
+    Private Shared Function Shown() As DataTable
+        Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+        viewer.Close()
+        Return DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.First()
+    End Function
+
+    <Fact>
+    Public Sub TheProfitDailySaleAndSaleReturnReportsShowTheDaysRecords()
+        TestDatabase.Fresh()
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia')")
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 'Tea Traders', 50, 30, 1, 6)")
+        For Each sale In {New With {.No = 1, .Qty = 3, .Status = "A"}, New With {.No = 2, .Qty = 5, .Status = "V"}}
+            TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, DISCOUNT_AMOUNT, VAT_AMOUNT, CASH_AMOUNT, CashBack, InventoryCost, SALES_STATUS) values (" & sale.No & ", '" & today & " 10:0" & sale.No & ":00', " & sale.Qty * 50 & ", 5, 0, 200, " & 200 - sale.Qty * 50 & ", " & sale.Qty * 30 & ", '" & sale.Status & "')")
+            TestDatabase.Scalar("insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount, BATCH) values (" & sale.No & ", '" & today & " 10:0" & sale.No & ":00', 'P001', " & sale.Qty & ", 50, 30, '1')")
+        Next
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RETURN (PRODUCT_CODE, SALE_DATE, SALE_PRICE, RETURN_DATE, ENTRY_BY, QUANTITY, SaleInvoiceNo, ReturnAmount, COST_PRICE, BATCH) values ('P001', '" & today & " 10:01:00', 50, '" & today & " 12:00:00', 'admin', 1, '1', 50, 30, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), profit As New InventoryProfit
+            profit.Show()
+            Part(Of ComboBox)(profit, "ComboBoxStatusOf").SelectedIndex = 0
+            Part(Of Button)(profit, "ButtonShow").PerformClick()
+            Dim grid As DataGridView = Part(Of DataGridView)(profit, "DataGridView1")
+            Assert.Equal("P001 Tea Traders 3 90 150 60", String.Join(" ", {"PRODUCT_CODE", "PRODUCT_SUPPLIER", "QTY", "TotalCostPrice", "TotalSalesPrice", "Profit"}.Select(Function(c) grid(c, 0).Value.ToString())))
+            Assert.Equal("5 55", Part(Of TextBox)(profit, "TextBoxTotalDiscount").Text & " " & Part(Of TextBox)(profit, "TextBoxNetProfit").Text)
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), status As New InventoryStockStatus
+            status.Show()
+            Part(Of Button)(status, "ButtonAllBranchSale").PerformClick()
+            Dim daily As DataTable = Shown()
+            Assert.Equal("Head Office 1 150 5 150 60", String.Join(" ", {"Branch", "Invoices", "SaleAmount", "Discount", "Cash", "Profit"}.Select(Function(c) daily.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), returns As New StockInProductReturn
+            returns.Show()
+            Part(Of Button)(returns, "ButtonShow").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(returns, "DataGridViewMaterialReceive")
+            list.CurrentCell = list(1, 0)
+            Part(Of Button)(returns, "ButtonSaleReturReport").PerformClick()
+            Dim report As DataTable = Shown()
+            Assert.Equal("P001 Green Tea 1 50 1", String.Join(" ", {"PRODUCT_CODE", "ProductName", "QUANTITY", "ReturnAmount", "SaleInvoiceNo"}.Select(Function(c) report.Rows(0)(c).ToString())))
+        End Using
+    End Sub
 End Class
