@@ -176,4 +176,30 @@ Public Class InventoryTests
             Assert.Equal("P001 Green Tea 1 50 1", String.Join(" ", {"PRODUCT_CODE", "ProductName", "QUANTITY", "ReturnAmount", "SaleInvoiceNo"}.Select(Function(c) report.Rows(0)(c).ToString())))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheOpenLoansOfAPartyArePickedForAdjustment()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME) values ('P001', 'Green Tea')")
+        TestDatabase.Scalar("insert into STOCK_OUT_PRODUCT_LOAN (CHALLAN_NUMBER, PARTY, PRODUCT_CODE, LOAN_DATE, QUANTITY, ADJUSTED_QUANTITY) values ('L-1', 'Tea Traders', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 10:00:00', 5, 2), ('L-2', 'Tea Traders', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 11:00:00', 3, 3), ('L-3', 'Other Party', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 12:00:00', 4, 0)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_LOAN (CHALLAN_NUMBER, PARTY, PRODUCT_CODE, LOAN_DATE, QUANTITY) values ('B-1', 'Tea Traders', 'P001', '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 6)")
+        For Each kind In {New With {.Title = "Search Form - Provided Loans", .Expected = "L-1 3"}, New With {.Title = "Search Form - Received Loans", .Expected = "B-1 6"}}
+            Using form As New SearchFormDateWise
+                form.Text = kind.Title
+                Part(Of Label)(form, "LabelSupplier").Text = "Tea Traders"
+                form.Show()
+                Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = Now.Date.AddDays(-7)
+                Part(Of Button)(form, "ButtonShow").PerformClick()
+                Dim loans As DataGridView = Part(Of DataGridView)(form, "DataGridViewSearchItems")
+                Assert.Equal(kind.Expected, String.Join(", ", loans.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CHALLAN_NUMBER").Value & " " & r.Cells("BALANCE").Value)))
+                If kind.Expected.StartsWith("L") Then
+                    loans("SELECT", 0).Value = True
+                    loans("ADJUST_QTY", 0).Value = "1"
+                    loans("ADJUST_TYPE", 0).Value = "Same product"
+                    Part(Of Button)(form, "ButtonOkay").PerformClick()
+                    Assert.Equal("1|L-1-3-P001-1-Same product|", form.foundValues)
+                End If
+            End Using
+        Next
+    End Sub
 End Class
