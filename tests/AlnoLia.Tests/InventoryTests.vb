@@ -59,4 +59,147 @@ Public Class InventoryTests
         Assert.Equal("Black Tea Box Beverage Ispahani Tea Traders Tea 80 90 10 10 admin", TestDatabase.Scalar("select PRODUCT_NAME || ' ' || PRODUCT_SALES_UNIT || ' ' || PRODUCT_CATEGORY || ' ' || PRODUCT_BRAND || ' ' || PRODUCT_SUPPLIER || ' ' || PRODUCT_GROUP || ' ' || PRODUCT_UNIT_COST || ' ' || PRODUCT_SALES_PRICE || ' ' || PRODUCT_DISCOUNT_AMOUNT || ' ' || PRODUCT_DISCOUNT_PERCENT || ' ' || PRODUCT_ENTRY_BY from PRODUCT where PRODUCT_CODE = 'P100'"))
         Assert.Equal("Tea", TestDatabase.Scalar("select NAME from PRODUCT_GROUP where CODE = '101'"))
     End Sub
+
+    <Fact>
+    Public Sub ReturnsToTheSupplierAndWastageEachLowerTheStock()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 50, 30, 0, 1, 6); insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Tea Traders', 1)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_MASTER (CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, NetInvoiceAmount) values ('INV-1', 'S01', '2026-12-01 10:00:00', 180); insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, VAT, BATCH, ExpireDate, SLNO, UnitSalePrice, NetUnitCost) values ('P001', 'INV-1', 'S01', '2026-12-01 10:00:00', 6, 30, 0, '1', '2028-01-01 00:00:00', '1', 50, 30)")
+        For i As Integer = 1 To 6
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-12-01 10:00:00', '2028-01-01 00:00:00')")
+        Next
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductPartyReturn
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxSupplierName").Text = "Tea Traders"
+            Part(Of DateTimePicker)(form, "DateTimePickerSaleDateFrom").Value = New Date(2026, 11, 30)
+            Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+            Dim received As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            received.CurrentCell = received("RECEIVED_PRODUCT_NAME", 0)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", received, Nothing)
+            Dim lines As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            lines("RETURN_QUANTITY", 0).Value = 2
+            Assert.Equal("60", Part(Of TextBox)(form, "TextBoxTotalAmount").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Record saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("INV-1 Tea Traders P001 2 30 1", TestDatabase.Scalar("select CHALLAN_NUMBER || ' ' || SUPPLIER || ' ' || PRODUCT_CODE || ' ' || QUANTITY || ' ' || PRICE || ' ' || BATCH from STOCK_OUT_PRODUCT_PARTY_RETURN"))
+        Assert.Equal("4 4", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) from PRODUCT"))
+
+        ' One of the four left is found spoilt: the lot is written down to three.
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductWastage
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Tea Traders"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "INV-1"
+            Part(Of Button)(form, "ButtonLoadRecord").PerformClick()
+            Dim lots As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("P001 1 4", lots("ITEM_CODE1", 0).Value & " " & lots("BatchNo", 0).Value & " " & lots("QUANTITY", 0).Value)
+            lots("QUANTITY", 0).Value = 3
+            Part(Of Button)(form, "ButtonAdjustRemainItem").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to adjust the remaining items?", "Record saved properly."}, prompts.Messages.ToArray())
+            Assert.Equal("3", lots("QUANTITY", 0).Value.ToString())
+        End Using
+        Assert.Equal("3 3", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) from PRODUCT"))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerPaysTwoCreditInvoicesUnderOneReceipt()
+        TestDatabase.Fresh()
+        For Each sale In {New With {.No = 1, .Day = -3, .Amount = 100}, New With {.No = 2, .Day = -1, .Amount = 80}}
+            TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CashBack, CustomerId, CustomerName, SALES_STATUS, TrackNumber) values (" & sale.No & ", '" & Now.Date.AddDays(sale.Day).ToString("yyyy-MM-dd") & " 10:00:00', " & sale.Amount & ", 0, 0, 0, -" & sale.Amount & ", '101', 'Rahim Traders', 'A', 'T-1')")
+        Next
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, CashBack, SALES_STATUS) values (3, '" & Now.Date.AddDays(-1).ToString("yyyy-MM-dd") & " 11:00:00', 50, 60, 10, 'A')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Inventory_PaymentAdjustmentMultiInvoice
+            form.Show()
+            Application.DoEvents()
+            Dim due As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("1 100, 2 80", String.Join(", ", due.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Invoice").Value & " " & r.Cells("Credit").Value)))
+            Assert.Equal(1, Part(Of DataGridView)(form, "DataGridViewNoDue").Rows.Count)
+            Run(form, "LabelSelectAll_Click", form, EventArgs.Empty)
+            Assert.Equal("1,2 180", Part(Of TextBox)(form, "TextBoxInvoiceNo").Text & " " & Part(Of TextBox)(form, "TextBoxCreditAmount").Text)
+            Part(Of TextBox)(form, "TextBoxSpecialDiscount").Text = "10"
+            Part(Of TextBox)(form, "TextBoxPayment").Text = "150"
+            Assert.Equal("New Credit: 20.00", Part(Of Label)(form, "LabelNewCredit").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Amount Received"}, prompts.Messages.ToArray())
+            Assert.Equal("2 20", String.Join(", ", due.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Invoice").Value & " " & r.Cells("Credit").Value)))
+            Assert.Equal(3, Part(Of DataGridView)(form, "DataGridView2").Rows.Count)
+            Part(Of Button)(form, "ButtonPrintMoneyReceipt").PerformClick()
+            Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+            viewer.Close()
+            Dim receipt As DataTable = DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+            Assert.Equal("1 Special Discount 10, 1 Cash 90, 2 Cash 60", String.Join(", ", receipt.Rows.Cast(Of DataRow).Select(Function(r) r("InvoiceNumber") & " " & r("AdjustmentType") & " " & r("PaymentAmount"))))
+        End Using
+        Assert.Equal("1 1 admin", TestDatabase.Scalar("select min(ReceiptNumber) || ' ' || max(ReceiptNumber) || ' ' || min(EntryBy) from PaymentAdjustment"))
+    End Sub
+
+    Private Shared Function Shown() As DataTable
+        Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
+        viewer.Close()
+        Return DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.First()
+    End Function
+
+    <Fact>
+    Public Sub TheProfitDailySaleAndSaleReturnReportsShowTheDaysRecords()
+        TestDatabase.Fresh()
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia')")
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 'Tea Traders', 50, 30, 1, 6)")
+        For Each sale In {New With {.No = 1, .Qty = 3, .Status = "A"}, New With {.No = 2, .Qty = 5, .Status = "V"}}
+            TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, DISCOUNT_AMOUNT, VAT_AMOUNT, CASH_AMOUNT, CashBack, InventoryCost, SALES_STATUS) values (" & sale.No & ", '" & today & " 10:0" & sale.No & ":00', " & sale.Qty * 50 & ", 5, 0, 200, " & 200 - sale.Qty * 50 & ", " & sale.Qty * 30 & ", '" & sale.Status & "')")
+            TestDatabase.Scalar("insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount, BATCH) values (" & sale.No & ", '" & today & " 10:0" & sale.No & ":00', 'P001', " & sale.Qty & ", 50, 30, '1')")
+        Next
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RETURN (PRODUCT_CODE, SALE_DATE, SALE_PRICE, RETURN_DATE, ENTRY_BY, QUANTITY, SaleInvoiceNo, ReturnAmount, COST_PRICE, BATCH) values ('P001', '" & today & " 10:01:00', 50, '" & today & " 12:00:00', 'admin', 1, '1', 50, 30, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), profit As New InventoryProfit
+            profit.Show()
+            Part(Of ComboBox)(profit, "ComboBoxStatusOf").SelectedIndex = 0
+            Part(Of Button)(profit, "ButtonShow").PerformClick()
+            Dim grid As DataGridView = Part(Of DataGridView)(profit, "DataGridView1")
+            Assert.Equal("P001 Tea Traders 3 90 150 60", String.Join(" ", {"PRODUCT_CODE", "PRODUCT_SUPPLIER", "QTY", "TotalCostPrice", "TotalSalesPrice", "Profit"}.Select(Function(c) grid(c, 0).Value.ToString())))
+            Assert.Equal("5 55", Part(Of TextBox)(profit, "TextBoxTotalDiscount").Text & " " & Part(Of TextBox)(profit, "TextBoxNetProfit").Text)
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), status As New InventoryStockStatus
+            status.Show()
+            Part(Of Button)(status, "ButtonAllBranchSale").PerformClick()
+            Dim daily As DataTable = Shown()
+            Assert.Equal("Head Office 1 150 5 150 60", String.Join(" ", {"Branch", "Invoices", "SaleAmount", "Discount", "Cash", "Profit"}.Select(Function(c) daily.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), returns As New StockInProductReturn
+            returns.Show()
+            Part(Of Button)(returns, "ButtonShow").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(returns, "DataGridViewMaterialReceive")
+            list.CurrentCell = list(1, 0)
+            Part(Of Button)(returns, "ButtonSaleReturReport").PerformClick()
+            Dim report As DataTable = Shown()
+            Assert.Equal("P001 Green Tea 1 50 1", String.Join(" ", {"PRODUCT_CODE", "ProductName", "QUANTITY", "ReturnAmount", "SaleInvoiceNo"}.Select(Function(c) report.Rows(0)(c).ToString())))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheOpenLoansOfAPartyArePickedForAdjustment()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME) values ('P001', 'Green Tea')")
+        TestDatabase.Scalar("insert into STOCK_OUT_PRODUCT_LOAN (CHALLAN_NUMBER, PARTY, PRODUCT_CODE, LOAN_DATE, QUANTITY, ADJUSTED_QUANTITY) values ('L-1', 'Tea Traders', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 10:00:00', 5, 2), ('L-2', 'Tea Traders', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 11:00:00', 3, 3), ('L-3', 'Other Party', 'P001', '" & Now.AddDays(-2).ToString("yyyy-MM-dd") & " 12:00:00', 4, 0)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_LOAN (CHALLAN_NUMBER, PARTY, PRODUCT_CODE, LOAN_DATE, QUANTITY) values ('B-1', 'Tea Traders', 'P001', '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 6)")
+        For Each kind In {New With {.Title = "Search Form - Provided Loans", .Expected = "L-1 3"}, New With {.Title = "Search Form - Received Loans", .Expected = "B-1 6"}}
+            Using form As New SearchFormDateWise
+                form.Text = kind.Title
+                Part(Of Label)(form, "LabelSupplier").Text = "Tea Traders"
+                form.Show()
+                Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = Now.Date.AddDays(-7)
+                Part(Of Button)(form, "ButtonShow").PerformClick()
+                Dim loans As DataGridView = Part(Of DataGridView)(form, "DataGridViewSearchItems")
+                Assert.Equal(kind.Expected, String.Join(", ", loans.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CHALLAN_NUMBER").Value & " " & r.Cells("BALANCE").Value)))
+                If kind.Expected.StartsWith("L") Then
+                    loans("SELECT", 0).Value = True
+                    loans("ADJUST_QTY", 0).Value = "1"
+                    loans("ADJUST_TYPE", 0).Value = "Same product"
+                    Part(Of Button)(form, "ButtonOkay").PerformClick()
+                    Assert.Equal("1|L-1-3-P001-1-Same product|", form.foundValues)
+                End If
+            End Using
+        Next
+    End Sub
 End Class
