@@ -50,6 +50,7 @@ Partial Public Class PatientThyroidRecord
         LoadNormalRange()
 
         GetMedicineList()
+        LoadPrescribedLists()
     End Sub
 
 

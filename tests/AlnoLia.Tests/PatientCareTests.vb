@@ -91,3 +91,31 @@ Partial Public Class PatientCareTests
         Assert.Equal("1 True 1", TestDatabase.Scalar("select count(*) from PatientOperationListPatients") & " " & TestDatabase.Scalar("select Void from PatientOperationList") & " " & TestDatabase.Scalar("select count(*) from PatientOperationList"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub AThyroidRecordWithPrescriptionIsSavedUpdatedAndReported()
+        Admit()
+        TestDatabase.Scalar("insert into Medicine (MedicineName, GenericName, MedicineType, Route, Active) values ('Thyrox', 'Levothyroxine', 'Tab', 'Oral', 1)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PatientThyroidRecord
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxPatientId").Text = "26000007"
+            Part(Of TextBox)(form, "TextBoxSerumTSH").Text = "8.2"
+            Part(Of ComboBox)(form, "ComboBoxPrescribedDoses").Text = "1+0+0"
+            Click(form, "ButtonPrescribedDoses")
+            Click(form, "ButtonPrescribedDoses")
+            Part(Of ComboBox)(form, "ComboBoxMedicine").Text = "Thyrox (Levothyroxine)"
+            Part(Of ComboBox)(form, "ComboBoxPrescribedGuidance").Text = "Before breakfast"
+            Click(form, "ButtonAddMedicine")
+            Click(form, "ButtonSave")
+            Part(Of TextBox)(form, "TextBoxSerumTSH").Text = "4.1"
+            Click(form, "ButtonUpdate")
+            Click(form, "ButtonThyroidReport")
+            Dim report = DischargeTests.LastReport()
+            Assert.Equal("CrystalReportPMSThyroidReport Karim Uddin 4.1", report.Name & " " & report.Tables(0).Rows(0)("PatientName") & " " & report.Tables(0).Rows(0)("SerumTSH"))
+            Application.DoEvents()
+            Assert.Equal({"Already Exists.", "Do you want to save?", "Saved", "Do you want to update?", "Updated"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("1 4.1 Tab;Thyrox;1+0+0;Oral;Before breakfast;;Levothyroxine", TestDatabase.Scalar("select count(*) || ' ' || SerumTSH || ' ' || Treatment from PatientThyroidRecord"))
+    End Sub
+End Class
