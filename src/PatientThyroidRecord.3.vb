@@ -387,7 +387,7 @@ Partial Public Class PatientThyroidRecord
     Private Sub ButtonThyroidReport_Click(sender As Object, e As EventArgs) Handles ButtonThyroidReport.Click
         Dim Rows As DataTable
         If loadedRecordDate Is Nothing Then
-            Rows = FillWith("PatientThyroidReport", RecordQuery & "t.PatientID=? order by t.RecordDate desc limit 1", TextBoxPatientId.Text)
+            Rows = FillWith("PatientThyroidReport", RecordQuery.Replace("select ", "select top 1 ") & "t.PatientID=? order by t.RecordDate desc", TextBoxPatientId.Text)
         Else
             Rows = FillWith("PatientThyroidReport", RecordQuery & "t.PatientID=? and t.RecordDate=?", TextBoxPatientId.Text, loadedRecordDate)
         End If

@@ -119,3 +119,35 @@ Partial Public Class PatientCareTests
         Assert.Equal("1 4.1 Tab;Thyrox;1+0+0;Oral;Before breakfast;;Levothyroxine", TestDatabase.Scalar("select count(*) || ' ' || SerumTSH || ' ' || Treatment from PatientThyroidRecord"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub PatientsAreGatheredInACaseTransferredAndLoadedBack()
+        Admit()
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex) values ('26000008', 'Rahim Mia', 'Male')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PatientCaseDistribute
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCaseNo").Text = "C-101"
+            Part(Of TextBox)(form, "TextBoxCourtDetails").Text = "Dhaka Court 3"
+            Part(Of DateTimePicker)(form, "DateTimePickerPatientCaseDate").Value = #1/20/2026#
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"
+            Click(form, "ButtonAddPatient")
+            Part(Of TextBox)(form, "TextBoxPatientId").Text = "26000008"
+            Click(form, "ButtonAddPatient")
+            Click(form, "ButtonAddPatient")
+            Click(form, "ButtonSave")
+            Assert.Equal("C-101 Karim Uddin, Rahim Mia", Part(Of DataGridView)(form, "DataGridView1")("CaseNo", 0).Value & " " & Part(Of DataGridView)(form, "DataGridView1")("Patients", 0).Value)
+            form.GetType().GetMethod("LabelSelectAll_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Police Station Mirpur"
+            Click(form, "ButtonTransfer")
+            Click(form, "ButtonClearForm")
+            Part(Of TextBox)(form, "TextBoxCaseNo").Text = "C-101"
+            Click(form, "ButtonLoadRecord")
+            Dim patients As DataGridView = Part(Of DataGridView)(form, "DataGridViewPatient")
+            Assert.Equal("26000007 26000008 Dhaka Court 3 Police Station Mirpur", patients("PatientID", 0).Value & " " & patients("PatientID", 1).Value & " " & Part(Of TextBox)(form, "TextBoxCourtDetails").Text & " " & Part(Of ComboBox)(form, "ComboBoxTransferTo").Text)
+            Application.DoEvents()
+            Assert.Equal({"This patient is in the case already", "Do you want to save?", "Saved", "Do you want to transfer 1 case(s)?", "Transferred"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("1 Pending 2", TestDatabase.Scalar("select IsTransfered || ' ' || ReceiveStatus || ' ' || (select count(*) from PatientCaseRecordsPatients) from PatientCaseRecords"))
+    End Sub
+End Class
