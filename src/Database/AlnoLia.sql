@@ -27,7 +27,8 @@ CREATE TABLE AccommodationPayment (
     AccommodationFrom TEXT COLLATE NOCASE,
     Amount NUMERIC,
     ReceivedBy TEXT COLLATE NOCASE,
-    ChargeItem TEXT COLLATE NOCASE
+    ChargeItem TEXT COLLATE NOCASE,
+    Note TEXT COLLATE NOCASE
 );
 
 CREATE TABLE AccommodationPaymentMaster (
