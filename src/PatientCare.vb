@@ -42,10 +42,12 @@ Public Module PatientCare
 
     ''' <summary>Ticks or clears the check column of every row.</summary>
     Public Sub TickAll(ByVal dgv As DataGridView, ByVal Column As String, ByVal Value As Boolean)
+        ' A cell left in edit would write its old tick back over the new one.
+        dgv.EndEdit()
+        dgv.CurrentCell = Nothing
         For Each Row As DataGridViewRow In dgv.Rows
             If Not Row.IsNewRow Then Row.Cells(Column).Value = Value
         Next
-        dgv.EndEdit()
     End Sub
 
     ''' <summary>Shows the rows in the named report with the company title and user.</summary>

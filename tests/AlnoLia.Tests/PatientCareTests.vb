@@ -151,3 +151,66 @@ Partial Public Class PatientCareTests
         Assert.Equal("1 Pending 2", TestDatabase.Scalar("select IsTransfered || ' ' || ReceiveStatus || ' ' || (select count(*) from PatientCaseRecordsPatients) from PatientCaseRecords"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub ACareOfsReferralFeeIsCalculatedPaidAndReported()
+        Admit()
+        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceTitle, ServiceType, ServiceGroup, RF, ServiceFee) values ('S01', 'CBC', 'Pathology', 'Lab', '10', 1000)")
+        TestDatabase.Scalar("insert into PatientHealthCardFacility (HealthCardType, ServiceType, AgentCommissionPercent) values ('', 'Pathology', 20)")
+        TestDatabase.Scalar("insert into CareofSetup (CAREOF_CODE, CAREOf_NAME) values ('MIR-01', 'Rahim Agent')")
+        TestDatabase.Scalar("update Registration set CareOf='MIR-01', TotalRegistrationCharge=1000, DiscountAmount=100, TotalPayment=900")
+        TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, Amount, ItemDiscountAmount) values ('26000009', 'T', 'S01', 1000, 100)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_RFForm
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxRF").Text = "Careof"
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = #1/1/2026#
+            Part(Of DateTimePicker)(form, "DTPTo").Value = #1/31/2026#
+            Part(Of RadioButton)(form, "RadioButtonRFfromServiceType").Checked = True
+            Part(Of TextBox)(form, "TextBoxRFDiscountHospitalPortionPercent").Text = "50"
+            Part(Of CheckBox)(form, "CheckBoxDeductDiscount").Checked = False
+            Part(Of ComboBox)(form, "ComboBoxPersonName").Text = "Rahim Agent"
+            Dim rf As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("MIR-01 26000009 Pathology 20 200 50 150", Part(Of TextBox)(form, "TextBoxCode").Text & " " & String.Join(" ", {"TrackNumber", "ServiceType", "AgentCommP", "AgentCommT", "RFDiscountBoth", "RF"}.Select(Function(c) rf(c, 0).Value)))
+            form.GetType().GetMethod("LabelSelectAl_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Assert.Equal("150", Part(Of TextBox)(form, "TextBoxTotalRF").Text)
+            Part(Of DateTimePicker)(form, "DateTimePickerPaymentDate").Value = #1/25/2026#
+            Click(form, "ButtonSave")
+            Assert.Equal(0, rf.Rows.Count)
+            Part(Of CheckBox)(form, "CheckBoxPaid").Checked = True
+            Assert.Equal("150", rf("RF", 0).Value.ToString)
+            Click(form, "ButtonCommissionReport")
+            Dim commission As DataRow = DischargeTests.LastReport().Tables(0).Rows(0)
+            Assert.Equal("MIR Rahim Agent 200 50 150 150 0", String.Join(" ", {"AreaCode", "CareOf", "Commission", "CareofDiscount", "NetCommission", "Paid", "Due"}.Select(Function(c) commission(c))))
+            ' The handler empties its table once the report has it; the rows are read as it does.
+            Dim shown As DataTable = Nothing
+            AddHandler ds.Tables("Reports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then shown = e.Table.Copy()
+            Click(form, "ButtonRFPaymentsServiceType")
+            Assert.Equal("CrystalReportPMSRFPaymentsByServiceType", DischargeTests.LastReport().Name)
+            Dim payments As DataRow = shown.Rows(0)
+            Assert.Equal("26000009 Rahim Agent 150 150", String.Join(" ", {"TrackNumber", "CareOf", "Col1", "Total"}.Select(Function(c) payments(c))))
+            Application.DoEvents()
+            Assert.Equal({"Do you want to pay RF 150?", "Paid"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("26000009 150 Pathology", TestDatabase.Scalar("select TrackNumber || ' ' || RFAmountPaid || ' ' || ServiceType from RFPaymentsCareofServiceType"))
+    End Sub
+
+    <Fact>
+    Public Sub UserWiseNetIncomeTakesRegistrationIPDAndExpenses()
+        Admit()
+        TestDatabase.Scalar("update Registration set TotalPayment=900, EntryOn='2026-01-10 09:30:00'")
+        TestDatabase.Scalar("insert into AccommodationPaymentMaster (TrackNumber, EntryBy, EntryOn, TotalPayment) values ('26000009', 'admin', '2026-01-11 10:00:00', 2000)")
+        TestDatabase.Scalar("insert into PatientManagementExpenses (ExpenseFor, ExpenseAmount, EntryBy, entryon) values ('Stationery', 300, 'admin', '2026-01-12 10:00:00')")
+        Using prompts As New Prompts, form As New PMS_NetIncomeCalculation
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = #1/1/2026#
+            Part(Of DateTimePicker)(form, "DTPTo").Value = #1/31/2026#
+            Part(Of RadioButton)(form, "RadioButtonAllUser").Checked = True
+            Part(Of RadioButton)(form, "RadioButtonAllHead").Checked = True
+            Click(form, "ButtonShow")
+            Dim income As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("Diagnostic 900|IPD 2000", String.Join("|", income.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("IncomeHead").Value & " " & r.Cells("IncomeAmount").Value)))
+            Assert.Equal("2900 300 2600", Part(Of TextBox)(form, "TextBoxIncome").Text & " " & Part(Of TextBox)(form, "TextBoxExpense").Text & " " & Part(Of TextBox)(form, "TextBoxNetIncome").Text)
+        End Using
+    End Sub
+End Class
