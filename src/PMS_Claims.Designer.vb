@@ -243,13 +243,13 @@ Partial Class PMS_Claims
         Me.DataGridViewRegistrationRefund.Columns.Add(Me.RefundNote)
         Me.Amount.Name = "Amount"
         Me.Amount.HeaderText = "Amount"
-        Me.DataGridViewRegistrationRefund.Columns.Add(Me.Amount)
+        Me.DataGridView1.Columns.Add(Me.Amount)
         Me.AppointmentTime.Name = "AppointmentTime"
         Me.AppointmentTime.HeaderText = "Appointment Time"
-        Me.DataGridViewRegistrationRefund.Columns.Add(Me.AppointmentTime)
+        Me.DataGridView1.Columns.Add(Me.AppointmentTime)
         Me.AppointmentDate.Name = "AppointmentDate"
         Me.AppointmentDate.HeaderText = "Appointment Date"
-        Me.DataGridViewRegistrationRefund.Columns.Add(Me.AppointmentDate)
+        Me.DataGridView1.Columns.Add(Me.AppointmentDate)
         Me.Label25.Name = "Label25"
         Me.Label25.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label25)
@@ -357,7 +357,7 @@ Partial Class PMS_Claims
         Me.LayoutPanel.Controls.Add(Me.Label13)
         Me.Description.Name = "Description"
         Me.Description.HeaderText = "Description"
-        Me.DataGridViewRegistrationRefund.Columns.Add(Me.Description)
+        Me.DataGridView1.Columns.Add(Me.Description)
         Me.TextBoxClaimAmount.Name = "TextBoxClaimAmount"
         Me.LayoutPanel.Controls.Add(Me.TextBoxClaimAmount)
         Me.Label10.Name = "Label10"
@@ -402,16 +402,16 @@ Partial Class PMS_Claims
         Me.LayoutPanel.Controls.Add(Me.LabelDue)
         Me.PaymentOn.Name = "PaymentOn"
         Me.PaymentOn.HeaderText = "Payment On"
-        Me.DataGridView2.Columns.Add(Me.PaymentOn)
+        Me.DataGridViewRegistrationPayment.Columns.Add(Me.PaymentOn)
         Me.PaymentTime.Name = "PaymentTime"
         Me.PaymentTime.HeaderText = "Payment Time"
-        Me.DataGridView2.Columns.Add(Me.PaymentTime)
+        Me.DataGridViewRegistrationPayment.Columns.Add(Me.PaymentTime)
         Me.PaymentAmount.Name = "PaymentAmount"
         Me.PaymentAmount.HeaderText = "Payment Amount"
-        Me.DataGridView2.Columns.Add(Me.PaymentAmount)
+        Me.DataGridViewRegistrationPayment.Columns.Add(Me.PaymentAmount)
         Me.EntryBy.Name = "EntryBy"
         Me.EntryBy.HeaderText = "Entry By"
-        Me.DataGridView2.Columns.Add(Me.EntryBy)
+        Me.DataGridViewRegistrationPayment.Columns.Add(Me.EntryBy)
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.HeaderText = "Data Grid View Text Box Column1"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
@@ -420,7 +420,7 @@ Partial Class PMS_Claims
         Me.DataGridViewTextBoxColumn3.HeaderText = "Data Grid View Text Box Column3"
         Me.CalendarColumn1.Name = "CalendarColumn1"
         Me.CalendarColumn1.HeaderText = "Calendar Column1"
-        Me.DataGridView2.Columns.Add(Me.CalendarColumn1)
+
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Data Grid View Text Box Column4"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
@@ -486,34 +486,34 @@ Partial Class PMS_Claims
         Me.DataGridViewClaims.Columns.Add(Me.ClaimNote)
         Me.ServiceType.Name = "ServiceType"
         Me.ServiceType.HeaderText = "Service Type"
-        Me.DataGridViewClaims.Columns.Add(Me.ServiceType)
+        Me.DataGridView2.Columns.Add(Me.ServiceType)
         Me.ServiceQuantity.Name = "ServiceQuantity"
         Me.ServiceQuantity.HeaderText = "Service Quantity"
-        Me.DataGridViewClaims.Columns.Add(Me.ServiceQuantity)
+        Me.DataGridView2.Columns.Add(Me.ServiceQuantity)
         Me.Bill.Name = "Bill"
         Me.Bill.HeaderText = "Bill"
-        Me.DataGridViewClaims.Columns.Add(Me.Bill)
+        Me.DataGridView2.Columns.Add(Me.Bill)
         Me.PreviousDiscount.Name = "PreviousDiscount"
         Me.PreviousDiscount.HeaderText = "Previous Discount"
-        Me.DataGridViewClaims.Columns.Add(Me.PreviousDiscount)
+        Me.DataGridView2.Columns.Add(Me.PreviousDiscount)
         Me.Discount.Name = "Discount"
         Me.Discount.HeaderText = "Discount"
-        Me.DataGridViewClaims.Columns.Add(Me.Discount)
+        Me.DataGridView2.Columns.Add(Me.Discount)
         Me.Paid.Name = "Paid"
         Me.Paid.HeaderText = "Paid"
-        Me.DataGridViewClaims.Columns.Add(Me.Paid)
+        Me.DataGridView2.Columns.Add(Me.Paid)
         Me.DuePayment.Name = "DuePayment"
         Me.DuePayment.HeaderText = "Due Payment"
-        Me.DataGridViewClaims.Columns.Add(Me.DuePayment)
+        Me.DataGridView2.Columns.Add(Me.DuePayment)
         Me.Claim.Name = "Claim"
         Me.Claim.HeaderText = "Claim"
-        Me.DataGridViewClaims.Columns.Add(Me.Claim)
+        Me.DataGridView2.Columns.Add(Me.Claim)
         Me.DiscountPercentLimit.Name = "DiscountPercentLimit"
         Me.DiscountPercentLimit.HeaderText = "Discount Percent Limit"
-        Me.DataGridViewClaims.Columns.Add(Me.DiscountPercentLimit)
+        Me.DataGridView2.Columns.Add(Me.DiscountPercentLimit)
         Me.GivenDiscountPercent.Name = "GivenDiscountPercent"
         Me.GivenDiscountPercent.HeaderText = "Given Discount Percent"
-        Me.DataGridViewClaims.Columns.Add(Me.GivenDiscountPercent)
+        Me.DataGridView2.Columns.Add(Me.GivenDiscountPercent)
         Me.LayoutPanel.AutoScroll = True
         Me.LayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LayoutPanel.Name = "LayoutPanel"

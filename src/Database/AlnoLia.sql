@@ -3644,3 +3644,9 @@ CREATE TABLE PatientThyroidRecord (
     CTScanDate DATETIME, MRIDate DATETIME, AblationTherapyDate DATETIME,
     EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );
+
+CREATE TABLE PatientClaims (
+    TrackNumber TEXT COLLATE NOCASE, ClaimDate DATETIME, ServiceType TEXT COLLATE NOCASE,
+    ClaimAmount NUMERIC, Discount NUMERIC, ClaimNote TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);

@@ -214,3 +214,34 @@ Partial Public Class PatientCareTests
         End Using
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub AClaimIsCreatedWithinTheDuePrintedAndDeleted()
+        Admit()
+        TestDatabase.Scalar("update Registration set TotalRegistrationCharge=3000, DiscountAmount=0, TotalPayment=500")
+        TestDatabase.Scalar("insert into RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment) values ('26000009', 'Pathology', 2, 1000, 0, 500), ('26000009', 'Radiology', 1, 2000, 0, 0)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_Claims
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"
+            Dim services As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            Assert.Equal("Karim Uddin Pathology 500 Radiology 2000", Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & services("ServiceType", 0).Value & " " & services("DuePayment", 0).Value & " " & services("ServiceType", 1).Value & " " & services("DuePayment", 1).Value)
+            services("Claim", 0).Value = 800
+            services("Claim", 1).Value = 1500
+            Assert.Equal("500 2000 500", services("Claim", 0).Value & " " & Part(Of TextBox)(form, "TextBoxClaimAmount").Text & " " & Part(Of TextBox)(form, "TextBoxAmountDue").Text)
+            Part(Of TextBox)(form, "TextBoxNote").Text = "Insurer A"
+            Click(form, "ButtonSave")
+            Assert.Equal("0 500", services("DuePayment", 0).Value & " " & services("DuePayment", 1).Value)
+            Click(form, "ButtonPrint")
+            Dim claim = DischargeTests.LastReport()
+            Assert.Equal("CrystalReportPMSPatientClaim 2 Karim Uddin 2000", claim.Name & " " & claim.Tables(0).Rows.Count & " " & claim.Tables(0).Rows(0)("PatientName") & " " & claim.Tables(0).Compute("sum(ClaimAmount)", ""))
+            Dim claims As DataGridView = Part(Of DataGridView)(form, "DataGridViewClaims")
+            claims.CurrentCell = claims("ClaimAmount", 1)
+            Click(form, "ButtonDeleteClaim")
+            Assert.Equal("2000", services("DuePayment", 1).Value.ToString)
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save the claim of 2000?", "Saved", "Do you want to delete the claim of 1500 on Radiology?", "Deleted"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("Pathology 500 Insurer A", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || ClaimAmount || ' ' || ClaimNote) from PatientClaims"))
+    End Sub
+End Class
