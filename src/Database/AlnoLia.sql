@@ -27,7 +27,8 @@ CREATE TABLE AccommodationPayment (
     AccommodationFrom TEXT COLLATE NOCASE,
     Amount NUMERIC,
     ReceivedBy TEXT COLLATE NOCASE,
-    ChargeItem TEXT COLLATE NOCASE
+    ChargeItem TEXT COLLATE NOCASE,
+    Note TEXT COLLATE NOCASE
 );
 
 CREATE TABLE AccommodationPaymentMaster (
@@ -4017,4 +4018,27 @@ CREATE TABLE STOCK_IN_PRODUCT_LOAN (
     REMARKS TEXT COLLATE NOCASE,
     ENTRY_BY TEXT COLLATE NOCASE,
     ENTRY_ON DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE PatientThyroidRecord (
+    PatientID TEXT COLLATE NOCASE, RecordDate DATETIME, IsBreastFeeding BIT, Treatment TEXT COLLATE NOCASE,
+    PatientStage TEXT COLLATE NOCASE, PostoperativeInvestigationDay TEXT COLLATE NOCASE, CBC TEXT COLLATE NOCASE, SerumCreatinine TEXT COLLATE NOCASE,
+    SerumCalcium TEXT COLLATE NOCASE, ChestXRay TEXT COLLATE NOCASE, ThyroidHormoneLevel TEXT COLLATE NOCASE, USG TEXT COLLATE NOCASE,
+    RAIUptake TEXT COLLATE NOCASE, ThyroidScan TEXT COLLATE NOCASE, USGofNeck TEXT COLLATE NOCASE, Comorbidity TEXT COLLATE NOCASE,
+    Thyroidectomy TEXT COLLATE NOCASE, HemiThyroidectomy TEXT COLLATE NOCASE, Diagnosis TEXT COLLATE NOCASE, MenustrualHistory_LMP TEXT COLLATE NOCASE,
+    MenustrualHistory_Para TEXT COLLATE NOCASE, MenustrualHistory_ALC TEXT COLLATE NOCASE, VitaminD TEXT COLLATE NOCASE, AntiTgAb TEXT COLLATE NOCASE,
+    SerumTSH TEXT COLLATE NOCASE, SerumCalciumLevel TEXT COLLATE NOCASE, SerumParathormone TEXT COLLATE NOCASE, SerumThyroglobulin TEXT COLLATE NOCASE,
+    PatientWeight TEXT COLLATE NOCASE, OtherInvestigationResultAndDate TEXT COLLATE NOCASE, MRI TEXT COLLATE NOCASE, CTScan TEXT COLLATE NOCASE,
+    DrugHistory TEXT COLLATE NOCASE, ChiefComplaint TEXT COLLATE NOCASE, Advice TEXT COLLATE NOCASE, SerumTSHNormalRange TEXT COLLATE NOCASE,
+    SerumCalciumLevelNormalRange TEXT COLLATE NOCASE, SerumParathormoneNormalRange TEXT COLLATE NOCASE, SerumThyroglobulinNormalRange TEXT COLLATE NOCASE, AntiTgAbNormalRange TEXT COLLATE NOCASE,
+    VitaminDNormalRange TEXT COLLATE NOCASE, HemiThyroidectomyDate DATETIME, ThyroidectomyDate DATETIME, CBCDate DATETIME,
+    ThyroidHormoneLevelDate DATETIME, ChestXRayDate DATETIME, PostoperativeInvestigationDayDate DATETIME, USGDate DATETIME,
+    CTScanDate DATETIME, MRIDate DATETIME, AblationTherapyDate DATETIME,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE PatientClaims (
+    TrackNumber TEXT COLLATE NOCASE, ClaimDate DATETIME, ServiceType TEXT COLLATE NOCASE,
+    ClaimAmount NUMERIC, Discount NUMERIC, ClaimNote TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );
