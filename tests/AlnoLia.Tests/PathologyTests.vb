@@ -17,6 +17,22 @@ Public Class PathologyTests
         Return If(data.Tables(table), data.Tables.Add(table))
     End Function
 
+    ''' <summary>Picks the first row of the search list the handler opens, and keeps the list.</summary>
+    Private Shared Function PickFirst(ByVal handler As Action) As DataTable
+        Dim list As DataTable = Nothing
+        Using ticker As New Timer With {.Interval = 50}
+            AddHandler ticker.Tick, Sub()
+                                        For Each search As FormGeneralSearch In Application.OpenForms.OfType(Of FormGeneralSearch)().ToList()
+                                            list = DirectCast(Part(Of DataGridView)(search, "DataGridView1").DataSource, DataTable).Copy()
+                                            Part(Of Button)(search, "ButtonSelect").PerformClick()
+                                        Next
+                                    End Sub
+            ticker.Start()
+            handler()
+        End Using
+        Return list
+    End Function
+
     ''' <summary>A registered track T100 of patient P1 with glucose (3.9-5.6) and urea (2.5-7.1) in report R1 "Biochemistry".</summary>
     Private Shared Sub Registered()
         TestDatabase.Fresh()
@@ -208,6 +224,58 @@ Public Class PathologyTests
             Part(Of Button)(form, "ButtonPatientCollectionRecords").PerformClick()
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
             Assert.Equal({"S0001"}, records.Rows.Cast(Of DataRow).Select(Function(r) r("SampleID").ToString()))
+        End Using
+    End Sub
+    ''' <summary>Reports of T100, T101 and T102 generated on 14 December, in the Lab; a supervisor doctor and a footer.</summary>
+    Private Shared Sub Generated()
+        Registered()
+        TestDatabase.Scalar("insert into Department (Code, Name, Active) values ('01', 'Lab', 1); update TestReports set Department = 'Lab'; update RegistrationItems set ReportGeneration = 1;" &
+            "insert into Patient (PatientId, PatientName) values ('P2', 'Karim'), ('P3', 'Lina');" &
+            "insert into Registration (TrackNumber, PatientID, TrackDate, PatientTrackAge) values ('T101', 'P2', '2026-12-14 09:10:00', '040'), ('T102', 'P3', '2026-12-14 09:20:00', '028'), ('T103', 'P3', '2026-12-14 09:30:00', '028');" &
+            "insert into RegistrationItems (TrackNumber, JobType, Description, Amount, SampleCollection, SampleCollectionDateTime) values ('T103', 'T', 'G1', 300, 'Collected', '2026-12-14 09:40:00');" &
+            "insert into GeneratedReports (ReportCode, TrackNumber, PatientID, ReportFormat, PF_ReportDateTime, PF_Findings, PF_Comments) values " &
+            "('R1', 'T100', 'P1', 'auto', '2026-12-14 10:00:00', '.', '.'), ('R1', 'T101', 'P2', 'auto', '2026-12-14 10:05:00', '.', '.'), ('R1', 'T102', 'P3', 'auto', '2026-12-14 10:10:00', '.', '.');" &
+            "insert into DoctorSetup (DOCTOR_CODE, Doctor_Name, Doctor_Status, Doctor_Department, DoctorActive, IsDiagnosticReportSupervisor) values ('D2', 'Dr Sen', 'Internal', 'Lab', 1, 1);" &
+            "insert into GeneratedReportPredefinedValue (Code, Title, PredefinedField, PredefinedValue) values ('F1', 'Dr Sen', 'Footer', 'Dr Sen, Pathologist')")
+    End Sub
+
+    <Fact>
+    Public Sub ReportsAreApprovedTransferredAndRejected()
+        Generated()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportStatus
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Lab"
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 12, 14)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 12, 14)
+            Part(Of Button)(form, "ButtonShow").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            Assert.Equal({"T100 Rina Das", "T101 Karim", "T102 Lina"}, list.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TrackNumber").Value & " " & r.Cells("PatientName").Value))
+            ' T100 approved with Dr Sen's footer.
+            Part(Of ComboBox)(form, "ComboBoxDoctor").SelectedValue = "Dr Sen"
+            list("SelectRec", 0).Value = True
+            Part(Of Button)(form, "ButtonReportApproved").PerformClick()
+            ' T101 transferred to Dr Sen.
+            Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Dr Sen (Internal)"
+            list("SelectRec", 1).Value = True
+            Part(Of Button)(form, "ButtonTransfered").PerformClick()
+            ' T102 rejected, with a comment and a status note that is kept for later.
+            Part(Of ComboBox)(form, "ComboBoxStatusNote").Text = "Hemolysed sample"
+            Part(Of Button)(form, "ButtonAddStatusNote").PerformClick()
+            Part(Of RichTextBox)(form, "RichTextBoxComments").Text = "Repeat the test"
+            list("SelectRec", 2).Value = True
+            Part(Of Button)(form, "ButtonRejected").PerformClick()
+            Assert.Equal({"Do you want to approve?", "Do you want to transfer?", "Do you want to Save?", "Do you want to reject?"}, prompts.Messages)
+            Assert.Equal("T100 Approved F1 |T101 Transfered  D2|T102 Rejected Hemolysed sample ", TestDatabase.Scalar("select group_concat(TrackNumber || ' ' || ReportStatus || ' ' || coalesce(ReportFooter, StatusNote) || ' ' || TransferTo, '|') from (select * from GeneratedReports order by TrackNumber)"))
+            Assert.Contains("Repeat the test", CStr(TestDatabase.Scalar("select PF_Comments from GeneratedReports where TrackNumber = 'T102'")))
+            Assert.Equal(1L, TestDatabase.Scalar("select count(*) from AlnoLiaItemValues where ItemName = 'DiagnosticReportStatusNote' and ItemValue = 'Hemolysed sample'"))
+            ' The list again, then only the rejected ones.
+            Assert.Equal({"Approved", "Transfered", "Rejected"}, list.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("ReportStatus").Value.ToString()))
+            Part(Of Button)(form, "ButtonShowRejected").PerformClick()
+            Assert.Equal({"T102"}, list.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells("TrackNumber").Value.ToString()))
+            ' The reports not generated yet: T103's glucose.
+            Dim pending As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonNonGeneratedReports").PerformClick())
+            Assert.Equal("T103 Glucose", pending.Rows(0)("TrackNumber") & " " & pending.Rows(0)("Tests"))
+            Assert.Equal("T103", Part(Of TextBox)(form, "TextBoxTrackNo").Text)
         End Using
     End Sub
 End Class
