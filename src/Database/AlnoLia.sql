@@ -1150,7 +1150,11 @@ CREATE TABLE GeneratedReports (
     entryon DATETIME DEFAULT (datetime('now','localtime')),
     ServiceList TEXT COLLATE NOCASE,
     Head1 TEXT COLLATE NOCASE,
-    Head2 TEXT COLLATE NOCASE
+    Head2 TEXT COLLATE NOCASE,
+    ReportCollectionNote TEXT COLLATE NOCASE,
+    ReportDeliveryNote TEXT COLLATE NOCASE,
+    ReportDeliveryBy TEXT COLLATE NOCASE,
+    ReportDeliveryOn DATETIME
 );
 
 CREATE TABLE Hotel_Properties (

@@ -278,4 +278,34 @@ Public Class PathologyTests
             Assert.Equal("T103", Part(Of TextBox)(form, "TextBoxTrackNo").Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub ApprovedReportsAreListedPrintedAndDelivered()
+        Generated()
+        TestDatabase.Scalar("update GeneratedReports set ReportStatus = 'Approved', StatusOn = '2026-12-14 11:00:00' where TrackNumber in ('T100', 'T101');" &
+            "update Registration set TotalRegistrationCharge = 550, TotalPayment = 500 where TrackNumber = 'T100'")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_ReportDeliveryOnApproval
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 12, 14)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 12, 14)
+            Part(Of Button)(form, "ButtonShowRecords").PerformClick()
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal({"T100 Rina Das Biochemistry 50", "T101 Karim Biochemistry 0"}, list.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TrackNumber").Value & " " & r.Cells("PatientName").Value & " " & r.Cells("ReportName").Value & " " & r.Cells("DueAmount").Value))
+            ' The list printed (to the preview): both rows go on the page.
+            Dim document = Part(Of Printing.PrintDocument)(form, "PrintDocument1")
+            document.PrintController = New Printing.PreviewPrintController
+            document.Print()
+            Assert.Equal(2, CInt(form.GetType().GetField("PrintRow", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)))
+            ' T100 handed over with a note.
+            Part(Of ComboBox)(form, "ComboBoxReportRemarks").Text = "Given to the patient"
+            list("SelectedRecord", 0).Value = True
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal({"Do you want to deliver?", "Delivered"}, prompts.Messages)
+            Assert.Equal("1 Given to the patient admin", TestDatabase.Scalar("select ReportDeliveryStatus || ' ' || ReportDeliveryNote || ' ' || ReportDeliveryBy from GeneratedReports where TrackNumber = 'T100'"))
+            Assert.Equal({"T101"}, list.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TrackNumber").Value.ToString()))
+            ' Nothing ticked: nothing delivered.
+            prompts.Messages.Clear()
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal({"Select Report"}, prompts.Messages)
+        End Using
+    End Sub
 End Class
