@@ -308,4 +308,39 @@ Public Class PathologyTests
             Assert.Equal({"Select Report"}, prompts.Messages)
         End Using
     End Sub
+    <Fact>
+    Public Sub TheReportFilterFindsTracksAndShowsReportsAndLists()
+        Generated()
+        TestDatabase.Scalar("insert into DataImportData (DataFrom, Field1, Field3, Field5, Field10, EntryOn) values ('Cobas', 'A1', 'T100', '4.8', 'Glucose', '2026-12-14 08:00:00'), ('Cobas', 'A1', 'T100', '9.0', 'Urea', '2026-12-14 08:01:00')")
+        ' Opened as Main's "Report Filter" item does; the licence check of its Show button is not passed through.
+        Using prompts As New Prompts(DialogResult.Yes), form As New FilterPathologyReport
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 12, 14)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 12, 14)
+            ' By sample collection date (the form's choice): only T103's sample was collected.
+            Part(Of Button)(form, "ButtonLoadTrackNumbers").PerformClick()
+            Dim tracks As ComboBox = Part(Of ComboBox)(form, "ComboBoxTrackNumber")
+            Assert.Equal({"T103 Lina"}, tracks.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+            ' By registration date.
+            Part(Of RadioButton)(form, "RadioButtonTrackDate").Checked = True
+            Part(Of Button)(form, "ButtonLoadTrackNumbers").PerformClick()
+            Assert.Equal({"T100 Rina Das", "T101 Karim", "T102 Lina", "T103 Lina"}, tracks.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+            ' By track number: its generated reports.
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Assert.Equal("T100 Rina Das", tracks.Text)
+            Assert.Equal("Biochemistry # auto", Part(Of ComboBox)(form, "ComboBoxReportName").Text)
+            ' The generated report, shown and written as a PDF.
+            Run(form, "PrintPreviewPathologyReport", "T100", "R1", "auto", False)
+            Assert.Single(Application.OpenForms.OfType(Of Report)())
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Part(Of Button)(form, "ButtonExportPDF").PerformClick()
+            Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100-Biochemistry.pdf"))
+            ' The lists it offers: analyser results by sample, and the samples collected.
+            Dim lis As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonLISSampleTest").PerformClick())
+            Assert.Equal("T100 A1 Cobas Glucose, Urea", lis.Rows(0)("TrackNumber") & " " & lis.Rows(0)("RackPosition") & " " & lis.Rows(0)("Machine") & " " & lis.Rows(0)("Tests"))
+            Dim collected As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonSampleCollection").PerformClick())
+            Assert.Equal({"T103 Glucose Collected"}, collected.Rows.Cast(Of DataRow).Select(Function(r) r("TrackNumber") & " " & r("Test") & " " & r("SampleCollection")))
+            Assert.Equal({"Exported to D:\Belnelor\ERPReports\PatientReports\"}, prompts.Messages)
+        End Using
+    End Sub
 End Class
