@@ -343,4 +343,31 @@ Public Class PathologyTests
             Assert.Equal({"Exported to D:\Belnelor\ERPReports\PatientReports\"}, prompts.Messages)
         End Using
     End Sub
+    <Fact>
+    Public Sub TheFirstResultEntryFormSavesAndShowsTheReport()
+        Registered()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            Assert.Equal("Rina Das", Part(Of TextBox)(form, "TextBoxPatientName").Text)
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal({"Glucose", "Urea"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("TestName").Value.ToString()))
+            grid("EstimatedValue", 0).Value = "3.1"
+            grid("EstimatedValue", 1).Value = "5.0"
+            Assert.Equal(Color.Red, grid("EstimatedValue", 0).Style.ForeColor)
+            Part(Of RichTextBox)(form, "RichTextBoxComments").Text = "Low glucose"
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("3.1 5.0", TestDatabase.Scalar("select group_concat(EstimatedValue, ' ') from (select EstimatedValue from TestResult where TrackNumber = 'T100' order by TestCode)"))
+            Assert.Contains("Low glucose", CStr(TestDatabase.Scalar("select PF_Comments from GeneratedReports where TrackNumber = 'T100' and ReportCode = 'R1' and ReportFormat = 'auto'")))
+            Assert.Equal(2L, TestDatabase.Scalar("select count(*) from RegistrationItems where TrackNumber = 'T100' and ReportGeneration = 1"))
+            Assert.Single(Application.OpenForms.OfType(Of Report)())
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            ' An approved report stays as it is.
+            TestDatabase.Scalar("update GeneratedReports set ReportStatus = 'Approved'")
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Assert.Equal({"Report already approved, you can not modify"}, prompts.Messages)
+        End Using
+    End Sub
 End Class
