@@ -384,7 +384,7 @@ Partial Public Class PMS_TestReportGenerate3
     Private Sub ShowTrackTests()
         DataGridView1.Rows.Clear()
         If TextBoxTrackNumber.Text = "" Or ReportCode = "" Then Exit Sub
-        SqlText = "select t.TEST_CODE as TestCode, t.TEST_TITLE as TestName, t.TEST_TYPE, r.EstimatedValue, t.TEST_NORMAL_RANGE as NormalRange, t.TEST_MIN_VALUE as TestMinValue, t.TEST_MAX_VALUE as TestMaxValue, i.Description as ServiceCode from RegistrationItems i inner join TestSetup t on t.TEST_CODE=i.Description left join TestResult r on r.TrackNumber=i.TrackNumber and r.TestCode=t.TEST_CODE where i.TrackNumber=? and i.JobType='T' and t.TEST_REPORTS like '%' + ? + '%' order by t.TestDisplayOrder"
+        SqlText = "select t.TEST_CODE as TestCode, t.TEST_TITLE as TestName, t.TEST_TYPE, t.TEST_MIN_VALUE as TestMinValue, t.TEST_MAX_VALUE as TestMaxValue, r.EstimatedValue, t.TEST_NORMAL_RANGE as NormalRange, i.Description as ServiceCode from RegistrationItems i inner join TestSetup t on t.TEST_CODE=i.Description left join TestResult r on r.TrackNumber=i.TrackNumber and r.TestCode=t.TEST_CODE where i.TrackNumber=? and i.JobType='T' and t.TEST_REPORTS like '%' + ? + '%' order by t.TestDisplayOrder"
         cmd = New OleDbCommand(SqlText, Conn)
         cmd.Parameters.AddWithValue("?", TextBoxTrackNumber.Text)
         cmd.Parameters.AddWithValue("?", ReportCode)

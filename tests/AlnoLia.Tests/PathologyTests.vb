@@ -370,4 +370,34 @@ Public Class PathologyTests
             Assert.Equal({"Report already approved, you can not modify"}, prompts.Messages)
         End Using
     End Sub
+    <Fact>
+    Public Sub AReportIsMadeForAnyAnalyserSampleID()
+        Registered()
+        ' Sample 88001 from the analyser on 14 December, not a registered track; the patient's ID came with it.
+        TestDatabase.Scalar("insert into DataImportData (DataFrom, Field1, Field2, Field3, Field5, Field10, EntryOn) values ('Cobas', 'B2', 'P1', '88001', '6.2', 'Glucose', '2026-12-14 08:00:00'), ('Cobas', 'B2', 'P1', '88001', '4.0', 'Urea', '2026-12-14 08:01:00'), ('Cobas', 'B3', 'P1', '88001', '9.9', 'Glucose', '2026-12-13 08:00:00')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerateAnyID
+            form.Show()
+            Part(Of DateTimePicker)(form, "DateTimePickerSampleDate").Value = New Date(2026, 12, 14, 8, 0, 0)
+            Part(Of TextBox)(form, "TextBoxSampleID").Text = "88001"
+            ' The LIS data of that day, and the patient it named.
+            Dim lis As DataGridView = Part(Of DataGridView)(form, "DataGridView3")
+            Assert.Equal({"Glucose 6.2 Cobas", "Urea 4.0 Cobas"}, lis.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("field10").Value & " " & r.Cells("field5").Value & " " & r.Cells("DataFrom").Value))
+            Assert.Equal("Rina Das", Part(Of TextBox)(form, "TextBoxPatientName").Text)
+            ' The report's tests take the analyser's results; one is typed over.
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal({"Glucose 6.2", "Urea 4.0"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("TestName").Value & " " & r.Cells("EstimatedValue").Value))
+            Assert.Equal(Color.Red, grid("EstimatedValue", 0).Style.ForeColor)
+            grid("EstimatedValue", 1).Value = "4.1"
+            Dim rows As DataTable = Nothing
+            If ds.Tables("GeneratedReports") Is Nothing Then ds.Tables.Add("GeneratedReports")
+            AddHandler ds.Tables("GeneratedReports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("6.2 4.1", TestDatabase.Scalar("select group_concat(EstimatedValue, ' ') from (select EstimatedValue from TestResult where TrackNumber = '88001' order by TestCode)"))
+            ' spPathologyReportAnyID: the sample's report of that day, with its patient.
+            Assert.Equal({"88001 Rina Das Glucose 6.2", "88001 Rina Das Urea 4.1"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("TrackNumber") & " " & r("PatientName") & " " & r("Test_Title") & " " & r("EstimatedValue")))
+        End Using
+    End Sub
 End Class
