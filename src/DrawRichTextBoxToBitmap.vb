@@ -39,7 +39,7 @@ Public Class DrawRichTextBoxToBitmap
     Private Shared Function SendMessageA(ByVal hWnd As System.IntPtr, ByVal msg As Integer, ByVal wp As Boolean, ByVal lp As IntPtr) As Integer
     End Function
 
-    Private Shared Function User32Missing() As Boolean
+    Friend Shared Function User32Missing() As Boolean
         Try
             GetScrollRange(IntPtr.Zero, 1, 0, 0)
             Return False

@@ -167,10 +167,11 @@ Partial Public Class FilterPathologyReport
                 ' these two blocks swaps their printed order.
                 eRtbReport.SelectionStart = eRtbReport.Text.Length
                 eRtbReport.SelectionLength = 0
+                ' Each box goes in whole, by its Rtf: under Mono a first SelectAll selects nothing.
                 RichTextBoxFindings.SelectAll()
-                eRtbReport.SelectedRtf = RichTextBoxFindings.SelectedRtf
+                eRtbReport.SelectedRtf = RichTextBoxFindings.Rtf
                 RichTextBoxReportFooter.SelectAll()
-                eRtbReport.SelectedRtf = RichTextBoxReportFooter.SelectedRtf
+                eRtbReport.SelectedRtf = RichTextBoxReportFooter.Rtf
 
                 PrintDialog1.Document = PrintDocument1
                 ' The values are in hundredths of an inch, ordered left, right, top, bottom. That

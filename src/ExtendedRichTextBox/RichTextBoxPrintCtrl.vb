@@ -65,6 +65,14 @@ Public Class RichTextBoxPrintCtrl
   ''' <param name="e">PrintPageEventArgs from Page.PrintPage event</param>
   ''' <returns>First char position to be printed on next page or -1 when printing is done</returns>
   Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As Printing.PrintPageEventArgs) As Integer
+    If DrawRichTextBoxToBitmap.User32Missing() Then
+      ' Where USER32 is missing the text goes on the page as plain text, as much as fits.
+      Dim Rest As String = Text.Substring(charFrom, Math.Max(0, Math.Min(If(charTo < 0, TextLength, charTo), TextLength) - charFrom))
+      Dim Fitted, Lines As Integer
+      e.Graphics.MeasureString(Rest, Font, e.MarginBounds.Size, StringFormat.GenericTypographic, Fitted, Lines)
+      e.Graphics.DrawString(Rest.Substring(0, Fitted), Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+      Return charFrom + Fitted
+    End If
     'Calculate the area to render and print
     Dim rectToPrint As RECT
     rectToPrint.Top = CInt(e.MarginBounds.Top * AnInch)

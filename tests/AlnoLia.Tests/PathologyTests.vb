@@ -400,4 +400,24 @@ Public Class PathologyTests
             Assert.Equal({"88001 Rina Das Glucose 6.2", "88001 Rina Das Urea 4.1"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("TrackNumber") & " " & r("PatientName") & " " & r("Test_Title") & " " & r("EstimatedValue")))
         End Using
     End Sub
+    <Fact>
+    Public Sub TheReportFilterPrintsAReportOfOneTestFormat()
+        Registered()
+        ' A report in the format of test G1 (not "auto"): its heading part and findings, printed as rich text.
+        TestDatabase.Scalar("update TestReports set PatientDemographyPart = '{\rtf1 Name: <PatientName>\par}';" &
+            "update RegistrationItems set AppointmentDate = '2026-12-14 09:00:00'; update Patient set PatientAddressLine1 = 'Road 1';" &
+            "insert into GeneratedReports (ReportCode, TrackNumber, PatientID, ReportFormat, PF_ReportDateTime, PF_Findings, ServiceList, Head1, Head2) values ('R1', 'T100', 'P1', 'G1', '2026-12-14 10:00:00', '{\rtf1 Glucose high\par}', '', '', '')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New FilterPathologyReport
+            form.Show()
+            Run(form, "PrintPreviewPathologyReport", "T100", "R1", "G1", False)
+            Dim report As RichTextBox = DirectCast(form.GetType().GetField("eRtbReport", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), RichTextBox)
+            Assert.Matches("^Name: Rina Das\s+Glucose high", report.Text)
+            Dim document = Part(Of Printing.PrintDocument)(form, "PrintDocument1")
+            document.PrintController = New Printing.PreviewPrintController
+            document.Print()
+            Assert.Equal(report.TextLength, CInt(form.GetType().GetField("checkPrint", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)))
+            Assert.Empty(prompts.Messages)
+            Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+    End Sub
 End Class
