@@ -6,7 +6,10 @@ Partial Public Class PMS_TestReportGenerate3
 
     Dim WithEvents SymbolMenu As New ContextMenuStrip
 
+    ''' <summary>Once shown, department changes and the refresh button keep the pending list.</summary>
     Private Sub PMS_TestReportGenerate3_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        formStatus = 1
+        getReportPendingList()
         TextBoxTrackNumber.Focus()
     End Sub
 

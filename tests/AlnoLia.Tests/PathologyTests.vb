@@ -420,4 +420,33 @@ Public Class PathologyTests
             Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList().ForEach(Sub(f) f.Close())
         End Using
     End Sub
+    <Fact>
+    Public Sub ReportsNotApprovedRejectedTransferredAndPendingAreListed()
+        Generated()
+        TestDatabase.Scalar("update GeneratedReports set ReportStatus = 'Rejected' where TrackNumber = 'T101'; update GeneratedReports set ReportStatus = 'Transfered' where TrackNumber = 'T102'")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Lab"
+            Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = New Date(2026, 12, 14)
+            Part(Of DateTimePicker)(form, "DateTimePickerDateTo").Value = New Date(2026, 12, 14)
+            Dim First As Func(Of String, String) = Function(button) PickFirst(Sub() Part(Of Button)(form, button).PerformClick()).Rows(0)(0).ToString()
+            Assert.Equal({"T100", "T101", "T102", "T103"}, {First("ButtonNotApproved"), First("ButtonRejected"), First("ButtonTransferred"), First("ButtonPendingReports")})
+            Dim details As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonPending").PerformClick())
+            Assert.Equal("T103 Glucose Collected", details.Rows(0)("TrackNumber") & " " & details.Rows(0)("TestTitle") & " " & details.Rows(0)("SampleCollection"))
+            ' The pending list: T103's sample, collected long ago, waits red.
+            Part(Of Button)(form, "ButtonRefreshPendingList").PerformClick()
+            Dim pending As DataGridView = Part(Of DataGridView)(form, "DataGridView4")
+            Assert.Equal("T103 09:40", pending("PendingTrack", 0).Value & " " & pending("LabSampleCollectionTime", 0).Value)
+            Assert.Equal(Color.Red, pending("LabSampleCollectionTime", 0).Style.BackColor)
+            Assert.Empty(prompts.Messages)
+        End Using
+        ' Without a report name the procedure lists item by item, as the report filter shows it.
+        Using form As New FilterPathologyReport
+            form.Show()
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 12, 14)
+            Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 12, 14)
+            Dim items As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonNonGeneratedReports").PerformClick())
+            Assert.Equal({"T103 Glucose Lab"}, items.Rows.Cast(Of DataRow).Select(Function(r) r("TrackNumber") & " " & r("TestTitle") & " " & r("Department")))
+        End Using
+    End Sub
 End Class
