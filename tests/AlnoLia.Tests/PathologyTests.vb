@@ -37,8 +37,10 @@ Public Class PathologyTests
     Private Shared Sub Registered()
         TestDatabase.Fresh()
         ' The report folder beside the program, as README's start steps make it.
-        If Directory.Exists("D:/Belnelor") Then Directory.Delete("D:/Belnelor", True)
         Directory.CreateDirectory("D:/Belnelor/ERPReports/PatientReports")
+        For Each Made As String In Directory.GetFiles("D:/Belnelor/ERPReports/PatientReports")
+            File.Delete(Made)
+        Next
         TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientSex, PatientPhone2) values ('P1', 'Rina Das', 'Female', '0170000');" &
             "insert into Registration (TrackNumber, PatientID, TrackDate, PatientTrackAge, ReferredBy) values ('T100', 'P1', '2026-12-14 09:00:00', '035', 'D1');" &
             "insert into DoctorSetup (DOCTOR_CODE, DOCTOR_NAME, DOCTOR_STATUS) values ('D1', 'Dr Amin', 'Internal');" &
@@ -120,8 +122,8 @@ Public Class PathologyTests
             server.BeginGetContext(AddressOf Serve, Tuple.Create(server, asked))
             TestDatabase.Scalar("update DefaultSettingPMS set ServerName = '127.0.0.1', UploadPortNo = '" & port & "', UploadUserName = 'lab', UploadUserPassword = 'x';" &
                 "update TestReports set WordFileIncluded = 1, WordFileName = 'Biochem.rtf' where Code = 'R1'")
-            If Directory.Exists("C:") Then Directory.Delete("C:", True)
             Directory.CreateDirectory("C:/Users/Public/Downloads")
+            File.Delete("C:/Users/Public/Downloads/WordReportFile.doc")
             Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
                 form.Show()
                 Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
