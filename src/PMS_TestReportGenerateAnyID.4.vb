@@ -415,32 +415,8 @@ Partial Public Class PMS_TestReportGenerateAnyID
         PopulateComboV2(ComboBoxTrackTestImages, ds.Tables("AnyIDTrackImages"), "ImageName", "ImageName")
     End Sub
 
-    ''' <summary>The image picked shows when the list is left (the chart, for #PeakArea, when charts are on).</summary>
     Private Sub ComboBoxTrackTestImages_GotFocus(sender As Object, e As EventArgs) Handles ComboBoxTrackTestImages.GotFocus
         combostatus = True
-        RemoveHandler ComboBoxTrackTestImages.LostFocus, AddressOf TrackImageLeft
-        AddHandler ComboBoxTrackTestImages.LostFocus, AddressOf TrackImageLeft
-    End Sub
-
-    Private Sub TrackImageLeft(sender As Object, e As EventArgs)
-        ShowTrackImage()
-    End Sub
-
-    Private Sub ShowTrackImage()
-        If CheckBoxChart.Checked AndAlso ComboBoxTrackTestImages.Text = "#PeakArea" Then
-            ShowAreaChart(TextBoxSampleID.Text, ComboBoxTrackTestImages.Text)
-            Exit Sub
-        End If
-        PictureBoxPathologyTest.Image = Nothing
-        If combostatus = False Or ComboBoxTrackTestImages.Text = "" Then Exit Sub
-        cmd = New OleDbCommand("select top 1 TrackImage from TrackImages where TrackNumber=? and ImageName=? and ReportName=?", Conn)
-        For Each Value As Object In New Object() {TextBoxSampleID.Text, ComboBoxTrackTestImages.Text, ComboBoxReportName.Text}
-            cmd.Parameters.AddWithValue("?", Value)
-        Next
-        da.SelectCommand = cmd
-        If ds.Tables("AnyIDTrackImage") IsNot Nothing Then ds.Tables("AnyIDTrackImage").Clear()
-        da.Fill(ds, "AnyIDTrackImage")
-        If ds.Tables("AnyIDTrackImage").Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables("AnyIDTrackImage").Rows(0)("TrackImage")) Then PictureBoxPathologyTest.Image = ConvertBytesToImage(ds.Tables("AnyIDTrackImage").Rows(0)("TrackImage"))
     End Sub
 
     Private Sub PictureBoxPathologyTest_Click(sender As Object, e As EventArgs) Handles PictureBoxPathologyTest.Click
@@ -466,6 +442,17 @@ Partial Public Class PMS_TestReportGenerateAnyID
     End Sub
 
     Private Sub ButtonEditTrackImage_Click(sender As Object, e As EventArgs) Handles ButtonEditTrackImage.Click
+        ' The image picked in the list is the one edited.
+        If ComboBoxTrackTestImages.Text <> "" Then
+            cmd = New OleDbCommand("select top 1 TrackImage from TrackImages where TrackNumber=? and ImageName=? and ReportName=?", Conn)
+            For Each Value As Object In New Object() {TextBoxSampleID.Text, ComboBoxTrackTestImages.Text, ComboBoxReportName.Text}
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            da.SelectCommand = cmd
+            If ds.Tables("AnyIDTrackImage") IsNot Nothing Then ds.Tables("AnyIDTrackImage").Clear()
+            da.Fill(ds, "AnyIDTrackImage")
+            If ds.Tables("AnyIDTrackImage").Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables("AnyIDTrackImage").Rows(0)("TrackImage")) Then PictureBoxPathologyTest.Image = ConvertBytesToImage(ds.Tables("AnyIDTrackImage").Rows(0)("TrackImage"))
+        End If
         If TextBoxPatientId.Text = "" Or PictureBoxPathologyTest.Image Is Nothing Then
             MessageBox.Show("Select the image")
             ComboBoxTrackTestImages.Focus()

@@ -19,8 +19,7 @@ Partial Public Class PMS_TestReportSetUp
             If ds.Tables("ReportSetupFormat") IsNot Nothing Then ds.Tables("ReportSetupFormat").Clear()
             da.Fill(ds, "ReportSetupFormat")
             PopulateCombo(ComboBoxDefaultReportFormat, ds, "ReportSetupFormat", "ReportFormatName")
-            TextBoxCode.Text = "."
-            TextBoxCode.Text = ""
+            txtCompanyTitle_TextChanged(TextBoxCode, EventArgs.Empty)
         Catch ex As Exception
             MessageBox.Show(ex.Message, belnelor)
         End Try
