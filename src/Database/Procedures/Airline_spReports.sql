@@ -33,3 +33,12 @@ WHERE p.PaymentStatus = 1 AND p.ReceiveFromType = @ReceiveFromType
     AND datetime(p.ReceiveDate) >= datetime(@DateFrom) AND datetime(p.ReceiveDate) <= datetime(@DateTo)
     AND (@Administrator = 1 OR p.EntryBy = @EntryBy)
 ORDER BY p.EntryBy, p.ReceiptNo;
+
+-- when @ReportName = 'Invoice'
+-- Invoice @InvoiceNo, one row per ticket, with the staff who issued, checked and authorized it.
+SELECT i.*, t.IssueDate, t.PNR, t.TicketNumber, t.PassengerName, t.Sector, t.PassengerClass, t.Amount, t.Remarks,
+    (SELECT MemberName FROM Members WHERE LoginName = i.IssuedBy LIMIT 1) AS IssuedByName,
+    (SELECT MemberName FROM Members WHERE LoginName = i.CheckedBy LIMIT 1) AS CheckedByName,
+    (SELECT MemberName FROM Members WHERE LoginName = i.AuthorizedBy LIMIT 1) AS AuthorizedByName
+FROM Airline_Invoice i JOIN Airline_InvoiceItems t ON t.InvoiceNumber = i.InvoiceNumber
+WHERE i.InvoiceNumber = @InvoiceNo ORDER BY t.IssueDate, t.TicketNumber;
