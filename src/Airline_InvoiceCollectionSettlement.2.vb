@@ -3,7 +3,7 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Partial Public Class Airline_InvoiceCollectionSettlement
     Inherits System.Windows.Forms.Form
 
-    Private Sub Airline_InvoiceCollectionSettlement_Load(sender As Object, e As EventArgs)
+    Private Sub Airline_InvoiceCollectionSettlement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ds.Tables.Clear()
         ' The date filter starts three months before the picker's current value.
         DateTimePickerDateFrom.Value = DateAdd(DateInterval.Month, -3, DateTimePickerDateFrom.Value)
@@ -49,7 +49,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
         Me.WindowState = FormWindowState.Maximized 'Form maximum
     End Sub
 
-    Private Sub Airline_CreateCreditInvoice_Shown(sender As Object, e As EventArgs)
+    Private Sub Airline_CreateCreditInvoice_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         'SET LOCATION ACCORDING TO LOGINUSER
         ComboBoxLocation.Text = GetSingleValue("Location", "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)", UserName)
         ' The customer-type handler does its work from here on.

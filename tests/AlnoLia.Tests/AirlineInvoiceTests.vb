@@ -74,3 +74,21 @@ Public Class AirlineInvoiceTests
         End Using
     End Sub
 End Class
+
+''' <summary>Airline invoice settlement (Airline_InvoiceCollectionSettlement): what each invoice customer still owes.</summary>
+Public Class AirlineSettlementTests
+    <Fact>
+    Public Sub TheOutstandingReportSetsEachCustomersInvoicesAgainstItsPayments()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_TYPE, CustomerActive, TotalCreditLimit) values ('C1', 'Acme Ltd', 'IC', 1, 50000), ('C2', 'Zed Ltd', 'IC', 1, 0), ('C3', 'Walk In', 'General', 1, 0)")
+        TestDatabase.Scalar("insert into Airline_Invoice (InvoiceNumber, InvoiceTo, InvoiceAmount, SettlementAmount, IsSettled) values ('INV1', 'Acme Ltd', 20000, 5000, 0), ('INV2', 'Acme Ltd', 10000, null, 0), ('INV3', 'Zed Ltd', 4000, null, 0)")
+        TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveFromType, ReceiveFrom, CashPayment, OtherPayment, PaymentStatus) values ('IC1', 'IC', 'Acme Ltd', 7000, 1000, 1), ('IC2', 'IC', 'Acme Ltd', 9000, 0, 0)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Airline_InvoiceCollectionSettlement
+            form.Show()
+            Application.DoEvents()
+            AirlineAgencyTests.Part(Of Button)(form, "ButtonCustomerOutstandingReport").PerformClick()
+            Assert.Equal({"C1 30000 8000 22000 25000 28000", "C2 4000 0 4000 4000 -4000"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "Code", "Debit", "Credit", "Outstanding", "Unsettled", "AvailableBalance"))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+    End Sub
+End Class

@@ -1,7 +1,7 @@
 -- params: @ID, @DateFrom, @DateTo, @LedgerFor, @ReportType
 -- Ledger of an agency (@LedgerFor 'Agency', @ID its code) or a customer ('Customer', @ID its name):
 -- invoices and corporate mail parcel dues are debits, active money receipts are credits.
--- 'Outstanding' lists every agency's balance instead.
+-- 'Outstanding' lists every agency's (or customer's) balance instead.
 
 -- when @LedgerFor = 'Agency' AND @ReportType = 'Outstanding'
 SELECT Code, Name, Type, Zone, BillingType, CreditLimit, OpeningAmount, Debit, Credit,
@@ -11,6 +11,18 @@ FROM (SELECT a.AGENCY_CODE AS Code, a.AGENCY_NAME AS Name, a.AGENCY_TYPE AS Type
     (SELECT coalesce(sum(InvoiceAmount), 0) FROM Airline_Invoice WHERE coalesce(InvoiceStatus, 1) = 1 AND (InvoiceToID = a.AGENCY_CODE OR InvoiceTo = a.AGENCY_NAME)) AS Debit,
     (SELECT coalesce(sum(coalesce(CashPayment, 0) + coalesce(OtherPayment, 0)), 0) FROM Airline_Payment_Collection WHERE PaymentStatus = 1 AND ReceiveFromID = a.AGENCY_CODE) AS Credit
     FROM Airline_Agency a)
+ORDER BY Outstanding DESC, Code;
+
+-- when @LedgerFor = 'Customer' AND @ReportType = 'Outstanding'
+-- Every active customer of type @ID (all types when @ID is ''): invoiced, paid on active receipts,
+-- settled against the invoices, and what is still owed and unsettled.
+SELECT Code, Name, Type, CreditLimit, Debit, Credit, Settled, Debit - Credit AS Outstanding, Debit - Settled AS Unsettled,
+    CreditLimit - (Debit - Credit) AS AvailableBalance
+FROM (SELECT c.CUSTOMER_CODE AS Code, c.CUSTOMER_NAME AS Name, c.CUSTOMER_TYPE AS Type, coalesce(c.TotalCreditLimit, 0) AS CreditLimit,
+    (SELECT coalesce(sum(InvoiceAmount), 0) FROM Airline_Invoice WHERE InvoiceTo = c.CUSTOMER_NAME) AS Debit,
+    (SELECT coalesce(sum(coalesce(CashPayment, 0) + coalesce(OtherPayment, 0)), 0) FROM Airline_Payment_Collection WHERE PaymentStatus = 1 AND ReceiveFrom = c.CUSTOMER_NAME) AS Credit,
+    (SELECT coalesce(sum(coalesce(SettlementAmount, 0)), 0) FROM Airline_Invoice WHERE InvoiceTo = c.CUSTOMER_NAME) AS Settled
+    FROM Customer c WHERE c.CustomerActive = 1 AND (coalesce(@ID, '') = '' OR c.CUSTOMER_TYPE = @ID))
 ORDER BY Outstanding DESC, Code;
 
 -- when @LedgerFor IN ('Agency', 'Customer')
