@@ -152,7 +152,14 @@ CREATE TABLE Airline_CollectionBankDeposit (
     DepositAmount NUMERIC,
     Remarks TEXT COLLATE NOCASE,
     BankReconciliationStatus TEXT COLLATE NOCASE,
-    BankReconciliationBy TEXT COLLATE NOCASE
+    BankReconciliationBy TEXT COLLATE NOCASE,
+    DepositRefNo TEXT COLLATE NOCASE,
+    DepositMethod TEXT COLLATE NOCASE,
+    DepositType TEXT COLLATE NOCASE,
+    Branch TEXT COLLATE NOCASE,
+    Location TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    PaymentMethod TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Airline_CollectionEntry (
@@ -3621,3 +3628,13 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'SCM_DefaultSetting#StudentDefaultSetting',
     '',
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
+
+CREATE TABLE Airline_CollectionBankDepositDetails (
+    DepositID TEXT COLLATE NOCASE,
+    CollectionID TEXT COLLATE NOCASE,
+    CollectionType TEXT COLLATE NOCASE,
+    PaymentMethod TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    CollectionAmount NUMERIC,
+    DepositAmount NUMERIC
+);

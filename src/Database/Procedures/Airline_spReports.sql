@@ -42,3 +42,45 @@ SELECT i.*, t.IssueDate, t.PNR, t.TicketNumber, t.PassengerName, t.Sector, t.Pas
     (SELECT MemberName FROM Members WHERE LoginName = i.AuthorizedBy LIMIT 1) AS AuthorizedByName
 FROM Airline_Invoice i JOIN Airline_InvoiceItems t ON t.InvoiceNumber = i.InvoiceNumber
 WHERE i.InvoiceNumber = @InvoiceNo ORDER BY t.IssueDate, t.TicketNumber;
+
+-- when @ReportName = 'Bank Deposit Collections'
+-- Collections of type @ReceiveFromType (EBT = passengers' receipts, MPG = mail parcels booked) received
+-- between the dates, one line per payment method, that active deposits have not yet taken in full;
+-- @Currency, @PaymentMethod ('ALL' for any), @Branch and @EntryBy ('' for any) narrow them.
+SELECT * FROM (
+SELECT c.*, (SELECT coalesce(sum(d.DepositAmount), 0) FROM Airline_CollectionBankDepositDetails d JOIN Airline_CollectionBankDeposit b ON b.DepositID = d.DepositID
+        WHERE b.DepositStatus = 1 AND d.CollectionID = c.CollectionID AND d.CollectionType = c.CollectionType AND d.PaymentMethod = c.PaymentMethod) AS PreviousDepositAmount,
+    (SELECT MemberName FROM Members WHERE LoginName = c.CollectionBy LIMIT 1) AS CollectionByName
+FROM (
+    SELECT c.ReceiptNo AS CollectionID, c.ReceiveDate AS CollectionDate, @ReceiveFromType AS CollectionType, c.Currency,
+        CASE WHEN m.Method = 'Cash' THEN 'Cash' ELSE c.OtherPaymentMethod END AS PaymentMethod,
+        CASE WHEN m.Method = 'Cash' THEN coalesce(c.CashPayment, 0) ELSE coalesce(c.OtherPayment, 0) END AS CollectionAmount,
+        c.EntryBy AS CollectionBy, c.ReceiveFrom AS CollectionFrom, c.Branch, c.Location
+    FROM Airline_Payment_Collection c, (SELECT 'Cash' AS Method UNION ALL SELECT 'Other') m
+    WHERE c.PaymentStatus = 1 AND c.ReceiveFromType = CASE WHEN @ReceiveFromType = 'EBT' THEN 'Passenger' ELSE @ReceiveFromType END
+    UNION ALL
+    SELECT p.ParcelID, p.ParcelDate, 'MPG', 'BDT', CASE WHEN m.Method = 'Cash' THEN 'Cash' ELSE substr(coalesce(p.OtherPaymentDetails, ''), 1, instr(coalesce(p.OtherPaymentDetails, '') || '#', '#') - 1) END,
+        CASE WHEN m.Method = 'Cash' THEN coalesce(p.CashPayment, 0) ELSE coalesce(p.OtherPayment, 0) END,
+        p.EntryBy, p.ParcelSender, NULL, NULL
+    FROM Airline_Mail_Parcel p, (SELECT 'Cash' AS Method UNION ALL SELECT 'Other') m
+    WHERE p.Active = 1 AND @ReceiveFromType = 'MPG') c
+WHERE c.CollectionAmount > 0
+    AND datetime(c.CollectionDate) >= datetime(@DateFrom) AND datetime(c.CollectionDate) <= datetime(@DateTo)
+    AND (@Currency = 'ALL' OR c.Currency = @Currency) AND (@PaymentMethod = 'ALL' OR c.PaymentMethod = @PaymentMethod)
+    AND (coalesce(@Branch, '') = '' OR c.Branch = @Branch) AND (coalesce(@EntryBy, '') = '' OR c.CollectionBy = @EntryBy))
+WHERE CollectionAmount > PreviousDepositAmount ORDER BY CollectionDate, CollectionID, PaymentMethod;
+
+-- when @ReportName = 'Collection Bank Deposit'
+-- Deposits made between the dates, of deposit type @DepositType ('ALL' for every type).
+SELECT b.*, (SELECT MemberName FROM Members WHERE LoginName = b.DepositBy LIMIT 1) AS DepositByName
+FROM Airline_CollectionBankDeposit b
+WHERE datetime(b.DepositDate) >= datetime(@DateFrom) AND datetime(b.DepositDate) <= datetime(@DateTo)
+    AND (@DepositType = 'ALL' OR b.DepositType = @DepositType)
+ORDER BY b.DepositDate, b.DepositID;
+
+-- when @ReportName IN ('Collection Bank Deposit Details', 'Bank Deposit Credit Voucher')
+-- Deposit @ID with each collection it took; DepositIDBarCode is left for the form to fill.
+SELECT b.*, d.CollectionID, d.CollectionType, d.PaymentMethod AS CollectionPaymentMethod, d.CollectionAmount, d.DepositAmount AS CollectionDepositAmount,
+    (SELECT MemberName FROM Members WHERE LoginName = b.DepositBy LIMIT 1) AS DepositByName, CAST(NULL AS BLOB) AS DepositIDBarCode
+FROM Airline_CollectionBankDeposit b JOIN Airline_CollectionBankDepositDetails d ON d.DepositID = b.DepositID
+WHERE b.DepositID = @ID ORDER BY d.CollectionID, d.PaymentMethod;
