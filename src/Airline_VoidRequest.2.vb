@@ -134,7 +134,7 @@ Partial Public Class Airline_VoidRequest
     ''' When the pending list is hidden, the payment grid moves to x = 5 and takes over its width.
     ''' For example, 600 + 300 gives a 900-wide grid.
     ''' </summary>
-    Private Sub Airline_Payment_Collection_Edit_Shown(sender As Object, e As EventArgs)
+    Private Sub Airline_Payment_Collection_Edit_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If DataGridViewPendingRequest.Visible = False Then
             DataGridViewPaymentCollection.Location = New Point(5, DataGridViewPaymentCollection.Location.Y)
             DataGridViewPaymentCollection.Width = DataGridViewPaymentCollection.Width + DataGridViewPendingRequest.Width

@@ -3,7 +3,7 @@ Imports ClassLibraryMicrosoftVisualStudio
 Partial Public Class Airline_VoidRequest
     Inherits System.Windows.Forms.Form
 
-    Private Sub Airline_VoidRequest_Load(sender As Object, e As EventArgs)
+    Private Sub Airline_VoidRequest_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Tables from earlier screens are dropped from the shared DataSet, so the first Fill
         ' creates VoidRequest fresh.
         RegisterMicrosoftVisualStudio.ds.Tables.Clear()
