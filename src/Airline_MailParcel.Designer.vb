@@ -583,6 +583,7 @@ Partial Class Airline_MailParcel
         Me.Label10.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label10)
         Me.ComboBoxParcelSenderType.Name = "ComboBoxParcelSenderType"
+        Me.ComboBoxParcelSenderType.Items.AddRange(New Object() {"Corporate", "General", "Official"})
         Me.LayoutPanel.Controls.Add(Me.ComboBoxParcelSenderType)
         Me.Label11.Name = "Label11"
         Me.Label11.AutoSize = True

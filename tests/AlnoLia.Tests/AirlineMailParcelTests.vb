@@ -66,4 +66,45 @@ Public Class AirlineMailParcelTests
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACorporateSenderPastItsCreditIsRefusedAsItsLedgerShows()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Airline_City (CityCode, CityName) values ('DAC', 'Dhaka'), ('CXB', 'Coxsbazar')")
+        TestDatabase.Scalar("insert into Airline_Branch (Branch, Location) values ('Dhaka Office', 'Dhaka Airport')")
+        TestDatabase.Scalar("insert into Airline_Items (ItemCode, ItemName, ItemNameDisplay, ItemType, ItemUnit, ItemSize, ItemDetails, ItemUnitPrice, ItemVatP, ItemFixedRate, ItemMaxWeightForFixedRate, ItemIncrementRatePerKG, ItemRoundingType, ItemActive) values ('P1', 'Parcel Box', 'Parcel Box', 'Parcel', 'KG', '', '', 0, '15', 0, 0, '0', 'Actual', 1)")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_TYPE, CUSTOMER_MOBILE, CustomerActive, TotalCreditLimit) values ('C1', 'Acme Ltd', 'Corporate', '01711000000', 1, 1000)")
+        TestDatabase.Scalar("insert into Airline_Customer_Item_Rate (CustomerID, ItemCode, FlightNo, Rate, MaxQty, IncrRate, RoundingType) values ('C1', 'P1', 'BG101', 300, 5, 50, 'Actual')")
+        TestDatabase.Scalar("insert into Airline_Invoice (InvoiceNumber, InvoiceTo, InvoiceAmount, InvoiceDate) values ('INV1', 'Acme Ltd', 1200, '2026-01-10 00:00:00')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Airline_MailParcel
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxBranch").Text = "Dhaka Office"
+            Part(Of ComboBox)(form, "ComboBoxDEST").Text = "CXB"
+            Part(Of ComboBox)(form, "ComboBoxParcelSenderType").Text = "Corporate"
+            Part(Of ComboBox)(form, "ComboBoxCustomer").Text = "Acme Ltd"
+            Assert.Equal("01711000000", Part(Of TextBox)(form, "TextBoxParcelSenderContact").Text)
+            Part(Of TextBox)(form, "TextBoxFlightNo").Text = "BG101"
+            Part(Of TextBox)(form, "TextBoxParcelReceiver").Text = "Karim"
+            Part(Of TextBox)(form, "TextBoxParcelReceiverContact").Text = "01811000000"
+            Part(Of ComboBox)(form, "ComboBoxItemName").Text = "Parcel Box"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.EndEdit()
+            grid("ItemWeight", 0).Value = "2"
+            Assert.Equal("345.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
+            Part(Of TextBox)(form, "TextBoxDue").Text = "345"
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Contains("Customer has no available balance.", prompts.Messages)
+            Assert.Equal(0L, TestDatabase.Scalar("select count(*) from Airline_Mail_Parcel"))
+        End Using
+        ' The customer's airline ledger (Customer in airline mode) shows the invoice past the limit.
+        Dim ledger As DataTable = Nothing
+        If ds.Tables("AgentLedger") Is Nothing Then ds.Tables.Add("AgentLedger")
+        AddHandler ds.Tables("AgentLedger").TableClearing, Sub(s, e) If e.Table.Rows.Count > 0 Then ledger = e.Table.Copy()
+        Using prompts As New Prompts, customers As New Customer
+            customers.AirlineCustomerLedger("Acme Ltd", New Date(2026, 1, 1), Date.Today)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal({"Opening Balance 0 0 1000", "Invoice 1200 1200 -200"}, AirlineAgencyTests.Rows(ledger, "Particulars", "Debit", "Balance", "AvailableBalance"))
+    End Sub
 End Class
