@@ -40,6 +40,16 @@ Public Class AirlineInvoiceTests
             Application.DoEvents()
             Assert.Equal(invoice & " Sky Travels A01 Agency 20000 BDT admin karim 0", TestDatabase.Scalar("select InvoiceNumber || ' ' || InvoiceTo || ' ' || InvoiceToID || ' ' || InvoiceToType || ' ' || InvoiceAmount || ' ' || InvoiceCurrency || ' ' || IssuedBy || ' ' || CheckedBy || ' ' || IsSettled from Airline_Invoice"))
             Assert.Equal({"997-1 Rahim 12000", "997-2 Karim 8000"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "TicketNumber", "PassengerName", "Amount"))
+            ' The invoice goes by mail as a PDF.
+            Using smtp As New SmtpPeer(SmtpPeer.SelfSignedCertificate())
+                TestDatabase.Scalar("insert into EmailCommunication (EmailFor, SMTPHost, SMTPPort, MailFrom, MailSubject, MailBody, NetworkCredentialUserName, NetworkCredentialPassword) values ('Airline Invoice', '127.0.0.1', " & smtp.Port & ", 'office@example.org', 'Invoice', 'Please find the invoice.', 'office', 'secret')")
+                System.Net.ServicePointManager.ServerCertificateValidationCallback = Function(a, b, c, d) True
+                Part(Of TextBox)(form, "TextBoxEmailTo").Text = "sky@example.org"
+                Part(Of Button)(form, "ButtonSendEmail").PerformClick()
+                System.Net.ServicePointManager.ServerCertificateValidationCallback = Nothing
+                Assert.Equal("<sky@example.org>", smtp.Messages.Single().Recipients.Single())
+                Assert.Contains("Invoice " & invoice & ".pdf", smtp.Messages.Single().Data)
+            End Using
             ' The invoice is picked in the list and its void is asked for.
             Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
             Assert.Equal(invoice, list("InvoiceNumber", 0).Value)

@@ -22,7 +22,11 @@ Public Class SmtpPeer
     Private ReadOnly listener As TcpListener
     Private ReadOnly worker As Thread
 
-    Public Sub New()
+    ''' <summary>With a certificate the peer also offers STARTTLS, as the servers the forms that set EnableSsl reach.</summary>
+    Private ReadOnly certificate As System.Security.Cryptography.X509Certificates.X509Certificate2
+
+    Public Sub New(Optional ByVal certificate As System.Security.Cryptography.X509Certificates.X509Certificate2 = Nothing)
+        Me.certificate = certificate
         listener = New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Port = CType(listener.LocalEndpoint, IPEndPoint).Port
@@ -46,7 +50,14 @@ Public Class SmtpPeer
                             Select Case verb
                                 Case "EHLO", "HELO"
                                     writer.WriteLine("250-localhost")
+                                    If certificate IsNot Nothing Then writer.WriteLine("250-STARTTLS")
                                     writer.WriteLine("250 AUTH LOGIN PLAIN")
+                                Case "STARTTLS"
+                                    writer.WriteLine("220 Ready to start TLS")
+                                    Dim secure As New System.Net.Security.SslStream(stream, False)
+                                    secure.AuthenticateAsServer(certificate, False, System.Security.Authentication.SslProtocols.Tls Or System.Security.Authentication.SslProtocols.Tls11 Or System.Security.Authentication.SslProtocols.Tls12, False)
+                                    reader = New StreamReader(secure)
+                                    writer = New StreamWriter(secure) With {.AutoFlush = True, .NewLine = vbCrLf}
                                 Case "AUTH"
                                     If line.ToUpperInvariant().StartsWith("AUTH LOGIN") Then
                                         writer.WriteLine("334 VXNlcm5hbWU6")
@@ -89,6 +100,19 @@ Public Class SmtpPeer
         Catch ex As ObjectDisposedException
         End Try
     End Sub
+
+    ''' <summary>A self-signed certificate for localhost, made with openssl in a form Mono reads.</summary>
+    Public Shared Function SelfSignedCertificate() As System.Security.Cryptography.X509Certificates.X509Certificate2
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "alnolia-smtp-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        For Each Arguments As String In {"req -x509 -newkey rsa:2048 -nodes -keyout key.pem -out cert.pem -days 2 -subj /CN=localhost", "pkcs12 -export -in cert.pem -inkey key.pem -out cert.pfx -passout pass:peer -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1"}
+            Using openssl As Process = Process.Start(New ProcessStartInfo("openssl", Arguments) With {.WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardError = True})
+                openssl.StandardError.ReadToEnd()
+                openssl.WaitForExit()
+            End Using
+        Next
+        Return New System.Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(folder, "cert.pfx"), "peer")
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         listener.Stop()
