@@ -89,7 +89,16 @@ Partial Public Class Airline_VoidRequest
             Exit Sub
         End If
         If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
-        RunRequestUpdate("UPDATE " & Kind(1) & " SET " & Kind(3) & " WHERE " & Kind(2) & "=?; UPDATE AlnoLia_VOID_Requests set VoidOn=getdate(), VoidBy=? WHERE [Module]='Airline' and [RequestForm]=? and ID=?;", TextBoxPaymentStatusUpdateFor.Text, UserName, TextBoxReceiptNumber.Text, UserName, TextBoxRequestForm.Text, TextBoxReceiptNumber.Text)
+        ' As the edit screens do, a customer's credit gives back what the record had put on it: an MP
+        ' receipt had lowered it, a corporate parcel had raised it.
+        Dim Credit As String = ""
+        If TextBoxRequestForm.Text = "PaymentCollection" Then Credit = " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)+(select coalesce(CashPayment,0)+coalesce(OtherPayment,0) from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1) Where Customer_Name=(select ReceiveFrom from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1);"
+        If TextBoxRequestForm.Text = "MailParcel" Then Credit = " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-(select coalesce(NetBill,0) from Airline_Mail_Parcel where ParcelID=? and ParcelSenderType='Corporate' and Active=1) Where Customer_Name=(select ParcelSender from Airline_Mail_Parcel where ParcelID=? and ParcelSenderType='Corporate' and Active=1);"
+        Dim Values As New List(Of Object)
+        If Credit <> "" Then Values.AddRange({TextBoxReceiptNumber.Text, TextBoxReceiptNumber.Text})
+        Values.AddRange({TextBoxPaymentStatusUpdateFor.Text, UserName, TextBoxReceiptNumber.Text, UserName, TextBoxRequestForm.Text, TextBoxReceiptNumber.Text})
+        Dim Sql As String = Credit & " UPDATE " & CStr(Kind(1)) & " SET " & CStr(Kind(3)) & " WHERE " & CStr(Kind(2)) & "=?; UPDATE AlnoLia_VOID_Requests set VoidOn=getdate(), VoidBy=? WHERE [Module]='Airline' and [RequestForm]=? and ID=?;"
+        RunRequestUpdate(Sql, Values.ToArray())
     End Sub
 
     ''' <summary>Turns the request down with the remarks given; the record stays as it is.</summary>
