@@ -112,25 +112,25 @@ Partial Public Class Airline_MailParcel
         TextBoxCustomerDiscountAmount.SelectAll()
     End Sub
 
-    ''' <summary>Each label switches its pair between entering the percent and entering the amount.</summary>
+    ''' <summary>Each label switches its pair between entering the percent (the first click) and entering the amount.</summary>
     Private Sub LabelVAT_Click(sender As Object, e As EventArgs) Handles LabelVAT.Click
-        TextBoxVATPercent.Enabled = Not TextBoxVATPercent.Enabled
-        TextBoxTotalVAT.Enabled = Not TextBoxVATPercent.Enabled
+        TextBoxTotalVAT.Enabled = Not TextBoxTotalVAT.Enabled
+        TextBoxVATPercent.Enabled = Not TextBoxTotalVAT.Enabled
     End Sub
 
     Private Sub LabelCharges_Click(sender As Object, e As EventArgs) Handles LabelCharges.Click
-        TextBoxServiceChargePercent.Enabled = Not TextBoxServiceChargePercent.Enabled
-        TextBoxTotalServiceCharge.Enabled = Not TextBoxServiceChargePercent.Enabled
+        TextBoxTotalServiceCharge.Enabled = Not TextBoxTotalServiceCharge.Enabled
+        TextBoxServiceChargePercent.Enabled = Not TextBoxTotalServiceCharge.Enabled
     End Sub
 
     Private Sub LabelDiscount_Click(sender As Object, e As EventArgs) Handles LabelDiscount.Click
-        TextBoxDiscountPercent.Enabled = Not TextBoxDiscountPercent.Enabled
-        TextBoxTotalDiscount.Enabled = Not TextBoxDiscountPercent.Enabled
+        TextBoxTotalDiscount.Enabled = Not TextBoxTotalDiscount.Enabled
+        TextBoxDiscountPercent.Enabled = Not TextBoxTotalDiscount.Enabled
     End Sub
 
     Private Sub LabelCustomerDiscount_Click(sender As Object, e As EventArgs) Handles LabelCustomerDiscount.Click
-        TextBoxCustomerDiscountPercent.Enabled = Not TextBoxCustomerDiscountPercent.Enabled
-        TextBoxCustomerDiscountAmount.Enabled = Not TextBoxCustomerDiscountPercent.Enabled
+        TextBoxCustomerDiscountAmount.Enabled = Not TextBoxCustomerDiscountAmount.Enabled
+        TextBoxCustomerDiscountPercent.Enabled = Not TextBoxCustomerDiscountAmount.Enabled
     End Sub
 
     ''' <summary>The whole due is paid in cash.</summary>

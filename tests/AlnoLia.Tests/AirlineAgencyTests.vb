@@ -48,6 +48,11 @@ Public Class AirlineAgencyTests
             Dim ledger As DataTable = LastReport().Tables(0)
             Assert.Equal({"Opening Balance  13000 0 13000", "Payment MR MR1 0 5000 8000", "Invoice INV2 3000 0 11000"}, Rows(ledger, "Particulars", "RefNo", "Debit", "Credit", "Balance"))
 
+            ' The agency loaded is updated in place: a second guarantee raises its limit.
+            Part(Of TextBox)(form, "TextBoxBank2GuranteeAmount").Text = "5000"
+            Assert.Equal("5000", Part(Of TextBox)(form, "TextBoxTotalCreditLimit").Text)
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal("2 5000 5000", TestDatabase.Scalar("select (select count(*) from Airline_Agency) || ' ' || Bank2GuranteeAmount || ' ' || TotalCreditLimit from Airline_Agency where AGENCY_CODE='A01'"))
             ' The logo is removed from the agency.
             Part(Of Button)(form, "ButtonDeleteImage").PerformClick()
             Assert.Null(Part(Of PictureBox)(form, "PictureBoxMember").Image)

@@ -35,15 +35,20 @@ Public Class AirlineMailParcelTests
             grid("ItemWeight", 0).Value = "3.4"
             Assert.Equal("950.00", Part(Of TextBox)(form, "TextBoxTotalAmount").Text)
             Assert.Equal("1,093.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
-            ' A returned amount comes off the due.
-            Part(Of TextBox)(form, "TextBoxReturnAmount").Text = "93"
-            Assert.Equal("1,000.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
+            ' A discount of 10 % of the fare (the label switches the discount to its percent) and a
+            ' returned amount come off the due.
+            form.GetType().GetMethod("LabelDiscount_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Part(Of TextBox)(form, "TextBoxDiscountPercent").Text = "10"
+            Assert.Equal("95.00", Part(Of TextBox)(form, "TextBoxTotalDiscount").Text)
+            Assert.Equal("998.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
+            Part(Of TextBox)(form, "TextBoxReturnAmount").Text = "98"
+            Assert.Equal("900.00", Part(Of TextBox)(form, "TextBoxTotalDue").Text)
             form.GetType().GetMethod("LabelCashPayment_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
-            Assert.Equal("1000", Part(Of TextBox)(form, "TextBoxCashPayment").Text)
+            Assert.Equal("900", Part(Of TextBox)(form, "TextBoxCashPayment").Text)
             Part(Of CheckBox)(form, "CheckBoxDisplayReport").Checked = True
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Application.DoEvents()
-            Assert.Equal("950 143 1000 1000 0", TestDatabase.Scalar("select TotalBill || ' ' || VAT || ' ' || NetBill || ' ' || CashPayment || ' ' || Due from Airline_Mail_Parcel where ParcelID='1'"))
+            Assert.Equal("950 143 95 900 900 0", TestDatabase.Scalar("select TotalBill || ' ' || VAT || ' ' || Discount || ' ' || NetBill || ' ' || CashPayment || ' ' || Due from Airline_Mail_Parcel where ParcelID='1'"))
             ' The bill shows the parcel's item.
             Assert.Equal({"1 P1 3"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "ParcelID", "Item", "Weight"))
 
