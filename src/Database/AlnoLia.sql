@@ -153,7 +153,14 @@ CREATE TABLE Airline_CollectionBankDeposit (
     DepositAmount NUMERIC,
     Remarks TEXT COLLATE NOCASE,
     BankReconciliationStatus TEXT COLLATE NOCASE,
-    BankReconciliationBy TEXT COLLATE NOCASE
+    BankReconciliationBy TEXT COLLATE NOCASE,
+    DepositRefNo TEXT COLLATE NOCASE,
+    DepositMethod TEXT COLLATE NOCASE,
+    DepositType TEXT COLLATE NOCASE,
+    Branch TEXT COLLATE NOCASE,
+    Location TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    PaymentMethod TEXT COLLATE NOCASE
 );
 
 CREATE TABLE Airline_CollectionEntry (
@@ -4045,4 +4052,14 @@ CREATE TABLE PatientClaims (
     TrackNumber TEXT COLLATE NOCASE, ClaimDate DATETIME, ServiceType TEXT COLLATE NOCASE,
     ClaimAmount NUMERIC, Discount NUMERIC, ClaimNote TEXT COLLATE NOCASE,
     EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE Airline_CollectionBankDepositDetails (
+    DepositID TEXT COLLATE NOCASE,
+    CollectionID TEXT COLLATE NOCASE,
+    CollectionType TEXT COLLATE NOCASE,
+    PaymentMethod TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    CollectionAmount NUMERIC,
+    DepositAmount NUMERIC
 );
