@@ -28,8 +28,6 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         End Sub
 
         ''' <summary>Reads the data in, as Crystal does: emptying the table afterwards leaves the report's rows.</summary>
-        ' The report keeps a copy of the rows it is given, as the engine does: clearing the caller's
-        ' table after SetDataSource leaves the report's data in place.
         Public Sub SetDataSource(ByVal dataSource As Object)
             dataTables.Clear()
             If TypeOf dataSource Is DataSet Then

@@ -178,14 +178,10 @@ Public Class OfficeTests
             form.Show()
             Part(Of DateTimePicker)(form, "DTPFrom").Value = New Date(2026, 5, 1)
             Part(Of DateTimePicker)(form, "DTPTo").Value = New Date(2026, 5, 31)
-            ' The handler clears its table once the report is shown: its rows are read as it does.
-            Dim rows As DataTable = Nothing
-            If ds.Tables("Reports") Is Nothing Then ds.Tables.Add("Reports")
-            AddHandler ds.Tables("Reports").TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
             For Each name As String In {"OtherManagement Members Payments", "OtherManagement Company Fund In"}
                 form.Text = name
                 Part(Of Button)(form, "ButtonShowReport").PerformClick()
-                Assert.Same(ds.Tables("Reports"), LastReport().Tables(0))
+                Dim rows As DataTable = LastReport().Tables(0)
                 Assert.Equal(If(name.EndsWith("Payments"), "M9 Jamal Hossain 300", "Director A 500000 V-1"), If(name.EndsWith("Payments"), Cells(rows, "MemberID", "MemberName", "Amount"), Cells(rows, "OwnerName", "Capital", "VoucherNo")))
             Next
             Assert.Empty(prompts.Messages)

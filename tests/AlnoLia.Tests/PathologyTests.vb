@@ -63,15 +63,13 @@ Public Class PathologyTests
             grid("EstimatedValue", 1).Value = "9.0"
             Assert.Equal(Color.Red, grid("EstimatedValue", 1).Style.ForeColor)
             Assert.NotEqual(Color.Red, grid("EstimatedValue", 0).Style.ForeColor)
-            Dim report As DataTable = Shown(form, "GeneratedReports"), rows As DataTable = Nothing
-            AddHandler report.TableClearing, Sub(sender, e) If e.Table.Rows.Count > 0 Then rows = e.Table.Copy()
             Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
             Application.DoEvents()
             Assert.Empty(prompts.Messages)
             Assert.Equal("4.8 9.0", TestDatabase.Scalar("select group_concat(EstimatedValue, ' ') from (select EstimatedValue from TestResult where TrackNumber = 'T100' order by TestCode)"))
             Assert.Equal(1L, TestDatabase.Scalar("select count(*) from GeneratedReports where TrackNumber = 'T100' and ReportCode = 'R1' and ReportFormat = 'auto'"))
             Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
-            Assert.Same(report, DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables(0))
+            Dim rows As DataTable = DirectCast(Part(Of Object)(viewer, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables(0)
             Assert.Equal({"Glucose 4.8", "Urea 9.0"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("Test_Title") & " " & r("EstimatedValue")))
             viewer.Close()
             Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100-Biochemistry.pdf"))
