@@ -451,4 +451,30 @@ Public Class PathologyTests
             Assert.Equal({"T103 Glucose Lab"}, items.Rows.Cast(Of DataRow).Select(Function(r) r("TrackNumber") & " " & r("TestTitle") & " " & r("Department")))
         End Using
     End Sub
+    <Fact>
+    Public Sub NoReportIsMadeWhenTheWbcCountsMissOrTheReportIsApproved()
+        Registered()
+        TestDatabase.Scalar("insert into TestReports (Code, Name, ReportActive) values ('R2', 'CBC', 1);" &
+            "insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_REPORTS, TestDisplayOrder) values ('N1', 'Neutrophils', 'R2', '1'), ('L1', 'Lymphocytes', 'R2', '2');" &
+            "insert into RegistrationItems (TrackNumber, JobType, Description) values ('T100', 'T', 'N1'), ('T100', 'T', 'L1');" &
+            "insert into GeneratedReports (ReportCode, TrackNumber, PatientID, ReportFormat, ReportStatus, PF_StudyName1, PF_StudyName2, PF_Dose1, PF_Findings, CommentsHead, PF_Comments, PF_ReportDateTime, CultureReport, DoubleImagePerRow) " &
+            "values ('R1', 'T100', 'P1', 'auto', 'Approved', '{\rtf1 .}', '{\rtf1 .}', '{\rtf1 .}', '{\rtf1 .}', '{\rtf1 .}', '{\rtf1 .}', '2026-12-14 10:00:00', 0, 0)")
+        Using prompts As New Prompts(DialogResult.No), form As New PMS_TestReportGenerate3
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "T100"
+            ' The differential adds up to 90 %, not 100: the user stops.
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R2"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid("EstimatedValue", 0).Value = "60"
+            grid("EstimatedValue", 1).Value = "30"
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            ' Biochemistry is approved already: it is not made again.
+            Part(Of ComboBox)(form, "ComboBoxReportName").SelectedValue = "R1"
+            Part(Of Button)(form, "ButtonGenerateReport").PerformClick()
+            Assert.Equal({"Check WBC Profile Value! Continue?", "Report already approved, you can not modify"}, prompts.Messages)
+            Assert.Equal(0L, TestDatabase.Scalar("select count(*) from TestResult"))
+            Assert.Equal("Approved", TestDatabase.Scalar("select group_concat(ReportStatus) from GeneratedReports"))
+            Assert.Empty(Application.OpenForms.OfType(Of Report)())
+        End Using
+    End Sub
 End Class
