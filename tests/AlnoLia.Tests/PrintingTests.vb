@@ -64,4 +64,24 @@ Public Class PrintingTests
         End Using
         Assert.Contains("26004711", PrintedText(started, "26004711"))
     End Sub
+
+    <Fact>
+    Public Sub TheLastSaleReprintsOnThePosPrinter()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_ACTIVE) values ('P001', 'Printed Green Tea', 50, 1)")
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, TOTAL_AMOUNT, CASH_AMOUNT, ENTRY_BY, SALES_STATUS) values (1, datetime('now', 'localtime'), 150, 150, 200, 'admin', 'A')")
+        TestDatabase.Scalar("insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT) select 1, SALES_DATE, 'P001', 3, 50 from SALES")
+        Dim started As DateTime = Now
+        Using prompts As New Prompts, form As New SalesLotWise
+            form.Show()
+            Application.DoEvents()
+            Part(Of CheckBox)(form, "CheckBoxPOSPrint").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxAutoPrint").Checked = True
+            Part(Of CheckBox)(form, "CheckBoxPrintChallan").Checked = False
+            Part(Of Button)(form, "ButtonPrintLastSale").PerformClick()
+            Assert.Empty(prompts.Messages)
+        End Using
+        Dim receipt As String = PrintedText(started, "Printed Green Tea")
+        Assert.Contains("150", receipt)
+    End Sub
 End Class
