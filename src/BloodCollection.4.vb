@@ -68,12 +68,12 @@ Partial Public Class BloodCollection
 
     ' The donor picked by code brings the blood group on record.
     Private Sub TextBoxDonorID_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxDonorID.TextChanged
-        Dim BloodGroup As String = GetSingleData("BloodDonor", "DonorBloodGroup", "select DonorBloodGroup from BloodDonor where DonorId='" & Replace(TextBoxDonorID.Text, "'", "''") & "'")
+        Dim BloodGroup As String = GetSingleData("BloodDonor", "DonorBloodGroup", "select DonorBloodGroup from BloodDonor where DonorId=?", TextBoxDonorID.Text)
         If BloodGroup <> "" Then ComboBoxDonorBloodGroup.Text = BloodGroup
     End Sub
 
     Private Sub TextBoxAdmitUnderCode_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxAdmitUnderCode.TextChanged
-        ComboBoxAdmitUnder.Text = GetSingleData("DoctorSetup", "Doctor_Name", "select Doctor_Name from DoctorSetup where Doctor_Code='" & Replace(TextBoxAdmitUnderCode.Text, "'", "''") & "'")
+        ComboBoxAdmitUnder.Text = GetSingleData("DoctorSetup", "Doctor_Name", "select Doctor_Name from DoctorSetup where Doctor_Code=?", TextBoxAdmitUnderCode.Text)
     End Sub
 
     Private Sub ButtonSearchAdmitUnder_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSearchAdmitUnder.Click

@@ -53,7 +53,7 @@ Partial Public Class EmployeeData
     ''' <summary>The records of the employee ID typed or picked: an employee with records is edited, another one added.</summary>
     Private Sub LookUpEmployee()
         If Trim(ComboBoxEmployeeID.Text) = "" Then Exit Sub
-        DateTimePickerJoiningDate.Visible = GetSingleData("Employees", "EmployeeID", "select EmployeeID from EmployeeData where EmployeeID='" & Trim(ComboBoxEmployeeID.Text).Replace("'", "''") & "'") = ""
+        DateTimePickerJoiningDate.Visible = GetSingleData("Employees", "EmployeeID", "select EmployeeID from EmployeeData where EmployeeID=?", Trim(ComboBoxEmployeeID.Text)) = ""
         DateTimePickerJoiningTime.Visible = DateTimePickerJoiningDate.Visible
         If DateTimePickerJoiningDate.Visible Then Exit Sub
         FormShown = 0
@@ -71,7 +71,7 @@ Partial Public Class EmployeeData
     End Sub
 
     Private Sub ComboBoxEmployeeID_TextChanged(sender As Object, e As EventArgs) Handles ComboBoxEmployeeID.TextChanged
-        LabelEmployeeName.Text = GetSingleData("Members", "MemberName", "select MemberName from Members where LoginName='" & Trim(ComboBoxEmployeeID.Text).Replace("'", "''") & "'")
+        LabelEmployeeName.Text = GetSingleData("Members", "MemberName", "select MemberName from Members where LoginName=?", Trim(ComboBoxEmployeeID.Text))
         TextBoxEmployeeID.Text = ComboBoxEmployeeID.Text
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class EmployeeData
 
     ''' <summary>The name of the member whose latest record holds the job ID.</summary>
     Private Function JobHolder(ByVal JobID As String) As String
-        Return GetSingleData("JobHolder", "MemberName", "select coalesce(MemberName, EmployeeID) as MemberName from EmployeeData left join Members on LoginName=EmployeeID where JobID='" & JobID.Replace("'", "''") & "' order by JoiningDateTime desc")
+        Return GetSingleData("JobHolder", "MemberName", "select coalesce(MemberName, EmployeeID) as MemberName from EmployeeData left join Members on LoginName=EmployeeID where JobID=? order by JoiningDateTime desc", JobID)
     End Function
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick

@@ -11,7 +11,7 @@ Partial Public Class FormUsers
             Exit Sub
         End If
         If txtPassword.Text = "" And txtConfirmPassword.Text = "" Then
-            txtPassword.Text = GetSingleData("DBUSERS", "USER_PASSWORD", "select USER_PASSWORD from DBUSERS where USER_NAME='" & Trim(txtUserName.Text).Replace("'", "''") & "'")
+            txtPassword.Text = GetSingleData("DBUSERS", "USER_PASSWORD", "select USER_PASSWORD from DBUSERS where USER_NAME=?", Trim(txtUserName.Text))
             txtConfirmPassword.Text = txtPassword.Text
         End If
         btnSave_Click(sender, e)
@@ -97,6 +97,6 @@ Partial Public Class FormUsers
     End Sub
 
     Private Sub txtUserName_TextChanged(sender As Object, e As EventArgs) Handles txtUserName.TextChanged
-        LabelMemberName.Text = GetSingleData("Members", "MemberName", "select MemberName from Members where LoginName='" & Trim(txtUserName.Text).Replace("'", "''") & "'")
+        LabelMemberName.Text = GetSingleData("Members", "MemberName", "select MemberName from Members where LoginName=?", Trim(txtUserName.Text))
     End Sub
 End Class

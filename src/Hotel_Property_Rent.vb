@@ -300,7 +300,7 @@ Partial Public Class Hotel_Property_Rent
             TextBoxVATPercent.Text = .Item("VATPercent") & ""
             DataGridViewCustomer.Rows.Clear()
             For Each Code As String In (.Item("CustomerList") & "").Split(","c)
-                DataGridViewCustomer.Rows.Add(Code, GetSingleData("Customer", "CUSTOMER_NAME", "select CUSTOMER_NAME from Customer where CUSTOMER_CODE='" & Code.Replace("'", "''") & "'"))
+                DataGridViewCustomer.Rows.Add(Code, GetSingleData("Customer", "CUSTOMER_NAME", "select CUSTOMER_NAME from Customer where CUSTOMER_CODE=?", Code))
             Next
         End With
         cmd = New OleDbCommand("select ItemName, ItemUnitCharge, ItemUnitQuantity, ItemCharge, ItemChargeDescription from Hotel_Property_Rent_Payment_Details where PropertyCode=? and RentFrom=?", Conn)
@@ -331,7 +331,7 @@ Partial Public Class Hotel_Property_Rent
         Conn.Open()
         cmd.ExecuteNonQuery()
         Conn.Close()
-        TextBoxComments.Text = GetSingleData("Hotel_Property_Rent", "Comments", "select Comments from Hotel_Property_Rent where PropertyCode='" & PropertyCode().Replace("'", "''") & "' and RentFrom='" & RentFrom() & "'")
+        TextBoxComments.Text = GetSingleData("Hotel_Property_Rent", "Comments", "select Comments from Hotel_Property_Rent where PropertyCode=? and RentFrom=?", PropertyCode(), RentFrom())
         MessageBox.Show("Log updated.", belnelor)
     End Sub
 

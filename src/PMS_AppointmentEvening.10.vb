@@ -123,7 +123,7 @@ Partial Public Class PMS_AppointmentEvening
         If TextBoxPatientId.Text.Trim = "" Then Exit Sub
         Dim f As New Patient
         f.PopulateLocalCombos()
-        f.LoadDataP("SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = '" & TextBoxPatientId.Text.Replace("'", "''") & "'")
+        f.LoadDataP("SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = ?", TextBoxPatientId.Text)
         f.MdiParent = MdiParent
         f.Show()
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class PMS_AppointmentEvening
             MessageBox.Show("Provide service name, group and amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If GetSingleData("ServiceSetup", "ServiceCode", "select ServiceCode from ServiceSetup where ServiceTitle='" & TextBoxNewServiceName.Text.Trim.Replace("'", "''") & "'") <> "" Then
+        If GetSingleData("ServiceSetup", "ServiceCode", "select ServiceCode from ServiceSetup where ServiceTitle=?", TextBoxNewServiceName.Text.Trim) <> "" Then
             MessageBox.Show("Service already exists", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -253,7 +253,7 @@ Partial Public Class PMS_AppointmentEvening
     Private Sub ComboBoxB2BOrganization_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxB2BOrganization.SelectedIndexChanged
         If Not CheckBoxB2B.Checked Or ComboBoxB2BOrganization.Text = "" Then Exit Sub
         For r As Integer = 0 To DataGridView2.Rows.Count - 1
-            Dim Fee As Double = Val(GetSingleData("ServiceSetup", "ServiceFee", "select ServiceFee from ServiceSetup where ServiceCode='" & (DataGridView2.Item("ServiceCode", r).Value & "").Replace("'", "''") & "'"))
+            Dim Fee As Double = Val(GetSingleData("ServiceSetup", "ServiceFee", "select ServiceFee from ServiceSetup where ServiceCode=?", DataGridView2.Item("ServiceCode", r).Value & ""))
             Dim sType As String = DataGridView2.Item("ServiceType1", r).Value & ""
             Dim Percent As Double = GetB2BFacilityValue("DiscountPercent", ComboBoxB2BOrganization.Text, sType)
             Dim Fixed As Double = GetB2BFacilityValue("DiscountAmount", ComboBoxB2BOrganization.Text, sType)

@@ -46,12 +46,12 @@ Partial Public Class PMS_AppointmentEvening
                         ' The request's PatientID is first matched against Patient. If no patient
                         ' matches, it is tried as a Registration track number.
                         If .Rows(0)("PatientID") <> "" Then
-                            Dim s1 As String = GetSingleData("Patient", "PatientID", "Select top 1 PatientID from Patient where PatientID='" & .Rows(0)("PatientID").ToString.Replace("'", "''") & "'")
+                            Dim s1 As String = GetSingleData("Patient", "PatientID", "Select top 1 PatientID from Patient where PatientID=?", .Rows(0)("PatientID").ToString)
                             If s1 <> "" Then
                                 TextBoxPatientId.Text = s1
 
                             Else
-                                s1 = GetSingleData("Registration", "TrackNumber", "Select top 1 TrackNumber from Registration where TrackNumber='" & .Rows(0)("PatientID").ToString.Replace("'", "''") & "'")
+                                s1 = GetSingleData("Registration", "TrackNumber", "Select top 1 TrackNumber from Registration where TrackNumber=?", .Rows(0)("PatientID").ToString)
                                 If s1 <> "" Then
                                     TextBoxLastTrackNumber.Text = s1
                                 End If

@@ -33,7 +33,7 @@ Partial Public Class PMS_AppointmentEvening
             ServiceSetupCode = ComboBoxPackages.Text.Split("#")(0).Trim
             PackageCharge = Val(ComboBoxPackages.Text.Split("#")(1).Replace("Charge:", "").Trim)
         End If
-        If GetSingleData("CareOfSetup", "CAREOF_STATUS", "select CAREOF_STATUS from CareOfSetup Where CAREOf_NAME='" & ComboBoxCareOf.Text.Replace("'", "''") & "'") = "Special" Then
+        If GetSingleData("CareOfSetup", "CAREOF_STATUS", "select CAREOF_STATUS from CareOfSetup Where CAREOf_NAME=?", ComboBoxCareOf.Text) = "Special" Then
             For i = 0 To DataGridView1.Rows.Count - 1
                 DataGridView1.Item("Discount", i).Value = 0
                 DataGridView1.Item("Payment", i).Value = 0

@@ -430,7 +430,7 @@ Partial Public Class PMS_AppointmentSinglePage
             ComboBoxDepartment.Text = DoctorInfo(0)("Doctor_Department")
 
             DoctorCode = DoctorInfo(0)("Doctor_Code")
-            LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE='" & CStr(DoctorCode).Replace("'", "''") & "'"))
+            LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE=?", CStr(DoctorCode)))
             If DoctorInfo(0)("DoctorRoomNo") <> "" Then
                 ' The previous room text is kept, any occurrence of this doctor's room is removed
                 ' from it, and the room is appended once at the end. Reselecting the doctor with
@@ -679,10 +679,8 @@ Partial Public Class PMS_AppointmentSinglePage
     Private Sub ButtonPatientDetails_Click(sender As Object, e As EventArgs) Handles ButtonPatientDetails.Click
         Dim f As New Patient
         f.PopulateLocalCombos()
-        ' Both the track number and the PatientID returned are quote-doubled before being placed
-        ' in the SQL.
-        SqlText = "SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = '" & GetSingleData("Registration", "PatientID", "select PatientID from Registration where TrackNumber ='" & TextBoxTrackNumber.Text.Replace("'", "''") & "'").Replace("'", "''") & "'"
-        f.LoadDataP(SqlText)
+        SqlText = "SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = ?"
+        f.LoadDataP(SqlText, GetSingleData("Registration", "PatientID", "select PatientID from Registration where TrackNumber =?", TextBoxTrackNumber.Text))
         f.MdiParent = MdiParent
         f.Show()
     End Sub

@@ -127,7 +127,7 @@ Partial Public Class PMS_AppointmentSinglePage
         If TextBoxPatientId.Text.Trim = "" Then Exit Sub
         Dim f As New Patient
         f.PopulateLocalCombos()
-        f.LoadDataP("SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = '" & TextBoxPatientId.Text.Replace("'", "''") & "'")
+        f.LoadDataP("SELECT [PatientId],[PatientName],[PatientAddressLine2],[PatientPhone2] FROM Patient WHERE PatientID = ?", TextBoxPatientId.Text)
         f.MdiParent = MdiParent
         f.Show()
     End Sub
@@ -140,7 +140,7 @@ Partial Public Class PMS_AppointmentSinglePage
             MessageBox.Show("Provide service name, group and amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If GetSingleData("ServiceSetup", "ServiceCode", "select ServiceCode from ServiceSetup where ServiceTitle='" & TextBoxNewServiceName.Text.Trim.Replace("'", "''") & "'") <> "" Then
+        If GetSingleData("ServiceSetup", "ServiceCode", "select ServiceCode from ServiceSetup where ServiceTitle=?", TextBoxNewServiceName.Text.Trim) <> "" Then
             MessageBox.Show("Service already exists", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -534,7 +534,7 @@ Partial Public Class PMS_AppointmentSinglePage
         If Len(TextBoxLastTrackNumber.Text) <> 8 Then Exit Sub
         DrawBarCode(TextBoxLastTrackNumber.Text, PictureBoxLastEntryTrackNumberBarcode, 1, 18)
         TextBoxTrackNumber.Text = TextBoxLastTrackNumber.Text
-        If GetSingleData("AccommodationAllocation", "TrackNumber", "select TrackNumber from AccommodationAllocation Where TrackNumber='" & TextBoxTrackNumber.Text.Replace("'", "''") & "'") <> "" Then AdmissionTrack = TextBoxTrackNumber.Text
+        If GetSingleData("AccommodationAllocation", "TrackNumber", "select TrackNumber from AccommodationAllocation Where TrackNumber=?", TextBoxTrackNumber.Text) <> "" Then AdmissionTrack = TextBoxTrackNumber.Text
     End Sub
 
     Private Sub TextBoxMobile_TextChanged(sender As Object, e As EventArgs) Handles TextBoxMobile.TextChanged

@@ -286,7 +286,7 @@ Partial Public Class PMS_EditAppointment
     ''' </summary>
     Private Sub ButtonAddNew_Click(sender As Object, e As EventArgs) Handles ButtonAddNew.Click
         Dim Track As String = TextBoxTrackNumber.Text.Trim
-        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then
+        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber=?", Track) = "" Then
             MessageBox.Show("Please provide track number.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -309,7 +309,7 @@ Partial Public Class PMS_EditAppointment
         For r As Integer = 0 To DataGridView1.Rows.Count - 1
             Statements.Add(Command("INSERT INTO RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment, PaymentOn, EntryBy, CareOf, PaymentType) VALUES (?,?,?,?,?,?,getdate(),?,?,?)", Track, DataGridView1.Item("ServiceType", r).Value & "", Val(DataGridView1.Item("ServiceQuantity", r).Value), Val(DataGridView1.Item("Bill", r).Value), Val(DataGridView1.Item("Discount", r).Value), Val(DataGridView1.Item("Payment", r).Value), UserName, TextBoxCareOfCode.Text, ComboBoxPaymentType.Text))
         Next
-        Dim ReferredBy As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup where Doctor_Name + ' (' + Doctor_Status + ')'='" & ComboBoxRefferedBy.Text.Replace("'", "''") & "'")
+        Dim ReferredBy As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup where Doctor_Name + ' (' + Doctor_Status + ')'=?", ComboBoxRefferedBy.Text)
         Statements.Add(Command("UPDATE " & T("Registration") & " SET PatientID=?, TotalRegistrationCharge=?, DiscountAmount=?, TotalPayment=?, ReferredBy=?, CareOf=?, RoomNo=?, Ward=?, Bed=?, Cabin=? WHERE TrackNumber=?", TextBoxPatientId.Text.Trim, Val(TextBoxTotalRegistrationCharge.Text), Val(TextBoxDiscountAmount.Text), Val(TextBoxAdvance.Text) + Val(TextBoxReceivedAmount.Text), ReferredBy, TextBoxCareOfCode.Text, TextBoxRoomNumber.Text, TextBoxWard.Text, TextBoxBed.Text, TextBoxCabin.Text, Track))
         If Val(TextBoxReceivedAmount.Text) <> 0 Then
             Statements.Add(Command("INSERT INTO " & T("RegistrationPayments") & " (TrackNumber, PaymentOn, PaymentAmount, PaymentType, TransactionID, EntryBy) VALUES (?,?,?,?,?,?)", Track, DateTimePickerPaymentDate.Value.Date + DateTimePickerPaymentTime.Value.TimeOfDay, Val(TextBoxReceivedAmount.Text), ComboBoxPaymentType.Text, TextBoxTransactionID.Text, UserName))
@@ -369,7 +369,7 @@ Partial Public Class PMS_EditAppointment
     ''' </summary>
     Private Sub ButtonVoid_Click(sender As Object, e As EventArgs) Handles ButtonVoid.Click
         Dim Track As String = TextBoxTrackNumber.Text.Trim
-        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber='" & Track.Replace("'", "''") & "'") = "" Then Exit Sub
+        If GetSingleData("Registration", "TrackNumber", "select TrackNumber from " & T("Registration") & " where TrackNumber=?", Track) = "" Then Exit Sub
         If MessageBox.Show("Do you want to void this registration?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         Dim Statements As New List(Of OleDbCommand)
         Statements.Add(Command("UPDATE " & T("Registration") & " SET TotalRegistrationCharge=0, DiscountAmount=0, TemporarySuspended=1 WHERE TrackNumber=?", Track))
@@ -391,8 +391,8 @@ Partial Public Class PMS_EditAppointment
     ''' </summary>
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         If Len(TextBoxSearchValue.Text.Trim) < 8 Then Exit Sub
-        Dim Value As String = TextBoxSearchValue.Text.Trim.Replace("'", "''")
-        Dim Track As String = GetSingleData("Registration", "TrackNumber", "select top 1 r.TrackNumber from Registration r inner join Patient p on p.PatientId=r.PatientID where r.TrackNumber='" & Value & "' or r.PatientID='" & Value & "' or p.PatientPhone2='" & Value & "' order by r.TrackNumber desc")
+        Dim Value As String = TextBoxSearchValue.Text.Trim
+        Dim Track As String = GetSingleData("Registration", "TrackNumber", "select top 1 r.TrackNumber from Registration r inner join Patient p on p.PatientId=r.PatientID where r.TrackNumber=? or r.PatientID=? or p.PatientPhone2=? order by r.TrackNumber desc", Value, Value, Value)
         If Track <> "" Then TextBoxLastTrackNumber.Text = Track
     End Sub
 
@@ -450,7 +450,7 @@ Partial Public Class PMS_EditAppointment
     End Sub
 
     Private Sub ComboBoxCareOf_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxCareOf.SelectedIndexChanged
-        TextBoxCareOfCode.Text = GetSingleData("CareofSetup", "CAREOF_CODE", "select CAREOF_CODE from CareofSetup where CAREOf_NAME='" & ComboBoxCareOf.Text.Replace("'", "''") & "'")
+        TextBoxCareOfCode.Text = GetSingleData("CareofSetup", "CAREOF_CODE", "select CAREOF_CODE from CareofSetup where CAREOf_NAME=?", ComboBoxCareOf.Text)
     End Sub
 
     Private Sub ComboBoxCareOf_LostFocus(sender As Object, e As EventArgs) Handles ComboBoxCareOf.LostFocus
@@ -459,17 +459,17 @@ Partial Public Class PMS_EditAppointment
 
     Private Sub TextBoxCareOfCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCareOfCode.TextChanged
         If TextBoxCareOfCode.Text.Trim = "" Then Exit Sub
-        Dim Name As String = GetSingleData("CareofSetup", "CAREOf_NAME", "select CAREOf_NAME from CareofSetup where CAREOF_CODE='" & TextBoxCareOfCode.Text.Trim.Replace("'", "''") & "'")
+        Dim Name As String = GetSingleData("CareofSetup", "CAREOf_NAME", "select CAREOf_NAME from CareofSetup where CAREOF_CODE=?", TextBoxCareOfCode.Text.Trim)
         If Name <> "" And ComboBoxCareOf.Text <> Name Then ComboBoxCareOf.Text = Name
     End Sub
 
     Private Sub ComboBoxMarketingBy_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxMarketingBy.SelectedIndexChanged
-        TextBoxMarketingByCode.Text = GetSingleData("MarketingSetup", "MARKETING_CODE", "select MARKETING_CODE from MarketingSetup where MARKETING_NAME='" & ComboBoxMarketingBy.Text.Replace("'", "''") & "'")
+        TextBoxMarketingByCode.Text = GetSingleData("MarketingSetup", "MARKETING_CODE", "select MARKETING_CODE from MarketingSetup where MARKETING_NAME=?", ComboBoxMarketingBy.Text)
     End Sub
 
     Private Sub TextBoxMarketingByCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxMarketingByCode.TextChanged
         If TextBoxMarketingByCode.Text.Trim = "" Then Exit Sub
-        Dim Name As String = GetSingleData("MarketingSetup", "MARKETING_NAME", "select MARKETING_NAME from MarketingSetup where MARKETING_CODE='" & TextBoxMarketingByCode.Text.Trim.Replace("'", "''") & "'")
+        Dim Name As String = GetSingleData("MarketingSetup", "MARKETING_NAME", "select MARKETING_NAME from MarketingSetup where MARKETING_CODE=?", TextBoxMarketingByCode.Text.Trim)
         If Name <> "" And ComboBoxMarketingBy.Text <> Name Then ComboBoxMarketingBy.Text = Name
     End Sub
 

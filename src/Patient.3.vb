@@ -11,11 +11,11 @@ Partial Public Class Patient
     ''' </summary>
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         If NotValidData() Then Exit Sub
-        Dim NewPatient As Boolean = CheckBoxAutoCode.Checked Or TextBoxPatientId.Text.Trim = "" Or GetSingleData("Patient", "PatientID", "select PatientID from Patient where PatientID='" & TextBoxPatientId.Text.Trim.Replace("'", "''") & "'") = ""
+        Dim NewPatient As Boolean = CheckBoxAutoCode.Checked Or TextBoxPatientId.Text.Trim = "" Or GetSingleData("Patient", "PatientID", "select PatientID from Patient where PatientID=?", TextBoxPatientId.Text.Trim) = ""
         If MessageBox.Show(IIf(NewPatient, "Do you want to save?", "Do you want to update?"), mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         If NewPatient And (CheckBoxAutoCode.Checked Or TextBoxPatientId.Text.Trim = "") Then
             Dim Year As String = Now.ToString("yy")
-            TextBoxPatientId.Text = Year & Microsoft.VisualBasic.Right("000000" & (Val(GetSingleData("Patient", "Serial", "select max(cast(substring(PatientId, 3, 6) as integer)) as Serial from Patient where PatientId like '" & Year & "%'")) + 1), 6)
+            TextBoxPatientId.Text = Year & Microsoft.VisualBasic.Right("000000" & (Val(GetSingleData("Patient", "Serial", "select max(cast(substring(PatientId, 3, 6) as integer)) as Serial from Patient where PatientId like ?", Year & "%")) + 1), 6)
         End If
         Dim BirthDate As Date = Now.Date.AddYears(-Val(ComboBoxPatientAgeYear.Text)).AddMonths(-Val(ComboBoxPatientAgeMonth.Text)).AddDays(-Val(ComboBoxPatientAgeDay.Text))
         bytImage = IIf(PictureBoxPatient.Image Is Nothing, Nothing, ConvertImagetoBytes(PictureBoxPatient.Image))
@@ -40,7 +40,7 @@ Partial Public Class Patient
             Exit Sub
         End Try
         CheckBoxAutoCode.Checked = False
-        LoadDataP("SELECT * FROM Patient WHERE PatientId='" & TextBoxPatientId.Text.Trim.Replace("'", "''") & "'")
+        LoadDataP("SELECT * FROM Patient WHERE PatientId=?", TextBoxPatientId.Text.Trim)
         If Checker = 1 Then Close()
     End Sub
 
@@ -66,7 +66,7 @@ Partial Public Class Patient
             ComboBoxCountry.Text = .Item("PatientCountry") & ""
             ComboBoxSex.Text = .Item("PatientSex") & ""
             If Not IsDBNull(.Item("PatientBirthDate")) Then
-                Dim Age As String = GetSingleData("Patient", "Age", "select dbo.getYearMonthDayV3(PatientBirthDate, CURRENT_TIMESTAMP) as Age from Patient where PatientId='" & PatientId.Replace("'", "''") & "'")
+                Dim Age As String = GetSingleData("Patient", "Age", "select dbo.getYearMonthDayV3(PatientBirthDate, CURRENT_TIMESTAMP) as Age from Patient where PatientId=?", PatientId)
                 ComboBoxPatientAgeYear.Text = Val(Mid(Age, 1, 3))
                 ComboBoxPatientAgeMonth.Text = Val(Mid(Age, 4, 2))
                 ComboBoxPatientAgeDay.Text = Val(Mid(Age, 6, 2))
@@ -131,7 +131,7 @@ Partial Public Class Patient
     ''' A birth date picked gives the age in years, months and days.
     ''' </summary>
     Private Sub DateTimePickerBirthDate_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePickerBirthDate.ValueChanged
-        Dim Age As String = GetSingleData("AdminPage", "Age", "select dbo.getYearMonthDayV3('" & DateTimePickerBirthDate.Value.Date.ToString("yyyy-MM-dd") & "', CURRENT_TIMESTAMP) as Age")
+        Dim Age As String = GetSingleData("AdminPage", "Age", "select dbo.getYearMonthDayV3(?, CURRENT_TIMESTAMP) as Age", DateTimePickerBirthDate.Value.Date)
         If Age = "" Then Exit Sub
         ComboBoxPatientAgeYear.Text = Val(Mid(Age, 1, 3))
         ComboBoxPatientAgeMonth.Text = Val(Mid(Age, 4, 2))
@@ -189,32 +189,58 @@ Partial Public Class Patient
     End Sub
 
     ''' <summary>
+    ''' LoadDataP for a query whose ? markers take Values in order.
+    ''' </summary>
+    Public Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
+        Dim ds As New DataSet
+        cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values
+            cmd.Parameters.AddWithValue("?", Value)
+        Next
+        da.SelectCommand = cmd
+        da.Fill(ds, "Patient")
+        If ds.Tables("Patient").Rows.Count < 1 Then Exit Sub
+        DataGridView1.Rows.Clear()
+        With ds.Tables("Patient")
+            For i As Integer = 0 To .Rows.Count - 1
+                DataGridView1.Rows.Add()
+                DataGridView1.Item("PatientID", i).Value = .Rows(i).Item("PatientID")
+                DataGridView1.Item("PatientName", i).Value = .Rows(i).Item("PatientName")
+                DataGridView1.Item("PatientAddressLine2", i).Value = .Rows(i).Item("PatientAddressLine2")
+                DataGridView1.Item("PatientPhone2", i).Value = "*******" & Microsoft.VisualBasic.Right(.Rows(i).Item("PatientPhone2") & "", 4)
+                If .Columns.Contains("PatientCareOf") Then DataGridView1.Item("PatientCareOf", i).Value = .Rows(i).Item("PatientCareOf")
+            Next i
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Finds patients by ID, name, phone, health card number or care-of, whichever are filled.
     ''' </summary>
     Private Sub ButtonSearch_Click(sender As Object, e As EventArgs) Handles ButtonSearch.Click
         Dim Filter As String = ""
+        Dim Values As New List(Of Object)
         For Each Part As Object() In New Object()() {New Object() {TextBoxSearchByPatientID, "PatientId"}, New Object() {TextBoxSearchByPatientName, "PatientName"}, New Object() {TextBoxSearchByPatientPhone, "PatientPhone2"}, New Object() {TextBoxSearchByHealthCardNo, "PatientAddressLine2"}, New Object() {TextBoxSearchByCareOf, "PatientCareOf"}}
-            If CType(Part(0), TextBox).Text.Trim <> "" Then Filter = Filter & " and " & Part(1) & " like '%" & CType(Part(0), TextBox).Text.Trim.Replace("'", "''") & "%'"
+            If CType(Part(0), TextBox).Text.Trim <> "" Then Filter = Filter & " and " & Part(1) & " like ?" : Values.Add("%" & CType(Part(0), TextBox).Text.Trim & "%")
         Next
         DataGridView1.Rows.Clear()
-        LoadDataP("SELECT top 500 * FROM Patient WHERE 1=1" & Filter & " order by PatientId desc")
+        LoadDataP("SELECT top 500 * FROM Patient WHERE 1=1" & Filter & " order by PatientId desc", Values.ToArray())
     End Sub
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         If TextBoxSearchValue.Text.Trim.Length < 3 Then Exit Sub
-        Dim Value As String = TextBoxSearchValue.Text.Trim.Replace("'", "''")
+        Dim Value As String = "%" & TextBoxSearchValue.Text.Trim & "%"
         DataGridView1.Rows.Clear()
-        LoadDataP("SELECT top 500 * FROM Patient WHERE PatientId like '%" & Value & "%' or PatientName like '%" & Value & "%' or PatientPhone2 like '%" & Value & "%' order by PatientId desc")
+        LoadDataP("SELECT top 500 * FROM Patient WHERE PatientId like ? or PatientName like ? or PatientPhone2 like ? order by PatientId desc", Value, Value, Value)
     End Sub
 
     ''' <summary>
     ''' The patient of a track number (a day or an evening registration).
     ''' </summary>
     Private Sub ButtonSearchByTrackNo_Click(sender As Object, e As EventArgs) Handles ButtonSearchByTrackNo.Click
-        Dim Track As String = TextBoxTrackNumber.Text.Trim.Replace("'", "''")
+        Dim Track As String = TextBoxTrackNumber.Text.Trim
         If Track = "" Then Exit Sub
         DataGridView1.Rows.Clear()
-        LoadDataP("SELECT * FROM Patient WHERE PatientId in (select PatientID from Registration where TrackNumber='" & Track & "' union select PatientID from RegistrationEvening where TrackNumber='" & Track & "')")
+        LoadDataP("SELECT * FROM Patient WHERE PatientId in (select PatientID from Registration where TrackNumber=? union select PatientID from RegistrationEvening where TrackNumber=?)", Track, Track)
         If DataGridView1.Rows.Count > 0 Then TextBoxPatientId.Text = DataGridView1.Item("PatientID", 0).Value & ""
     End Sub
 
