@@ -126,6 +126,8 @@ Public Class HospitalReportsTests
         Assert.Equal({rahima & " Rahima Begum 500 0 500 500 0 Green Pharmacy", karim & " Karim Mia 1000 100 900 600 300 "},
                      Rows(Report("exec spPatientRegistration '{F}','{T}'"), "TrackNumber", "PatientName", "TotalRegistrationCharge", "DiscountAmount", "NetBill", "TotalPayment", "DueAmount", "CareOfName"))
         Assert.Equal({karim & " 300 Dr. Hasan"}, Rows(Report("exec spPatientRegistration '{F}','{T}','5'"), "TrackNumber", "DueAmount", "ReferredByName"))
+        ' :468 the money receipts of the range's registrations, one row per item.
+        Assert.Equal({rahima & " S001 500 0", karim & " D01 900 300", karim & " S002 900 300"}, Rows(Report("exec spPatientRegistrationReport '',0,'{F}','{T}'"), "TrackNumber", "ServiceCode", "NetBill", "DueAmount"))
         ' :142/:143 by age group, the day's and the evening's.
         Assert.Equal({"5-14 M 1", "25-44 F 1"}, Rows(Report("exec [spPatientRegistrationByAgeGroup] '{F}','{T}'"), "AgeGroup", "PatientSex", "NumberOfPatient"))
         Assert.Equal({"5-14 M 1 900"}, Rows(Report("exec [spPatientRegistrationByAgeGroupEvening] '{F}','{T}'"), "AgeGroup", "PatientSex", "NumberOfPatient", "NetBill"))
@@ -238,6 +240,9 @@ Public Class HospitalReportsTests
         ' :118 care-of commission on the net bill by area; :117 on the admission (IPD).
         Assert.Equal({"Dhaka Green Pharmacy Pathology 500 10 50"}, Rows(Report("exec spPatientRFCareOfAreaWiseOnNetBill '{F}','{T}'"), "Area", "CareOfName", "ServiceType", "NetBill", "CommissionPercent", "Commission"))
         Assert.Equal({"Dhaka C01 800 5 40"}, Rows(Report("exec spPatientRFCareofIPD '{F}','{T}',''"), "Area", "CareOf", "TotalBill", "CommissionPercent", "Commission"))
+        ' :116 care-of commission by area (its third argument left out); :93 tests with no report made.
+        Assert.Equal({"C01 Pathology 500 50"}, Rows(Report("exec spPatientRFCareOfAreaWise '{F}','{T}'"), "CareOfCode", "ServiceType", "Bill", "Commission"))
+        Assert.Equal({"Rahima Begum S001 500", "Karim Mia S002 700"}, Rows(Report("exec [spPatientNonGeneratedReports] @DateFrom='{F}',@DateTo='{T}'"), "PatientName", "TestCode", "Amount"))
     End Sub
 
     <Fact>
