@@ -49,6 +49,7 @@ Public Class CustomerTests
     <Fact>
     Public Sub ACustomerGetsAQrCodeACardAndTheGuaranteeMailSettings()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailTo, MailSubject, MailBody) values ('Customer Bank Guarantee Expire', 'old@example.com', 'Expiry', 'List')")
         Using prompts As New Prompts(DialogResult.Yes), form As New Customer
             form.Show()

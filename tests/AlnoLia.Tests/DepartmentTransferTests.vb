@@ -42,6 +42,7 @@ Public Class DepartmentTransferTests
     <Fact>
     Public Sub AKitchenRequisitionIsTransferredWithADataFileAndReceivedFromIt()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 50, 30, 0, 1, 5, 2, 1)")
         For i As Integer = 1 To 5
             TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-01-01', '2028-01-01')")

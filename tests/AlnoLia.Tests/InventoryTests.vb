@@ -13,6 +13,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub AProductIsSavedWithItsListsAndDiscountReloadedAndLabelled()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into PRODUCT_UNIT (CODE, NAME) values ('101', 'Box'); insert into PRODUCT_CATEGORY (CODE, NAME) values ('101', 'Beverage'); insert into PRODUCT_BRAND (CODE, NAME) values ('101', 'Ispahani'); insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Tea Traders', 1)")
         Using prompts As New Prompts(DialogResult.Yes), form As New Product
             form.Show()
@@ -106,6 +107,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub ACustomerPaysTwoCreditInvoicesUnderOneReceipt()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         For Each sale In {New With {.No = 1, .Day = -3, .Amount = 100}, New With {.No = 2, .Day = -1, .Amount = 80}}
             TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CashBack, CustomerId, CustomerName, SALES_STATUS, TrackNumber) values (" & sale.No & ", '" & Now.Date.AddDays(sale.Day).ToString("yyyy-MM-dd") & " 10:00:00', " & sale.Amount & ", 0, 0, 0, -" & sale.Amount & ", '101', 'Rahim Traders', 'A', 'T-1')")
         Next
@@ -144,6 +146,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub TheProfitDailySaleAndSaleReturnReportsShowTheDaysRecords()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         Dim today As String = Now.ToString("yyyy-MM-dd")
         TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia')")
         TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 'Tea Traders', 50, 30, 1, 6)")

@@ -57,6 +57,7 @@ Public Class SalesTests
     <Fact>
     Public Sub ACustomerBuysASearchedItemAndAHotItemWithInvoiceAndChallan()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         Stock("P001", "Green Tea", 100, 5, 5, 0)
         Stock("P002", "Milk Powder", 50, 0, 5, 1)
         TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_ADDRESS_1, CUSTOMER_ADDRESS_2, CUSTOMER_ADDRESS_CITY) values ('101', 'Rahim Traders', 'Lake Road', '', 'Dhaka')")

@@ -38,6 +38,7 @@ Public Class StockReceiveTests
     <Fact>
     Public Sub AReceiptWithDiscountVatAndRoundingIsBilledAndReported()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_CATEGORY, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_BEGINING_STOCK, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 'Tea', 50, 30, 5, 1, 2, 2, 2, 1)")
         TestDatabase.Scalar("insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Tea Traders', 1); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia')")
         Using prompts As New Prompts(DialogResult.Yes), form As New StockInProductReceiveMulty
