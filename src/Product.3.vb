@@ -270,6 +270,7 @@ Partial Public Class Product
                 TextBoxDiscountPercent.Text = .Item("PRODUCT_DISCOUNT_PERCENT")
                 TextBoxAuthor.Text = .Item("PRODUCT_AUTHOR")
                 TextBoxRedLevel.Text = .Item("PRODICT_RED_LEVEL")
+                TextBoxReorderLevel.Text = Val(.Item("PRODUCT_REORDER_LEVEL") & "")
                 TextBoxStock.Text = .Item("PRODUCT_STOCK_IN_HAND")
                 TextBoxBeginingStock.Text = .Item("PRODUCT_BEGINING_STOCK")
                 TextBoxBeginingStockCostPrice.Text = .Item("BeginingStockCostPrice")

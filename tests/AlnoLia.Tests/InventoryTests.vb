@@ -205,4 +205,69 @@ Public Class InventoryTests
             End Using
         Next
     End Sub
+
+    <Fact>
+    Public Sub AnExistingProductIsOverwrittenOnlyWhenConfirmedAndAProductNeedsItsCost()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT_UNIT (CODE, NAME) values ('101', 'Box')")
+        For Each answer In {DialogResult.Yes, DialogResult.No, DialogResult.Yes}
+            Dim existing As Boolean = CLng(TestDatabase.Scalar("select count(*) from PRODUCT")) > 0
+            Using prompts As New Prompts(answer), form As New Product
+                form.Show()
+                Part(Of TextBox)(form, "txtProductCode").Text = "P100"
+                If existing Then
+                    Assert.Equal("Black Tea 5", Part(Of TextBox)(form, "TextBoxProductName").Text & " " & Part(Of TextBox)(form, "TextBoxReorderLevel").Text)
+                Else
+                    Part(Of TextBox)(form, "TextBoxProductName").Text = "Black Tea"
+                    Part(Of TextBox)(form, "TextBoxMealSaving").Text = "0"
+                    Part(Of TextBox)(form, "TextBoxReorderLevel").Text = "5"
+                    Part(Of TextBox)(form, "TextBoxSalesPrice").Text = "90"
+                    Part(Of Button)(form, "btnSave").PerformClick()
+                    Part(Of TextBox)(form, "TextBoxVAT").Text = "0"
+                End If
+                Part(Of TextBox)(form, "TextBoxUnitCost").Text = If(existing, If(answer = DialogResult.No, "85", "95"), "80")
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Application.DoEvents()
+                Assert.Equal(If(existing, New String() {"Product code already exists, do you want to overwrite?"}, {"Provide proper unit cost"}).Concat(If(answer = DialogResult.Yes, {"Record saved properly."}, {})).ToArray(), prompts.Messages.ToArray())
+            End Using
+            Assert.Equal(If(answer = DialogResult.No, 80L, If(existing, 95L, 80L)), TestDatabase.Scalar("select PRODUCT_UNIT_COST from PRODUCT"))
+        Next
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from PRODUCT"))
+    End Sub
+
+    <Fact>
+    Public Sub APaymentAboveTheDueAndAReturnAboveTheBatchAreRefused()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, CashBack, SALES_STATUS) values (1, '" & Now.Date.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 100, 40, -60, 'A')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Inventory_PaymentAdjustmentMultiInvoice
+            form.Show()
+            Application.DoEvents()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Run(form, "LabelSelectAll_Click", form, EventArgs.Empty)
+            Part(Of TextBox)(form, "TextBoxPayment").Text = "70"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Please select the sales record.", "Amount is more than the due."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from PaymentAdjustment"))
+
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 2); insert into PARTY (PARTY_CODE, PARTY_NAME) values ('S01', 'Tea Traders')")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, VAT, BATCH, NetUnitCost, UnitSalePrice) values ('P001', 'INV-1', 'S01', '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00:00', 5, 30, 0, '1', 30, 50)")
+        For i As Integer = 1 To 2
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date) values ('P001', '1', 30, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00:00')")
+        Next
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductPartyReturn
+            form.Show()
+            Part(Of DateTimePicker)(form, "DateTimePickerSaleDateFrom").Value = Now.Date.AddDays(-2)
+            Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+            Dim received As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            received.CurrentCell = received("RECEIVED_PRODUCT_NAME", 0)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", received, Nothing)
+            Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = 3
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"1 Batch Quantity 3 is not available."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("0 2", TestDatabase.Scalar("select (select count(*) from STOCK_OUT_PRODUCT_PARTY_RETURN) || ' ' || PRODUCT_STOCK_IN_HAND from PRODUCT"))
+    End Sub
 End Class
