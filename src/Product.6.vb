@@ -14,7 +14,7 @@ Partial Public Class Product
         If isNew Then
             SqlText = "INSERT INTO PRODUCT (PRODUCT_NAME, PRODUCT_NAME_DISPLAY, PRODUCT_DESCRIPTION, PRODUCT_CATEGORY, PRODUCT_SALES_UNIT, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_PROFIT, PRODUCT_SALES_PRICE, PRODUCT_ACTIVE, PRODUCT_REMARKS, PRODUCT_SAVINGS, PRODUCT_GROUP, PRODUCT_SUB_GROUP, PRODUCT_BRAND, PRODUCT_SUPPLIER, PRODUCT_SL_NO, PRODUCT_MANUFACTURER, PRODUCT_ORIGIN, PRODUCT_MODEL, PRODUCT_WARRANTY, PRODUCT_VALIDITY, PRODUCT_LENGTH, PRODUCT_WIDTH, PRODUCT_HIGHT, PRODUCT_WEIGHT, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL, PRODUCT_EXPIRY_DATE, PRODUCT_SIZE, PRODUCT_COLOR, PRODUCT_BATCH_NUMBER, PRODUCT_STYLE, PRODUCT_DISCOUNT_AMOUNT, PRODUCT_DISCOUNT_PERCENT, PRODUCT_AUTHOR, PRODUCT_BEGINING_STOCK, BeginingStockCostPrice, BeginingStockSalesPrice, PRODUCT_MANUFACTURING_DATE, MOTHER_PRODUCT, " &
                       "ProductQuantity1, ProductPrice1, ProductQuantity2, ProductPrice2, ProductQuantity3, ProductPrice3, ProductQuantity4, ProductPrice4, ProductQuantity5, ProductPrice5, ProductQuantity6, ProductPrice6, IsHotItem, HotItemQuantity, MRPVatP, Vatable, ProductLabel, ProductDepartment, PRODUCT_CALCULATED_UNIT_COST, PRODUCT_CALCULATED_SALES_PRICE, PRODUCT_ENTRY_BY, PRODUCT_CODE, PRODUCT_STOCK_IN_HAND, PRODUCT_ENTRY_DATE) " &
-                      "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,0,getdate())"
+                      "VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,getdate())"
         Else
             If MessageBox.Show("Product code already exists, do you want to overwrite?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then Exit Sub
             SqlText = "UPDATE PRODUCT SET PRODUCT_NAME=?, PRODUCT_NAME_DISPLAY=?, PRODUCT_DESCRIPTION=?, PRODUCT_CATEGORY=?, PRODUCT_SALES_UNIT=?, PRODUCT_UNIT_COST=?, PRODUCT_VAT=?, PRODUCT_PROFIT=?, PRODUCT_SALES_PRICE=?, PRODUCT_ACTIVE=?, PRODUCT_REMARKS=?, PRODUCT_SAVINGS=?, PRODUCT_GROUP=?, PRODUCT_SUB_GROUP=?, PRODUCT_BRAND=?, PRODUCT_SUPPLIER=?, PRODUCT_SL_NO=?, PRODUCT_MANUFACTURER=?, PRODUCT_ORIGIN=?, PRODUCT_MODEL=?, PRODUCT_WARRANTY=?, PRODUCT_VALIDITY=?, PRODUCT_LENGTH=?, PRODUCT_WIDTH=?, PRODUCT_HIGHT=?, PRODUCT_WEIGHT=?, PRODUCT_REORDER_LEVEL=?, PRODICT_RED_LEVEL=?, PRODUCT_EXPIRY_DATE=?, PRODUCT_SIZE=?, PRODUCT_COLOR=?, PRODUCT_BATCH_NUMBER=?, PRODUCT_STYLE=?, PRODUCT_DISCOUNT_AMOUNT=?, PRODUCT_DISCOUNT_PERCENT=?, PRODUCT_AUTHOR=?, PRODUCT_BEGINING_STOCK=?, BeginingStockCostPrice=?, BeginingStockSalesPrice=?, PRODUCT_MANUFACTURING_DATE=?, MOTHER_PRODUCT=?, " &
@@ -81,6 +81,8 @@ Partial Public Class Product
             .AddWithValue("?", Val(TextBoxCalculatedPrice.Text))
             .AddWithValue("?", CStr(UserName))
             .AddWithValue("?", txtProductCode.Text)
+            ' A new product starts with its beginning stock in hand.
+            If isNew Then .AddWithValue("?", Val(TextBoxBeginingStock.Text))
         End With
         Conn.Open()
         Try
