@@ -1319,10 +1319,7 @@ CREATE TABLE InventoryRequisitionMasterDepartment (
     AuthorizationApproveByDesignation TEXT COLLATE NOCASE,
     RequisitionAuthorizeBy TEXT COLLATE NOCASE,
     RequisitionAuthorizeByDesignation TEXT COLLATE NOCASE,
-    RequisitionAuthorizeOn DATETIME,
-    InventoryCode TEXT COLLATE NOCASE,
-    PRODUCT_NAME TEXT COLLATE NOCASE,
-    OrderQuantity NUMERIC
+    RequisitionAuthorizeOn DATETIME
 );
 
 CREATE TABLE InventoryServeBy (

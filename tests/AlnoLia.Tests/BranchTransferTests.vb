@@ -68,4 +68,29 @@ Public Class BranchTransferTests
         Assert.Equal("A A B", TestDatabase.Scalar("select group_concat(BATCH, ' ') from (select BATCH from STOCK_IN_PRODUCT_RECEIVE_REMAIN order by BATCH)"))
         Assert.Equal(3L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
     End Sub
+
+    <Fact>
+    Public Sub ABranchRequisitionIsTransferredAsRequested()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 50, 30, 0, 1, 4)")
+        For i As Integer = 1 To 4
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-01-01', '2028-01-01')")
+        Next
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH) values ('Head Office'); insert into Branches (BRANCH_TITLE) values ('Uttara')")
+        TestDatabase.Scalar("insert into InventoryRequisitionMasterDepartment (RequisitionNumber, RequisitionFrom, RequisitionDate, AuthorizationApproveDate) values ('R-2', 'Uttara', '2026-12-01', '2026-12-02'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-2', 'Uttara', 1, 'P001', 2)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransfer
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Uttara"
+            Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = True
+            Part(Of TextBox)(form, "TextBoxRequisitionNo").Text = "R-2"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("P001 Green Tea 2 60", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Are you sure to transfer?", "Record saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("R-2 2 True", TestDatabase.Scalar("select m.RequisitionNumber || ' ' || t.QUANTITY from STOCK_OUT_PRODUCT_TRANSFER_MASTER m join STOCK_OUT_PRODUCT_TRANSFER t on t.CHALLAN_NUMBER = m.CHALLAN_NUMBER") & " " & TestDatabase.Scalar("select IsTransfered from InventoryRequisitionMasterDepartment").ToString())
+        Assert.Equal(2L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+    End Sub
 End Class
