@@ -270,4 +270,63 @@ Public Class InventoryTests
         End Using
         Assert.Equal("0 2", TestDatabase.Scalar("select (select count(*) from STOCK_OUT_PRODUCT_PARTY_RETURN) || ' ' || PRODUCT_STOCK_IN_HAND from PRODUCT"))
     End Sub
+
+    ''' <summary>Closes each general search the program opens, keeping the rows it showed.</summary>
+    Private Class Searches
+        Implements IDisposable
+        Public ReadOnly Tables As New List(Of DataTable)
+        Private WithEvents Ticker As New Timer With {.Interval = 50}
+        Public Sub New()
+            Ticker.Start()
+        End Sub
+        Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+            For Each search As FormGeneralSearch In Application.OpenForms.OfType(Of FormGeneralSearch)().ToList()
+                Dim grid As DataGridView = Part(Of DataGridView)(search, "DataGridView1")
+                If grid.DataSource Is Nothing Then Continue For
+                Tables.Add(If(TypeOf grid.DataSource Is DataTable, DirectCast(grid.DataSource, DataTable), DirectCast(grid.DataSource, DataSet).Tables(grid.DataMember)).Copy())
+                search.Close()
+            Next
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Ticker.Stop()
+            Ticker.Dispose()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub TheStockOnTimeSummaryInvoiceItemReceiveAndProfitSummariesShowTheRecords()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia'); insert into PARTY (PARTY_CODE, PARTY_NAME) values ('S01', 'Tea Traders')")
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_BEGINING_STOCK, PRODUCT_STOCK_IN_HAND, PRODUCT_ACTIVE) values ('P001', 'Green Tea', 'Tea Traders', 2, 4, 1)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_MASTER (CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, GRN, NetInvoiceAmount, MasterInvoiceNo) values ('INV-3', 'S01', '" & today & " 00:00:01', 'G-1', 150, 'M-1'); insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, SLNO) values ('P001', 'INV-3', 'S01', '" & today & " 00:00:01', 5, 30, '1')")
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, DISCOUNT_AMOUNT, SALES_STATUS) values (1, '" & today & " 00:00:02', 150, 0, 'A'); insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount) values (1, '" & today & " 00:00:02', 'P001', 3, 50, 30)")
+        Using prompts As New Prompts(DialogResult.Yes), dialogs As New Searches, receive As New StockInProductReceiveMulty
+            receive.Show()
+            Part(Of TextBox)(receive, "TextBoxItemCodeS").Text = "P001"
+            Run(receive, "ButtonStock_Click", receive, EventArgs.Empty)
+            Assert.Equal("P001 Green Tea 4", String.Join(" ", dialogs.Tables.Single().Rows(0).ItemArray.Where(Function(v) v.ToString() <> "Tea Traders")))
+            Part(Of ComboBox)(receive, "ComboBoxSupplier").Text = "Tea Traders"
+            Part(Of TextBox)(receive, "TextBoxMasterInvoiceNo").Text = "M-1"
+            Run(receive, "ButtonSummaryInvoice_Click", receive, EventArgs.Empty)
+            Dim summary As DataTable = Shown()
+            Assert.Equal("M-1 INV-3 5", String.Join(" ", {"MasterInvoiceNo", "CHALLAN_NUMBER", "ReceiveQuantity"}.Select(Function(c) summary.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), status As New InventoryItemReceiveStatus
+            status.Show()
+            Part(Of Button)(status, "ButtonItemReceive").PerformClick()
+            Dim items As DataTable = Shown()
+            Assert.Equal("INV-3 Tea Traders Green Tea 5 150", String.Join(" ", {"CHALLAN_NUMBER", "SUPPLIER", "ProductName", "QUANTITY", "TotalPrice"}.Select(Function(c) items.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), dialogs As New Searches, profit As New InventoryProfit
+            profit.Show()
+            Part(Of ComboBox)(profit, "ComboBoxStatusOf").SelectedIndex = 0
+            Part(Of Button)(profit, "ButtonSummary").PerformClick()
+            Part(Of Button)(profit, "ButtonShowSummaryAllBranch").PerformClick()
+            Application.DoEvents() : Threading.Thread.Sleep(100) : Application.DoEvents()
+            Assert.Equal("150 90 60", String.Join(" ", {"SalesPrice", "CostPrice", "Profit"}.Select(Function(c) dialogs.Tables(0).Rows(0)(c).ToString())))
+            Assert.Equal("Head Office 150 66.67, Total 150 66.67", String.Join(", ", dialogs.Tables(1).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(5))))
+        End Using
+    End Sub
 End Class

@@ -6,7 +6,7 @@
 -- batch with the quantity, unit and total cost and sale prices and the profit; TotalDiscount is
 -- the discount given on the period's sales.
 SELECT i.ITEM_CODE AS PRODUCT_CODE, p.PRODUCT_NAME, coalesce(p.PRODUCT_SUPPLIER, '') AS PRODUCT_SUPPLIER, coalesce(i.BATCH, '') AS Batch,
-    sum(i.QTY) AS QTY, round(sum(i.QTY * i.CostAmount) / sum(i.QTY), 2) AS UnitCostPrice, round(sum(i.QTY * i.AMT) / sum(i.QTY), 2) AS UnitSalesPrice,
+    sum(i.QTY) AS QTY, round(sum(i.QTY * i.CostAmount) * 1.0 / sum(i.QTY), 2) AS UnitCostPrice, round(sum(i.QTY * i.AMT) * 1.0 / sum(i.QTY), 2) AS UnitSalesPrice,
     round(sum(i.QTY * i.CostAmount), 2) AS TotalCostPrice, round(sum(i.QTY * i.AMT), 2) AS TotalSalesPrice,
     round(sum(i.QTY * i.AMT) - sum(i.QTY * i.CostAmount), 2) AS Profit,
     (SELECT coalesce(sum(coalesce(DISCOUNT_AMOUNT, 0) + coalesce(CustomerDiscountAmount, 0)), 0) FROM SALES
@@ -37,7 +37,7 @@ SELECT (SELECT max(COMPANY_BRANCH) FROM COMPANY) AS Branch, round(coalesce(sum(i
     round((SELECT coalesce(sum(coalesce(DISCOUNT_AMOUNT, 0) + coalesce(CustomerDiscountAmount, 0)), 0) FROM SALES
         WHERE SALES_DATE >= @DateFrom AND SALES_DATE <= @DateTo AND coalesce(SALES_STATUS, 'A') <> 'V'), 2) AS Discount,
     round(coalesce(sum(i.QTY * i.CostAmount), 0), 2) AS CostPrice, round(coalesce(sum(i.QTY * i.AMT) - sum(i.QTY * i.CostAmount), 0), 2) AS Profit,
-    CASE WHEN coalesce(sum(i.QTY * i.CostAmount), 0) = 0 THEN 0 ELSE round((sum(i.QTY * i.AMT) - sum(i.QTY * i.CostAmount)) * 100 / sum(i.QTY * i.CostAmount), 2) END AS ProfitMargin
+    CASE WHEN coalesce(sum(i.QTY * i.CostAmount), 0) = 0 THEN 0.0 ELSE round((sum(i.QTY * i.AMT) - sum(i.QTY * i.CostAmount)) * 100.0 / sum(i.QTY * i.CostAmount), 2) END AS ProfitMargin
 FROM SALES_ITEMS i
 JOIN SALES s ON s.INVOICE_NUMBER = i.INVOICE_NUMBER AND s.SALES_DATE = i.SALES_DATE
 WHERE s.SALES_DATE >= @DateFrom AND s.SALES_DATE <= @DateTo AND coalesce(s.SALES_STATUS, 'A') <> 'V';
