@@ -329,4 +329,20 @@ Public Class InventoryTests
             Assert.Equal("Head Office 150 66.67, Total 150 66.67", String.Join(", ", dialogs.Tables(1).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(5))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACustomerInvoiceIsShownWithItsSettingLines()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        TestDatabase.Scalar("insert into EmailCommunication (EmailFor, NetworkCredentialUserName, NetworkCredentialPassword, SMTPHost, MailFrom, MailSubject, MailBody, SMTPPort) values ('Inventory Customer Invoice', 'u', 'p', '127.0.0.1', 'a@example.com', 'Invoice', 'Body', 25)")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME) values ('101', 'Rahim Traders'); insert into CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType, InvoiceItem, InvoiceItemQty, InvoiceItemUnitPrice, InvoiceItemTotalPrice, InvoiceActive) values ('101', 'Monthly', 'Maintenance', 1, 500, 500, 1)")
+        TestDatabase.Scalar("insert into CustomerInvoice (InvoiceNumber, InvoiceDate, InvoiceForCustomer, InvoiceType, EntryBy, InvoiceSubject, InvoiceBody, InvoiceHeader) values ('CI-1', '2026-12-01 00:00:00', '101', 'Monthly', 'admin', 'Bill for <MonthName>', '', '')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New CustomerInvoiceSetting
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxInvoiceNo").Text = "CI-1"
+            Run(form, "ButtonPrint_Click", form, EventArgs.Empty)
+            Dim invoice As DataTable = Shown()
+            Assert.Equal("CI-1 Rahim Traders Maintenance 500 Bill for November, 2026", String.Join(" ", {"InvoiceNumber", "CustomerName", "InvoiceItem", "InvoiceItemTotalPrice", "InvoiceSubject"}.Select(Function(c) invoice.Rows(0)(c).ToString())))
+        End Using
+    End Sub
 End Class
