@@ -176,7 +176,30 @@ Partial Public Class StockInProductTransferDepartment
         Next
     End Sub
 
+    ''' <summary>An item scanned with Enter counts one more of it, or adds its line, as the sale screen's item code does.</summary>
     Private Sub TextBoxItemCode_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxItemCode.KeyUp
-        If e.KeyCode = Keys.Enter Then TextBoxItemCode.SelectAll()
+        If e.KeyCode <> Keys.Enter OrElse TextBoxItemCode.Text.Trim = "" Then Exit Sub
+        Dim code As String = TextBoxItemCode.Text.Trim
+        Dim line As DataGridViewRow = DataGridView1.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) Not r.IsNewRow AndAlso r.Cells("ProductCode").Value & "" = code)
+        If line Is Nothing Then
+            foundRows = ds.Tables("RECEIVINGPRODUCT").Select("Product_Code='" & code.Replace("'", "''") & "'")
+            If foundRows.Length = 0 Then
+                MessageBox.Show("Item did not found.", belnelor)
+                Exit Sub
+            End If
+            line = DataGridView1.Rows(DataGridView1.Rows.Add())
+            line.Cells("SN").Value = line.Index + 1
+            line.Cells("ProductCode").Value = code
+            line.Cells("dgvProductName").Value = foundRows(0)("Product_Name")
+            line.Cells("Stock").Value = foundRows(0)("PRODUCT_STOCK_IN_HAND")
+            line.Cells("UnitPrice").Value = foundRows(0)("PRODUCT_UNIT_COST")
+            line.Cells("UnitSalePrice").Value = foundRows(0)("PRODUCT_SALES_PRICE")
+        End If
+        line.Cells("Qty").Value = Val(line.Cells("Qty").Value & "") + 1
+        line.Cells("TotalCostPrice").Value = Val(line.Cells("Qty").Value & "") * Val(line.Cells("UnitPrice").Value & "")
+        line.Cells("TotalSalePrice").Value = Val(line.Cells("Qty").Value & "") * Val(line.Cells("UnitSalePrice").Value & "")
+        TextBoxTotalCostPrice.Text = DataGridView1.Rows.Cast(Of DataGridViewRow).Sum(Function(r) Val(r.Cells("TotalCostPrice").Value & ""))
+        TextBoxTotalSalesPrice.Text = DataGridView1.Rows.Cast(Of DataGridViewRow).Sum(Function(r) Val(r.Cells("TotalSalePrice").Value & ""))
+        TextBoxItemCode.Text = ""
     End Sub
 End Class

@@ -81,6 +81,11 @@ Public Class DepartmentTransferTests
             receive.GetType().GetMethod("ImportDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {file})
             Dim grid As DataGridView = Part(Of DataGridView)(receive, "DataGridView1")
             Assert.Equal("P001 Green Tea 2 100", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
+            ' One more unit found on receipt is scanned in.
+            Dim code As TextBox = Part(Of TextBox)(receive, "TextBoxItemCode")
+            code.Text = "P001"
+            receive.GetType().GetMethod("TextBoxItemCode_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {code, New KeyEventArgs(Keys.Enter)})
+            Assert.Equal("3 150", grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
             Dim sent As DataGridView = Part(Of DataGridView)(receive, "DataGridViewMaterialReceive")
             Assert.Equal("Store R-1", sent("TRANSFER_FROM", 0).Value & " " & sent("RequisitionNo", 0).Value)
             Part(Of TextBox)(receive, "TextBoxChallanNo").Text = sent("CHALLAN_NUMBER", 0).Value
