@@ -42,6 +42,7 @@ Public Class DepartmentTransferTests
     <Fact>
     Public Sub AKitchenRequisitionIsTransferredWithADataFileAndReceivedFromIt()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND, PRODUCT_REORDER_LEVEL, PRODICT_RED_LEVEL) values ('P001', 'Green Tea', 50, 30, 0, 1, 5, 2, 1)")
         For i As Integer = 1 To 5
             TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P001', '1', 30, '2026-01-01', '2028-01-01')")
@@ -80,6 +81,11 @@ Public Class DepartmentTransferTests
             receive.GetType().GetMethod("ImportDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {file})
             Dim grid As DataGridView = Part(Of DataGridView)(receive, "DataGridView1")
             Assert.Equal("P001 Green Tea 2 100", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
+            ' One more unit found on receipt is scanned in.
+            Dim code As TextBox = Part(Of TextBox)(receive, "TextBoxItemCode")
+            code.Text = "P001"
+            receive.GetType().GetMethod("TextBoxItemCode_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {code, New KeyEventArgs(Keys.Enter)})
+            Assert.Equal("3 150", grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
             Dim sent As DataGridView = Part(Of DataGridView)(receive, "DataGridViewMaterialReceive")
             Assert.Equal("Store R-1", sent("TRANSFER_FROM", 0).Value & " " & sent("RequisitionNo", 0).Value)
             Part(Of TextBox)(receive, "TextBoxChallanNo").Text = sent("CHALLAN_NUMBER", 0).Value

@@ -13,6 +13,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub AProductIsSavedWithItsListsAndDiscountReloadedAndLabelled()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into PRODUCT_UNIT (CODE, NAME) values ('101', 'Box'); insert into PRODUCT_CATEGORY (CODE, NAME) values ('101', 'Beverage'); insert into PRODUCT_BRAND (CODE, NAME) values ('101', 'Ispahani'); insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Tea Traders', 1)")
         Using prompts As New Prompts(DialogResult.Yes), form As New Product
             form.Show()
@@ -106,6 +107,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub ACustomerPaysTwoCreditInvoicesUnderOneReceipt()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         For Each sale In {New With {.No = 1, .Day = -3, .Amount = 100}, New With {.No = 2, .Day = -1, .Amount = 80}}
             TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CashBack, CustomerId, CustomerName, SALES_STATUS, TrackNumber) values (" & sale.No & ", '" & Now.Date.AddDays(sale.Day).ToString("yyyy-MM-dd") & " 10:00:00', " & sale.Amount & ", 0, 0, 0, -" & sale.Amount & ", '101', 'Rahim Traders', 'A', 'T-1')")
         Next
@@ -144,6 +146,7 @@ Public Class InventoryTests
     <Fact>
     Public Sub TheProfitDailySaleAndSaleReturnReportsShowTheDaysRecords()
         TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         Dim today As String = Now.ToString("yyyy-MM-dd")
         TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia')")
         TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 'Tea Traders', 50, 30, 1, 6)")
@@ -201,5 +204,145 @@ Public Class InventoryTests
                 End If
             End Using
         Next
+    End Sub
+
+    <Fact>
+    Public Sub AnExistingProductIsOverwrittenOnlyWhenConfirmedAndAProductNeedsItsCost()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PRODUCT_UNIT (CODE, NAME) values ('101', 'Box')")
+        For Each answer In {DialogResult.Yes, DialogResult.No, DialogResult.Yes}
+            Dim existing As Boolean = CLng(TestDatabase.Scalar("select count(*) from PRODUCT")) > 0
+            Using prompts As New Prompts(answer), form As New Product
+                form.Show()
+                Part(Of TextBox)(form, "txtProductCode").Text = "P100"
+                If existing Then
+                    Assert.Equal("Black Tea 5", Part(Of TextBox)(form, "TextBoxProductName").Text & " " & Part(Of TextBox)(form, "TextBoxReorderLevel").Text)
+                Else
+                    Part(Of TextBox)(form, "TextBoxProductName").Text = "Black Tea"
+                    Part(Of TextBox)(form, "TextBoxMealSaving").Text = "0"
+                    Part(Of TextBox)(form, "TextBoxReorderLevel").Text = "5"
+                    Part(Of TextBox)(form, "TextBoxSalesPrice").Text = "90"
+                    Part(Of Button)(form, "btnSave").PerformClick()
+                    Part(Of TextBox)(form, "TextBoxVAT").Text = "0"
+                End If
+                Part(Of TextBox)(form, "TextBoxUnitCost").Text = If(existing, If(answer = DialogResult.No, "85", "95"), "80")
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Application.DoEvents()
+                Assert.Equal(If(existing, New String() {"Product code already exists, do you want to overwrite?"}, {"Provide proper unit cost"}).Concat(If(answer = DialogResult.Yes, {"Record saved properly."}, {})).ToArray(), prompts.Messages.ToArray())
+            End Using
+            Assert.Equal(If(answer = DialogResult.No, 80L, If(existing, 95L, 80L)), TestDatabase.Scalar("select PRODUCT_UNIT_COST from PRODUCT"))
+        Next
+        Assert.Equal(1L, TestDatabase.Scalar("select count(*) from PRODUCT"))
+    End Sub
+
+    <Fact>
+    Public Sub APaymentAboveTheDueAndAReturnAboveTheBatchAreRefused()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, CASH_AMOUNT, CashBack, SALES_STATUS) values (1, '" & Now.Date.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00', 100, 40, -60, 'A')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Inventory_PaymentAdjustmentMultiInvoice
+            form.Show()
+            Application.DoEvents()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Run(form, "LabelSelectAll_Click", form, EventArgs.Empty)
+            Part(Of TextBox)(form, "TextBoxPayment").Text = "70"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Please select the sales record.", "Amount is more than the due."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from PaymentAdjustment"))
+
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 2); insert into PARTY (PARTY_CODE, PARTY_NAME) values ('S01', 'Tea Traders')")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, VAT, BATCH, NetUnitCost, UnitSalePrice) values ('P001', 'INV-1', 'S01', '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00:00', 5, 30, 0, '1', 30, 50)")
+        For i As Integer = 1 To 2
+            TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date) values ('P001', '1', 30, '" & Now.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00:00')")
+        Next
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductPartyReturn
+            form.Show()
+            Part(Of DateTimePicker)(form, "DateTimePickerSaleDateFrom").Value = Now.Date.AddDays(-2)
+            Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+            Dim received As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            received.CurrentCell = received("RECEIVED_PRODUCT_NAME", 0)
+            Run(form, "DataGridView1_RowHeaderMouseDoubleClick", received, Nothing)
+            Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = 3
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"1 Batch Quantity 3 is not available."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("0 2", TestDatabase.Scalar("select (select count(*) from STOCK_OUT_PRODUCT_PARTY_RETURN) || ' ' || PRODUCT_STOCK_IN_HAND from PRODUCT"))
+    End Sub
+
+    ''' <summary>Closes each general search the program opens, keeping the rows it showed.</summary>
+    Private Class Searches
+        Implements IDisposable
+        Public ReadOnly Tables As New List(Of DataTable)
+        Private WithEvents Ticker As New Timer With {.Interval = 50}
+        Public Sub New()
+            Ticker.Start()
+        End Sub
+        Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+            For Each search As FormGeneralSearch In Application.OpenForms.OfType(Of FormGeneralSearch)().ToList()
+                Dim grid As DataGridView = Part(Of DataGridView)(search, "DataGridView1")
+                If grid.DataSource Is Nothing Then Continue For
+                Tables.Add(If(TypeOf grid.DataSource Is DataTable, DirectCast(grid.DataSource, DataTable), DirectCast(grid.DataSource, DataSet).Tables(grid.DataMember)).Copy())
+                search.Close()
+            Next
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Ticker.Stop()
+            Ticker.Dispose()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub TheStockOnTimeSummaryInvoiceItemReceiveAndProfitSummariesShowTheRecords()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_TITLE) values ('Head Office', 'AlnoLia'); insert into Branches (BRANCH_TITLE, BRANCH_DB_NAME) values ('Main', 'AlnoLia'); insert into PARTY (PARTY_CODE, PARTY_NAME) values ('S01', 'Tea Traders')")
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SUPPLIER, PRODUCT_BEGINING_STOCK, PRODUCT_STOCK_IN_HAND, PRODUCT_ACTIVE) values ('P001', 'Green Tea', 'Tea Traders', 2, 4, 1)")
+        TestDatabase.Scalar("insert into STOCK_IN_PRODUCT_RECEIVE_MASTER (CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, GRN, NetInvoiceAmount, MasterInvoiceNo) values ('INV-3', 'S01', '" & today & " 00:00:01', 'G-1', 150, 'M-1'); insert into STOCK_IN_PRODUCT_RECEIVE (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, PRICE, SLNO) values ('P001', 'INV-3', 'S01', '" & today & " 00:00:01', 5, 30, '1')")
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALE_AMOUNT, DISCOUNT_AMOUNT, SALES_STATUS) values (1, '" & today & " 00:00:02', 150, 0, 'A'); insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount) values (1, '" & today & " 00:00:02', 'P001', 3, 50, 30)")
+        Using prompts As New Prompts(DialogResult.Yes), dialogs As New Searches, receive As New StockInProductReceiveMulty
+            receive.Show()
+            Part(Of TextBox)(receive, "TextBoxItemCodeS").Text = "P001"
+            Run(receive, "ButtonStock_Click", receive, EventArgs.Empty)
+            Assert.Equal("P001 Green Tea 4", String.Join(" ", dialogs.Tables.Single().Rows(0).ItemArray.Where(Function(v) v.ToString() <> "Tea Traders")))
+            Part(Of ComboBox)(receive, "ComboBoxSupplier").Text = "Tea Traders"
+            Part(Of TextBox)(receive, "TextBoxMasterInvoiceNo").Text = "M-1"
+            Run(receive, "ButtonSummaryInvoice_Click", receive, EventArgs.Empty)
+            Dim summary As DataTable = Shown()
+            Assert.Equal("M-1 INV-3 5", String.Join(" ", {"MasterInvoiceNo", "CHALLAN_NUMBER", "ReceiveQuantity"}.Select(Function(c) summary.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), status As New InventoryItemReceiveStatus
+            status.Show()
+            Part(Of Button)(status, "ButtonItemReceive").PerformClick()
+            Dim items As DataTable = Shown()
+            Assert.Equal("INV-3 Tea Traders Green Tea 5 150", String.Join(" ", {"CHALLAN_NUMBER", "SUPPLIER", "ProductName", "QUANTITY", "TotalPrice"}.Select(Function(c) items.Rows(0)(c).ToString())))
+        End Using
+        Using prompts As New Prompts(DialogResult.Yes), dialogs As New Searches, profit As New InventoryProfit
+            profit.Show()
+            Part(Of ComboBox)(profit, "ComboBoxStatusOf").SelectedIndex = 0
+            Part(Of Button)(profit, "ButtonSummary").PerformClick()
+            Part(Of Button)(profit, "ButtonShowSummaryAllBranch").PerformClick()
+            Application.DoEvents() : Threading.Thread.Sleep(100) : Application.DoEvents()
+            Assert.Equal("150 90 60", String.Join(" ", {"SalesPrice", "CostPrice", "Profit"}.Select(Function(c) dialogs.Tables(0).Rows(0)(c).ToString())))
+            Assert.Equal("Head Office 150 66.67, Total 150 66.67", String.Join(", ", dialogs.Tables(1).Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(5))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerInvoiceIsShownWithItsSettingLines()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        TestDatabase.Scalar("insert into EmailCommunication (EmailFor, NetworkCredentialUserName, NetworkCredentialPassword, SMTPHost, MailFrom, MailSubject, MailBody, SMTPPort) values ('Inventory Customer Invoice', 'u', 'p', '127.0.0.1', 'a@example.com', 'Invoice', 'Body', 25)")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME) values ('101', 'Rahim Traders'); insert into CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType, InvoiceItem, InvoiceItemQty, InvoiceItemUnitPrice, InvoiceItemTotalPrice, InvoiceActive) values ('101', 'Monthly', 'Maintenance', 1, 500, 500, 1)")
+        TestDatabase.Scalar("insert into CustomerInvoice (InvoiceNumber, InvoiceDate, InvoiceForCustomer, InvoiceType, EntryBy, InvoiceSubject, InvoiceBody, InvoiceHeader) values ('CI-1', '2026-12-01 00:00:00', '101', 'Monthly', 'admin', 'Bill for <MonthName>', '', '')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New CustomerInvoiceSetting
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxInvoiceNo").Text = "CI-1"
+            Run(form, "ButtonPrint_Click", form, EventArgs.Empty)
+            Dim invoice As DataTable = Shown()
+            Assert.Equal("CI-1 Rahim Traders Maintenance 500 Bill for November, 2026", String.Join(" ", {"InvoiceNumber", "CustomerName", "InvoiceItem", "InvoiceItemTotalPrice", "InvoiceSubject"}.Select(Function(c) invoice.Rows(0)(c).ToString())))
+        End Using
     End Sub
 End Class
