@@ -18,6 +18,8 @@ Public Class AirlineInvoiceTests
     <Fact>
     Public Sub AnAgencyIsInvoicedThenTheInvoiceIsChangedAndVoidedOnRequest()
         TestDatabase.Fresh()
+        ' The mailed invoice is exported there first; README's start steps make the folder.
+        IO.Directory.CreateDirectory("D:/Belnelor/ERPReports/OperationReports")
         TestDatabase.Scalar("insert into Airline_Agency (AGENCY_CODE, AGENCY_NAME, AGENCY_TYPE, Agency_ADDRESS_1, KeyContactPerson, AgencyActive) values ('A01', 'Sky Travels', 'Travel Agency', '5 Airport Road', 'Mr Alam', 1)")
         TestDatabase.Scalar("insert into Members (MemberName, LoginName, MemberDepartment) values ('Administrator', 'admin', 'Accounts'), ('Karim', 'karim', 'Sales')")
         Dim invoice As String = "INV" & Format(Now, "yy") & "000001"
