@@ -6,7 +6,7 @@ Partial Public Class DefaultSettingPMS
 
 #Region "Data"
     
-    Private Sub DefaultSettingPMS_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DefaultSettingPMS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         ' The care-of edit option is visible only to the support user, in any letter case. Its
         ' checked state is still loaded below, so the stored value is kept even when the box is

@@ -61,11 +61,12 @@ Partial Public Class PMS_ServiceSetup
         cmd = New OleDb.OleDbCommand("delete from ServiceSetup where ServiceCode=?", Conn)
         cmd.Parameters.AddWithValue("@ServiceCode", TextBoxCode.Text)
         cmd.ExecuteNonQuery()
-        cmd = New OleDb.OleDbCommand("insert into ServiceSetup (ServiceCode,ServiceTitle,ServiceType,ServiceGroup,ServiceFee,RF,ServiceAvailableDays,ServiceMaxLimitPerDay,ServiceRoom,IrregularService,ReportAfterDays,ServiceStatus) values (?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
-        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, ComboBoxTestType.Text, ComboBoxServiceGroup.Text, Val(TextBoxTestFee.Text), TextBoxRF.Text, AvaliableTestDays, TextBoxMaxTestPerDay.Text, TextBoxServiceRoom.Text, CheckBoxIrregularService.Checked, Val(ComboBoxReportAfterDays.Text), CheckBoxServiceStatus.Checked}
+        cmd = New OleDb.OleDbCommand("insert into ServiceSetup (ServiceCode,ServiceTitle,ServiceType,ServiceGroup,ServiceFee,RF,ServiceAvailableDays,ServiceMaxLimitPerDay,ServiceRoom,IrregularService,ReportAfterDays,ServiceStatus,Tests) values (?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, ComboBoxTestType.Text, ComboBoxServiceGroup.Text, Val(TextBoxTestFee.Text), TextBoxRF.Text, AvaliableTestDays, TextBoxMaxTestPerDay.Text, TextBoxServiceRoom.Text, CheckBoxIrregularService.Checked, Val(ComboBoxReportAfterDays.Text), CheckBoxServiceStatus.Checked, ServiceTests()}
             cmd.Parameters.AddWithValue("@Value", Value)
         Next
         cmd.ExecuteNonQuery()
+        SaveServicePreparations()
         Conn.Close()
         MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

@@ -3244,7 +3244,8 @@ CREATE TABLE ServiceSetup (
     ServiceRoom TEXT COLLATE NOCASE,
     ServiceTitle TEXT COLLATE NOCASE,
     ServiceFee NUMERIC,
-    ServiceStatus BIT
+    ServiceStatus BIT,
+    Tests TEXT COLLATE NOCASE
 );
 
 CREATE TABLE STOCK_IN_PRODUCT_RECEIVE (
@@ -3648,5 +3649,15 @@ CREATE TABLE PatientThyroidRecord (
 CREATE TABLE PatientClaims (
     TrackNumber TEXT COLLATE NOCASE, ClaimDate DATETIME, ServiceType TEXT COLLATE NOCASE,
     ClaimAmount NUMERIC, Discount NUMERIC, ClaimNote TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE DoctorReportFee (
+    DoctorCode TEXT COLLATE NOCASE, ReportName TEXT COLLATE NOCASE, ReportFee NUMERIC,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE PatientAmbulanceMaintain (
+    AmbulanceCode TEXT COLLATE NOCASE, MaintainFrom DATETIME, MaintainBy TEXT COLLATE NOCASE, MaintainNote TEXT COLLATE NOCASE,
     EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );

@@ -38,4 +38,30 @@ Public Class AmbulanceTests
             Assert.True(Part(Of CheckBox)(form, "CheckBoxFriday").Checked AndAlso Not Part(Of CheckBox)(form, "CheckBoxMonday").Checked)
         End Using
     End Sub
+    <Fact>
+    Public Sub AnAmbulancesOffDaysAndDriversAreSavedAndReloaded()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into PatientAmbulance (AmbulanceCode, AmbulanceName, AmbulanceType, AmbulanceOf) values ('7', 'Ambulance Seven', 'ICU', 'Own Hospital'), ('8', 'Ambulance Eight', 'AC', 'Own Hospital'); insert into Members (MemberName, LoginName, UserType, Status) values ('Rafiq', 'rafiq', 'Driver', 'A')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_Ambulance
+            form.Show()
+            Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Dim seven As Integer = list.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("AmbulanceCode").Value = "7").Index
+            list.CurrentCell = list("AmbulanceName", seven)
+            form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {list, New DataGridViewCellEventArgs(1, seven)})
+            Assert.Equal("7 Ambulance Seven", Part(Of TextBox)(form, "TextBoxCode").Text & " " & Part(Of TextBox)(form, "TextBoxAmbulanceName").Text)
+            Part(Of DateTimePicker)(form, "DateTimePickerOffDayDate").Value = #3/1/2026#
+            Part(Of TextBox)(form, "TextBoxOffDayReason").Text = "Servicing"
+            Part(Of Button)(form, "ButtonAddHolyday").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxAmbulanceMaintainBy").Text = "Rafiq # rafiq"
+            Part(Of DateTimePicker)(form, "DateTimePickerAmbulanceMaintainFrom").Value = #1/1/2026#
+            Part(Of Button)(form, "ButtonAddMaintainBy").PerformClick()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "8"
+            Assert.Equal(0, Part(Of DataGridView)(form, "DataGridView2").Rows.Count)
+            Part(Of TextBox)(form, "TextBoxCode").Text = "7"
+            Assert.Equal("Servicing Rafiq # rafiq", Part(Of DataGridView)(form, "DataGridView2")("OffDayReason", 0).Value & " " & Part(Of DataGridView)(form, "DataGridView3")("AmbulanceMaintainBy", 0).Value)
+            Part(Of TextBox)(form, "TextBoxSearchValue").Text = "eight"
+            Assert.Equal(1, list.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Visible And Not r.IsNewRow))
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
 End Class

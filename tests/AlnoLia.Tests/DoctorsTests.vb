@@ -48,4 +48,33 @@ Public Class DoctorsTests
             Assert.Equal(2L, TestDatabase.Scalar("select count(*) from DoctorSetup"))
         End Using
     End Sub
+    <Fact>
+    Public Sub ADoctorsOffDaysReportFeesAndTemplatesAreSavedAndReloaded()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into DoctorSetup (DOCTOR_CODE, DOCTOR_NAME, DoctorActive) values ('101', 'Dr. Nasrin Akter', 1); insert into TestReports (Code, Name) values ('R1', 'Ultrasonogram'); insert into AlnoLiaItemValues (ItemName, ItemValue) values ('PrescriptionTemplate', 'Fever'), ('PrescriptionTemplate', 'Cough')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_Doctors
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "101"
+            Part(Of DateTimePicker)(form, "DateTimePickerOffDayDate").Value = #2/21/2026#
+            Part(Of TextBox)(form, "TextBoxOffDayReason").Text = "Conference"
+            Part(Of Button)(form, "ButtonAddHolyday").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxReportName").Text = "Ultrasonogram"
+            Part(Of TextBox)(form, "TextBoxReportFee").Text = "1,200"
+            Part(Of Button)(form, "ButtonAddEditDoctorReportFee").PerformClick()
+            Dim templates As DataGridView = Part(Of DataGridView)(form, "DataGridViewPrescriptionTemplates")
+            templates("IsSelected", templates.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("TemplateID").Value = "Fever").Index).Value = True
+            Part(Of Button)(form, "ButtonUpdateTemplateList").PerformClick()
+            Part(Of TextBox)(form, "TextBoxCode").Text = ""
+            Part(Of TextBox)(form, "TextBoxCode").Text = "101"
+            Dim offDays As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+            Dim fees As DataGridView = Part(Of DataGridView)(form, "DataGridView3")
+            Assert.Equal("Conference Ultrasonogram 1200 Fever", offDays("OffDayReason", 0).Value & " " & fees("ReportName", 0).Value & " " & fees("ReportFee", 0).Value & " " & String.Join(",", templates.Rows.Cast(Of DataGridViewRow).Where(Function(r) CBool(r.Cells("IsSelected").Value)).Select(Function(r) r.Cells("TemplateID").Value)))
+            ' An off day for a code not saved as a doctor is refused.
+            Part(Of TextBox)(form, "TextBoxCode").Text = "999"
+            Part(Of Button)(form, "ButtonAddHolyday").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Template list updated.", "Save the doctor first"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("Conference C 2026-02-21", TestDatabase.Scalar("select OffDayReason || ' ' || ServiceType || ' ' || date(OffDayDate) from PatientServiceOffDays where ServiceCode='101'"))
+    End Sub
 End Class

@@ -245,3 +245,25 @@ Partial Public Class PatientCareTests
         Assert.Equal("Pathology 500 Insurer A", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || ClaimAmount || ' ' || ClaimNote) from PatientClaims"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub PMSDefaultSettingsAreSavedAndReloaded()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New DefaultSettingPMS
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxMoneyReceiptMessage").Text = "Thank you"
+            Part(Of CheckBox)(form, "CheckBoxAutoPrintIPDPayment").Checked = True
+            Part(Of RadioButton)(form, "RadioButtonRFfromServiceType").Checked = True
+            Part(Of TextBox)(form, "TextBoxRFDiscountHospitalPortionPercent").Text = "60"
+            Click(form, "ButtonSave")
+            Assert.Equal({"Do you want to save the settings?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+        Using form As New DefaultSettingPMS
+            form.Show()
+            Assert.Equal("Thank you True True 60", Part(Of TextBox)(form, "TextBoxMoneyReceiptMessage").Text & " " & Part(Of CheckBox)(form, "CheckBoxAutoPrintIPDPayment").Checked & " " & Part(Of RadioButton)(form, "RadioButtonRFfromServiceType").Checked & " " & Part(Of TextBox)(form, "TextBoxRFDiscountHospitalPortionPercent").Text)
+        End Using
+        Assert.Equal("ServiceType", TestDatabase.Scalar("select RFPaymentType from DefaultSettingPMS"))
+    End Sub
+End Class

@@ -42,4 +42,33 @@ Public Class ServiceSetupTests
             Assert.Equal("1 500", TestDatabase.Scalar("select count(*) || ' ' || max(ServiceFee) from ServiceSetup"))
         End Using
     End Sub
+    <Fact>
+    Public Sub AServicesTestsPreparationAndOffDayAreSavedReloadedAndListed()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_NAME, TEST_TYPE) values ('T1', 'Haemoglobin', 'Hb', 'Pathology'), ('T2', 'ESR', 'ESR', 'Pathology'), ('T3', 'Glucose', 'RBS', 'Biochemistry'); insert into Preparation (code, Name) values ('P1', 'Fasting')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_ServiceSetup
+            form.Show()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "S101"
+            Part(Of TextBox)(form, "TextBoxTestTitle").Text = "CBC"
+            Dim tests As DataGridView = Part(Of DataGridView)(form, "DataGridView3")
+            tests("SelectITem", 0).Value = True
+            tests("SelectITem", 1).Value = True
+            Part(Of DataGridView)(form, "DataGridView2")("ItemSelect", 0).Value = True
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Part(Of DateTimePicker)(form, "DateTimePickerOffDayDate").Value = #2/21/2026#
+            Part(Of TextBox)(form, "TextBoxOffDayReason").Text = "Holiday"
+            Part(Of Button)(form, "ButtonAddHolyday").PerformClick()
+            Part(Of TextBox)(form, "TextBoxCode").Text = ""
+            Part(Of TextBox)(form, "TextBoxCode").Text = "S101"
+            Assert.Equal("T1,T2 Fasting Holiday", Part(Of TextBox)(form, "TextBoxTests").Text & " " & Part(Of TextBox)(form, "TextBoxPreperation").Text & " " & Part(Of DataGridView)(form, "DataGridViewOffDays")("OffDayReason", 0).Value)
+            Part(Of Button)(form, "ButtonTestList").PerformClick()
+            Dim report = DischargeTests.LastReport()
+            Assert.Equal("CrystalReportPMSServiceTest", report.Name)
+            Application.DoEvents()
+            Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+        ' The handler empties its table once the report has it, so the procedure is asked again here.
+        Dim rows As DataTable = FillWith("ServiceTestCheck", "exec spServiceTest ?", "S101")
+        Assert.Equal("CBC T1 Haemoglobin|CBC T2 ESR", String.Join("|", rows.Rows.Cast(Of DataRow).Select(Function(r) r("ServiceTitle") & " " & r("TEST_CODE") & " " & r("TEST_TITLE"))))
+    End Sub
 End Class
