@@ -267,3 +267,26 @@ Partial Public Class PatientCareTests
         Assert.Equal("ServiceType", TestDatabase.Scalar("select RFPaymentType from DefaultSettingPMS"))
     End Sub
 End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub RecordsWithoutWhatTheyRestOnAreRefused()
+        Admit()
+        Using prompts As New Prompts(DialogResult.Yes), death As New PatientDeathRecord, operations As New PatientOperationList, claims As New PMS_Claims
+            death.Show() : operations.Show() : claims.Show()
+            Part(Of TextBox)(death, "TextBoxTrackNumber").Text = "26000009"
+            Click(death, "ButtonSave")
+            Click(operations, "ButtonSave")
+            TestDatabase.Scalar("insert into RegistrationPaymentOnServiceType (TrackNumber, ServiceType, Bill, Discount, Payment) values ('26000009', 'Pathology', 1000, 0, 0); insert into PatientUserDiscountLimit (UserName, ServiceType, DiscountLimitP) values ('admin', 'Pathology', '10')")
+            Part(Of TextBox)(claims, "TextBoxTrackNumber").Text = "26000009"
+            Dim services As DataGridView = Part(Of DataGridView)(claims, "DataGridView2")
+            services("Discount", 0).Value = 150
+            Assert.Equal("0", services("Discount", 0).Value.ToString)
+            services("Discount", 0).Value = 100
+            Click(claims, "ButtonSave")
+            Application.DoEvents()
+            Assert.Equal({"Add the cause of death", "Add the patients to be operated", "The discount is above your limit of 10%", "Do you want to save the claim of 0?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("0 0 100", TestDatabase.Scalar("select (select count(*) from PatientDeathRecord) || ' ' || (select count(*) from PatientOperationList) || ' ' || (select Discount from PatientClaims)"))
+    End Sub
+End Class
