@@ -193,6 +193,9 @@ Partial Public Class PatientCareTests
             Assert.Equal({"Do you want to pay RF 150?", "Paid"}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("26000009 150 Pathology", TestDatabase.Scalar("select TrackNumber || ' ' || RFAmountPaid || ' ' || ServiceType from RFPaymentsCareofServiceType"))
+        ' FilterPatientManagement passes the dates alone, as text: the care-of then bears no discount.
+        Dim areaWise As DataRow = FillWith("AreaWise", "exec spPatientRFCareOfAreaWise '1/1/2026 00:00:00','1/31/2026 23:59:59'").Rows(0)
+        Assert.Equal("0 200", areaWise("CareofDiscount") & " " & areaWise("NetCommission"))
     End Sub
 
     <Fact>
