@@ -101,8 +101,8 @@ Partial Public Class PatientDeathRecord
                     Case "DeathCause" : LoadPairs(DataGridViewDeathCauseAndTimeInterval, Value & "")
                     Case "SignificantCondition" : LoadPairs(DataGridViewSignificantCondition, Value & "")
                     Case Else
+                        If BoxName(Name) = "" Then Continue For
                         Dim Box As Control = Me.Controls.Find(BoxName(Name), True).FirstOrDefault
-                        If Box Is Nothing Then Continue For
                         If TypeOf Box Is DateTimePicker Then
                             If IsDate(Value) Then CType(Box, DateTimePicker).Value = Value
                         Else

@@ -298,7 +298,7 @@ Partial Public Class PatientThyroidRecord
                     Next
                     Continue For
                 End If
-                Dim Box As Control = Me.Controls.Find(BoxName(Field(0)), True).FirstOrDefault
+                Dim Box As Control = FindBox(Field(0))
                 If TypeOf Box Is DateTimePicker Then
                     If IsDate(Value) Then CType(Box, DateTimePicker).Value = Value
                 ElseIf Box IsNot Nothing AndAlso Not TypeOf Box Is CheckBox Then
@@ -308,11 +308,13 @@ Partial Public Class PatientThyroidRecord
         End With
     End Sub
 
-    Private Function BoxName(ByVal Column As String) As String
+    ''' <summary>The box that ThyroidFields reads a column from, or Nothing.</summary>
+    Private Function FindBox(ByVal Column As String) As Control
         For Each Prefix As String In {"TextBox", "ComboBox", "Combobox", "DateTimePicker"}
-            If Me.Controls.Find(Prefix & Column, True).Length > 0 Then Return Prefix & Column
+            Dim Found() As Control = Me.Controls.Find(Prefix & Column, True)
+            If Found.Length > 0 Then Return Found(0)
         Next
-        Return ""
+        Return Nothing
     End Function
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
@@ -362,7 +364,7 @@ Partial Public Class PatientThyroidRecord
     Private Sub ButtonClearForm_Click(sender As Object, e As EventArgs) Handles ButtonClearForm.Click
         TextBoxPatientId.Text = ""
         For Each Field As Object() In ThyroidFields()
-            Dim Box As Control = Me.Controls.Find(BoxName(Field(0)), True).FirstOrDefault
+            Dim Box As Control = FindBox(Field(0))
             If Box IsNot Nothing AndAlso Not TypeOf Box Is DateTimePicker Then Box.Text = ""
         Next
         CheckBoxIsBreastFeeding.Checked = False
