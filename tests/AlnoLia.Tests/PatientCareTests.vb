@@ -113,6 +113,10 @@ Partial Public Class PatientCareTests
             Click(form, "ButtonThyroidReport")
             Dim report = DischargeTests.LastReport()
             Assert.Equal("CrystalReportPMSThyroidReport Karim Uddin 4.1", report.Name & " " & report.Tables(0).Rows(0)("PatientName") & " " & report.Tables(0).Rows(0)("SerumTSH"))
+            Click(form, "ButtonClearForm")
+            Part(Of TextBox)(form, "TextBoxPatientId").Text = "26000007"
+            form.GetType().GetMethod("DataGridView1_RowHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal("4.1 Thyrox Before breakfast", Part(Of TextBox)(form, "TextBoxSerumTSH").Text & " " & Part(Of DataGridView)(form, "DataGridViewDoctorPrescription")("MedicineName", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewDoctorPrescription")("MedicineGuidance", 0).Value)
             Application.DoEvents()
             Assert.Equal({"Already Exists.", "Do you want to save?", "Saved", "Do you want to update?", "Updated"}, prompts.Messages.ToArray())
         End Using
