@@ -3460,7 +3460,8 @@ CREATE TABLE ServiceSetup (
     ServiceRoom TEXT COLLATE NOCASE,
     ServiceTitle TEXT COLLATE NOCASE,
     ServiceFee NUMERIC,
-    ServiceStatus BIT
+    ServiceStatus BIT,
+    Tests TEXT COLLATE NOCASE
 );
 
 CREATE TABLE STOCK_IN_PRODUCT_RECEIVE (
@@ -4059,4 +4060,14 @@ CREATE TABLE Airline_CollectionBankDepositDetails (
     Currency TEXT COLLATE NOCASE,
     CollectionAmount NUMERIC,
     DepositAmount NUMERIC
+);
+
+CREATE TABLE DoctorReportFee (
+    DoctorCode TEXT COLLATE NOCASE, ReportName TEXT COLLATE NOCASE, ReportFee NUMERIC,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE PatientAmbulanceMaintain (
+    AmbulanceCode TEXT COLLATE NOCASE, MaintainFrom DATETIME, MaintainBy TEXT COLLATE NOCASE, MaintainNote TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
 );

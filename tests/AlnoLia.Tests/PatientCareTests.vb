@@ -53,6 +53,10 @@ Public Class PatientCareTests
             Click(form, "ButtonShow")
             Assert.Equal("26000009 Karim Uddin", Part(Of DataGridView)(form, "DataGridView1")("AdmissionRegNo", 0).Value & " " & Part(Of DataGridView)(form, "DataGridView1")("PatientName", 0).Value)
             Assert.Equal("1 Diabetes;10 years 75", TestDatabase.Scalar("select count(*) from PatientDeathRecord") & " " & TestDatabase.Scalar("select SignificantCondition from PatientDeathRecord") & " " & Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text)
+            Click(form, "ButtonClearForm")
+            Click(form, "ButtonShow")
+            form.GetType().GetMethod("DataGridView1_RowHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal("Dr. Rahman Pneumonia Diabetes", Part(Of TextBox)(form, "TextBoxCertifyBy").Text & " " & causes("DeathCause", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewSignificantCondition")("SignificantCondition", 0).Value)
             Click(form, "ButtonDelete")
             Application.DoEvents()
             Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to delete the death record?", "Deleted"}, prompts.Messages.ToArray())
@@ -113,6 +117,10 @@ Partial Public Class PatientCareTests
             Click(form, "ButtonThyroidReport")
             Dim report = DischargeTests.LastReport()
             Assert.Equal("CrystalReportPMSThyroidReport Karim Uddin 4.1", report.Name & " " & report.Tables(0).Rows(0)("PatientName") & " " & report.Tables(0).Rows(0)("SerumTSH"))
+            Click(form, "ButtonClearForm")
+            Part(Of TextBox)(form, "TextBoxPatientId").Text = "26000007"
+            form.GetType().GetMethod("DataGridView1_RowHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Assert.Equal("4.1 Thyrox Before breakfast", Part(Of TextBox)(form, "TextBoxSerumTSH").Text & " " & Part(Of DataGridView)(form, "DataGridViewDoctorPrescription")("MedicineName", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewDoctorPrescription")("MedicineGuidance", 0).Value)
             Application.DoEvents()
             Assert.Equal({"Already Exists.", "Do you want to save?", "Saved", "Do you want to update?", "Updated"}, prompts.Messages.ToArray())
         End Using
@@ -193,6 +201,9 @@ Partial Public Class PatientCareTests
             Assert.Equal({"Do you want to pay RF 150?", "Paid"}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("26000009 150 Pathology", TestDatabase.Scalar("select TrackNumber || ' ' || RFAmountPaid || ' ' || ServiceType from RFPaymentsCareofServiceType"))
+        ' FilterPatientManagement passes the dates alone, as text: the care-of then bears no discount.
+        Dim areaWise As DataRow = FillWith("AreaWise", "exec spPatientRFCareOfAreaWise '1/1/2026 00:00:00','1/31/2026 23:59:59'").Rows(0)
+        Assert.Equal("0 200", areaWise("CareofDiscount") & " " & areaWise("NetCommission"))
     End Sub
 
     <Fact>
@@ -243,5 +254,50 @@ Partial Public Class PatientCareTests
             Assert.Equal({"Do you want to save the claim of 2000?", "Saved", "Do you want to delete the claim of 1500 on Radiology?", "Deleted"}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("Pathology 500 Insurer A", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || ClaimAmount || ' ' || ClaimNote) from PatientClaims"))
+    End Sub
+End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub PMSDefaultSettingsAreSavedAndReloaded()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.Yes), form As New DefaultSettingPMS
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxMoneyReceiptMessage").Text = "Thank you"
+            Part(Of CheckBox)(form, "CheckBoxAutoPrintIPDPayment").Checked = True
+            Part(Of RadioButton)(form, "RadioButtonRFfromServiceType").Checked = True
+            Part(Of TextBox)(form, "TextBoxRFDiscountHospitalPortionPercent").Text = "60"
+            Click(form, "ButtonSave")
+            Assert.Equal({"Do you want to save the settings?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+        Using form As New DefaultSettingPMS
+            form.Show()
+            Assert.Equal("Thank you True True 60", Part(Of TextBox)(form, "TextBoxMoneyReceiptMessage").Text & " " & Part(Of CheckBox)(form, "CheckBoxAutoPrintIPDPayment").Checked & " " & Part(Of RadioButton)(form, "RadioButtonRFfromServiceType").Checked & " " & Part(Of TextBox)(form, "TextBoxRFDiscountHospitalPortionPercent").Text)
+        End Using
+        Assert.Equal("ServiceType", TestDatabase.Scalar("select RFPaymentType from DefaultSettingPMS"))
+    End Sub
+End Class
+
+Partial Public Class PatientCareTests
+    <Fact>
+    Public Sub RecordsWithoutWhatTheyRestOnAreRefused()
+        Admit()
+        Using prompts As New Prompts(DialogResult.Yes), death As New PatientDeathRecord, operations As New PatientOperationList, claims As New PMS_Claims
+            death.Show() : operations.Show() : claims.Show()
+            Part(Of TextBox)(death, "TextBoxTrackNumber").Text = "26000009"
+            Click(death, "ButtonSave")
+            Click(operations, "ButtonSave")
+            TestDatabase.Scalar("insert into RegistrationPaymentOnServiceType (TrackNumber, ServiceType, Bill, Discount, Payment) values ('26000009', 'Pathology', 1000, 0, 0); insert into PatientUserDiscountLimit (UserName, ServiceType, DiscountLimitP) values ('admin', 'Pathology', '10')")
+            Part(Of TextBox)(claims, "TextBoxTrackNumber").Text = "26000009"
+            Dim services As DataGridView = Part(Of DataGridView)(claims, "DataGridView2")
+            services("Discount", 0).Value = 150
+            Assert.Equal("0", services("Discount", 0).Value.ToString)
+            services("Discount", 0).Value = 100
+            Click(claims, "ButtonSave")
+            Application.DoEvents()
+            Assert.Equal({"Add the cause of death", "Add the patients to be operated", "The discount is above your limit of 10%", "Do you want to save the claim of 0?", "Saved"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("0 0 100", TestDatabase.Scalar("select (select count(*) from PatientDeathRecord) || ' ' || (select count(*) from PatientOperationList) || ' ' || (select Discount from PatientClaims)"))
     End Sub
 End Class
