@@ -997,16 +997,16 @@ CREATE TABLE Donor (
 );
 
 CREATE TABLE EmailCommunication (
-    MailTo TEXT COLLATE NOCASE,
     EmailFor TEXT COLLATE NOCASE,
     NetworkCredentialUserName TEXT COLLATE NOCASE,
     NetworkCredentialPassword TEXT COLLATE NOCASE,
     SMTPHost TEXT COLLATE NOCASE,
     MailFrom TEXT COLLATE NOCASE,
+    MailTo TEXT COLLATE NOCASE,
     MailSubject TEXT COLLATE NOCASE,
     MailBody TEXT COLLATE NOCASE,
-    SMTPPort NUMERIC,
-    ForModule TEXT COLLATE NOCASE
+    ForModule TEXT COLLATE NOCASE,
+    SMTPPort NUMERIC
 );
 
 CREATE TABLE EmployeeDailyDutyRoster (
