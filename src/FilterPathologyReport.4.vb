@@ -89,7 +89,7 @@ Partial Public Class FilterPathologyReport
         Dim fGeneralSearch As New FormGeneralSearch()
         gSearchValue = ""
         fGeneralSearch.Text = "Track Search"
-        fGeneralSearch.PassQuery("select r.TrackNumber, r.PatientID, p.PatientName, p.PatientPhone2, r.TrackDate from Registration r left join Patient p on p.PatientId=r.PatientID where r.TrackDate >= '" & DTPFrom.Value.Date.ToString("yyyy-MM-dd") & "' and r.TrackDate < '" & DTPTo.Value.Date.AddDays(1).ToString("yyyy-MM-dd") & "' order by r.TrackNumber")
+        fGeneralSearch.PassQuery("select r.TrackNumber, r.PatientID, p.PatientName, p.PatientPhone2, r.TrackDate from Registration r left join Patient p on p.PatientId=r.PatientID where r.TrackDate >= ? and r.TrackDate < ? order by r.TrackNumber", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
         If gSearchValue <> "" Then TextBoxTrackNumber.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""
     End Sub
@@ -174,8 +174,8 @@ Partial Public Class FilterPathologyReport
             Exit Sub
         End If
         Dim Report As String = ComboBoxReportName.Text.Split("#"c)(0).Trim
-        Dim ReportCode As String = GetSingleData("TestReports", "Code", "select Code from TestReports Where Name='" & Report.Replace("'", "''") & "'")
-        Dim DefaultReportFormat As String = GetSingleData("TestReports", "DefaultReportFormat", "select coalesce(DefaultReportFormat,'') as DefaultReportFormat from TestReports Where Code='" & ReportCode.Replace("'", "''") & "'")
+        Dim ReportCode As String = GetSingleData("TestReports", "Code", "select Code from TestReports Where Name=?", Report)
+        Dim DefaultReportFormat As String = GetSingleData("TestReports", "DefaultReportFormat", "select coalesce(DefaultReportFormat,'') as DefaultReportFormat from TestReports Where Code=?", ReportCode)
         Dim RptTestReportGenerate As New PMS_TestReportGenerate3
         RptTestReportGenerate.LoadReport(DefaultReportFormat)
         RptTestReportGenerate.ShowPathologyReport(ComboBoxTrackNumber.Text.Split(" "c)(0), ReportCode, ComboBoxReportName.Text.Split("#"c)(1).Trim, DefaultReportFormat, True, ComboBoxTrackTestImages.Text, False, CheckBoxPad.Checked, True)
@@ -197,69 +197,69 @@ Partial Public Class FilterPathologyReport
 #End Region
 
 #Region "Lists"
-    Private Sub ShowList(ByVal Title As String, ByVal Query As String)
+    Private Sub ShowList(ByVal Title As String, ByVal Query As String, ByVal ParamArray Values() As Object)
         Dim fGeneralSearch As New FormGeneralSearch()
         gSearchValue = ""
         fGeneralSearch.Text = Title & "_" & DTPFrom.Text & " - " & DTPTo.Text
         fGeneralSearch.ComboBoxNoofColumns.Text = 7
-        fGeneralSearch.PassQuery(Query)
+        fGeneralSearch.PassQuery(Query, Values)
         If gSearchValue <> "" Then TextBoxTrackNumber.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""
     End Sub
 
-    ''' <summary>The days chosen as ISO date texts, the end day whole.</summary>
+    ''' <summary>The days chosen as two ? markers (the first day, the day after the last), the end day whole.</summary>
     Private Function Days(ByVal Column As String) As String
-        Return Column & " >= '" & DTPFrom.Value.Date.ToString("yyyy-MM-dd") & "' and " & Column & " < '" & DTPTo.Value.Date.AddDays(1).ToString("yyyy-MM-dd") & "'"
+        Return Column & " >= ? and " & Column & " < ?"
     End Function
 
     ''' <summary>Analyser results by sample: rack position, machine and the tests run.</summary>
     Private Sub ButtonLISSampleTest_Click(sender As Object, e As EventArgs) Handles ButtonLISSampleTest.Click
-        ShowList("LIS_Sample_Rack_Position", "select Field3 as TrackNumber, Field1 as RackPosition, DataFrom as Machine, group_concat(Field10, ', ') as Tests, count(*) as TestCount, min(EntryOn) as EntryOn from DataImportData where " & Days("EntryOn") & " group by Field3, Field1, DataFrom order by Field3")
+        ShowList("LIS_Sample_Rack_Position", "select Field3 as TrackNumber, Field1 as RackPosition, DataFrom as Machine, group_concat(Field10, ', ') as Tests, count(*) as TestCount, min(EntryOn) as EntryOn from DataImportData where " & Days("EntryOn") & " group by Field3, Field1, DataFrom order by Field3", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     Private Sub ButtonLISTestResults_Click(sender As Object, e As EventArgs) Handles ButtonLISTestResults.Click
-        ShowList("LIS_Test_Results", "select Field3 as TrackNumber, Field10 as TestName, Field5 as Result, Field11 as TestType, DataFrom as Machine, EntryOn from DataImportData where " & Days("EntryOn") & " order by Field3, Field10")
+        ShowList("LIS_Test_Results", "select Field3 as TrackNumber, Field10 as TestName, Field5 as Result, Field11 as TestType, DataFrom as Machine, EntryOn from DataImportData where " & Days("EntryOn") & " order by Field3, Field10", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     Private Sub ButtonMachineWiseID_Click(sender As Object, e As EventArgs) Handles ButtonMachineWiseID.Click
-        ShowList("Machine_Wise_ID", "select DataFrom as Machine, count(distinct Field3) as Samples, group_concat(distinct Field3) as SampleIDs from DataImportData where " & Days("EntryOn") & " group by DataFrom order by DataFrom")
+        ShowList("Machine_Wise_ID", "select DataFrom as Machine, count(distinct Field3) as Samples, group_concat(distinct Field3) as SampleIDs from DataImportData where " & Days("EntryOn") & " group by DataFrom order by DataFrom", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     Private Sub ButtonMachineWiseTestResult_Click(sender As Object, e As EventArgs) Handles ButtonMachineWiseTestResult.Click
-        ShowList("Machine_Wise_Test_Result", "select DataFrom as Machine, Field10 as TestName, count(*) as Results from DataImportData where " & Days("EntryOn") & " group by DataFrom, Field10 order by DataFrom, Field10")
+        ShowList("Machine_Wise_Test_Result", "select DataFrom as Machine, Field10 as TestName, count(*) as Results from DataImportData where " & Days("EntryOn") & " group by DataFrom, Field10 order by DataFrom, Field10", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     ''' <summary>Test samples collected on the days chosen.</summary>
     Private Sub ButtonSampleCollection_Click(sender As Object, e As EventArgs) Handles ButtonSampleCollection.Click
-        ShowList("Sample_Collection", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, i.SampleCollection, i.SampleCollectionDateTime from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and coalesce(i.SampleCollection,'')<>'' and " & Days("i.SampleCollectionDateTime") & " order by i.SampleCollectionDateTime")
+        ShowList("Sample_Collection", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, i.SampleCollection, i.SampleCollectionDateTime from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and coalesce(i.SampleCollection,'')<>'' and " & Days("i.SampleCollectionDateTime") & " order by i.SampleCollectionDateTime", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     ''' <summary>The lab's work list: tests of the tracks of the days chosen whose samples are still to be collected.</summary>
     Private Sub ButtonLabSampleCollection_Click(sender As Object, e As EventArgs) Handles ButtonLabSampleCollection.Click
-        ShowList("Lab_Sample_Collection", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, r.TrackDate, i.AppointmentDate from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and coalesce(i.SampleCollection,'')='' and " & Days("r.TrackDate") & " order by i.TrackNumber")
+        ShowList("Lab_Sample_Collection", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, r.TrackDate, i.AppointmentDate from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and coalesce(i.SampleCollection,'')='' and " & Days("r.TrackDate") & " order by i.TrackNumber", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     ''' <summary>Tests run on the days chosen, by test: each run uses the test's reagent.</summary>
     Private Sub ButtonReAgentUse_Click(sender As Object, e As EventArgs) Handles ButtonReAgentUse.Click
-        ShowList("Reagent_Use", "select coalesce(t.TEST_TITLE, r.TestCode) as Test, count(*) as TestsRun from TestResult r left join TestSetup t on t.TEST_CODE=r.TestCode where " & Days("r.TestDate") & " group by coalesce(t.TEST_TITLE, r.TestCode) order by 1")
+        ShowList("Reagent_Use", "select coalesce(t.TEST_TITLE, r.TestCode) as Test, count(*) as TestsRun from TestResult r left join TestSetup t on t.TEST_CODE=r.TestCode where " & Days("r.TestDate") & " group by coalesce(t.TEST_TITLE, r.TestCode) order by 1", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     Private Sub ButtonReportCollectionDelivery_Click(sender As Object, e As EventArgs) Handles ButtonReportCollectionDelivery.Click
-        ShowList("Report_Collection_Delivery", "select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ReportStatus,'') as ReportStatus, coalesce(g.ReportCollectionNote,'') as CollectionNote, coalesce(g.ReportDeliveryNote,'') as DeliveryNote, g.ReportDeliveryOn as DeliveryOn, '" & ReportDeliveryRoom.Replace("'", "''") & "' as DeliveryRoom from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where " & Days("coalesce(g.PF_ReportDateTime, g.entryon)") & " order by g.TrackNumber")
+        ShowList("Report_Collection_Delivery", "select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ReportStatus,'') as ReportStatus, coalesce(g.ReportCollectionNote,'') as CollectionNote, coalesce(g.ReportDeliveryNote,'') as DeliveryNote, g.ReportDeliveryOn as DeliveryOn, ? as DeliveryRoom from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where " & Days("coalesce(g.PF_ReportDateTime, g.entryon)") & " order by g.TrackNumber", ReportDeliveryRoom, DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     Private Sub ButtonNonGeneratedReports_Click(sender As Object, e As EventArgs) Handles ButtonNonGeneratedReports.Click
-        ShowList("Non_Generated_List", "exec [spPatientNonGeneratedReports] @DateFrom='" & DTPFrom.Value.Date & "',@DateTo='" & DTPTo.Value.Date & "'")
+        ShowList("Non_Generated_List", "exec [spPatientNonGeneratedReports] @DateFrom=?,@DateTo=?", DTPFrom.Value.Date, DTPTo.Value.Date)
     End Sub
 
     ''' <summary>Every test item of the days chosen, generated or not.</summary>
     Private Sub ButtonTestReportGenerated_Click(sender As Object, e As EventArgs) Handles ButtonTestReportGenerated.Click
-        ShowList("Test_Report_Generated", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, case when coalesce(i.ReportGeneration,0)=1 then 'Generated' else 'Not Generated' end as Report, r.TrackDate from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and " & Days("r.TrackDate") & " order by i.TrackNumber")
+        ShowList("Test_Report_Generated", "select i.TrackNumber, p.PatientName, coalesce(t.TEST_TITLE, i.Description) as Test, case when coalesce(i.ReportGeneration,0)=1 then 'Generated' else 'Not Generated' end as Report, r.TrackDate from RegistrationItems i inner join Registration r on r.TrackNumber=i.TrackNumber left join Patient p on p.PatientId=r.PatientID left join TestSetup t on t.TEST_CODE=i.Description where i.JobType='T' and " & Days("r.TrackDate") & " order by i.TrackNumber", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 
     ''' <summary>Reports generated on the days chosen, with the services they cover.</summary>
     Private Sub ButtonServiceReportGenerated_Click(sender As Object, e As EventArgs) Handles ButtonServiceReportGenerated.Click
-        ShowList("Generated_Service_Reports", "select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ServiceList,'') as ServiceList, coalesce(g.ReportStatus,'') as ReportStatus, coalesce(g.PF_ReportDateTime, g.entryon) as ReportDateTime, g.EntryBy from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where " & Days("coalesce(g.PF_ReportDateTime, g.entryon)") & " order by g.TrackNumber")
+        ShowList("Generated_Service_Reports", "select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ServiceList,'') as ServiceList, coalesce(g.ReportStatus,'') as ReportStatus, coalesce(g.PF_ReportDateTime, g.entryon) as ReportDateTime, g.EntryBy from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where " & Days("coalesce(g.PF_ReportDateTime, g.entryon)") & " order by g.TrackNumber", DTPFrom.Value.Date, DTPTo.Value.Date.AddDays(1))
     End Sub
 #End Region
 End Class

@@ -13,12 +13,16 @@ Public Class FormGeneralSearch
     Dim PrintRow As Integer
 
     ''' <summary>
-    ''' Runs the query through the shared command and adapter and shows the rows as a dialog.
+    ''' Runs the query through the shared command and adapter and shows the rows as a dialog; its
+    ''' ? markers take Values in order.
     ''' </summary>
-    Public Sub PassQuery(ByVal Query As String)
+    Public Sub PassQuery(ByVal Query As String, ByVal ParamArray Values() As Object)
         Try
             SqlText = Query
             cmd = New OleDbCommand(SqlText, Conn)
+            For Each Value As Object In Values
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
             da.SelectCommand = cmd
             ' Each query has its own columns, so the table of an earlier search is dropped, not cleared.
             If ds.Tables("GeneralSearch") IsNot Nothing Then ds.Tables.Remove("GeneralSearch")

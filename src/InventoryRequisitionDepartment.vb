@@ -73,7 +73,7 @@ Public Class InventoryRequisitionDepartment
         Dim FormSearch As New FormGeneralSearch
         gSearchValue = ""
         FormSearch.Text = "Requisition_List_" & ComboBoxDepartment.Text
-        FormSearch.PassQuery("select RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionPreparedBy, RequisitionStatus, RequisitionCheckedBy, RequisitionApprovedBy from InventoryRequisitionMasterDepartment where RequisitionFrom='" & ComboBoxDepartment.Text.Replace("'", "''") & "' and IsTransfered is null order by RequisitionDate desc")
+        FormSearch.PassQuery("select RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionPreparedBy, RequisitionStatus, RequisitionCheckedBy, RequisitionApprovedBy from InventoryRequisitionMasterDepartment where RequisitionFrom=? and IsTransfered is null order by RequisitionDate desc", ComboBoxDepartment.Text)
     End Sub
 
     Private Sub ButtonSearch_GotFocus(sender As Object, e As EventArgs) Handles ButtonSearch.GotFocus

@@ -133,10 +133,40 @@ Partial Public Class Members
         LabelTotalMember.Text = DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
     End Sub
 
+    ''' <summary>
+    ''' LoadDataP for a query whose ? markers take Values in order.
+    ''' </summary>
+    Private Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
+        Try
+            cmd = New OleDbCommand(SqlText, Conn)
+            For Each Value As Object In Values
+                cmd.Parameters.AddWithValue("?", Value)
+            Next
+            da.SelectCommand = cmd
+            If Not IsNothing(ds.Tables("Members")) Then ds.Tables("Members").Clear()
+            da.Fill(ds, "Members")
+            DataGridView1.Rows.Clear()
+            For Each Row As DataRow In ds.Tables("Members").Rows
+                Dim j As Integer = DataGridView1.Rows.Add()
+                For Each Name As String In {"MemberName", "LoginName", "Status", "StatusFor", "StatusDate", "Remarks", "EmailAddress", "AddressLine1", "AddressLine2", "City", "Zipcode", "Country", "JoiningDate", "DateofBirth", "PhoneNumber", "FaxNumber", "MobileNumber", "MaritalStatus", "Education", "UserType", "MemberImage", "MemberDepartment", "MemberDocuments", "PoliceVerification", "MemberSignature", "SubDistrict", "Thana", "City1", "Zipcode1", "Country1", "SubDistrict1", "Thana1", "IsAuthorized", "AuthorizationBy", "AuthorizationByDetails", "IsApproved", "ApprovedBy", "ApprovedByDetails", "AccountNo", "AccountDetails", "PaymentType"}
+                    DataGridView1.Item(Name, j).Value = Row(Name)
+                Next
+            Next
+            For Each Box As Control In {TextBoxMemberName, TextBoxEmail, TextBoxAddress1, TextBoxAddress2, TextBoxZipCode, TextBoxPhone, TextBoxMobile, TextBoxFax, ComboBoxDistrict1, ComboBoxCountry1, ComboBoxSubDistrict1, TextBoxZipCode1}
+                Box.Text = ""
+            Next
+            PictureBoxMember.Image = Nothing
+            PictureBoxSignature.Image = Nothing
+            If ds.Tables("Members").Rows.Count > 0 Then LoadDataFromGrid()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, mazedatech)
+        End Try
+    End Sub
+
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         If TextBoxSearchValue.Text = "" Then Exit Sub
-        Dim Value As String = TextBoxSearchValue.Text.Replace("'", "''")
-        LoadDataP("SELECT [MemberName],[LoginName],[Status],coalesce(StatusFor,'') as StatusFor,coalesce(StatusDate,getdate()) as StatusDate, Coalesce(Remarks,'') as Remarks,[SecurityQuestion],[SecurityAnswer],[EmailAddress],[AddressLine1],[AddressLine2],[City],[Zipcode],[Country],[JoiningDate],[DateofBirth],[PhoneNumber],[FaxNumber],[MobileNumber],[MaritalStatus],[Education],[SecurityCode],[UserType],[MemberImage],[MemberDocuments],[MemberDepartment],[PoliceVerification],[MemberSignature],[SubDistrict],[Thana],[City1],[Zipcode1],[Country1],[SubDistrict1],[Thana1],Coalesce([IsAuthorized],0) as [IsAuthorized],Coalesce([AuthorizationBy],'') as [AuthorizationBy],Coalesce([AuthorizationByDetails],'') as [AuthorizationByDetails],Coalesce([IsApproved],0) as [IsApproved],Coalesce([ApprovedBy],'') as [ApprovedBy],Coalesce([ApprovedByDetails],'') as [ApprovedByDetails],Coalesce([AccountNo],'') as AccountNo,Coalesce([AccountDetails],'') as [AccountDetails],Coalesce([PaymentType],'') as [PaymentType] FROM [Members] WHERE LoginName like N'%" & Value & "%' or MemberName like N'%" & Value & "%' or MobileNumber like N'%" & Value & "%'")
+        Dim Value As String = "%" & TextBoxSearchValue.Text & "%"
+        LoadDataP("SELECT [MemberName],[LoginName],[Status],coalesce(StatusFor,'') as StatusFor,coalesce(StatusDate,getdate()) as StatusDate, Coalesce(Remarks,'') as Remarks,[SecurityQuestion],[SecurityAnswer],[EmailAddress],[AddressLine1],[AddressLine2],[City],[Zipcode],[Country],[JoiningDate],[DateofBirth],[PhoneNumber],[FaxNumber],[MobileNumber],[MaritalStatus],[Education],[SecurityCode],[UserType],[MemberImage],[MemberDocuments],[MemberDepartment],[PoliceVerification],[MemberSignature],[SubDistrict],[Thana],[City1],[Zipcode1],[Country1],[SubDistrict1],[Thana1],Coalesce([IsAuthorized],0) as [IsAuthorized],Coalesce([AuthorizationBy],'') as [AuthorizationBy],Coalesce([AuthorizationByDetails],'') as [AuthorizationByDetails],Coalesce([IsApproved],0) as [IsApproved],Coalesce([ApprovedBy],'') as [ApprovedBy],Coalesce([ApprovedByDetails],'') as [ApprovedByDetails],Coalesce([AccountNo],'') as AccountNo,Coalesce([AccountDetails],'') as [AccountDetails],Coalesce([PaymentType],'') as [PaymentType] FROM [Members] WHERE LoginName like ? or MemberName like ? or MobileNumber like ?", Value, Value, Value)
     End Sub
 
     Private Sub ButtonBrowse_Click(sender As Object, e As EventArgs) Handles ButtonBrowse.Click

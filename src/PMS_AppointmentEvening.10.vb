@@ -15,11 +15,11 @@ Partial Public Class PMS_AppointmentEvening
     ''' Lists the rows of a query in the general search window and returns the chosen row's cells
     ''' ("" when none is chosen).
     ''' </summary>
-    Private Function SearchValues(ByVal Title As String, ByVal Query As String) As String()
+    Private Function SearchValues(ByVal Title As String, ByVal Query As String, ByVal ParamArray QueryValues() As Object) As String()
         gSearchValue = ""
         Dim f As New FormGeneralSearch
         f.Text = Title
-        f.PassQuery(Query)
+        f.PassQuery(Query, QueryValues)
         Dim Values As String() = gSearchValue.Split("#")
         gSearchValue = ""
         Return Values
@@ -55,7 +55,7 @@ Partial Public Class PMS_AppointmentEvening
     ''' </summary>
     Private Sub ButtonMobile_Click(sender As Object, e As EventArgs) Handles ButtonMobile.Click
         If TextBoxMobile.Text.Trim = "" Then Exit Sub
-        Dim v As String() = SearchValues("Patients of " & TextBoxMobile.Text.Trim, "select PatientId, PatientName, PatientPhone2, PatientAddressLine1 from Patient Where PatientPhone2 like '%" & TextBoxMobile.Text.Trim.Replace("'", "''") & "%'")
+        Dim v As String() = SearchValues("Patients of " & TextBoxMobile.Text.Trim, "select PatientId, PatientName, PatientPhone2, PatientAddressLine1 from Patient Where PatientPhone2 like ?", "%" & TextBoxMobile.Text.Trim & "%")
         If v(0) <> "" Then TextBoxPatientId.Text = v(0)
     End Sub
 
@@ -67,7 +67,7 @@ Partial Public Class PMS_AppointmentEvening
         gSearchValue = ""
         Dim f As New FormGeneralSearch
         f.Text = "Apps Consultancy Requests"
-        f.PassQuery("select RequestNo, DailyReqPosition, PatientName, PatientContactNo, DoctorCode, AppointmentTime from PatientAppointmentRequest Where RequestDate='" & DateTimePickerAppointment.Value.Date & "'")
+        f.PassQuery("select RequestNo, DailyReqPosition, PatientName, PatientContactNo, DoctorCode, AppointmentTime from PatientAppointmentRequest Where RequestDate=?", DateTimePickerAppointment.Value.Date)
     End Sub
 
     Private Sub ButtonAppsConsultancyRequests_GotFocus(sender As Object, e As EventArgs) Handles ButtonAppsConsultancyRequests.GotFocus
@@ -81,7 +81,7 @@ Partial Public Class PMS_AppointmentEvening
         gSearchValue = ""
         Dim f As New FormGeneralSearch
         f.Text = "Apps Diagnostic Requests"
-        f.PassQuery("select DailyReqPosition, RequestNo, PatientName, PatientContactNo, ServiceCodeList, AppointmentTime from PatientAppointmentRequestDiag Where RequestDate='" & DateTimePickerAppointment.Value.Date & "'")
+        f.PassQuery("select DailyReqPosition, RequestNo, PatientName, PatientContactNo, ServiceCodeList, AppointmentTime from PatientAppointmentRequestDiag Where RequestDate=?", DateTimePickerAppointment.Value.Date)
     End Sub
 
     Private Sub ButtonAppsDiagRequests_GotFocus(sender As Object, e As EventArgs) Handles ButtonAppsDiagRequests.GotFocus

@@ -148,7 +148,7 @@ Partial Public Class PMS_ReportDeliveryOnApproval
         gSearchValue = ""
         fGeneralSearch.Text = "Report_Collection_Delivery_" & DateTimePickerDeliveryDateFrom.Text & " - " & DateTimePickerDeliveryDateTo.Text
         fGeneralSearch.ComboBoxNoofColumns.Text = 7
-        fGeneralSearch.PassQuery("select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ReportCollectionNote,'') as CollectionNote, coalesce(g.ReportDeliveryNote,'') as DeliveryNote, g.ReportDeliveryBy as DeliveryBy, g.ReportDeliveryOn as DeliveryOn from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where g.ReportDeliveryStatus='1' and g.ReportDeliveryOn >= '" & DateTimePickerDeliveryDateFrom.Value.Date.ToString("yyyy-MM-dd") & "' and g.ReportDeliveryOn < '" & DateTimePickerDeliveryDateTo.Value.Date.AddDays(1).ToString("yyyy-MM-dd") & "' order by g.ReportDeliveryOn")
+        fGeneralSearch.PassQuery("select g.TrackNumber, p.PatientName, t.Name as ReportName, coalesce(g.ReportCollectionNote,'') as CollectionNote, coalesce(g.ReportDeliveryNote,'') as DeliveryNote, g.ReportDeliveryBy as DeliveryBy, g.ReportDeliveryOn as DeliveryOn from GeneratedReports g inner join TestReports t on t.Code=g.ReportCode left join Patient p on p.PatientId=g.PatientID where g.ReportDeliveryStatus='1' and g.ReportDeliveryOn >= ? and g.ReportDeliveryOn < ? order by g.ReportDeliveryOn", DateTimePickerDeliveryDateFrom.Value.Date, DateTimePickerDeliveryDateTo.Value.Date.AddDays(1))
     End Sub
 
     ''' <summary>Each ticked report as a PDF, mailed to the patient's address.</summary>

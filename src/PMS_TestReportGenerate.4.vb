@@ -169,7 +169,7 @@ Partial Public Class PMS_TestReportGenerate
     Private Sub ButtonGenerateReport_Click(sender As Object, e As EventArgs) Handles ButtonGenerateReport.Click
         If ReportCode = "" Or TextBoxPatientId.Text = "" Then Exit Sub
         Dim Format As String = IIf(TextBoxTestCode.Text.Trim = "", "auto", TextBoxTestCode.Text)
-        Dim Status As String = GetSingleData("GeneratedReports", "ReportStatus", "select coalesce(ReportStatus,'') as ReportStatus from GeneratedReports where TrackNumber='" & TextBoxTrackNumber.Text.Replace("'", "''") & "' and ReportCode='" & ReportCode.Replace("'", "''") & "' and ReportFormat='" & Format.Replace("'", "''") & "'")
+        Dim Status As String = GetSingleData("GeneratedReports", "ReportStatus", "select coalesce(ReportStatus,'') as ReportStatus from GeneratedReports where TrackNumber=? and ReportCode=? and ReportFormat=?", TextBoxTrackNumber.Text, ReportCode, Format)
         If Status = "Approved" Then
             MessageBox.Show("Report already approved, you can not modify", belnelor)
             Exit Sub
@@ -199,7 +199,7 @@ Partial Public Class PMS_TestReportGenerate
             For Each Value As Object In New Object() {ReportCode, TextBoxTrackNumber.Text, TextBoxPatientId.Text, If(TypeOf ComboBoxRefferedBy.SelectedValue Is String, ComboBoxRefferedBy.SelectedValue, ""),
                     RichTextBoxStudyName1.Rtf, RichTextBoxStudyName2.Rtf, RichTextBoxDose1.Rtf, RichTextBoxFindings.Rtf, RichTextBoxClinicalHistory.Rtf, RichTextBoxComments.Rtf,
                     DateTimePickerReportDate.Value.Date + DateTimePickerReportTime.Value.TimeOfDay, ReportFooterCode, UserName, CheckBoxCulture.Checked, CheckBoxDoubleImagePerRow.Checked, Format,
-                    GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME='" & ComboBoxReportByDoctor.Text.Replace("'", "''") & "'"),
+                    GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME=?", ComboBoxReportByDoctor.Text),
                     DateTimePickerAppointmentDate.Value.Date + DateTimePickerAppointmentTime.Value.TimeOfDay, If(Status = "", "", UserName), If(Status = "", "", "Update - " & Status)}
                 cmd.Parameters.AddWithValue("?", Value)
             Next

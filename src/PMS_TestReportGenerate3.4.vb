@@ -368,7 +368,7 @@ Partial Public Class PMS_TestReportGenerate3
         ShowTrackTests()
         getData("Existing Record")
         ' A report kept as a Word document is fetched from the file server and filled in.
-        If ReportCode <> "" AndAlso TextBoxPatientId.Text <> "" AndAlso GetSingleData("TestReports", "WordFileIncluded", "select coalesce(WordFileIncluded,0) as WordFileIncluded from TestReports where Code='" & ReportCode.Replace("'", "''") & "'") <> "0" Then
+        If ReportCode <> "" AndAlso TextBoxPatientId.Text <> "" AndAlso GetSingleData("TestReports", "WordFileIncluded", "select coalesce(WordFileIncluded,0) as WordFileIncluded from TestReports where Code=?", ReportCode) <> "0" Then
             Try
                 WordFileHandling1()
             Catch ex As Exception

@@ -28,7 +28,7 @@ Partial Public Class PMS_TestReportGenerate3
 
     ''' <summary>The patient's blood group, which the Word report fills in.</summary>
     Private Sub TextBoxPatientId_TextChanged(sender As Object, e As EventArgs) Handles TextBoxPatientId.TextChanged
-        ComboBoxPatientBloodGroup.Text = GetSingleData("Patient", "PatientBloodGroup", "select PatientBloodGroup from Patient where PatientId='" & TextBoxPatientId.Text.Replace("'", "''") & "'")
+        ComboBoxPatientBloodGroup.Text = GetSingleData("Patient", "PatientBloodGroup", "select PatientBloodGroup from Patient where PatientId=?", TextBoxPatientId.Text)
     End Sub
 
     ''' <summary>Lists the tracks registered between the two dates; the one picked is opened.</summary>
@@ -36,7 +36,7 @@ Partial Public Class PMS_TestReportGenerate3
         Dim fGeneralSearch As New FormGeneralSearch()
         gSearchValue = ""
         fGeneralSearch.Text = "Track Search"
-        fGeneralSearch.PassQuery("select r.TrackNumber, r.PatientID, p.PatientName, r.TrackDate from Registration r left join Patient p on p.PatientId = r.PatientID where r.TrackDate >= '" & DateTimePickerDateFrom.Value.Date.ToString("yyyy-MM-dd") & "' and r.TrackDate < '" & DateTimePickerDateTo.Value.Date.AddDays(1).ToString("yyyy-MM-dd") & "' and r.TrackNumber in (select TrackNumber from RegistrationItems where JobType='T') order by r.TrackNumber")
+        fGeneralSearch.PassQuery("select r.TrackNumber, r.PatientID, p.PatientName, r.TrackDate from Registration r left join Patient p on p.PatientId = r.PatientID where r.TrackDate >= ? and r.TrackDate < ? and r.TrackNumber in (select TrackNumber from RegistrationItems where JobType='T') order by r.TrackNumber", DateTimePickerDateFrom.Value.Date, DateTimePickerDateTo.Value.Date.AddDays(1))
         If gSearchValue <> "" Then TextBoxTrackNumber.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""
     End Sub

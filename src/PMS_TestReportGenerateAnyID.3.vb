@@ -1114,7 +1114,7 @@ Partial Public Class PMS_TestReportGenerateAnyID
             Chart1.ChartAreas(0).AxisY.Interval = Double.NaN
             Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Transparent
             Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.Transparent
-            Dim chartValue As String = GetSingleData("DataImportDataChart", "ChartValue", "select top 1 ChartValue from DataImportDataChart Where TrackNumber='" & Replace(SampleID, "'", "''") & "' and TestName='" & Replace(pTestName, "'", "''") & "' order by EntryOn desc")
+            Dim chartValue As String = GetSingleData("DataImportDataChart", "ChartValue", "select top 1 ChartValue from DataImportDataChart Where TrackNumber=? and TestName=? order by EntryOn desc", SampleID, pTestName)
             SqlText = "exec spLISBase64DecodeValues ?"
             cmd = New OleDbCommand(SqlText, Conn)
             cmd.Parameters.AddWithValue("@ChartValue", If(chartValue, ""))

@@ -95,7 +95,7 @@ Partial Public Class PMS_TestReportGenerateAnyID
             DataGridView3("field5", r).Value = Row("field5")
             DataGridView3("DataFrom", r).Value = Row("DataFrom")
         Next
-        Dim PatientID As String = GetSingleData("Registration", "PatientID", "select PatientID from Registration where TrackNumber='" & TextBoxSampleID.Text.Trim.Replace("'", "''") & "'")
+        Dim PatientID As String = GetSingleData("Registration", "PatientID", "select PatientID from Registration where TrackNumber=?", TextBoxSampleID.Text.Trim)
         If PatientID = "" Then PatientID = ds.Tables("AnyIDLISData").AsEnumerable.Select(Function(r) r("PatientID") & "").FirstOrDefault(Function(p) p <> "")
         TextBoxPatientId.Text = If(PatientID, "")
         ShowSampleTests()
@@ -209,7 +209,7 @@ Partial Public Class PMS_TestReportGenerateAnyID
             For Each Value As Object In New Object() {ReportCode, SampleID, TextBoxPatientId.Text, If(TypeOf ComboBoxRefferedBy.SelectedValue Is String, ComboBoxRefferedBy.SelectedValue, ""),
                     RichTextBoxStudyName1.Rtf, RichTextBoxStudyName2.Rtf, RichTextBoxDose1.Rtf, RichTextBoxFindings.Rtf, RichTextBoxClinicalHistory.Rtf, RichTextBoxComments.Rtf,
                     DateTimePickerReportDate.Value.Date + DateTimePickerReportTime.Value.TimeOfDay, ReportFooterCode, UserName, CheckBoxCulture.Checked, CheckBoxDoubleImagePerRow.Checked, Format,
-                    GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME='" & ComboBoxReportByDoctor.Text.Replace("'", "''") & "'"), DateTimePickerSampleDate.Value}
+                    GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME=?", ComboBoxReportByDoctor.Text), DateTimePickerSampleDate.Value}
                 cmd.Parameters.AddWithValue("?", Value)
             Next
             cmdresults = cmd.ExecuteNonQuery()

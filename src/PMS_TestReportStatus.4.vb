@@ -29,7 +29,7 @@ Partial Public Class PMS_TestReportStatus
 
     ''' <summary>A title that is no saved footer is shown red: the report would go without one.</summary>
     Private Sub LabelFooterTitle_TextChanged(sender As Object, e As EventArgs) Handles LabelFooterTitle.TextChanged
-        Dim Footer As String = GetSingleData("GeneratedReportPredefinedValue", "Code", "Select top 1 Code From GeneratedReportPredefinedValue Where PredefinedField='Footer' and Title='" & LabelFooterTitle.Text.Replace("'", "''") & "'")
+        Dim Footer As String = GetSingleData("GeneratedReportPredefinedValue", "Code", "Select top 1 Code From GeneratedReportPredefinedValue Where PredefinedField='Footer' and Title=?", LabelFooterTitle.Text)
         LabelFooterTitle.ForeColor = If(Footer = "", Color.Red, Color.Black)
     End Sub
 
@@ -73,7 +73,7 @@ Partial Public Class PMS_TestReportStatus
 
     Private Sub ButtonTransfered_Click(sender As Object, e As EventArgs) Handles ButtonTransfered.Click
         Try
-            Dim TransferToDoctorCode As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "Select DOCTOR_CODE From DoctorSetup Where Doctor_Name + ' (' + Doctor_Status + ')'='" & ComboBoxTransferTo.Text.Replace("'", "''") & "'")
+            Dim TransferToDoctorCode As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "Select DOCTOR_CODE From DoctorSetup Where Doctor_Name + ' (' + Doctor_Status + ')'=?", ComboBoxTransferTo.Text)
             If ComboBoxTransferTo.Text = "" Or TransferToDoctorCode = "" Then
                 MessageBox.Show("Invalid Doctor.", belnelor) : Exit Sub
             End If
@@ -118,10 +118,10 @@ Partial Public Class PMS_TestReportStatus
     Private Sub ButtonNonGeneratedReports_Click(sender As Object, e As EventArgs) Handles ButtonNonGeneratedReports.Click
         Dim fGeneralSearch As New FormGeneralSearch()
         gSearchValue = ""
-        SqlText = "exec [spPatientNonGeneratedReports] @DateFrom='" & DTPFrom.Value.Date & "',@DateTo='" & DTPTo.Value.Date & "',@Department='" & ComboBoxDepartment.Text.Replace("'", "''") & "',@Report='NonGeneratedReportDepartmentWise'"
+        SqlText = "exec [spPatientNonGeneratedReports] @DateFrom=?,@DateTo=?,@Department=?,@Report='NonGeneratedReportDepartmentWise'"
         fGeneralSearch.Text = "Non_Generated_List_" & ComboBoxDepartment.Text
         fGeneralSearch.ComboBoxNoofColumns.Text = 7
-        fGeneralSearch.PassQuery(SqlText)
+        fGeneralSearch.PassQuery(SqlText, DTPFrom.Value.Date, DTPTo.Value.Date, ComboBoxDepartment.Text)
         If gSearchValue <> "" Then TextBoxTrackNo.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""
     End Sub
@@ -156,7 +156,7 @@ Partial Public Class PMS_TestReportStatus
 
     Private Sub SaveRecord(ByVal cbo As ComboBox, ByVal ItemName As String)
         Try
-            If GetSingleData("AlnoLiaItemValues", "ItemValue", "SELECT [ItemValue] FROM [AlnoLiaItemValues] Where [ItemName]='" & ItemName & "' and ItemValue=N'" & cbo.Text.Replace("'", "''") & "'") <> "" Then
+            If GetSingleData("AlnoLiaItemValues", "ItemValue", "SELECT [ItemValue] FROM [AlnoLiaItemValues] Where [ItemName]=? and ItemValue=?", ItemName, cbo.Text) <> "" Then
                 MessageBox.Show("Already Exists.", belnelor)
                 Exit Sub
             End If
@@ -180,7 +180,7 @@ Partial Public Class PMS_TestReportStatus
 
     Private Sub DeleteRecord(ByVal cbo As ComboBox, ByVal ItemName As String)
         Try
-            If GetSingleData("AlnoLiaItemValues", "ItemValue", "SELECT [ItemValue] FROM [AlnoLiaItemValues] Where [ItemName]='" & ItemName & "' and ItemValue=N'" & cbo.Text.Replace("'", "''") & "'") = "" Then
+            If GetSingleData("AlnoLiaItemValues", "ItemValue", "SELECT [ItemValue] FROM [AlnoLiaItemValues] Where [ItemName]=? and ItemValue=?", ItemName, cbo.Text) = "" Then
                 MessageBox.Show("Not Exists.", belnelor)
                 Exit Sub
             End If
@@ -258,7 +258,7 @@ Partial Public Class PMS_TestReportStatus
     Private Sub ButtonShowReport_Click(sender As Object, e As EventArgs) Handles ButtonShowReport.Click
         If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Dim r As Integer = DataGridView2.CurrentRow.Index
-        Dim DefaultReportFormat As String = GetSingleData("TestReports", "DefaultReportFormat", "select coalesce(DefaultReportFormat,'') as DefaultReportFormat from TestReports where Code='" & (DataGridView2("ReportCode", r).Value & "").Replace("'", "''") & "'")
+        Dim DefaultReportFormat As String = GetSingleData("TestReports", "DefaultReportFormat", "select coalesce(DefaultReportFormat,'') as DefaultReportFormat from TestReports where Code=?", DataGridView2("ReportCode", r).Value & "")
         If ReportGenerator Is Nothing OrElse ReportGenerator.IsDisposed Then ReportGenerator = New PMS_TestReportGenerate3
         ReportGenerator.LoadReport(DefaultReportFormat)
         ReportGenerator.MdiParent = MdiParent

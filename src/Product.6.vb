@@ -94,19 +94,87 @@ Partial Public Class Product
         End Try
         Conn.Close()
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        LoadDataP(ProductListSql(txtProductCode.Text))
+        LoadDataP(ProductListSql(txtProductCode.Text), Trim(txtProductCode.Text))
     End Sub
 
-    ''' <summary>The list query of ButtonShowAllProduct, narrowed to one code when one is given.</summary>
+    ''' <summary>
+    ''' LoadDataP for a query whose ? markers take Values in order.
+    ''' </summary>
+    Private Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
+        Dim ds1 As New DataSet
+        cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values
+            cmd.Parameters.AddWithValue("?", Value)
+        Next
+        da.SelectCommand = cmd
+        da.Fill(ds1, "PRODUCT")
+        DataGridView1.Rows.Clear()
+        For Each Row As DataRow In ds1.Tables("PRODUCT").Rows
+            Dim index As Integer = DataGridView1.Rows.Add()
+            For Each Name As String In {"PRODUCT_CODE", "PRODUCT_NAME", "PRODUCT_NAME_DISPLAY", "PRODUCT_GROUP", "PRODUCT_SUB_GROUP", "PRODUCT_COLOR", "PRODUCT_CATEGORY", "PRODUCT_SALES_UNIT", "PRODUCT_UNIT_COST", "PRODUCT_SALES_PRICE", "PRODUCT_BRAND", "PRODUCT_SUPPLIER", "PRODUCT_SERIAL_NUMBER", "ProductDepartment", "PRODUCT_MODEL", "PRODUCT_EXPIRY_DATE", "PRODUCT_SIZE", "PRODUCT_STYLE"}
+                DataGridView1.Item(Name, index).Value = Row(If(Name = "PRODUCT_SERIAL_NUMBER", "PRODUCT_SL_NO", Name))
+            Next
+        Next
+        ' Reset the detail fields to new-product defaults: VAT and profit 0, active and vatable
+        ' checked, meal savings "0.00".
+        TextBoxProductName.Text = ""
+        TextBoxProductNameDisplay.Text = ""
+        TextBoxDescription.Text = ""
+        cboCategory.Text = ""
+        TextBoxUnitCost.Text = ""
+        TextBoxVAT.Text = 0
+        TextBoxProfit.Text = 0
+        TextBoxSalesPrice.Text = ""
+        CheckBoxActive.Checked = True
+        TextBoxRemarks.Text = ""
+        TextBoxMealSaving.Text = "0.00"
+        TextBoxDiscountAmount.Text = ""
+        TextBoxDiscountPercent.Text = ""
+        TextBoxAuthor.Text = ""
+        TextBoxStock.Text = 0
+        TextBoxBeginingStock.Text = 0
+        TextBoxBeginingStockCostPrice.Text = 0
+        TextBoxBeginingStockSalesPrice.Text = 0
+        TextBoxProductLabel.Text = ""
+        TextBoxProductQuantity1.Text = ""
+        TextBoxProductPrice1.Text = ""
+        TextBoxProductQuantity2.Text = ""
+        TextBoxProductPrice2.Text = ""
+        TextBoxProductQuantity3.Text = ""
+        TextBoxProductPrice3.Text = ""
+        TextBoxProductQuantity4.Text = ""
+        TextBoxProductPrice4.Text = ""
+        TextBoxProductQuantity5.Text = ""
+        TextBoxProductPrice5.Text = ""
+        TextBoxProductQuantity6.Text = ""
+        TextBoxProductPrice6.Text = ""
+        CheckBoxHotItem.Checked = False
+        TextBoxHotItemQuantity.Text = ""
+        TextBoxMRPVATP.Text = ""
+        CheckBoxVatable.Checked = True
+
+        ' Clear every used-item mark, so ticks from the previously shown product do not carry
+        ' over.
+        With DataGridView2
+            For i As Integer = 0 To .Rows.Count - 1
+                .Item("USED_ITEM", i).Value = False
+                .Item("QUANITY_USED", i).Value = ""
+            Next
+        End With
+        ' With an empty result there is no row to read, so the defaults above stay in place.
+        If ds1.Tables("PRODUCT").Rows.Count > 0 Then LoadDataFromGrid()
+    End Sub
+
+    ''' <summary>The list query of ButtonShowAllProduct, narrowed to the code ? when one is given.</summary>
     Private Function ProductListSql(ByVal code As String) As String
         Return "SELECT PRODUCT_CODE, PRODUCT_NAME, PRODUCT_NAME_DISPLAY,PRODUCT_COLOR,PRODUCT_SUPPLIER, [PRODUCT_GROUP], [PRODUCT_SUB_GROUP], PRODUCT_SALES_PRICE, PRODUCT_EXPIRY_DATE, PRODUCT_SL_NO, PRODUCT_MODEL, PRODUCT_BRAND, PRODUCT_CATEGORY, PRODUCT_SALES_UNIT,PRODUCT_SIZE,PRODUCT_STYLE,PRODUCT_STOCK_IN_HAND,PRODUCT_BEGINING_STOCK,PRODUCT_UNIT_COST, Coalesce(ProductDepartment,'') as ProductDepartment FROM PRODUCT" &
-            If(code = "", "", " WHERE PRODUCT_CODE = '" & Replace(Trim(code), "'", "''") & "'")
+            If(code = "", "", " WHERE PRODUCT_CODE = ?")
     End Function
 
     ''' <summary>Typing a code that exists shows that product, as ProductIngredience does.</summary>
     Private Sub txtProductCode_TextChanged(sender As Object, e As EventArgs) Handles txtProductCode.TextChanged
         If txtProductCode.Text = "" OrElse NoRecordExists("PRODUCT", "PRODUCT_CODE", Trim(txtProductCode.Text), "", "") Then Exit Sub
-        LoadDataP(ProductListSql(txtProductCode.Text))
+        LoadDataP(ProductListSql(txtProductCode.Text), Trim(txtProductCode.Text))
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick

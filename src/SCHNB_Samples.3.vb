@@ -425,9 +425,13 @@ Partial Public Class SCHNB_Samples
         LoadTests()
     End Sub
 
-    Private Sub LoadDataP(ByVal SqlText As String)
+    ''' <summary>The samples of the query (its ? markers take Values in order) in the list.</summary>
+    Private Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
         Dim SampleDataset As New DataSet
         cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values
+            cmd.Parameters.AddWithValue("?", Value)
+        Next
         da.SelectCommand = cmd
         da.Fill(SampleDataset, "Sample")
         DataGridView1.Rows.Clear()

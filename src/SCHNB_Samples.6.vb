@@ -13,7 +13,7 @@ Partial Public Class SCHNB_Samples
         End If
         If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         Try
-            Dim EntryOn As String = GetSingleData("SCHNB_Sample_Collection", "EntryOn", "select EntryOn from SCHNB_Sample_Collection where SampleID='" & TextBoxSampletId.Text.Trim.Replace("'", "''") & "'")
+            Dim EntryOn As String = GetSingleData("SCHNB_Sample_Collection", "EntryOn", "select EntryOn from SCHNB_Sample_Collection where SampleID=?", TextBoxSampletId.Text.Trim)
             Conn.Open()
             cmd = New OleDbCommand("delete from SCHNB_Sample_Collection where SampleID=?", Conn)
             cmd.Parameters.AddWithValue("@SampleID", TextBoxSampletId.Text.Trim)
@@ -28,7 +28,7 @@ Partial Public Class SCHNB_Samples
             cmdresults = cmd.ExecuteNonQuery()
             Conn.Close()
             MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            LoadDataP("SELECT [SampleId],[ID],[Name],[Phone],[City],[SampleCollectionFrom] FROM [SCHNB_Sample_Collection] Where SampleID='" & TextBoxSampletId.Text.Trim.Replace("'", "''") & "'")
+            LoadDataP("SELECT [SampleId],[ID],[Name],[Phone],[City],[SampleCollectionFrom] FROM [SCHNB_Sample_Collection] Where SampleID=?", TextBoxSampletId.Text.Trim)
         Catch ex As Exception
             If Conn.State = ConnectionState.Open Then Conn.Close()
             MessageBox.Show(ex.Message, belnelor)

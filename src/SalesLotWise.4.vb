@@ -248,8 +248,9 @@ Partial Public Class SalesLotWise
             For x As Integer = 0 To .Rows.Count - 1
                 Dim Qty As Double = Val(.Item("QTY", x).Value), Code As String = .Item("ITEM_CODE", x).Value & "", ManualBatch As String = .Item("Batch_Manual", x).Value & ""
                 If Qty <= 0 Then Continue For
-                cmd = New OleDb.OleDbCommand("select cast(sum(Price) as float)/? as Price, Min(Receive_Date) as Receive_Date, Min([ExpireDate]) as [ExpireDate] from (select top " & Ceiling(Qty) & " Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=?" & If(ManualBatch <> "", " and Batch=?", "") & " order by RECEIVE_DATE,[ExpireDate]) t", Conn)
+                cmd = New OleDb.OleDbCommand("select cast(sum(Price) as float)/? as Price, Min(Receive_Date) as Receive_Date, Min([ExpireDate]) as [ExpireDate] from (select top (?) Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=?" & If(ManualBatch <> "", " and Batch=?", "") & " order by RECEIVE_DATE,[ExpireDate]) t", Conn)
                 cmd.Parameters.AddWithValue("@qty", Qty)
+                cmd.Parameters.AddWithValue("@top", CLng(Ceiling(Qty)))
                 cmd.Parameters.AddWithValue("@Product_Code", Code)
                 If ManualBatch <> "" Then cmd.Parameters.AddWithValue("@Batch", ManualBatch)
                 da.SelectCommand = cmd

@@ -201,8 +201,8 @@ Partial Public Class StockInProductReceiveMulty
     ''' StockOutProductTransfer works it out.
     ''' </summary>
     Private Function getAutoBatch(ByVal pID As String) As String
-        SqlText = "select count(Product_Code)+1 as Batch from STOCK_IN_PRODUCT_RECEIVE Where year(Receive_Date)=year(getdate()) and Product_Code='" & Replace(pID, "'", "''") & "'"
-        Return GetSingleData("STOCK_IN_PRODUCT_RECEIVE", "Batch", SqlText)
+        SqlText = "select count(Product_Code)+1 as Batch from STOCK_IN_PRODUCT_RECEIVE Where year(Receive_Date)=year(getdate()) and Product_Code=?"
+        Return GetSingleData("STOCK_IN_PRODUCT_RECEIVE", "Batch", SqlText, pID)
     End Function
 
 End Class

@@ -274,7 +274,7 @@ Partial Public Class StockInProductReturn
     ''' shows it.
     ''' </summary>
     Private Sub UpdateInvoiceDueAmount(ByVal InvoiceNumber As String, ByVal SaleDate As String)
-        Dim Due As String = GetSingleData("SALES", "InventoryDue", "SELECT coalesce(dbo.fnGetInventoryDue ('" & Replace(InvoiceNumber, "'", "''") & "','" & Replace(SaleDate, "'", "''") & "',''),0) as InventoryDue")
+        Dim Due As String = GetSingleData("SALES", "InventoryDue", "SELECT coalesce(dbo.fnGetInventoryDue (?,?,''),0) as InventoryDue", InvoiceNumber, SaleDate)
         For Each Row As DataGridViewRow In DataGridView1.Rows
             If Convert.ToString(Row.Cells("INVOICE_NUMBER").Value) = InvoiceNumber Then
                 Row.Cells("InventoryDue").Value = Due

@@ -20,11 +20,43 @@ Partial Public Class StockOutProductPartyReturn
     ''' date, to pick the ones going back (a double-click on the row).
     ''' </summary>
     Private Sub ButtonShowReceive_Click(sender As Object, e As EventArgs) Handles ButtonShowReceive.Click
+        Dim Values As New List(Of Object) From {CDate(DateTimePickerSaleDateFrom.Value.Date & " " & DateTimePickerSaleTimeFrom.Value.ToLongTimeString), CDate(DateTimePickerSaleDateTo.Value.Date & " " & DateTimePickerSaleTimeTo.Value.ToLongTimeString)}
+        If Trim(ComboBoxSupplierName.Text) <> "" Then Values.Add(ComboBoxSupplierName.Text)
+        If Trim(TextBoxSearchInvoiceNo.Text) <> "" Then Values.Add(TextBoxSearchInvoiceNo.Text)
         LoadDataP("select r.PRODUCT_CODE, p.PRODUCT_NAME, r.CHALLAN_NUMBER, r.SUPPLIER, s.PARTY_NAME as SUPPLIER_NAME, r.RECEIVE_DATE, r.QUANTITY, coalesce(r.NetUnitCost, r.PRICE) as NetUnitCost, r.VAT, r.ExpireDate, r.UnitSalePrice, coalesce(r.BATCH,'1') as Batch " &
                   "from STOCK_IN_PRODUCT_RECEIVE r left join PRODUCT p on p.PRODUCT_CODE = r.PRODUCT_CODE left join PARTY s on s.PARTY_CODE = r.SUPPLIER " &
-                  "where r.RECEIVE_DATE between '" & CDate(DateTimePickerSaleDateFrom.Value.Date & " " & DateTimePickerSaleTimeFrom.Value.ToLongTimeString) & "' and '" & CDate(DateTimePickerSaleDateTo.Value.Date & " " & DateTimePickerSaleTimeTo.Value.ToLongTimeString) & "'" &
-                  If(Trim(ComboBoxSupplierName.Text) = "", "", " and s.PARTY_NAME = '" & Replace(ComboBoxSupplierName.Text, "'", "''") & "'") &
-                  If(Trim(TextBoxSearchInvoiceNo.Text) = "", "", " and r.CHALLAN_NUMBER = '" & Replace(TextBoxSearchInvoiceNo.Text, "'", "''") & "'") & " order by r.RECEIVE_DATE")
+                  "where r.RECEIVE_DATE between ? and ?" &
+                  If(Trim(ComboBoxSupplierName.Text) = "", "", " and s.PARTY_NAME = ?") &
+                  If(Trim(TextBoxSearchInvoiceNo.Text) = "", "", " and r.CHALLAN_NUMBER = ?") & " order by r.RECEIVE_DATE", Values.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' LoadDataP for a query whose ? markers take Values in order.
+    ''' </summary>
+    Private Sub LoadDataP(ByVal SqlText As String, ByVal ParamArray Values() As Object)
+        cmd = New OleDbCommand(SqlText, Conn)
+        For Each Value As Object In Values
+            cmd.Parameters.AddWithValue("?", Value)
+        Next
+        da.SelectCommand = cmd
+        If ds.Tables("PRODUCT") IsNot Nothing Then ds.Tables("PRODUCT").Clear()
+        da.Fill(ds, "PRODUCT")
+        DataGridView1.Rows.Clear()
+        For Each Row As DataRow In ds.Tables("PRODUCT").Rows
+            Dim r As Integer = DataGridView1.Rows.Add()
+            DataGridView1.Item("RECEIVED_PRODUCT_CODE", r).Value = Row("PRODUCT_CODE")
+            DataGridView1.Item("RECEIVED_PRODUCT_NAME", r).Value = Row("PRODUCT_NAME")
+            DataGridView1.Item("RECEIVED_CHALLAN_NUMBER", r).Value = Row("CHALLAN_NUMBER")
+            DataGridView1.Item("RECEIVED_SUPPLIER", r).Value = Row("SUPPLIER")
+            DataGridView1.Item("RECEIVED_SUPPLIER_NAME", r).Value = Row("SUPPLIER_NAME")
+            DataGridView1.Item("RECEIVED_DATE", r).Value = Row("RECEIVE_DATE")
+            DataGridView1.Item("RECEIVED_QUANTITY", r).Value = Row("QUANTITY")
+            DataGridView1.Item("RECEIVED_PRICE", r).Value = Row("NetUnitCost")
+            DataGridView1.Item("RECEIVED_VAT", r).Value = Row("VAT")
+            DataGridView1.Item("RECEIVED_ExpireDate", r).Value = Row("ExpireDate")
+            DataGridView1.Item("RECEIVED_UnitSalePrice", r).Value = Row("UnitSalePrice")
+            DataGridView1.Item("BatchNo", r).Value = Row("Batch")
+        Next
     End Sub
 
     Private Sub DataGridView1_Click(sender As Object, e As EventArgs) Handles DataGridView1.Click

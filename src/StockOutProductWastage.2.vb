@@ -21,7 +21,7 @@ Partial Public Class StockOutProductWastage
         End If
         Dim search As New FormGeneralSearch
         search.Text = "Invoice_List_" & Now.ToString
-        search.PassQuery("select Challan_Number as [Invoice Number], (select PARTY_NAME from Party where Party.PARTY_CODE=STOCK_IN_PRODUCT_RECEIVE_MASTER.Supplier) as [Supplier Name], convert(varchar(30),Receive_Date,103) as [Receive Date], NetInvoiceAmount, Entry_On from STOCK_IN_PRODUCT_RECEIVE_MASTER Where SUPPLIER=(select PARTY_CODE from Party where PARTY_NAME=N'" & Replace(ComboBoxSupplier.Text, "'", "''") & "')")
+        search.PassQuery("select Challan_Number as [Invoice Number], (select PARTY_NAME from Party where Party.PARTY_CODE=STOCK_IN_PRODUCT_RECEIVE_MASTER.Supplier) as [Supplier Name], convert(varchar(30),Receive_Date,103) as [Receive Date], NetInvoiceAmount, Entry_On from STOCK_IN_PRODUCT_RECEIVE_MASTER Where SUPPLIER=(select PARTY_CODE from Party where PARTY_NAME=?)", ComboBoxSupplier.Text)
     End Sub
 
     Private Sub ButtonInvoiceNumber_GotFocus(sender As Object, e As EventArgs) Handles ButtonInvoiceNumber.GotFocus
