@@ -25,7 +25,7 @@ Partial Public Class scm_DepartmentItemReceive
         VatModification()
     End Sub
 
-    Private Sub ButtonSaveDraft_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonSaveDraft_Click(sender As Object, e As EventArgs) Handles ButtonSaveDraft.Click
         Dim GRN, SQL As String
         Dim MasterList As String = ""
         Dim DetailList As String = ""
@@ -184,7 +184,7 @@ Partial Public Class scm_DepartmentItemReceive
         command.Parameters.AddWithValue("?", "" & value)
     End Sub
 
-    Private Sub CheckBoxAutoVatP_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxAutoVatP_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAutoVatP.CheckedChanged
         TextBoxVATPercent.Enabled = CheckBoxAutoVatP.Checked
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class scm_DepartmentItemReceive
 
     End Sub
 
-    Private Sub TextBoxItemCodes_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxItemCodes_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxItemCodeS.KeyUp
         If e.KeyCode = Keys.Enter Then
             Dim ItemName As String = GetSingleData("ItemCode", "ItemName", "select top 1 ItemName from scm_Items where ItemCode='" & Replace(TextBoxItemCodeS.Text, "'", "''") & "'")
             If ItemName = "" Then

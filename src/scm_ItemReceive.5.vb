@@ -183,6 +183,17 @@ Partial Public Class scm_ItemReceive
     ''' the save uses, and the totals are shown.
     ''' </summary>
     Private Sub VatModification()
+        ' Writing the line cells raises CellValueChanged, which comes back here; that inner call is skipped.
+        If Recalculating Then Exit Sub
+        Recalculating = True
+        Try
+            RecalculateLines()
+        Finally
+            Recalculating = False
+        End Try
+    End Sub
+    Private Recalculating As Boolean
+    Private Sub RecalculateLines()
         TotalTradePrice = 0 : TotalVAT = 0 : TotalInventorySalePrice = 0
         With DataGridView1
             For i As Integer = 0 To .Rows.Count - 1

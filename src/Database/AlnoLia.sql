@@ -2798,12 +2798,7 @@ CREATE TABLE scm_ItemRequisitionMaster (
     RequisitionApprovedBy TEXT COLLATE NOCASE,
     RequisitionApprovedByDesignation TEXT COLLATE NOCASE,
     RequisitionApprovedByDepartment TEXT COLLATE NOCASE,
-    RequisitionApprovedOn DATETIME,
-    InventoryCode TEXT COLLATE NOCASE,
-    ItemName TEXT COLLATE NOCASE,
-    OrderQuantity NUMERIC,
-    OrderWeight NUMERIC,
-    OrderSize NUMERIC
+    RequisitionApprovedOn DATETIME
 );
 
 CREATE TABLE scm_ItemReturnToParty (

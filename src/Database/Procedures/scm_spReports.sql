@@ -1,0 +1,42 @@
+-- params: @ReportName, @DateFrom, @DateTo, @Administrator, @EntryBy, @InvoiceNo, @ID, @ReceiptNumber, @ReceiveFromType, @Branch, @Location, @Currency, @PaymentMethod
+-- SCM report tables, picked by @ReportName: one row per line of the document @InvoiceNo, with its
+-- header, the item's name and unit and the party's name.
+
+-- when @ReportName = 'scmItemReceive'
+-- Supplier receipt @InvoiceNo of party @ID (every line, every warehouse it went to).
+SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATCH, nullif(r.ExpireDate, '') AS ExpireDate, r.SLNo,
+    r.QUANTITY * r.PRICE AS TotalPrice, i.ItemName, i.ItemUnit, p.PARTY_NAME AS SupplierName
+FROM scm_ItemReceiveMaster m JOIN scm_ItemReceive r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER AND r.SUPPLIER = m.SUPPLIER
+    LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE LEFT JOIN Party p ON p.PARTY_CODE = m.SUPPLIER
+WHERE m.CHALLAN_NUMBER = @InvoiceNo AND m.SUPPLIER = @ID ORDER BY r.SLNo;
+
+-- when @ReportName = 'scmItemReceiveDraft'
+-- The same from the draft tables.
+SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATCH, nullif(r.ExpireDate, '') AS ExpireDate, r.SLNo,
+    r.QUANTITY * r.PRICE AS TotalPrice, i.ItemName, i.ItemUnit, p.PARTY_NAME AS SupplierName
+FROM scm_ItemReceiveMasterDraft m JOIN scm_ItemReceiveDraft r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER AND r.SUPPLIER = m.SUPPLIER
+    LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE LEFT JOIN Party p ON p.PARTY_CODE = m.SUPPLIER
+WHERE m.CHALLAN_NUMBER = @InvoiceNo AND m.SUPPLIER = @ID ORDER BY r.SLNo;
+
+-- when @ReportName = 'scmItemReceiveMaster'
+-- Every receipt of party @ID filed under master invoice @InvoiceNo.
+SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATCH, r.SLNo,
+    r.QUANTITY * r.PRICE AS TotalPrice, i.ItemName, i.ItemUnit, p.PARTY_NAME AS SupplierName
+FROM scm_ItemReceiveMaster m JOIN scm_ItemReceive r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER AND r.SUPPLIER = m.SUPPLIER
+    LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE LEFT JOIN Party p ON p.PARTY_CODE = m.SUPPLIER
+WHERE m.MasterInvoiceNo = @InvoiceNo AND (@ID = '' OR m.SUPPLIER = @ID) ORDER BY m.CHALLAN_NUMBER, r.SLNo;
+
+-- when @ReportName = 'scmDepartmentItemReceive'
+-- Department receipt @InvoiceNo: what went from ReceiveFrom to the department ReceiveAt.
+SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATCH, nullif(r.ExpireDate, '') AS ExpireDate, r.SLNo,
+    r.QUANTITY * r.PRICE AS TotalPrice, i.ItemName, i.ItemUnit
+FROM scm_DepartmentItemReceiveMaster m JOIN scm_DepartmentItemReceive r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER
+    LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE
+WHERE m.CHALLAN_NUMBER = @InvoiceNo ORDER BY r.SLNo;
+
+-- when @ReportName = 'scmDepartmentItemReceiveDraft'
+SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATCH, nullif(r.ExpireDate, '') AS ExpireDate, r.SLNo,
+    r.QUANTITY * r.PRICE AS TotalPrice, i.ItemName, i.ItemUnit
+FROM scm_DepartmentItemReceiveMasterDraft m JOIN scm_DepartmentItemReceiveDraft r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER
+    LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE
+WHERE m.CHALLAN_NUMBER = @InvoiceNo ORDER BY r.SLNo;

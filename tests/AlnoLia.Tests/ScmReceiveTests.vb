@@ -1,0 +1,83 @@
+Imports System.Reflection
+
+''' <summary>SCM: item receive against a purchase order, department receive, and the movements after.</summary>
+Public Class ScmReceiveTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    ''' <summary>The rows the report was given: the forms clear their kept report table once it is shown.</summary>
+    Friend Shared Function Printed(ByVal table As String, ByVal print As Button) As DataTable
+        Dim kept As DataTable = If(ds.Tables(table), ds.Tables.Add(table))
+        Dim copy As DataTable = Nothing
+        AddHandler kept.TableClearing, Sub(s, e) If kept.Rows.Count > 0 Then copy = kept.Copy()
+        print.PerformClick()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        Return If(copy, kept.Copy())
+    End Function
+
+    Friend Shared Sub TwoItems()
+        TestDatabase.Scalar("insert into scm_Items (ItemCode, ItemName, ItemUnitCost, ItemUnitVatP, ItemSalesPrice, ItemActive, ItemStockInHand) values ('I001', 'Cotton Yarn', 40, 0, 60, 1, 0), ('I002', 'Zipper', 5, 0, 8, 1, 0)")
+        TestDatabase.Scalar("insert into PARTY (PARTY_CODE, PARTY_NAME, PARTY_ACTIVE) values ('S01', 'Yarn Mills', 1)")
+    End Sub
+
+    <Fact>
+    Public Sub AnApprovedPurchaseOrderIsReceivedWithVatAndDiscount()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("insert into scm_PurchaseOrderMaster (PurchaseOrderNumber, PurchaseOrderStatus, Supplier) values ('PO-1', 'Approved', 'S01')")
+        TestDatabase.Scalar("insert into scm_PurchaseOrderDetails (PurchaseOrderNumber, InventoryCode, OrderQuantity, OrderWeight, OrderSize, SN) values ('PO-1', 'I001', 10, 0, 0, 1), ('PO-1', 'I002', 20, 0, 0, 2)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_ItemReceive
+            Part(Of TextBox)(form, "TextBoxReceiveAt").Text = "Central"
+            Part(Of Control)(form, "ButtonSave").Visible = True
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Yarn Mills"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "CH-1"
+            Part(Of TextBox)(form, "TextBoxPurchaseOrderNo").Text = "PO-1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal(3, grid.Rows.Count)
+            ' The supplier delivered 8 of the 10 ordered yarns.
+            grid("Qty", 0).Value = "8"
+            Part(Of CheckBox)(form, "CheckBoxAutoVatP").Checked = True
+            Part(Of TextBox)(form, "TextBoxVATPercent").Text = "10"
+            Part(Of TextBox)(form, "TextBoxLessDiscountAmount").Text = "30"
+            Assert.Equal("42", Part(Of TextBox)(form, "TextBoxTotalVAT").Text)
+            Assert.Equal("432", Part(Of TextBox)(form, "TextBoxNetInvoiceAmount").Text)
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal("Record saved properly.", prompts.Messages.Last())
+            Dim report As DataTable = Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview"))
+            Assert.Equal({"Cotton Yarn 8 32", "Zipper 20 10"}, report.Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("VAT")).ToArray())
+        End Using
+        Assert.Equal("PO-1 420 42 30 432", TestDatabase.Scalar("select PurchaseOrderNo || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_ItemReceiveMaster where CHALLAN_NUMBER = 'CH-1'"))
+        Assert.Equal("8 20", TestDatabase.Scalar("select group_concat(ItemStockInHand, ' ') from (select ItemStockInHand from scm_Items order by ItemCode)"))
+    End Sub
+
+    <Fact>
+    Public Sub ADepartmentReceivesARequisitionFromTheCentralStore()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("update scm_Items set ItemStockInHand = 50")
+        TestDatabase.Scalar("insert into scm_ItemRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate) values ('RQ-1', 'Department 1', '2026-12-01')")
+        TestDatabase.Scalar("insert into scm_ItemRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('RQ-1', 1, 'I001', 6, 0, 0)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_DepartmentItemReceive
+            Part(Of TextBox)(form, "TextBoxReceiveAt").Text = "Department 1"
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Central"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "DR-1"
+            Part(Of TextBox)(form, "TextBoxOrderNo").Text = "RQ-1"
+            Part(Of CheckBox)(form, "CheckBoxAutoVatP").Checked = True
+            Part(Of TextBox)(form, "TextBoxVATPercent").Text = "5"
+            Part(Of TextBox)(form, "TextBoxLessDiscountAmount").Text = "2"
+            Assert.Equal("250", Part(Of TextBox)(form, "TextBoxNetInvoiceAmount").Text)
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal("Record saved properly.", prompts.Messages.Last())
+            Assert.Equal("Cotton Yarn 6 Department 1", Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview")).Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("ReceiveAt")).Single())
+        End Using
+        Assert.Equal("Central RQ-1 240 12 2 250", TestDatabase.Scalar("select ReceiveFrom || ' ' || ORDER_REF_NUMBER || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_DepartmentItemReceiveMaster where CHALLAN_NUMBER = 'DR-1'"))
+        Assert.Equal("44 6", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
+    End Sub
+End Class
