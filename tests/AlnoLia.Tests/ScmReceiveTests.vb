@@ -13,7 +13,7 @@ Public Class ScmReceiveTests
         AddHandler kept.TableClearing, Sub(s, e) If kept.Rows.Count > 0 Then copy = kept.Copy()
         print.PerformClick()
         Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
-        Return If(copy, kept.Copy())
+        Return If(kept.Rows.Count > 0, kept.Copy(), copy)
     End Function
 
     Friend Shared Sub TwoItems()
@@ -79,5 +79,83 @@ Public Class ScmReceiveTests
         End Using
         Assert.Equal("Central RQ-1 240 12 2 250", TestDatabase.Scalar("select ReceiveFrom || ' ' || ORDER_REF_NUMBER || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_DepartmentItemReceiveMaster where CHALLAN_NUMBER = 'DR-1'"))
         Assert.Equal("44 6", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
+    End Sub
+
+    Private Shared Sub Handle(ByVal form As Object, ByVal name As String, ByVal e As EventArgs)
+        form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, e})
+    End Sub
+
+    Private Shared Function Opened(Of T As {Form, New})(ByVal preset As Action(Of T)) As T
+        Dim form As New T
+        preset(form)
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Private Shared Sub AddByCode(ByVal form As Form, ByVal qty As String, ByVal at As Date)
+        Part(Of TextBox)(form, "TextBoxItemCode").Text = "I001"
+        Handle(form, "TextBoxItemCode_KeyUp", New KeyEventArgs(Keys.Enter))
+        Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+        grid("Qty", 0).Value = qty
+        grid("Batch", 0).Value = "B1"
+        For Each picker In form.Controls.Find("DateTimePickerConsumeTime", True).Concat(form.Controls.Find("DateTimePickerConsumeDate", True)).Concat(form.Controls.Find("DateTimePickerReturnDate", True))
+            DirectCast(picker, DateTimePicker).Value = at
+        Next
+        Part(Of Button)(form, "btnSave").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ItemsGoToADepartmentForASchedule_AreConsumed_ComeBack_AndGoBackToTheParty_AndTheLedgerShowsEachMove()
+        TestDatabase.Fresh()
+        TwoItems()
+        Dim today As Date = Date.Today
+        TestDatabase.Scalar("update scm_Items set ItemStockInHand = 50 where ItemCode = 'I001'")
+        TestDatabase.Scalar("insert into scm_ItemReceive (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, Weight, Size, PRICE, VAT, BATCH, WarehouseNo) values ('I001', 'CH-1', 'S01', '" & today.AddDays(-1).ToString("yyyy-MM-dd") & " 09:00:00', 50, 0, 0, 40, 0, 'B1', '')")
+        TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, ItemName, ScheduleRequiredQty, SN) values ('PS-1', 'Cotton Yarn', 12, 1)")
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As scm_ItemDistribute = Opened(Of scm_ItemDistribute)(Sub(f) Part(Of ComboBox)(f, "ComboBoxTransferFrom").Text = "Central")
+                Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Department 1"
+                Part(Of TextBox)(form, "TextBoxProductionScheduleNo").Text = "PS-1"
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                Assert.Equal("Cotton Yarn 12 50", grid("dgvProductName", 0).Value & " " & grid("Required", 0).Value & " " & grid("Stock", 0).Value)
+                ' The lots left at Central show for the issue to be taken from.
+                Handle(form, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
+                Dim lots As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+                Assert.Equal("B1 50", lots("dgvBATCH", 0).Value & " " & lots("dgvRemainQuantity", 0).Value)
+                lots("dgvIssueQuantity", 0).Value = "12"
+                Assert.Equal("12 B1", grid("Qty", 0).Value & " " & grid("Batch", 0).Value)
+                Part(Of DateTimePicker)(form, "DateTimePickerTransferTime").Value = today.AddHours(10)
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Assert.Equal("Record saved properly.", prompts.Messages.Last())
+            End Using
+            Assert.Equal("38 12", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
+            Using form As scm_ItemConsume = Opened(Of scm_ItemConsume)(Sub(f) Part(Of ComboBox)(f, "ComboBoxWarehouse").Text = "Central")
+                Part(Of ComboBox)(form, "ComboBoxConsumeType").Text = "Consume"
+                AddByCode(form, "5", today.AddHours(11))
+            End Using
+            Using form As scm_DepartmentItemReturn = Opened(Of scm_DepartmentItemReturn)(Sub(f) Part(Of ComboBox)(f, "ComboBoxDepartment").Text = "Department 1")
+                Part(Of ComboBox)(form, "ComboBoxReturnTo").Text = "Central"
+                AddByCode(form, "2", today.AddHours(12))
+            End Using
+            Using form As scm_ItemReturnToParty = Opened(Of scm_ItemReturnToParty)(Sub(f) Part(Of ComboBox)(f, "ComboBoxReturnFrom").Text = "Central")
+                Part(Of DateTimePicker)(form, "DateTimePickerSaleDateFrom").Value = today.AddDays(-2)
+                Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+                form.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+                Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = "3"
+                Part(Of DateTimePicker)(form, "DateTimePickerReturnDate").Value = today.AddHours(13)
+                Part(Of Button)(form, "btnSave").PerformClick()
+            End Using
+            Assert.Equal(4, prompts.Messages.Where(Function(m) m = "Record saved properly.").Count())
+            Assert.Equal("32 10", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
+            Using form As scm_ItemDistribute = Opened(Of scm_ItemDistribute)(Sub(f) Part(Of ComboBox)(f, "ComboBoxTransferFrom").Text = "Central")
+                Part(Of DateTimePicker)(form, "DateTimePickerDateFrom").Value = today.AddDays(-2)
+                Part(Of TextBox)(form, "TextBoxItemCode").Text = "I001"
+                Handle(form, "TextBoxItemCode_KeyUp", New KeyEventArgs(Keys.Enter))
+                Dim ledger As DataTable = Printed("StockInReport", Part(Of Button)(form, "ButtonItemLedger"))
+                Assert.Equal({"Received from Yarn Mills 50 0 50", "Issued to Department 1 0 12 38", "Consume 0 5 33", "Returned from Department 1 2 0 35", "Returned to Yarn Mills 0 3 32"},
+                             ledger.Rows.Cast(Of DataRow).Select(Function(r) r("Particulars") & " " & r("ReceiveQuantity") & " " & r("IssueQuantity") & " " & r("BalanceQuantity")).ToArray())
+            End Using
+        End Using
     End Sub
 End Class

@@ -4,6 +4,9 @@
 --   scm_ItemReceive            into a warehouse from the supplier (WarehouseNo '' Central, '2', '3')
 --   scm_DepartmentItemReceive  out of the warehouse ReceiveFrom into the department ReceiveAt
 --   scm_ItemReturnToParty      out of the warehouse ReturnFrom back to the supplier
+--   scm_ItemDistribute         out of the warehouse TRANSFER_FROM into the department TRANSFER_TO
+--   scm_ItemConsume            used up (consumed or wasted) at the Warehouse
+--   scm_DepartmentItemReturn   out of the department RETURN_FROM back into the warehouse RETURN_TO
 -- PRODUCT_CODE is read as text, as scm_Items.ItemCode is.
 
 -- when @RecordName IN ('scm_ItemLedgerLotWise', 'scm_ItemLedgerLotWiseByGroup')
@@ -26,6 +29,16 @@ SELECT * FROM (
         FROM scm_DepartmentItemReceive d JOIN scm_DepartmentItemReceiveMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
         UNION ALL SELECT r.ItemCode, r.ReturnFrom, r.BATCH, r.RETURN_DATE, r.CHALLAN_NUMBER, 'Returned to ' || coalesce(p.PARTY_NAME, r.SUPPLIER), 0, r.QUANTITY, 0, r.Weight, 0, r.Size
         FROM scm_ItemReturnToParty r LEFT JOIN Party p ON p.PARTY_CODE = r.SUPPLIER
+        UNION ALL SELECT CAST(d.PRODUCT_Code AS TEXT), m.TRANSFER_TO, d.BATCH, m.TRANSFER_DATE, m.CHALLAN_NUMBER, 'Received from ' || m.TRANSFER_FROM, d.Quantity, 0, d.Weight, 0, d.Size, 0
+        FROM scm_ItemDistribute d JOIN scm_ItemDistributeMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
+        UNION ALL SELECT CAST(d.PRODUCT_Code AS TEXT), m.TRANSFER_FROM, d.BATCH, m.TRANSFER_DATE, m.CHALLAN_NUMBER, 'Issued to ' || m.TRANSFER_TO, 0, d.Quantity, 0, d.Weight, 0, d.Size
+        FROM scm_ItemDistribute d JOIN scm_ItemDistributeMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
+        UNION ALL SELECT ItemCode, Warehouse, BATCH, CONSUME_DATE, CHALLAN_NUMBER, coalesce(CONSUME_TYPE, 'Consume'), 0, QUANTITY, 0, Weight, 0, Size
+        FROM scm_ItemConsume
+        UNION ALL SELECT ItemCode, RETURN_TO, BATCH, RETURN_DATE, CHALLAN_NUMBER, 'Returned from ' || RETURN_FROM, QUANTITY, 0, Weight, 0, Size, 0
+        FROM scm_DepartmentItemReturn
+        UNION ALL SELECT ItemCode, RETURN_FROM, BATCH, RETURN_DATE, CHALLAN_NUMBER, 'Returned to ' || RETURN_TO, 0, QUANTITY, 0, Weight, 0, Size
+        FROM scm_DepartmentItemReturn
     ) m
     LEFT JOIN scm_Items i ON i.ItemCode = m.ItemCode
     LEFT JOIN scm_ItemsDetail g ON g.ItemCode = m.ItemCode
@@ -61,6 +74,16 @@ UPDATE scm_Items SET (ItemStockInHand, ItemStockInHandWeight, ItemStockInHandSiz
         FROM scm_DepartmentItemReceive d JOIN scm_DepartmentItemReceiveMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
         UNION ALL SELECT ItemCode, ReturnFrom, RETURN_DATE, -QUANTITY, -Weight, -Size
         FROM scm_ItemReturnToParty
+        UNION ALL SELECT CAST(d.PRODUCT_Code AS TEXT), m.TRANSFER_TO, m.TRANSFER_DATE, d.Quantity, d.Weight, d.Size
+        FROM scm_ItemDistribute d JOIN scm_ItemDistributeMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
+        UNION ALL SELECT CAST(d.PRODUCT_Code AS TEXT), m.TRANSFER_FROM, m.TRANSFER_DATE, -d.Quantity, -d.Weight, -d.Size
+        FROM scm_ItemDistribute d JOIN scm_ItemDistributeMaster m ON m.CHALLAN_NUMBER = d.CHALLAN_NUMBER
+        UNION ALL SELECT ItemCode, Warehouse, CONSUME_DATE, -QUANTITY, -Weight, -Size
+        FROM scm_ItemConsume
+        UNION ALL SELECT ItemCode, RETURN_TO, RETURN_DATE, QUANTITY, Weight, Size
+        FROM scm_DepartmentItemReturn
+        UNION ALL SELECT ItemCode, RETURN_FROM, RETURN_DATE, -QUANTITY, -Weight, -Size
+        FROM scm_DepartmentItemReturn
     ) m
     WHERE m.ItemCode = scm_Items.ItemCode AND date(m.MoveDate) BETWEEN date(@DateFrom) AND date(@DateTo));
 SELECT ItemCode, ItemName, ItemStockInHand, ItemStockInHandWarehouse2, ItemStockInHandWarehouse3, ItemStockInHandDept1, ItemStockInHandDept2, ItemStockInHandDept3
