@@ -158,4 +158,33 @@ Public Class ScmReceiveTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACuttingDistributionTakesTheScheduleItemsOfAStyleAndAnAddedItem()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("update scm_Items set ItemType = 'Accessories' where ItemCode = 'I002'")
+        TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, BuyerProposedDeliveryDate, ItemName, DepartmentName, ScheduleRequiredQty, ScheduleQty, ProductionQty, OrderQty, SN) values ('PS-1', 'ST-7', '2026-12-31 00:00:00', 'Cotton Yarn', 'Department 1', 120, 100, 100, 100, 1)")
+        Using prompts As New Prompts(DialogResult.OK), form As New scm_CuttingDistribution
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxScheduleNo").Text = "PS-1"
+            ' The style picked from the schedule's styles brings its items.
+            Handle(form, "ComboBoxStyleNo_SelectedIndexChanged", EventArgs.Empty)
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal("ST-7 Cotton Yarn 120", grid("dgvStyleNo", 0).Value & " " & grid("ItemName", 0).Value & " " & grid("ItemDistributionQuantity", 0).Value)
+            Part(Of ComboBox)(form, "ComboBoxItemType").Text = "Accessories"
+            Handle(form, "ComboBoxItemType_SelectedIndexChanged", EventArgs.Empty)
+            Dim names As ComboBox = Part(Of ComboBox)(form, "ComboBoxItemName")
+            Assert.Equal({"Zipper"}, names.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("ItemName"))).ToArray())
+            names.Text = "Zipper"
+            Part(Of TextBox)(form, "TextBoxItemDistributionQuantity").Text = "40"
+            Part(Of Button)(form, "ButtonAddItem").PerformClick()
+            Part(Of Button)(form, "ButtonAddItem").PerformClick()
+            Assert.Equal("Item already added.", prompts.Messages.Single())
+            Assert.Equal("ST-7 I002 Zipper 40", grid("dgvStyleNo", 1).Value & " " & grid("ItemID", 1).Value & " " & grid("ItemName", 1).Value & " " & grid("ItemDistributionQuantity", 1).Value)
+            Dim summary As DataGridView = Part(Of DataGridView)(form, "DataGridView3")
+            Assert.Equal({"Cotton Yarn 120", "Zipper 40"}, summary.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("SummaryItem").Value & " " & r.Cells("TotalQuantity").Value).ToArray())
+        End Using
+    End Sub
 End Class
