@@ -52,6 +52,7 @@ Friend Module scm_ItemMovement
     ''' name combo; a name already on another line is left alone.
     ''' </summary>
     Public Sub SetLineItem(ByVal grid As DataGridView, ByVal i As Integer, ByVal name As String, ByVal place As String)
+        If i >= 0 AndAlso i < grid.Rows.Count AndAlso CStr(grid("dgvProductName", i).Value & "") = name Then Exit Sub
         For Each line As DataGridViewRow In grid.Rows
             If line.Index <> i AndAlso Not line.IsNewRow AndAlso CStr(line.Cells("dgvProductName").Value & "") = name Then Exit Sub
         Next

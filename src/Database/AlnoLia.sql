@@ -3729,3 +3729,12 @@ CREATE TABLE PatientOperationListPatients (
 INSERT INTO DataImport (FileNo, FileName, UserName, Password, TableName, SearchField, SearchExt, TrackColumnNo, TestNameColumnNo, ResultColumnNo, IP, Port, DataRowNo) VALUES
     ('1', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('2', '', '', '', '', '', '', '0', '0', '0', '', '', 1),
     ('3', '', '', '', '', '', '', '0', '0', '0', '', '', 1), ('4', '', '', '', '0', '', '', '1', '2', '3', '', '', 2);
+
+CREATE TABLE scm_PurchaseRequisitionDetails (
+    RequisitionNumber TEXT COLLATE NOCASE,
+    SN NUMERIC,
+    InventoryCode TEXT COLLATE NOCASE,
+    OrderQuantity NUMERIC,
+    OrderWeight NUMERIC,
+    OrderSize NUMERIC
+);

@@ -40,3 +40,25 @@ SELECT m.*, r.PRODUCT_CODE, r.QUANTITY, r.Weight, r.Size, r.PRICE, r.VAT, r.BATC
 FROM scm_DepartmentItemReceiveMasterDraft m JOIN scm_DepartmentItemReceiveDraft r ON r.CHALLAN_NUMBER = m.CHALLAN_NUMBER
     LEFT JOIN scm_Items i ON i.ItemCode = r.PRODUCT_CODE
 WHERE m.CHALLAN_NUMBER = @InvoiceNo ORDER BY r.SLNo;
+
+-- when @ReportName = 'scmPurchaseOrder'
+-- Purchase order @InvoiceNo: its header with the supplier's contact, one row per line.
+SELECT m.*, d.PurchaseOrderFrom, d.InventoryCode, d.OrderQuantity, d.OrderWeight, d.OrderSize, d.SN, d.ItemUnitPrice, d.ItemTotalPrice,
+    d.DeliveryDate, d.Remarks AS ItemRemarks, d.LastPurchaseRate, i.ItemName, i.ItemUnit, p.PARTY_TELEPHONE, p.PARTY_EMAIL
+FROM scm_PurchaseOrderMaster m JOIN scm_PurchaseOrderDetails d ON d.PurchaseOrderNumber = m.PurchaseOrderNumber
+    LEFT JOIN scm_Items i ON i.ItemCode = d.InventoryCode LEFT JOIN Party p ON p.PARTY_NAME = m.Supplier
+WHERE m.PurchaseOrderNumber = @InvoiceNo ORDER BY d.SN;
+
+-- when @ReportName = 'scmSupplierWisePOStatus'
+-- Each line of the purchase orders dated @DateFrom to @DateTo, by supplier: ordered, received
+-- against the order so far, and what is still to come.
+SELECT m.Supplier, m.PurchaseOrderNumber, m.PurchaseOrderDate, m.PurchaseOrderStatus, d.InventoryCode, i.ItemName, i.ItemUnit,
+    d.OrderQuantity, d.ItemUnitPrice, d.ItemTotalPrice,
+    coalesce((SELECT sum(r.QUANTITY) FROM scm_ItemReceive r JOIN scm_ItemReceiveMaster rm ON rm.CHALLAN_NUMBER = r.CHALLAN_NUMBER AND rm.SUPPLIER = r.SUPPLIER
+              WHERE rm.PurchaseOrderNo = m.PurchaseOrderNumber AND r.PRODUCT_CODE = d.InventoryCode), 0) AS ReceivedQuantity,
+    d.OrderQuantity - coalesce((SELECT sum(r.QUANTITY) FROM scm_ItemReceive r JOIN scm_ItemReceiveMaster rm ON rm.CHALLAN_NUMBER = r.CHALLAN_NUMBER AND rm.SUPPLIER = r.SUPPLIER
+              WHERE rm.PurchaseOrderNo = m.PurchaseOrderNumber AND r.PRODUCT_CODE = d.InventoryCode), 0) AS RemainQuantity
+FROM scm_PurchaseOrderMaster m JOIN scm_PurchaseOrderDetails d ON d.PurchaseOrderNumber = m.PurchaseOrderNumber
+    LEFT JOIN scm_Items i ON i.ItemCode = d.InventoryCode
+WHERE date(m.PurchaseOrderDate) BETWEEN date(@DateFrom) AND date(@DateTo)
+ORDER BY m.Supplier, m.PurchaseOrderNumber, d.SN;

@@ -1,0 +1,70 @@
+Imports System.Reflection
+
+''' <summary>SCM: supplier selection from a purchase requisition, the purchase order, its print and mail.</summary>
+Public Class ScmPurchaseTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub ARequisitionIsPricedBySupplierThenOrderedPrintedAndMailed()
+        TestDatabase.Fresh()
+        ScmReceiveTests.TwoItems()
+        TestDatabase.Scalar("update PARTY set PARTY_EMAIL = 'sales@yarnmills.example', PARTY_TELEPHONE = '555', ContactPerson = 'Rina', TermsAndConditions = '30 days'")
+        TestDatabase.Scalar("insert into scm_PurchaseRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionStatus) values ('PR-1', 'Central', '2026-12-01', 'Approved')")
+        TestDatabase.Scalar("insert into scm_PurchaseRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('PR-1', 1, 'I001', 10, 0, 0)")
+        Dim selection As String
+        Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.Yes)
+            TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailFrom, SMTPHost, SMTPPort, MailSubject, MailBody) values ('scm Purchase Order', 'buyer@example.com', '127.0.0.1', " & peer.Port & ", 'Purchase order', 'Please supply.')")
+            Using form As New scm_SupplierSelection
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxItemPurchaseRequisitionNo").Text = "PR-1"
+                Part(Of Button)(form, "ButtonAddItems").PerformClick()
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                grid("PR_Qty", 0).Value = "10"
+                grid("UnitPrice", 0).Value = "38"
+                grid.CurrentCell = grid("ItemName", 0)
+                Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Yarn Mills"
+                form.GetType().GetMethod("ComboBoxSupplier_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                Part(Of ComboBox)(form, "ComboBoxSelectionStatus").Text = "Approved"
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                selection = Part(Of TextBox)(form, "TextBoxSelectionNumber").Text
+                ' A second supplier price is kept by Update.
+                grid("PR_Qty", 0).Value = "12"
+                Part(Of Button)(form, "ButtonUpdate").PerformClick()
+                Assert.Equal("Record updated properly.", prompts.Messages.Last())
+                Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonPrintPreview"))
+                Assert.Equal("Cotton Yarn Yarn Mills 12 38", printed.Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("Supplier") & " " & r("PR_Qty") & " " & r("UnitPrice")).Single())
+            End Using
+            Assert.Equal("Central I001 10 12 Yarn Mills 38", TestDatabase.Scalar("select m.SelectionFrom || ' ' || d.InventoryCode || ' ' || d.OrderQuantity || ' ' || d.PR_Qty || ' ' || d.Supplier || ' ' || d.UnitPrice from scm_SupplierSelectionMaster m join scm_SupplierSelectionDetails d on d.SelectionNumber = m.SelectionNumber"))
+            Using form As New scm_PurchaseOrder
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxSupplierSelectionNo").Text = selection
+                Dim offers As DataGridView = Part(Of DataGridView)(form, "DataGridView2")
+                offers.CurrentCell = offers("ItemName1", 0)
+                Part(Of Button)(form, "ButtonAddItems").PerformClick()
+                Part(Of DataGridView)(form, "DataGridView1")("ItemUnitPrice", 0).Value = "38"
+                Part(Of ComboBox)(form, "ComboBoxPurchaseOrderStatus").Text = "Approved"
+                ' The supplier picked brings its contact, mail address and terms.
+                Dim supplier As ComboBox = Part(Of ComboBox)(form, "ComboBoxSupplier")
+                supplier.SelectedIndex = -1
+                supplier.SelectedIndex = supplier.FindStringExact("Yarn Mills")
+                Part(Of TextBox)(form, "TextBoxVAT").Text = "45.6"
+                Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonSave"))
+                Assert.Equal("Yarn Mills Cotton Yarn 12 456 501.6 555", printed.Rows.Cast(Of DataRow).Select(Function(r) r("Supplier") & " " & r("ItemName") & " " & r("OrderQuantity") & " " & r("ItemTotalPrice") & " " & r("NetPrice") & " " & r("PARTY_TELEPHONE")).Single())
+                Dim order As String = Part(Of TextBox)(form, "TextBoxPurchaseOrderNumber").Text
+                Assert.Equal("sales@yarnmills.example", Part(Of TextBox)(form, "TextBoxEmailTo").Text)
+                IO.Directory.CreateDirectory("D:/Belnelor/ERPReports/SCM_PurchaseOrder")
+                Part(Of CheckBox)(form, "CheckBoxFileAttach").Checked = True
+                Part(Of Button)(form, "ButtonSendMail").PerformClick()
+                Dim mail As SmtpPeer.Message = peer.Messages.Single()
+                Assert.Equal({"<sales@yarnmills.example>"}, mail.Recipients.ToArray())
+                Assert.Contains("Subject: Purchase order", mail.Data)
+                Assert.Contains(order & ".pdf", mail.Data)
+            End Using
+        End Using
+        Assert.Equal("Approved Yarn Mills 456 501.6", TestDatabase.Scalar("select PurchaseOrderStatus || ' ' || Supplier || ' ' || ItemPrice || ' ' || NetPrice from scm_PurchaseOrderMaster"))
+    End Sub
+End Class
