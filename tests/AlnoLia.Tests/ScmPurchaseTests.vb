@@ -11,15 +11,27 @@ Public Class ScmPurchaseTests
         TestDatabase.Fresh()
         ScmReceiveTests.TwoItems()
         TestDatabase.Scalar("update PARTY set PARTY_EMAIL = 'sales@yarnmills.example', PARTY_TELEPHONE = '555', ContactPerson = 'Rina', TermsAndConditions = '30 days'")
-        TestDatabase.Scalar("insert into scm_PurchaseRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionStatus) values ('PR-1', 'Central', '2026-12-01', 'Approved')")
-        TestDatabase.Scalar("insert into scm_PurchaseRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('PR-1', 1, 'I001', 10, 0, 0)")
-        Dim selection As String
+        TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, ItemName, DepartmentName, ScheduleRequiredQty, SN) values ('PS-1', 'ST-7', 'Cotton Yarn', 'Department 1', 6, 1), ('PS-1', 'ST-8', 'Cotton Yarn', 'Department 2', 4, 2)")
+        Dim requisition, selection As String
         Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.Yes)
             TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailFrom, SMTPHost, SMTPPort, MailSubject, MailBody) values ('scm Purchase Order', 'buyer@example.com', '127.0.0.1', " & peer.Port & ", 'Purchase order', 'Please supply.')")
+            ' The schedule's needs of each item, over its styles, are what the requisition asks for.
+            Using form As Form = DirectCast(Activator.CreateInstance(GetType(scm_Items).Assembly.GetType("AlnoLia.scm_PurchaseRequisition")), Form)
+                form.Show()
+                Application.DoEvents()
+                Part(Of ComboBox)(form, "ComboBoxRequisitionFrom").Text = "Central"
+                Part(Of TextBox)(form, "TextBoxSearchProductionScheduleNo").Text = "PS-1"
+                Part(Of Button)(form, "ButtonAddItems").PerformClick()
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                Assert.Equal("I001 Cotton Yarn 10 0", grid("InventoryCode", 0).Value & " " & grid("ItemName", 0).Value & " " & grid("OrderQuantity", 0).Value & " " & grid("StockQuantity", 0).Value)
+                Part(Of ComboBox)(form, "ComboBoxRequisitionStatus").Text = "Approved"
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                requisition = Part(Of TextBox)(form, "TextBoxRequisitionNumber").Text
+            End Using
             Using form As New scm_SupplierSelection
                 form.Show()
                 Application.DoEvents()
-                Part(Of TextBox)(form, "TextBoxItemPurchaseRequisitionNo").Text = "PR-1"
+                Part(Of TextBox)(form, "TextBoxItemPurchaseRequisitionNo").Text = requisition
                 Part(Of Button)(form, "ButtonAddItems").PerformClick()
                 Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
                 grid("PR_Qty", 0).Value = "10"
