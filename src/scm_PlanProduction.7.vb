@@ -257,7 +257,7 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub DataGridViewCuttingSummary_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewCuttingSummary.CellValueChanged
-        If e.RowIndex <> -1 Then
+        If e.RowIndex <> -1 AndAlso DataGridViewCuttingSummary.Columns(e.ColumnIndex).Name <> "CuttingNeedSummary" Then
             ' Same rule as the detail grids: need is production required minus stock. Events with
             ' row index -1 are ignored.
             DataGridViewCuttingSummary.Item("CuttingNeedSummary", e.RowIndex).Value = Val(DataGridViewCuttingSummary.Item("ProductionRequiredCuttingSummary", e.RowIndex).Value) - Val(DataGridViewCuttingSummary.Item("CuttingStockSummary", e.RowIndex).Value)
@@ -267,7 +267,7 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub DataGridViewSwingSummary_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewSwingSummary.CellValueChanged
-        If e.RowIndex <> -1 Then
+        If e.RowIndex <> -1 AndAlso DataGridViewSwingSummary.Columns(e.ColumnIndex).Name <> "SwingNeedSummary" Then
             DataGridViewSwingSummary.Item("SwingNeedSummary", e.RowIndex).Value = Val(DataGridViewSwingSummary.Item("ProductionRequiredSwingSummary", e.RowIndex).Value) - Val(DataGridViewSwingSummary.Item("SwingStockSummary", e.RowIndex).Value)
 
         End If
@@ -275,7 +275,7 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub DataGridViewFinishingSummary_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewFinishingSummary.CellValueChanged
-        If e.RowIndex <> -1 Then
+        If e.RowIndex <> -1 AndAlso DataGridViewFinishingSummary.Columns(e.ColumnIndex).Name <> "FinishingNeedSummary" Then
             DataGridViewFinishingSummary.Item("FinishingNeedSummary", e.RowIndex).Value = Val(DataGridViewFinishingSummary.Item("ProductionRequiredFinishingSummary", e.RowIndex).Value) - Val(DataGridViewFinishingSummary.Item("FinishingStockSummary", e.RowIndex).Value)
 
         End If

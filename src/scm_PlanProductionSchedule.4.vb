@@ -710,7 +710,9 @@ Partial Public Class scm_PlanProductionSchedule
             ' All three summaries reuse this table name. Each Fill is preceded by a Clear, so each
             ' department's rows must be written to the sheet before the next department's query
             ' runs.
-            If RegisterMicrosoftVisualStudio.ds.Tables("ExcelScmPlanningItemsSummary") IsNot Nothing Then RegisterMicrosoftVisualStudio.ds.Tables("ExcelScmPlanningItemsSummary").Clear()
+            ' The plan's workbook leaves a table of this name whose StockQty is a number, so it is
+            ' dropped here rather than cleared.
+            If RegisterMicrosoftVisualStudio.ds.Tables("ExcelScmPlanningItemsSummary") IsNot Nothing Then RegisterMicrosoftVisualStudio.ds.Tables.Remove("ExcelScmPlanningItemsSummary")
             RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, "ExcelScmPlanningItemsSummary")
             ' mySuperSummaryRowsCount ends as the longest of the three summary lists. It sizes the
             ' merged area to the left of the summaries.

@@ -93,8 +93,8 @@ Partial Public Class scm_PlanProductionSchedule
             Dim RowNo As Integer
             With DataGridView1
                 Try
-                    ' Same bound as in ShowSummary: the new-entry row is not totalled.
-                    For RowNo = 0 To .Rows.Count - 2
+                    ' The grid takes no new-entry row, so every row is totalled.
+                    For RowNo = 0 To .Rows.Count - 1
                         Qty = Qty + Val(.Item("Qty", RowNo).Value)
                         CTN = CTN + Val(.Item("CTN", RowNo).Value)
                         CBM = CBM + Val(.Item("CBM", RowNo).Value)

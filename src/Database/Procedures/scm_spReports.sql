@@ -62,3 +62,16 @@ FROM scm_PurchaseOrderMaster m JOIN scm_PurchaseOrderDetails d ON d.PurchaseOrde
     LEFT JOIN scm_Items i ON i.ItemCode = d.InventoryCode
 WHERE date(m.PurchaseOrderDate) BETWEEN date(@DateFrom) AND date(@DateTo)
 ORDER BY m.Supplier, m.PurchaseOrderNumber, d.SN;
+
+-- when @ReportName = 'scmProductionSchedule'
+-- Schedule @InvoiceNo (not void): one row per scheduled style, with its plan's buyer, file,
+-- shipment and currency, the planned style line (order, stock, production, packing) and the
+-- style's cartons per dozen.
+SELECT sc.ScheduleNo, sc.ScheduleQty, sc.ProductionStartDate, sc.ProductionEndDate, sc.ShipmentQty, sc.ProductionQuantityPrevious, sc.Remarks AS ScheduleRemarks,
+    p.BuyerName, p.FileNo, p.ShipmentDate, p.OrderNumber, p.Currency, p.ProductionNo, s.*, st.StyleSize, st.StyleCTN AS CTN_DOZ, pr.ProductName,
+    (SELECT group_concat(DISTINCT ps.PlanNo) FROM scm_PlanningSchedule ps WHERE ps.ScheduleNo = sc.ScheduleNo) AS SchedulePlans
+FROM scm_PlanningSchedule sc JOIN scm_Planning p ON p.PlanNo = sc.PlanNo
+    LEFT JOIN scm_PlanningStyles s ON s.PlanNo = sc.PlanNo AND s.StyleNo = sc.StyleNo AND date(s.BuyerProposedDeliveryDate) = date(sc.BuyerProposedDeliveryDate)
+    LEFT JOIN scm_Styles st ON st.StyleNo = sc.StyleNo LEFT JOIN scm_Products pr ON pr.ProductCode = s.ProductCode
+WHERE sc.ScheduleNo = @InvoiceNo AND coalesce(sc.ScheduleStatus, 1) <> 0
+ORDER BY s.SN;
