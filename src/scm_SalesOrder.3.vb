@@ -108,7 +108,7 @@ Partial Public Class scm_SalesOrder
             If Me.DataGridView1.Item("dgvProductName", i).Value <> "" And Me.DataGridView1.Item("StyleNo", i).Value <> "" And IsNumeric(Me.DataGridView1.Item("Qty", i).Value) Then
                 SqlDetailsText = SqlDetailsText & "INSERT INTO [scm_SalesOrderItems]([SalesOrderNumber],[ProductName],[StyleNo],[InventoryDetails],[Unit],[StockQuantity],[OrderQuantity],[Rate],[Total],[Remarks],[POOrderNo],[BuyerProposedDeliveryDate],[FactoryProposedDeliveryDate],[SN]) VALUES" & _
                "('" & GrnNo & "',?,?,?,?,?,?,?,?,?,?,?,?,?);"
-                For Each ColumnName As String In New String() {"dgvProductName", "StyleNo", "InventoryDetails", "Unit", "StockQuantity", "Qty", "Amount", "Total", "Remarks", "POOrderNo", "BuyerProposedDeliveryDate", "FactoryProposedDeliveryDate", "SN"}
+                For Each ColumnName As String In New String() {"dgvProductName", "StyleNo", "InventoryDetails", "Unit", "StockQuantity", "Qty", "AMOUNT", "Total", "Remarks", "POOrderNo", "BuyerProposedDeliveryDate", "FactoryProposedDeliveryDate", "SN"}
                     Cmd1.Parameters.AddWithValue("?", CellText(Me.DataGridView1.Item(ColumnName, i).Value))
                 Next
             End If

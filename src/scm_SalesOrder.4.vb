@@ -80,7 +80,7 @@ Partial Public Class scm_SalesOrder
                 ' Each item starts with the order number, followed by the 13 grid columns in the
                 ' Insert's column order. Qty fills OrderQuantity and Amount fills Rate.
                 cmdDelete.Parameters.AddWithValue("@p", TextBoxSalesOrderNumber.Text)
-                For Each ColumnName As String In New String() {"dgvProductName", "StyleNo", "InventoryDetails", "Unit", "StockQuantity", "Qty", "Amount", "Total", "Remarks", "POOrderNo", "BuyerProposedDeliveryDate", "FactoryProposedDeliveryDate", "SN"}
+                For Each ColumnName As String In New String() {"dgvProductName", "StyleNo", "InventoryDetails", "Unit", "StockQuantity", "Qty", "AMOUNT", "Total", "Remarks", "POOrderNo", "BuyerProposedDeliveryDate", "FactoryProposedDeliveryDate", "SN"}
                     ' Every cell value is sent as a string. Convert.ToString turns an empty cell
                     ' into "".
                     cmdDelete.Parameters.AddWithValue("@p", Convert.ToString(DataGridView1.Item(ColumnName, i).Value))
@@ -140,7 +140,7 @@ Partial Public Class scm_SalesOrder
                     QtyCurrent = Val(.Item("Qty", rindex).Value)
                     UnitPriceCurrent = Val(.Item("AMOUNT", rindex).Value)
                     ' Line total is quantity times unit price, for example 3 × 12.50 = 37.5.
-                    DataGridView1.Item("Total", rindex).Value = QtyCurrent * UnitPriceCurrent
+                    If Not Equals(DataGridView1.Item("Total", rindex).Value, QtyCurrent * UnitPriceCurrent) Then DataGridView1.Item("Total", rindex).Value = QtyCurrent * UnitPriceCurrent
                 End If
 
                 For i = 0 To .Rows.Count - 1

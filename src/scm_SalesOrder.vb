@@ -37,8 +37,7 @@ Partial Public Class scm_SalesOrder
     ''' </summary>
     Private DisplayStatus As Integer
     ''' <summary>
-    ''' Nothing until a DataSet is assigned; reading its Tables before then raises
-    ''' NullReferenceException.
+    ''' The form's own data set, emptied with ds when the form is disposed.
     ''' </summary>
-    Private dsSales As DataSet
+    Private dsSales As New DataSet
 End Class

@@ -75,3 +75,23 @@ FROM scm_PlanningSchedule sc JOIN scm_Planning p ON p.PlanNo = sc.PlanNo
     LEFT JOIN scm_Styles st ON st.StyleNo = sc.StyleNo LEFT JOIN scm_Products pr ON pr.ProductCode = s.ProductCode
 WHERE sc.ScheduleNo = @InvoiceNo AND coalesce(sc.ScheduleStatus, 1) <> 0
 ORDER BY s.SN;
+
+-- when @ReportName = 'scmSalesOrder'
+-- Sales order @InvoiceNo: its header (buyer, bank, totals), one row per style ordered.
+SELECT s.*, i.ProductName, i.StyleNo, i.InventoryDetails, i.Unit, i.StockQuantity, i.OrderQuantity, i.Rate, i.Total, i.Remarks AS ItemRemarks,
+    i.POOrderNo, i.BuyerProposedDeliveryDate, i.FactoryProposedDeliveryDate, i.SN, st.StyleGroup, st.StyleSubGroup
+FROM scm_SalesOrder s JOIN scm_SalesOrderItems i ON i.SalesOrderNumber = s.SalesOrderNumber LEFT JOIN scm_Styles st ON st.StyleNo = i.StyleNo
+WHERE s.SalesOrderNumber = @InvoiceNo ORDER BY i.SN;
+
+-- when @ReportName = 'scmCommercialInvoice'
+-- Commercial invoice @InvoiceNo: its header, one row per style and carton line.
+SELECT c.*, i.PlanNo, i.StyleNo, i.BuyerProposedDeliveryDate, i.ItemName, i.ContractNo, i.Quantity, i.UnitPrice, i.TotalPrice, i.CartonNo, i.CTN, i.CBM,
+    i.GrossWeight, i.NetWeight, i.Length, i.Width, i.Height, i.SLNo, i.StyleSize, i.PONo
+FROM scm_CommercialInvoice c LEFT JOIN scm_CommercialInvoiceItems i ON i.InvoiceNo = c.InvoiceNo
+WHERE c.InvoiceNo = @InvoiceNo ORDER BY CAST(i.SLNo AS INTEGER);
+
+-- when @ReportName = 'ScmItemReturnToParty'
+-- The return challan @InvoiceNo to supplier @ID: each item returned with its name.
+SELECT r.*, i.ItemName, i.ItemUnit, p.PARTY_NAME AS SupplierName
+FROM scm_ItemReturnToParty r LEFT JOIN scm_Items i ON i.ItemCode = r.ItemCode LEFT JOIN Party p ON p.PARTY_CODE = r.SUPPLIER
+WHERE r.CHALLAN_NUMBER = @InvoiceNo AND r.SUPPLIER = @ID ORDER BY r.ENTRY_ON;

@@ -1,0 +1,61 @@
+Imports System.Reflection
+
+''' <summary>SCM: the sales order and the sales contract made from it.</summary>
+Public Class ScmSalesTests
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub ASalesOrderIsSavedUpdatedPrintedAndContracted()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_ADDRESS_1, CUSTOMER_TELEPHONE, CustomerActive) values ('C1', 'Nordic Wear', 'Oslo', '4711', 1)")
+        TestDatabase.Scalar("insert into BankAccounts (AccountNumber, BankName, Active, Branch, Address, SwiftCode) values ('ACC-9', 'Trade Bank', 1, 'Main', 'Dhaka', 'TRBKBD')")
+        TestDatabase.Scalar("insert into scm_Styles (StyleNo, ProductName, Unit, MRP, StyleActive) values ('ST-7', 'Jeans', 'PCS', 12.5, 1)")
+        Dim order As String
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As New scm_SalesOrder
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxSalesOrderTo").Text = "Nordic Wear"
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                grid.Rows.Add()
+                Part(Of ComboBox)(form, "ComboBoxStyleNo").Text = "ST-7"
+                form.GetType().GetMethod("ComboBoxStyleNo_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                grid("Qty", 0).Value = "200"
+                grid("BuyerProposedDeliveryDate", 0).Value = Date.Today.AddMonths(2)
+                grid("FactoryProposedDeliveryDate", 0).Value = Date.Today.AddMonths(1)
+                Assert.Equal("2500", CStr(grid("Total", 0).Value))
+                Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonSave"))
+                order = Part(Of TextBox)(form, "TextBoxSalesOrderNumber").Text
+                Assert.Equal("Nordic Wear ST-7 Jeans 200 2500", printed.Rows.Cast(Of DataRow).Select(Function(r) r("SalesOrderTo") & " " & r("StyleNo") & " " & r("ProductName") & " " & r("OrderQuantity") & " " & r("Total")).Single())
+                grid("Qty", 0).Value = "240"
+                Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            End Using
+            Assert.Equal("240 3000", TestDatabase.Scalar("select OrderQuantity || ' ' || Total from scm_SalesOrderItems where SalesOrderNumber = '" & order & "'"))
+            Using form As Form = DirectCast(Activator.CreateInstance(GetType(scm_Items).Assembly.GetType("AlnoLia.scm_SalesContract")), Form)
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxSalesOrderNumber").Text = order
+                Assert.Equal("Nordic Wear 240 3000", Part(Of TextBox)(form, "TextBoxBuyerName").Text & " " & Part(Of TextBox)(form, "TextBoxQuantity").Text & " " & Part(Of TextBox)(form, "TextBoxPrice").Text)
+                Dim bank As ComboBox = Part(Of ComboBox)(form, "ComboBoxBankName")
+                bank.SelectedIndex = bank.FindStringExact("Trade Bank")
+                Dim account As ComboBox = Part(Of ComboBox)(form, "ComboBoxBankACNo")
+                account.SelectedIndex = account.FindStringExact("ACC-9")
+                Assert.Equal("TRBKBD", Part(Of TextBox)(form, "TextBoxBankSwiftCode").Text)
+                Part(Of ComboBox)(form, "ComboBoxContractStatus").Text = "Pending"
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                Dim contract As String = Part(Of TextBox)(form, "TextBoxContractNo").Text
+                Part(Of ComboBox)(form, "ComboBoxContractStatus").Text = "Approved"
+                Part(Of Button)(form, "ButtonUpdate").PerformClick()
+                Assert.Equal("Record updated properly.", prompts.Messages.Last())
+                Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonPrintPreview"))
+                Assert.Equal(contract & " Approved ST-7 240", printed.Rows.Cast(Of DataRow).Select(Function(r) r("ContractNo") & " " & r("ContractStatus") & " " & r("StyleNo") & " " & r("OrderQuantity")).Single())
+                ' A cleared form shows the saved contract again from its number.
+                Part(Of Button)(form, "ButtonClear").PerformClick()
+                Part(Of TextBox)(form, "TextBoxContractNo").Text = contract
+                Assert.Equal("Approved TRBKBD 240", Part(Of ComboBox)(form, "ComboBoxContractStatus").Text & " " & Part(Of TextBox)(form, "TextBoxBankSwiftCode").Text & " " & Part(Of DataGridView)(form, "DataGridView1")("Qty", 0).Value)
+            End Using
+        End Using
+    End Sub
+End Class
