@@ -31,6 +31,9 @@ Public Class ScmPlanTests
                 grid("Qty", 0).Value = "120"
                 Assert.Equal("Jeans 20 100 100", grid("dgvProductName", 0).Value & " " & grid("FinishedGoodStock", 0).Value & " " & grid("ProductionQuantity", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalProduction").Text)
                 Assert.Contains("#Cotton Yarn#120#100#0#150#180#150#", CStr(grid("CuttingItems", 0).Value))
+                ' A plan is saved for good only once it is saved as a draft.
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                Assert.Equal("Before final save you need to save as draft.", prompts.Messages.Last())
                 Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Record saved properly.", prompts.Messages.Last())

@@ -79,4 +79,39 @@ Public Class ScmPurchaseTests
         End Using
         Assert.Equal("Approved Yarn Mills 456 501.6", TestDatabase.Scalar("select PurchaseOrderStatus || ' ' || Supplier || ' ' || ItemPrice || ' ' || NetPrice from scm_PurchaseOrderMaster"))
     End Sub
+
+    <Fact>
+    Public Sub EachSelectedLineNeedsASupplier_AndOnlyAnApprovedSelectionIsOrdered()
+        TestDatabase.Fresh()
+        ScmReceiveTests.TwoItems()
+        TestDatabase.Scalar("insert into scm_PurchaseRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionStatus) values ('PR-1', 'Central', '2026-12-01', 'Approved'), ('PR-2', 'Central', '2026-12-01', 'Pending')")
+        TestDatabase.Scalar("insert into scm_PurchaseRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('PR-1', 1, 'I001', 10, 0, 0), ('PR-2', 1, 'I002', 10, 0, 0)")
+        Dim selection As String
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As New scm_SupplierSelection
+                form.Show()
+                Application.DoEvents()
+                ' A requisition not yet approved brings nothing.
+                Part(Of TextBox)(form, "TextBoxItemPurchaseRequisitionNo").Text = "PR-2"
+                Assert.Equal(0, Part(Of DataGridView)(form, "DataGridView2").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                Part(Of TextBox)(form, "TextBoxItemPurchaseRequisitionNo").Text = "PR-1"
+                Part(Of Button)(form, "ButtonAddItems").PerformClick()
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                Assert.Equal("Select Supplier of Cotton Yarn.", prompts.Messages.Last())
+                Part(Of DataGridView)(form, "DataGridView1")("Supplier", 0).Value = "Yarn Mills"
+                Part(Of ComboBox)(form, "ComboBoxSelectionStatus").Text = "Pending"
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                selection = Part(Of TextBox)(form, "TextBoxSelectionNumber").Text
+            End Using
+            Using form As New scm_PurchaseOrder
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxSupplierSelectionNo").Text = selection
+                Assert.Equal(0, Part(Of DataGridView)(form, "DataGridView2").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                Assert.Equal("Select Supplier", prompts.Messages.Last())
+            End Using
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_PurchaseOrderMaster"))
+    End Sub
 End Class

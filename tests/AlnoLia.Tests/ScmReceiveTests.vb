@@ -187,4 +187,69 @@ Public Class ScmReceiveTests
             Assert.Equal({"Cotton Yarn 120", "Zipper 40"}, summary.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("SummaryItem").Value & " " & r.Cells("TotalQuantity").Value).ToArray())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AReceiptIsSavedFinallyOnlyAfterItsDraft()
+        TestDatabase.Fresh()
+        TwoItems()
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_ItemReceive
+            Part(Of Control)(form, "ButtonSave").Visible = True
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Yarn Mills"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "CH-2"
+            Part(Of TextBox)(form, "TextBoxItemCodeS").Text = "I001"
+            Handle(form, "TextBoxItemCodes_KeyUp", New KeyEventArgs(Keys.Enter))
+            Part(Of DataGridView)(form, "DataGridView1")("Qty", 0).Value = "5"
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal("Before final save you need to save as draft.", prompts.Messages.Single())
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_ItemReceiveMaster"))
+        Assert.Equal(0L, TestDatabase.Scalar("select ItemStockInHand from scm_Items where ItemCode = 'I001'"))
+    End Sub
+
+    <Fact>
+    Public Sub NoMoreThanTheStockIsDistributedOrConsumed_AndADeletedConsumptionComesBack()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("update scm_Items set ItemStockInHand = 10 where ItemCode = 'I001'")
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As scm_ItemDistribute = Opened(Of scm_ItemDistribute)(Sub(f) Part(Of ComboBox)(f, "ComboBoxTransferFrom").Text = "Central")
+                Part(Of ComboBox)(form, "ComboBoxTransferTo").Text = "Department 1"
+                AddByCode(form, "11", Date.Today)
+                Assert.Equal("Not enough stock of Cotton Yarn.", prompts.Messages.Last())
+            End Using
+            Using form As scm_ItemConsume = Opened(Of scm_ItemConsume)(Sub(f) Part(Of ComboBox)(f, "ComboBoxWarehouse").Text = "Central")
+                Part(Of ComboBox)(form, "ComboBoxConsumeType").Text = "Wastage"
+                AddByCode(form, "11", Date.Today)
+                Assert.Equal("Not enough stock of Cotton Yarn.", prompts.Messages.Last())
+                Part(Of DataGridView)(form, "DataGridView1")("Qty", 0).Value = "4"
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Assert.Equal(6L, TestDatabase.Scalar("select ItemStockInHand from scm_Items where ItemCode = 'I001'"))
+                ' The wastage listed is picked and deleted: its 4 go back to Central.
+                Part(Of Button)(form, "ButtonShow").PerformClick()
+                Handle(form, "DataGridViewMaterialReceive_CellClick", New DataGridViewCellEventArgs(0, 0))
+                Part(Of Button)(form, "ButtonDelete").PerformClick()
+                Assert.Equal("Record deleted.", prompts.Messages.Last())
+            End Using
+        End Using
+        Assert.Equal("0 0 10", TestDatabase.Scalar("select (select count(*) from scm_ItemDistribute) || ' ' || (select count(*) from scm_ItemConsume) || ' ' || ItemStockInHand from scm_Items where ItemCode = 'I001'"))
+    End Sub
+
+    <Fact>
+    Public Sub NoMoreThanWasReceivedGoesBackToTheParty()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("insert into scm_ItemReceive (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, Weight, Size, PRICE, VAT, BATCH, WarehouseNo) values ('I001', 'CH-1', 'S01', '" & Date.Today.ToString("yyyy-MM-dd") & " 09:00:00', 5, 0, 0, 40, 0, 'B1', '')")
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As scm_ItemReturnToParty = Opened(Of scm_ItemReturnToParty)(Sub(f) Part(Of ComboBox)(f, "ComboBoxReturnFrom").Text = "Central")
+                Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+                form.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+                Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = "6"
+                Part(Of Button)(form, "btnSave").PerformClick()
+                Assert.Equal("Return quantity is more than received of Cotton Yarn.", prompts.Messages.Single())
+            End Using
+        End Using
+        Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_ItemReturnToParty"))
+    End Sub
 End Class

@@ -46,6 +46,9 @@ Public Class ScmSalesTests
                 Part(Of ComboBox)(form, "ComboBoxContractStatus").Text = "Pending"
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Dim contract As String = Part(Of TextBox)(form, "TextBoxContractNo").Text
+                ' A saved contract is changed by Update only.
+                Part(Of Button)(form, "ButtonSave").PerformClick()
+                Assert.Equal("Contract already saved. Use Update.", prompts.Messages.Last())
                 Part(Of ComboBox)(form, "ComboBoxContractStatus").Text = "Approved"
                 Part(Of Button)(form, "ButtonUpdate").PerformClick()
                 Assert.Equal("Record updated properly.", prompts.Messages.Last())
