@@ -75,6 +75,9 @@ Public Class ScmPurchaseTests
                 Assert.Equal({"<sales@yarnmills.example>"}, mail.Recipients.ToArray())
                 Assert.Contains("Subject: Purchase order", mail.Data)
                 Assert.Contains(order & ".pdf", mail.Data)
+                ' The order's status by supplier: nothing received yet.
+                Dim status As DataTable = ScmReceiveTests.Printed("StockInReport", Sub() form.SupplierWisePOStatus(Date.Today.AddDays(-1), Date.Today.AddDays(1)))
+                Assert.Equal("Yarn Mills Cotton Yarn 12 0 12", status.Rows.Cast(Of DataRow).Select(Function(r) r("Supplier") & " " & r("ItemName") & " " & r("OrderQuantity") & " " & r("ReceivedQuantity") & " " & r("RemainQuantity")).Single())
             End Using
         End Using
         Assert.Equal("Approved Yarn Mills 456 501.6", TestDatabase.Scalar("select PurchaseOrderStatus || ' ' || Supplier || ' ' || ItemPrice || ' ' || NetPrice from scm_PurchaseOrderMaster"))

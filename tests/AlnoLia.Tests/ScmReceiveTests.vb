@@ -8,10 +8,14 @@ Public Class ScmReceiveTests
 
     ''' <summary>The rows the report was given: the forms clear their kept report table once it is shown.</summary>
     Friend Shared Function Printed(ByVal table As String, ByVal print As Button) As DataTable
+        Return Printed(table, Sub() print.PerformClick())
+    End Function
+
+    Friend Shared Function Printed(ByVal table As String, ByVal print As Action) As DataTable
         Dim kept As DataTable = If(ds.Tables(table), ds.Tables.Add(table))
         Dim copy As DataTable = Nothing
         AddHandler kept.TableClearing, Sub(s, e) If kept.Rows.Count > 0 Then copy = kept.Copy()
-        print.PerformClick()
+        print()
         Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         Return If(kept.Rows.Count > 0, kept.Copy(), copy)
     End Function
@@ -42,6 +46,7 @@ Public Class ScmReceiveTests
             Part(Of CheckBox)(form, "CheckBoxAutoVatP").Checked = True
             Part(Of TextBox)(form, "TextBoxVATPercent").Text = "10"
             Part(Of TextBox)(form, "TextBoxLessDiscountAmount").Text = "30"
+            Part(Of TextBox)(form, "TextBoxMasterInvoiceNo").Text = "M-1"
             Assert.Equal("42", Part(Of TextBox)(form, "TextBoxTotalVAT").Text)
             Assert.Equal("432", Part(Of TextBox)(form, "TextBoxNetInvoiceAmount").Text)
             Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
@@ -49,6 +54,9 @@ Public Class ScmReceiveTests
             Assert.Equal("Record saved properly.", prompts.Messages.Last())
             Dim report As DataTable = Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview"))
             Assert.Equal({"Cotton Yarn 8 32", "Zipper 20 10"}, report.Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("VAT")).ToArray())
+            ' The receipts filed under one master invoice print together.
+            Dim master As DataTable = Printed("StockInReport", Part(Of Button)(form, "ButtonSummaryInvoice"))
+            Assert.Equal({"CH-1 Cotton Yarn 320", "CH-1 Zipper 100"}, master.Rows.Cast(Of DataRow).Select(Function(r) r("CHALLAN_NUMBER") & " " & r("ItemName") & " " & r("TotalPrice")).ToArray())
         End Using
         Assert.Equal("PO-1 420 42 30 432", TestDatabase.Scalar("select PurchaseOrderNo || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_ItemReceiveMaster where CHALLAN_NUMBER = 'CH-1'"))
         Assert.Equal("8 20", TestDatabase.Scalar("select group_concat(ItemStockInHand, ' ') from (select ItemStockInHand from scm_Items order by ItemCode)"))
@@ -145,6 +153,13 @@ Public Class ScmReceiveTests
                 Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = "3"
                 Part(Of DateTimePicker)(form, "DateTimePickerReturnDate").Value = today.AddHours(13)
                 Part(Of Button)(form, "btnSave").PerformClick()
+                ' The return listed is printed as its challan.
+                Part(Of DataGridView)(form, "DataGridViewMaterialReceive").CurrentCell = Part(Of DataGridView)(form, "DataGridViewMaterialReceive")(0, 0)
+                Part(Of Button)(form, "ButtonPrintBill").PerformClick()
+                Dim shown As Report = Application.OpenForms.OfType(Of Report)().Last()
+                Dim challan As DataTable = DirectCast(Part(Of Object)(shown, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
+                shown.Close()
+                Assert.Equal("CH-1 Cotton Yarn 3 Yarn Mills", challan.Rows.Cast(Of DataRow).Select(Function(r) r("CHALLAN_NUMBER") & " " & r("ItemName") & " " & r("QUANTITY") & " " & r("SupplierName")).Single())
             End Using
             Assert.Equal(4, prompts.Messages.Where(Function(m) m = "Record saved properly.").Count())
             Assert.Equal("32 10", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
