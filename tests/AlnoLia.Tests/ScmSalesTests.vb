@@ -61,4 +61,17 @@ Public Class ScmSalesTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACommercialInvoiceReportsItsStyleLinesInOrder()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into scm_CommercialInvoice (InvoiceNo, BuyerName, InvoiceTotal) values ('CI-1', 'Nordic Wear', 3000)")
+        TestDatabase.Scalar("insert into scm_CommercialInvoiceItems (InvoiceNo, StyleNo, Quantity, UnitPrice, TotalPrice, SLNo) values ('CI-1', 'ST-8', 40, 12.5, 500, '10'), ('CI-1', 'ST-7', 200, 12.5, 2500, '2')")
+        Dim command = Conn.CreateCommand()
+        command.CommandText = ("Exec scm_spReports @ReportName='scmCommercialInvoice', @DateFrom='1/1/2000', @DateTo='1/1/2030', @Administrator=1, @EntryBy='', @InvoiceNo='CI-1', @ID='101', @ReceiptNumber='', @ReceiveFromType='IC', @Branch='', @Location='', @Currency='', @PaymentMethod=''")
+        Dim lines As New DataTable
+        da.SelectCommand = command
+        da.Fill(lines)
+        Assert.Equal({"Nordic Wear ST-7 2500", "Nordic Wear ST-8 500"}, lines.Rows.Cast(Of DataRow).Select(Function(r) r("BuyerName") & " " & r("StyleNo") & " " & r("TotalPrice")).ToArray())
+    End Sub
 End Class
