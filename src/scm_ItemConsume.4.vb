@@ -183,7 +183,14 @@ Partial Public Class scm_ItemConsume
     ''' taken from.
     ''' </summary>
     Private Sub deleteRecord()
-        Dim Place As String = GetSingleData("scm_ItemConsume", "Warehouse", "select Warehouse from scm_ItemConsume where CHALLAN_NUMBER='" & TextBoxInvNo.Text.Replace("'", "''") & "' and ItemCode='" & ItemCode.Replace("'", "''") & "'")
+        Dim Lookup As New OleDbCommand("select Warehouse from scm_ItemConsume where CHALLAN_NUMBER=? and ItemCode=?", Conn)
+        Lookup.Parameters.AddWithValue("?", TextBoxInvNo.Text)
+        Lookup.Parameters.AddWithValue("?", ItemCode)
+        Dim Found As New DataTable
+        Using adapter As New OleDbDataAdapter(Lookup)
+            adapter.Fill(Found)
+        End Using
+        Dim Place As String = If(Found.Rows.Count = 0, "", Found.Rows(0)(0) & "")
         Dim Command As New OleDbCommand("", Conn)
         Command.Parameters.AddWithValue("?", TextBoxInvNo.Text)
         Command.Parameters.AddWithValue("?", ItemCode)

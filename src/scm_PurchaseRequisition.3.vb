@@ -10,7 +10,7 @@ Partial Class scm_PurchaseRequisition
     Private Sub ShowNeeds(ByVal Source As String, ByVal SqlNeeds As String, ByVal Key As String)
         Try
             Dim s As String = StockSuffix(ComboBoxRequisitionFrom.Text)
-            cmd = New OleDbCommand("select n.InventoryCode, n.OrderQuantity, n.OrderWeight, n.OrderSize, i.ItemName, i.ItemCategory, i.ItemThickness, coalesce(i.ItemStockInHand" & s & ",0) as ItemStockInHand, coalesce(i.ItemStockInHandWeight" & s & ",0) as ItemStockInHandWeight, coalesce(i.ItemStockInHandSize" & s & ",0) as ItemStockInHandSize from (" & SqlNeeds & ") n join scm_Items i on i.ItemCode=n.InventoryCode", Conn)
+            cmd = New OleDbCommand("select n.InventoryCode, n.OrderQuantity, n.OrderWeight, n.OrderSize, i.ItemName, i.ItemCategory, i.ItemThickness, i.ItemUnitCost, (select top 1 ItemUnitPrice from scm_PurchaseOrderDetails pd Where pd.InventoryCode=n.InventoryCode Order by pd.PurchaseOrderNumber desc) as LastPRate, coalesce(i.ItemStockInHand" & s & ",0) as ItemStockInHand, coalesce(i.ItemStockInHandWeight" & s & ",0) as ItemStockInHandWeight, coalesce(i.ItemStockInHandSize" & s & ",0) as ItemStockInHandSize from (" & SqlNeeds & ") n join scm_Items i on i.ItemCode=n.InventoryCode", Conn)
             cmd.Parameters.AddWithValue("@Key", Key)
             da.SelectCommand = cmd
             If ds.Tables("RequisitionNeeds") IsNot Nothing Then ds.Tables("RequisitionNeeds").Clear()
@@ -120,8 +120,12 @@ Partial Class scm_PurchaseRequisition
             DataGridView1.Item("StockWeight", i).Value = Need.Cells("StockWeight1").Value
             DataGridView1.Item("OrderSize", i).Value = Need.Cells("OrderSize1").Value
             DataGridView1.Item("StockSize", i).Value = Need.Cells("StockSize1").Value
-            DataGridView1.Item("UnitPrice", i).Value = GetSingleData("scm_Items", "ItemUnitCost", "select top 1 ItemUnitCost from scm_Items where ItemCode='" & Replace(Need.Cells("InventoryCode1").Value & "", "'", "''") & "'")
-            DataGridView1.Item("LastPRate", i).Value = GetSingleData("scm_PurchaseOrderDetails", "ItemUnitPrice", "select top 1 ItemUnitPrice from scm_PurchaseOrderDetails Where InventoryCode='" & Replace(Need.Cells("InventoryCode1").Value & "", "'", "''") & "' Order by PurchaseOrderNumber desc")
+            ' The item's cost and last purchase rate came with the needs.
+            Dim Item As DataRow = ds.Tables("RequisitionNeeds").Rows.Cast(Of DataRow).FirstOrDefault(Function(r) r("InventoryCode") & "" = Need.Cells("InventoryCode1").Value & "")
+            If Item IsNot Nothing Then
+                DataGridView1.Item("UnitPrice", i).Value = Item("ItemUnitCost")
+                DataGridView1.Item("LastPRate", i).Value = Item("LastPRate")
+            End If
             DataGridView1.Item("NeedByDate", i).Value = DateTimePickerRequiredDate.Value.Date
         Next
     End Sub
