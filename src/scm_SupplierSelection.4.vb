@@ -4,8 +4,7 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Partial Public Class scm_SupplierSelection
 
     ''' <summary>
-    ''' Fills the suppliers, the items the code search and name combo pick from, the preparer, and
-    ''' the mail settings of 'scm Supplier Selection'.
+    ''' Fills the suppliers, the items the code search and name combo pick from, and the preparer.
     ''' </summary>
     Private Sub scm_SupplierSelection_Load(sender As Object, e As EventArgs) Handles Me.Load
         da.SelectCommand = New OleDbCommand("SELECT PARTY_CODE, PARTY_NAME FROM PARTY order by PARTY_NAME", Conn)
@@ -17,26 +16,6 @@ Partial Public Class scm_SupplierSelection
         If ComboBoxSelectionFrom.Text = "" Then ComboBoxSelectionFrom.Text = "Central"
         TextBoxSelectionPreparedBy.Text = UserName
         TextBoxSelectionPreparedByDesignation.Text = UserDesignation
-        Try
-            da.SelectCommand = New OleDbCommand("SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[SMTPPort],[MailSubject],[MailBody] FROM [EmailCommunication] Where EmailFor='scm Supplier Selection'", Conn)
-            If ds.Tables("SelectionEmail") IsNot Nothing Then ds.Tables("SelectionEmail").Clear()
-            da.Fill(ds, "SelectionEmail")
-            If ds.Tables("SelectionEmail").Rows.Count > 0 Then
-                With ds.Tables("SelectionEmail").Rows(0)
-                    NetworkCredentialUserName = .Item("NetworkCredentialUserName") & ""
-                    NetworkCredentialPassword = .Item("NetworkCredentialPassword") & ""
-                    SMTPHost = .Item("SMTPHost") & ""
-                    MailFrom = .Item("MailFrom") & ""
-                    MailSubject = .Item("MailSubject") & ""
-                    MailBody = .Item("MailBody") & ""
-                    SmtpServer.Host = SMTPHost
-                    SmtpServer.Port = CInt(Val(.Item("SMTPPort") & ""))
-                    If NetworkCredentialUserName <> "" Then SmtpServer.Credentials = New System.Net.NetworkCredential(NetworkCredentialUserName, NetworkCredentialPassword)
-                End With
-            End If
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, belnelor)
-        End Try
     End Sub
 
     Private Sub scm_SupplierSelection_Shown(sender As Object, e As EventArgs) Handles Me.Shown

@@ -267,4 +267,32 @@ Public Class ScmReceiveTests
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_ItemReturnToParty"))
     End Sub
+
+    <Fact>
+    Public Sub ADistributionsDataFileIsMailed()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("insert into scm_ItemDistributeMaster (CHALLAN_NUMBER, TRANSFER_TO, TRANSFER_FROM, TRANSFER_DATE) values ('D-1', 'Department 1', 'Central', '2026-12-10 10:00:00')")
+        TestDatabase.Scalar("insert into scm_ItemDistribute (CHALLAN_NUMBER, PRODUCT_Code, Quantity, Price, BATCH) values ('D-1', 'I001', 12, 40, 'B1')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "alnolia-distribution-" & Guid.NewGuid().ToString("N") & ".xml")
+        Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.OK)
+            TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailFrom, SMTPHost, SMTPPort, MailSubject, MailBody) values ('scm Item Distribute', 'store@example.com', '127.0.0.1', " & peer.Port & ", 'Distribution', 'Data file attached.')")
+            Using form As scm_ItemDistribute = Opened(Of scm_ItemDistribute)(Sub(f) Part(Of ComboBox)(f, "ComboBoxTransferFrom").Text = "Central")
+                Part(Of TextBox)(form, "TextBoxChallanNo").Text = "D-1"
+                Part(Of TextBox)(form, "TextBoxFile").Text = file
+                Part(Of Button)(form, "ButtonCreateDataFile").PerformClick()
+                Part(Of TextBox)(form, "TextBoxEmailTo").Text = "dept1@example.com"
+                Part(Of Button)(form, "ButtonSendEmail").PerformClick()
+                Assert.Equal({"Successful", "Email sent."}, prompts.Messages.ToArray())
+            End Using
+            Dim mail As SmtpPeer.Message = peer.Messages.Single()
+            Assert.Equal({"<dept1@example.com>"}, mail.Recipients.ToArray())
+            Assert.Contains("Subject: Distribution D-1", mail.Data)
+            Assert.Contains(IO.Path.GetFileName(file), mail.Data)
+        End Using
+        Dim data As New DataSet
+        data.ReadXml(file)
+        Assert.Equal("Department 1 I001 12 B1", data.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("TRANSFER_TO") & " " & r("PRODUCT_Code") & " " & r("Quantity") & " " & r("BATCH")).Single())
+        IO.File.Delete(file)
+    End Sub
 End Class
