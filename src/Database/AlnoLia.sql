@@ -2694,6 +2694,7 @@ CREATE TABLE scm_ItemConsume (
     PRICE NUMERIC,
     ORDER_REF_NUMBER TEXT COLLATE NOCASE,
     CONSUME_BY TEXT COLLATE NOCASE,
+    Warehouse TEXT COLLATE NOCASE,
     REMARKS TEXT COLLATE NOCASE,
     ENTRY_BY TEXT COLLATE NOCASE,
     ENTRY_ON DATETIME DEFAULT (datetime('now','localtime')),
@@ -2704,6 +2705,8 @@ CREATE TABLE scm_ItemDistribute (
     CHALLAN_NUMBER TEXT COLLATE NOCASE,
     PRODUCT_Code TEXT COLLATE NOCASE,
     Quantity NUMERIC,
+    Weight NUMERIC,
+    Size NUMERIC,
     Price NUMERIC,
     VAT NUMERIC,
     BATCH TEXT COLLATE NOCASE,
@@ -2921,12 +2924,7 @@ CREATE TABLE scm_ItemRequisitionMaster (
     RequisitionApprovedBy TEXT COLLATE NOCASE,
     RequisitionApprovedByDesignation TEXT COLLATE NOCASE,
     RequisitionApprovedByDepartment TEXT COLLATE NOCASE,
-    RequisitionApprovedOn DATETIME,
-    InventoryCode TEXT COLLATE NOCASE,
-    ItemName TEXT COLLATE NOCASE,
-    OrderQuantity NUMERIC,
-    OrderWeight NUMERIC,
-    OrderSize NUMERIC
+    RequisitionApprovedOn DATETIME
 );
 
 CREATE TABLE scm_ItemReturnToParty (
@@ -4070,4 +4068,65 @@ CREATE TABLE DoctorReportFee (
 CREATE TABLE PatientAmbulanceMaintain (
     AmbulanceCode TEXT COLLATE NOCASE, MaintainFrom DATETIME, MaintainBy TEXT COLLATE NOCASE, MaintainNote TEXT COLLATE NOCASE,
     EntryBy TEXT COLLATE NOCASE, EntryOn DATETIME DEFAULT (datetime('now','localtime'))
+);
+
+CREATE TABLE scm_PurchaseRequisitionDetails (
+    RequisitionNumber TEXT COLLATE NOCASE,
+    SN NUMERIC,
+    InventoryCode TEXT COLLATE NOCASE,
+    OrderQuantity NUMERIC,
+    OrderWeight NUMERIC,
+    OrderSize NUMERIC
+);
+
+CREATE TABLE scm_SalesContract (
+    ContractNo TEXT COLLATE NOCASE,
+    ContractDate DATETIME,
+    SalesOrderNumber TEXT COLLATE NOCASE,
+    Customer TEXT COLLATE NOCASE,
+    BuyerName TEXT COLLATE NOCASE,
+    BuyerAddress TEXT COLLATE NOCASE,
+    BuyerPhone TEXT COLLATE NOCASE,
+    Seller TEXT COLLATE NOCASE,
+    SellerName TEXT COLLATE NOCASE,
+    SellerAddress TEXT COLLATE NOCASE,
+    SellerPhone TEXT COLLATE NOCASE,
+    NotifyParty TEXT COLLATE NOCASE,
+    NotifyPartyName TEXT COLLATE NOCASE,
+    NotifyPartyAddress TEXT COLLATE NOCASE,
+    NotifyPartyPhone TEXT COLLATE NOCASE,
+    DescriptionOfGoods TEXT COLLATE NOCASE,
+    Quantity NUMERIC,
+    QuantityUnit TEXT COLLATE NOCASE,
+    QuantityReference TEXT COLLATE NOCASE,
+    Tolerance TEXT COLLATE NOCASE,
+    Price NUMERIC,
+    PriceUnit TEXT COLLATE NOCASE,
+    Currency TEXT COLLATE NOCASE,
+    ShipmentDate DATETIME,
+    ExpiryDate DATETIME,
+    PortOfLoading TEXT COLLATE NOCASE,
+    PortOfDischarge TEXT COLLATE NOCASE,
+    ShipmentNote TEXT COLLATE NOCASE,
+    InsuranceNote TEXT COLLATE NOCASE,
+    PaymentNote TEXT COLLATE NOCASE,
+    BankAccountName TEXT COLLATE NOCASE,
+    BankName TEXT COLLATE NOCASE,
+    BankACNo TEXT COLLATE NOCASE,
+    BankBranch TEXT COLLATE NOCASE,
+    BankAddress TEXT COLLATE NOCASE,
+    BankSwiftCode TEXT COLLATE NOCASE,
+    ContractPerson TEXT COLLATE NOCASE,
+    ContractStatus TEXT COLLATE NOCASE,
+    ContractApprovedBy TEXT COLLATE NOCASE,
+    ContractNote TEXT COLLATE NOCASE,
+    ContractMessage TEXT COLLATE NOCASE,
+    PreparedBy TEXT COLLATE NOCASE,
+    PreparedByName TEXT COLLATE NOCASE,
+    PreparedByDesignation TEXT COLLATE NOCASE,
+    PreparedByDepartment TEXT COLLATE NOCASE,
+    EntryBy TEXT COLLATE NOCASE,
+    EntryOn DATETIME DEFAULT (datetime('now','localtime')),
+    UpdateBy TEXT COLLATE NOCASE,
+    UpdateOn DATETIME
 );
