@@ -6,8 +6,14 @@ dotnet build tests/AlnoLia.Tests/AlnoLia.Tests.vbproj -c Release -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=tests/AlnoLia.Tests/bin/Release/net48
 set +e
-MONO_IOMAP=all timeout 1800 xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
-code=$?
+# Mono itself has been seen to crash at start (heap corruption) now and then: a run that wrote no
+# results is run once more.
+for try in 1 2; do
+  rm -f /tmp/alnolia-tests.xml
+  MONO_IOMAP=all timeout 1800 xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
+  code=$?
+  [ -s /tmp/alnolia-tests.xml ] && break
+done
 set -e
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
