@@ -24,7 +24,7 @@ Partial Class Airline_CollectionBankDeposit
         TextBoxDepositBy.Text = UserName
         TextBoxDepositByName.Text = UserFullName
         TextBoxDepositByDesignation.Text = UserDesignation
-        TextBoxDepositByDepartment.Text = LookupValue("MemberDepartment", "select top 1 coalesce(MemberDepartment,'') as MemberDepartment from Members Where LoginName=?", UserName)
+        TextBoxDepositByDepartment.Text = GetSingleData("Members", "MemberDepartment", "select top 1 coalesce(MemberDepartment,'') as MemberDepartment from Members Where LoginName=?", UserName)
         frmShown = 1
         ShowCollections()
     End Sub
@@ -255,17 +255,4 @@ Partial Class Airline_CollectionBankDeposit
         oForm.Show()
     End Sub
 
-    ''' <summary>The first row's FieldName from Query, its ? markers taking Values in order (none: "").</summary>
-    Private Function LookupValue(ByVal FieldName As String, ByVal Query As String, ByVal ParamArray Values() As Object) As String
-        Dim command As New OleDb.OleDbCommand(Query, Conn)
-        For Each value As Object In Values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        Dim table As New DataTable
-        Using adapter As New OleDb.OleDbDataAdapter(command)
-            adapter.Fill(table)
-        End Using
-        If table.Rows.Count > 0 AndAlso Not IsDBNull(table.Rows(0)(FieldName)) Then Return table.Rows(0)(FieldName).ToString
-        Return ""
-    End Function
 End Class

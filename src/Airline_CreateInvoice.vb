@@ -24,7 +24,7 @@ Partial Public Class Airline_CreateInvoice
         PopulateComboV2(ComboBoxPassengerName, ds.Tables("InvoicePassenger"), "PASSENGER_NAME", "PASSENGER_NAME")
         PopulateComboV2(ComboBoxSector, ds.Tables("InvoiceSector"), "Sector", "Sector")
         ComboBoxPassengerName.Text = ""
-        ComboBoxBranch.Text = LookupValue("Branch", "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)", UserName)
+        ComboBoxBranch.Text = GetSingleData("Airline_Branch", "Branch", "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)", UserName)
         TextBoxIssuedByID.Text = UserName
         LoadFormSettings()
     End Sub
@@ -53,19 +53,19 @@ Partial Public Class Airline_CreateInvoice
         If ComboBoxInvoiceTo.Text = "" Then Exit Sub
         Dim Name As String = ComboBoxInvoiceTo.Text
         If ComboBoxCustomerType.Text = "Agency" Then
-            TextBoxCutomerID.Text = LookupValue("Code", "select top 1 AGENCY_CODE as Code from Airline_Agency Where AGENCY_NAME=?", Name)
-            TextBoxInvoiceToAddress.Text = LookupValue("Address", "select top 1 coalesce(Agency_ADDRESS_1,'') + ' ' + coalesce(Agency_ADDRESS_CITY,'') as Address from Airline_Agency Where AGENCY_NAME=?", Name).Trim
-            ComboBoxAttention.Text = LookupValue("Contact", "select top 1 coalesce(KeyContactPerson,'') as Contact from Airline_Agency Where AGENCY_NAME=?", Name)
+            TextBoxCutomerID.Text = GetSingleData("Airline_Agency", "Code", "select top 1 AGENCY_CODE as Code from Airline_Agency Where AGENCY_NAME=?", Name)
+            TextBoxInvoiceToAddress.Text = GetSingleData("Airline_Agency", "Address", "select top 1 coalesce(Agency_ADDRESS_1,'') + ' ' + coalesce(Agency_ADDRESS_CITY,'') as Address from Airline_Agency Where AGENCY_NAME=?", Name).Trim
+            ComboBoxAttention.Text = GetSingleData("Airline_Agency", "Contact", "select top 1 coalesce(KeyContactPerson,'') as Contact from Airline_Agency Where AGENCY_NAME=?", Name)
         Else
-            TextBoxCutomerID.Text = LookupValue("Code", "select top 1 CUSTOMER_CODE as Code from Customer Where CUSTOMER_NAME=?", Name)
-            TextBoxInvoiceToAddress.Text = LookupValue("Address", "select top 1 coalesce(CUSTOMER_ADDRESS_1,'') + ' ' + coalesce(CUSTOMER_ADDRESS_CITY,'') as Address from Customer Where CUSTOMER_NAME=?", Name).Trim
-            ComboBoxAttention.Text = LookupValue("Contact", "select top 1 coalesce(ContactPerson,'') as Contact from Customer Where CUSTOMER_NAME=?", Name)
+            TextBoxCutomerID.Text = GetSingleData("Customer", "Code", "select top 1 CUSTOMER_CODE as Code from Customer Where CUSTOMER_NAME=?", Name)
+            TextBoxInvoiceToAddress.Text = GetSingleData("Customer", "Address", "select top 1 coalesce(CUSTOMER_ADDRESS_1,'') + ' ' + coalesce(CUSTOMER_ADDRESS_CITY,'') as Address from Customer Where CUSTOMER_NAME=?", Name).Trim
+            ComboBoxAttention.Text = GetSingleData("Customer", "Contact", "select top 1 coalesce(ContactPerson,'') as Contact from Customer Where CUSTOMER_NAME=?", Name)
         End If
     End Sub
 
     Private Sub TextBoxCutomerID_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCutomerID.TextChanged
         Dim Code As String = TextBoxCutomerID.Text
-        Dim Name As String = IIf(ComboBoxCustomerType.Text = "Agency", LookupValue("Name", "select AGENCY_NAME as Name from Airline_Agency Where AGENCY_CODE=?", Code), LookupValue("Name", "select CUSTOMER_NAME as Name from Customer Where CUSTOMER_CODE=?", Code))
+        Dim Name As String = IIf(ComboBoxCustomerType.Text = "Agency", GetSingleData("Airline_Agency", "Name", "select AGENCY_NAME as Name from Airline_Agency Where AGENCY_CODE=?", Code), GetSingleData("Customer", "Name", "select CUSTOMER_NAME as Name from Customer Where CUSTOMER_CODE=?", Code))
         If Name <> "" And ComboBoxInvoiceTo.Text <> Name Then ComboBoxInvoiceTo.Text = Name
     End Sub
 
@@ -73,8 +73,8 @@ Partial Public Class Airline_CreateInvoice
     Private Sub ShowStaff(ByVal Login As String, ByVal Name As ComboBox, ByVal ID As TextBox, ByVal Designation As TextBox, ByVal Department As TextBox)
         If ID.Text <> Login Then ID.Text = Login
         If Name.SelectedValue Is Nothing OrElse Name.SelectedValue.ToString <> Login Then Name.SelectedValue = Login
-        Designation.Text = LookupValue("EmployeePosition", "select top 1 coalesce(EmployeePosition,'') as EmployeePosition from EmployeeData Where EmployeeID=? order by JoiningDateTime desc", Login)
-        Department.Text = LookupValue("MemberDepartment", "select top 1 coalesce(MemberDepartment,'') as MemberDepartment from Members Where LoginName=?", Login)
+        Designation.Text = GetSingleData("EmployeeData", "EmployeePosition", "select top 1 coalesce(EmployeePosition,'') as EmployeePosition from EmployeeData Where EmployeeID=? order by JoiningDateTime desc", Login)
+        Department.Text = GetSingleData("Members", "MemberDepartment", "select top 1 coalesce(MemberDepartment,'') as MemberDepartment from Members Where LoginName=?", Login)
     End Sub
 
     Private Sub ComboBoxIssuedBy_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxIssuedBy.SelectedIndexChanged
@@ -105,20 +105,20 @@ Partial Public Class Airline_CreateInvoice
     Private Sub TextBoxPNR_LostFocus(sender As Object, e As EventArgs) Handles TextBoxPNR.LostFocus
         TextBoxPNR.Text = TextBoxPNR.Text.Trim.ToUpper
         If TextBoxPNR.Text = "" Then Exit Sub
-        If ComboBoxPassengerName.Text = "" Then ComboBoxPassengerName.Text = LookupValue("ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
-        If TextBoxTicketNo.Text = "" Then TextBoxTicketNo.Text = LookupValue("TicketNo", "select top 1 coalesce(TicketNo,'') as TicketNo from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        If ComboBoxPassengerName.Text = "" Then ComboBoxPassengerName.Text = GetSingleData("Airline_Payment_Collection", "ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        If TextBoxTicketNo.Text = "" Then TextBoxTicketNo.Text = GetSingleData("Airline_Payment_Collection", "TicketNo", "select top 1 coalesce(TicketNo,'') as TicketNo from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
     End Sub
 
     ''' <summary>The passenger's last PNR and ticket are offered.</summary>
     Private Sub ComboBoxPassengerName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxPassengerName.SelectedIndexChanged
         If ComboBoxPassengerName.Text = "" Or TextBoxPNR.Text <> "" Then Exit Sub
-        TextBoxPNR.Text = LookupValue("PNR", "select top 1 coalesce(PNR,'') as PNR from Airline_InvoiceItems Where PassengerName=? order by IssueDate desc", ComboBoxPassengerName.Text)
+        TextBoxPNR.Text = GetSingleData("Airline_InvoiceItems", "PNR", "select top 1 coalesce(PNR,'') as PNR from Airline_InvoiceItems Where PassengerName=? order by IssueDate desc", ComboBoxPassengerName.Text)
     End Sub
 
     ''' <summary>A passenger typed for the first time joins the passenger list.</summary>
     Private Sub ComboBoxPassengerName_LostFocus(sender As Object, e As EventArgs) Handles ComboBoxPassengerName.LostFocus
         Dim Name As String = ComboBoxPassengerName.Text.Trim
-        If Name = "" OrElse LookupValue("PASSENGER_NAME", "select PASSENGER_NAME from Airline_Passenger Where PASSENGER_NAME=?", Name) <> "" Then Exit Sub
+        If Name = "" OrElse GetSingleData("Airline_Passenger", "PASSENGER_NAME", "select PASSENGER_NAME from Airline_Passenger Where PASSENGER_NAME=?", Name) <> "" Then Exit Sub
         cmd = New OleDbCommand("INSERT INTO Airline_Passenger (PASSENGER_CODE, PASSENGER_NAME) VALUES ((select coalesce(max(cast(PASSENGER_CODE as Numeric(18,0))),0)+1 from Airline_Passenger), ?)", Conn)
         cmd.Parameters.AddWithValue("@Name", Name)
         Try
@@ -309,7 +309,7 @@ Partial Public Class Airline_CreateInvoice
             MessageBox.Show("Select the invoice and give the reason", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        Dim Status As String = LookupValue("RequestStatus", "select coalesce(RequestStatus,'W') as RequestStatus from AlnoLia_VOID_Requests where Module='Airline' and RequestForm='Invoice' and ID=?", TextBoxInvoiceNumber.Text.Trim)
+        Dim Status As String = GetSingleData("AlnoLia_VOID_Requests", "RequestStatus", "select coalesce(RequestStatus,'W') as RequestStatus from AlnoLia_VOID_Requests where Module='Airline' and RequestForm='Invoice' and ID=?", TextBoxInvoiceNumber.Text.Trim)
         If Status = "W" Then MessageBox.Show("Request pending") : Exit Sub
         If Status = "C" Then MessageBox.Show("Request was send before but not approved.") : Exit Sub
         If Status <> "" Then MessageBox.Show("Request already approved") : Exit Sub
@@ -394,17 +394,4 @@ Partial Public Class Airline_CreateInvoice
         End Try
     End Sub
 
-    ''' <summary>The first row's FieldName from Query, its ? markers taking Values in order (none: "").</summary>
-    Private Function LookupValue(ByVal FieldName As String, ByVal Query As String, ByVal ParamArray Values() As Object) As String
-        Dim command As New OleDb.OleDbCommand(Query, Conn)
-        For Each value As Object In Values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        Dim table As New DataTable
-        Using adapter As New OleDb.OleDbDataAdapter(command)
-            adapter.Fill(table)
-        End Using
-        If table.Rows.Count > 0 AndAlso Not IsDBNull(table.Rows(0)(FieldName)) Then Return table.Rows(0)(FieldName).ToString
-        Return ""
-    End Function
 End Class

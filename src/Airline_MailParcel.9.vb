@@ -251,14 +251,14 @@ Partial Public Class Airline_MailParcel
     ''' <summary>A known sender's or receiver's contact and address come from their last parcel.</summary>
     Private Sub TextBoxParcelSender_LostFocus(sender As Object, e As EventArgs) Handles TextBoxParcelSender.LostFocus
         If TextBoxParcelSender.Text.Trim = "" Or TextBoxParcelSenderContact.Text <> "" Then Exit Sub
-        TextBoxParcelSenderContact.Text = LookupValue("ParcelSenderContact", "select top 1 coalesce(ParcelSenderContact,'') as ParcelSenderContact from Airline_Mail_Parcel Where ParcelSender=? order by EntryOn desc", TextBoxParcelSender.Text.Trim)
-        If TextBoxParcelSenderAddress.Text = "" Then TextBoxParcelSenderAddress.Text = LookupValue("ParcelSenderAddress", "select top 1 coalesce(ParcelSenderAddress,'') as ParcelSenderAddress from Airline_Mail_Parcel Where ParcelSender=? order by EntryOn desc", TextBoxParcelSender.Text.Trim)
+        TextBoxParcelSenderContact.Text = GetSingleData("Airline_Mail_Parcel", "ParcelSenderContact", "select top 1 coalesce(ParcelSenderContact,'') as ParcelSenderContact from Airline_Mail_Parcel Where ParcelSender=? order by EntryOn desc", TextBoxParcelSender.Text.Trim)
+        If TextBoxParcelSenderAddress.Text = "" Then TextBoxParcelSenderAddress.Text = GetSingleData("Airline_Mail_Parcel", "ParcelSenderAddress", "select top 1 coalesce(ParcelSenderAddress,'') as ParcelSenderAddress from Airline_Mail_Parcel Where ParcelSender=? order by EntryOn desc", TextBoxParcelSender.Text.Trim)
     End Sub
 
     Private Sub TextBoxParcelReceiver_LostFocus(sender As Object, e As EventArgs) Handles TextBoxParcelReceiver.LostFocus
         If TextBoxParcelReceiver.Text.Trim = "" Or TextBoxParcelReceiverContact.Text <> "" Then Exit Sub
-        TextBoxParcelReceiverContact.Text = LookupValue("ParcelReceiverContact", "select top 1 coalesce(ParcelReceiverContact,'') as ParcelReceiverContact from Airline_Mail_Parcel Where ParcelReceiver=? order by EntryOn desc", TextBoxParcelReceiver.Text.Trim)
-        If TextBoxParcelReceiverAddress.Text = "" Then TextBoxParcelReceiverAddress.Text = LookupValue("ParcelReceiverAddress", "select top 1 coalesce(ParcelReceiverAddress,'') as ParcelReceiverAddress from Airline_Mail_Parcel Where ParcelReceiver=? order by EntryOn desc", TextBoxParcelReceiver.Text.Trim)
+        TextBoxParcelReceiverContact.Text = GetSingleData("Airline_Mail_Parcel", "ParcelReceiverContact", "select top 1 coalesce(ParcelReceiverContact,'') as ParcelReceiverContact from Airline_Mail_Parcel Where ParcelReceiver=? order by EntryOn desc", TextBoxParcelReceiver.Text.Trim)
+        If TextBoxParcelReceiverAddress.Text = "" Then TextBoxParcelReceiverAddress.Text = GetSingleData("Airline_Mail_Parcel", "ParcelReceiverAddress", "select top 1 coalesce(ParcelReceiverAddress,'') as ParcelReceiverAddress from Airline_Mail_Parcel Where ParcelReceiver=? order by EntryOn desc", TextBoxParcelReceiver.Text.Trim)
     End Sub
 
     ''' <summary>The corporate due is booked in the name of the person who authorized it.</summary>
@@ -271,17 +271,4 @@ Partial Public Class Airline_MailParcel
         If ParcelSearch IsNot Nothing AndAlso Not ParcelSearch.IsDisposed Then ParcelSearch.Close()
     End Sub
 
-    ''' <summary>The first row's FieldName from Query, its ? markers taking Values in order (none: "").</summary>
-    Private Function LookupValue(ByVal FieldName As String, ByVal Query As String, ByVal ParamArray Values() As Object) As String
-        Dim command As New OleDb.OleDbCommand(Query, Conn)
-        For Each value As Object In Values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        Dim table As New DataTable
-        Using adapter As New OleDb.OleDbDataAdapter(command)
-            adapter.Fill(table)
-        End Using
-        If table.Rows.Count > 0 AndAlso Not IsDBNull(table.Rows(0)(FieldName)) Then Return table.Rows(0)(FieldName).ToString
-        Return ""
-    End Function
 End Class

@@ -24,7 +24,7 @@ Partial Public Class Airline_Payment_Collection
             da.Fill(ds, City.Name)
             PopulateComboV2(City, ds.Tables(City.Name), "CityCode", "CityCode")
         Next
-        ComboBoxBranch.Text = LookupValue("Branch", "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)", UserName)
+        ComboBoxBranch.Text = GetSingleData("Airline_Branch", "Branch", "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)", UserName)
     End Sub
 
     ''' <summary>The receipts of the dates chosen, of this form's receipt type, as the report named.</summary>
@@ -120,7 +120,7 @@ Partial Public Class Airline_Payment_Collection
         If ds.Tables("AirlineLocation") IsNot Nothing Then ds.Tables("AirlineLocation").Clear()
         da.Fill(ds, "AirlineLocation")
         PopulateComboV2(ComboBoxLocation, ds.Tables("AirlineLocation"), "Location", "Location")
-        If ComboBoxORG.Visible Then ComboBoxORG.Text = LookupValue("CityCode", "select Top 1 CityCode from Airline_city Where CityName=?", ComboBoxBranch.Text.Split(" ")(0).Trim)
+        If ComboBoxORG.Visible Then ComboBoxORG.Text = GetSingleData("Airline_city", "CityCode", "select Top 1 CityCode from Airline_city Where CityName=?", ComboBoxBranch.Text.Split(" ")(0).Trim)
     End Sub
 
     Private Sub ComboBoxORG_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxORG.SelectedIndexChanged
@@ -175,8 +175,8 @@ Partial Public Class Airline_Payment_Collection
     Private Sub TextBoxPNR_LostFocus(sender As Object, e As EventArgs) Handles TextBoxPNR.LostFocus
         TextBoxPNR.Text = TextBoxPNR.Text.Trim.ToUpper
         If TextBoxPNR.Text = "" Or ComboBoxReceiveFrom.Text <> "" Then Exit Sub
-        ComboBoxReceiveFrom.Text = LookupValue("ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
-        If TextBoxReceiveFromContact.Text = "" Then TextBoxReceiveFromContact.Text = LookupValue("ReceiveFromContact", "select top 1 coalesce(ReceiveFromContact,'') as ReceiveFromContact from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        ComboBoxReceiveFrom.Text = GetSingleData("Airline_Payment_Collection", "ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        If TextBoxReceiveFromContact.Text = "" Then TextBoxReceiveFromContact.Text = GetSingleData("Airline_Payment_Collection", "ReceiveFromContact", "select top 1 coalesce(ReceiveFromContact,'') as ReceiveFromContact from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
     End Sub
 
     ''' <summary>Agency receipts list the agencies of the type chosen.</summary>
@@ -205,17 +205,4 @@ Partial Public Class Airline_Payment_Collection
         setDueAmount()
     End Sub
 
-    ''' <summary>The first row's FieldName from Query, its ? markers taking Values in order (none: "").</summary>
-    Private Function LookupValue(ByVal FieldName As String, ByVal Query As String, ByVal ParamArray Values() As Object) As String
-        Dim command As New OleDb.OleDbCommand(Query, Conn)
-        For Each value As Object In Values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        Dim table As New DataTable
-        Using adapter As New OleDb.OleDbDataAdapter(command)
-            adapter.Fill(table)
-        End Using
-        If table.Rows.Count > 0 AndAlso Not IsDBNull(table.Rows(0)(FieldName)) Then Return table.Rows(0)(FieldName).ToString
-        Return ""
-    End Function
 End Class

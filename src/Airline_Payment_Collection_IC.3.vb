@@ -96,7 +96,7 @@ Partial Public Class Airline_Payment_Collection_IC
         If ds.Tables("AirlineLocation") IsNot Nothing Then ds.Tables("AirlineLocation").Clear()
         da.Fill(ds, "AirlineLocation")
         PopulateComboV2(ComboBoxLocation, ds.Tables("AirlineLocation"), "Location", "Location")
-        If ComboBoxORG.Visible Then ComboBoxORG.Text = LookupValue("CityCode", "select Top 1 CityCode from Airline_city Where CityName=?", ComboBoxBranch.Text.Split(" ")(0).Trim)
+        If ComboBoxORG.Visible Then ComboBoxORG.Text = GetSingleData("Airline_city", "CityCode", "select Top 1 CityCode from Airline_city Where CityName=?", ComboBoxBranch.Text.Split(" ")(0).Trim)
     End Sub
 
     Private Sub ComboBoxORG_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxORG.SelectedIndexChanged
@@ -151,8 +151,8 @@ Partial Public Class Airline_Payment_Collection_IC
     Private Sub TextBoxPNR_LostFocus(sender As Object, e As EventArgs) Handles TextBoxPNR.LostFocus
         TextBoxPNR.Text = TextBoxPNR.Text.Trim.ToUpper
         If TextBoxPNR.Text = "" Or ComboBoxReceiveFrom.Text <> "" Then Exit Sub
-        ComboBoxReceiveFrom.Text = LookupValue("ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
-        If TextBoxReceiveFromContact.Text = "" Then TextBoxReceiveFromContact.Text = LookupValue("ReceiveFromContact", "select top 1 coalesce(ReceiveFromContact,'') as ReceiveFromContact from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        ComboBoxReceiveFrom.Text = GetSingleData("Airline_Payment_Collection", "ReceiveFrom", "select top 1 ReceiveFrom from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
+        If TextBoxReceiveFromContact.Text = "" Then TextBoxReceiveFromContact.Text = GetSingleData("Airline_Payment_Collection", "ReceiveFromContact", "select top 1 coalesce(ReceiveFromContact,'') as ReceiveFromContact from Airline_Payment_Collection Where PNR=? order by EntryOn desc", TextBoxPNR.Text)
     End Sub
 
     Private Sub ButtonClearForm_Click(sender As Object, e As EventArgs) Handles ButtonClearForm.Click
@@ -185,13 +185,13 @@ Partial Public Class Airline_Payment_Collection_IC
     ''' <summary>The customer's code and mobile number come with its name.</summary>
     Private Sub ComboBoxReceiveFrom_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxReceiveFrom.SelectedIndexChanged
         If ComboBoxReceiveFrom.Text = "" Then Exit Sub
-        TextBoxReceiveFromContact.Text = LookupValue("Mobile", "select top 1 coalesce(CUSTOMER_MOBILE,'') as Mobile from Customer Where CUSTOMER_NAME=?", ComboBoxReceiveFrom.Text)
-        Dim Code As String = LookupValue("Code", "select top 1 CUSTOMER_CODE as Code from Customer Where CUSTOMER_NAME=?", ComboBoxReceiveFrom.Text)
+        TextBoxReceiveFromContact.Text = GetSingleData("Customer", "Mobile", "select top 1 coalesce(CUSTOMER_MOBILE,'') as Mobile from Customer Where CUSTOMER_NAME=?", ComboBoxReceiveFrom.Text)
+        Dim Code As String = GetSingleData("Customer", "Code", "select top 1 CUSTOMER_CODE as Code from Customer Where CUSTOMER_NAME=?", ComboBoxReceiveFrom.Text)
         If TextBoxCode.Text <> Code Then TextBoxCode.Text = Code
     End Sub
 
     Private Sub TextBoxCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCode.TextChanged
-        Dim Name As String = LookupValue("Name", "select CUSTOMER_NAME as Name from Customer Where CUSTOMER_CODE=?", TextBoxCode.Text)
+        Dim Name As String = GetSingleData("Customer", "Name", "select CUSTOMER_NAME as Name from Customer Where CUSTOMER_CODE=?", TextBoxCode.Text)
         If Name = "" Or ComboBoxReceiveFrom.Text = Name Then Exit Sub
         ComboBoxReceiveFrom.Text = Name
         ComboBoxReceiveFrom_SelectedIndexChanged(ComboBoxReceiveFrom, e)
@@ -199,20 +199,7 @@ Partial Public Class Airline_Payment_Collection_IC
 
     ''' <summary>Excess baggage: the weight times the flight's rate per kg on the route.</summary>
     Private Sub TextBoxExcessWeight_TextChanged(sender As Object, e As EventArgs) Handles TextBoxExcessWeight.TextChanged, TextBoxFlightNo.TextChanged, ComboBoxORG.TextChanged, ComboBoxDEST.TextChanged
-        LabelDueAmount.Text = Val(TextBoxExcessWeight.Text) * Val(LookupValue("AmtPerUnitExcessWeight", "Select top 1 [AmtPerExcessWeight]/[PerKg] as AmtPerUnitExcessWeight from [Airline_ExcessBaggageRates] Where FlightNo=? and [ORG]=? and [DEST]=?", TextBoxFlightNo.Text, ComboBoxORG.Text, ComboBoxDEST.Text))
+        LabelDueAmount.Text = Val(TextBoxExcessWeight.Text) * Val(GetSingleData("Airline_ExcessBaggageRates", "AmtPerUnitExcessWeight", "Select top 1 [AmtPerExcessWeight]/[PerKg] as AmtPerUnitExcessWeight from [Airline_ExcessBaggageRates] Where FlightNo=? and [ORG]=? and [DEST]=?", TextBoxFlightNo.Text, ComboBoxORG.Text, ComboBoxDEST.Text))
     End Sub
 
-    ''' <summary>The first row's FieldName from Query, its ? markers taking Values in order (none: "").</summary>
-    Private Function LookupValue(ByVal FieldName As String, ByVal Query As String, ByVal ParamArray Values() As Object) As String
-        Dim command As New OleDb.OleDbCommand(Query, Conn)
-        For Each value As Object In Values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        Dim table As New DataTable
-        Using adapter As New OleDb.OleDbDataAdapter(command)
-            adapter.Fill(table)
-        End Using
-        If table.Rows.Count > 0 AndAlso Not IsDBNull(table.Rows(0)(FieldName)) Then Return table.Rows(0)(FieldName).ToString
-        Return ""
-    End Function
 End Class

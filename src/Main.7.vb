@@ -148,14 +148,6 @@ Partial Public Class Main
         MessageBox.Show("For technical support, visit " & ToolStripStatusLabel3.Text, belnelor)
     End Sub
 
-    Private Sub UpdateSoftwareToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateSoftwareToolStripMenuItem.Click, UpdateSoftwareToolStripMenuItem1.Click
-        MessageBox.Show("To update the software, close it and install the new version.", belnelor)
-    End Sub
-
-    Private Sub InstallReportViewerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallReportViewerToolStripMenuItem.Click
-        MessageBox.Show("Install the Crystal Reports runtime on this computer to show and print reports.", belnelor)
-    End Sub
-
     Private Sub ToolStripStatusLabel3_Click(sender As Object, e As EventArgs) Handles ToolStripStatusLabel3.Click
         System.Diagnostics.Process.Start("http://" & ToolStripStatusLabel3.Text)
     End Sub
