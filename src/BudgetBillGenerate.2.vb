@@ -17,6 +17,10 @@ Partial Public Class BudgetBillGenerate
         If ds.Tables("BudgetDeductionHeads") IsNot Nothing Then ds.Tables("BudgetDeductionHeads").Clear()
         da.Fill(ds, "BudgetDeductionHeads")
         PopulateCombo(ComboBoxDeductionHeads, ds, "BudgetDeductionHeads", "Head")
+        da.SelectCommand = New OleDbCommand("SELECT PARTY_CODE, PARTY_NAME FROM PARTY", Conn)
+        If ds.Tables("BudgetSuppliers") IsNot Nothing Then ds.Tables("BudgetSuppliers").Clear()
+        da.Fill(ds, "BudgetSuppliers")
+        PopulateCombo(ComboBoxSupplier, ds, "BudgetSuppliers", "PARTY_NAME")
         DateTimePickerFianancialYear_ValueChanged(sender, e)
         ShowBills()
         formShown = 1
@@ -91,10 +95,15 @@ Partial Public Class BudgetBillGenerate
         Dim FirstYear As Integer = DateTimePickerFianancialYear.Value.Year - If(DateTimePickerFianancialYear.Value.Month < 7, 1, 0)
         TextBoxFinancialYear.Text = FirstYear & "-" & (FirstYear + 1)
     End Sub
+
+    ''' <summary>The supplier picked gives the bill its code.</summary>
+    Private Sub ComboBoxSupplier_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxSupplier.SelectedIndexChanged
+        TextBoxSupplierID.Text = GetSingleData("PARTY", "PARTY_CODE", "select PARTY_CODE from PARTY where PARTY_NAME=?", ComboBoxSupplier.Text)
+    End Sub
 #End Region
 
 #Region "Deductions"
-    ''' <summary>The accounts of the deduction head picked join the deductions, to be given their amounts.</summary>
+    ''' <summary>The accounts of the deduction head picked are listed, to be given their amounts.</summary>
     Private Sub ComboBoxDeductionHeads_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxDeductionHeads.SelectedIndexChanged
         If ComboBoxDeductionHeads.Text = "" Then Exit Sub
         cmd = New OleDbCommand("select Head, FinancialCode, AccountName, AccountNameDisplay from BudgetAccounts where HeadType='Deduction' and Head=?", Conn)
@@ -102,10 +111,21 @@ Partial Public Class BudgetBillGenerate
         da.SelectCommand = cmd
         If ds.Tables("BudgetDeductionAccounts") IsNot Nothing Then ds.Tables("BudgetDeductionAccounts").Clear()
         da.Fill(ds, "BudgetDeductionAccounts")
+        DataGridViewDeductionAccounts.Rows.Clear()
         For Each row As DataRow In ds.Tables("BudgetDeductionAccounts").Rows
-            If DataGridViewDeductions.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("DeductionFinancialCode").Value & "" = row("FinancialCode") & "") Then Continue For
-            DataGridViewDeductions.Rows.Add(row("Head"), row("FinancialCode"), row("AccountName"), row("AccountNameDisplay"), 0)
+            DataGridViewDeductionAccounts.Rows.Add(row("AccountName"), row("FinancialCode"), row("AccountNameDisplay"))
         Next
+    End Sub
+
+    ''' <summary>The accounts given an amount join the deductions; an account already deducted is not added again.</summary>
+    Private Sub ButtonAddDeduction_Click(sender As Object, e As EventArgs) Handles ButtonAddDeduction.Click
+        DataGridViewDeductionAccounts.EndEdit()
+        For Each row As DataGridViewRow In DataGridViewDeductionAccounts.Rows
+            If Val(row.Cells("dgvDeductionAmount").Value & "") <= 0 Then Continue For
+            If DataGridViewDeductions.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("DeductionFinancialCode").Value & "" = row.Cells("dgvDeductionFinancialCode").Value & "") Then Continue For
+            DataGridViewDeductions.Rows.Add(ComboBoxDeductionHeads.Text, row.Cells("dgvDeductionFinancialCode").Value, row.Cells("dgvDeductionAccountName").Value, row.Cells("dgvDeductionAccountNameDisplay").Value, Val(row.Cells("dgvDeductionAmount").Value & ""))
+        Next
+        ComputeDeductions()
     End Sub
 
     Private Sub DataGridViewDeductions_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewDeductions.CellContentClick
@@ -120,13 +140,9 @@ Partial Public Class BudgetBillGenerate
         ComputeDeductions()
     End Sub
 
-    ''' <summary>The deductions summed by account, and the net bill: the bill less all deductions.</summary>
+    ''' <summary>The net bill: the bill less all deductions.</summary>
     Private Sub ComputeDeductions()
         Dim Lines = DataGridViewDeductions.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
-        DataGridViewDeductionAccounts.Rows.Clear()
-        For Each Account In Lines.GroupBy(Function(r) r.Cells("DeductionFinancialCode").Value & "")
-            DataGridViewDeductionAccounts.Rows.Add(Account.First.Cells("DeductionAccountName").Value, Account.Key, Account.First.Cells("DeductionAccountNameDisplay").Value, Account.Sum(Function(r) Val(r.Cells("DeductionAmount").Value & "")))
-        Next
         TextBoxNetAmount.Text = Val(TextBoxBillAmount.Text) - Lines.Sum(Function(r) Val(r.Cells("DeductionAmount").Value & ""))
     End Sub
 #End Region

@@ -10,7 +10,8 @@ Public Class BudgetTests
     <Fact>
     Public Sub ABillIsWrittenWithDeductionsSavedPrintedAndVoided()
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into BudgetAccounts (HeadType, Head, FinancialCode, AccountName, AccountNameDisplay) values ('Deduction', 'VAT & Tax', '3311', 'Income Tax', 'Income Tax'), ('Deduction', 'VAT & Tax', '3312', 'VAT', 'VAT')")
+        TestDatabase.Scalar("insert into BudgetAccounts (HeadType, Head, FinancialCode, AccountName, AccountNameDisplay) values ('Deduction', 'Income Tax', '3311', 'Income Tax', 'Income Tax'), ('Deduction', 'VAT', '3312', 'VAT', 'VAT')")
+        TestDatabase.Scalar("insert into PARTY (PARTY_CODE, PARTY_NAME) values ('S7', 'Clean Care Ltd')")
         ' Opened as mainHRMIS's Bill Generate does, without the main window.
         Using prompts As New Prompts(DialogResult.Yes), form As New BudgetBillGenerate
             form.Show()
@@ -31,24 +32,32 @@ Public Class BudgetTests
             Part(Of ComboBox)(form, "ComboBoxRemarks").SelectedIndex = 0
             Assert.Equal("Paid by cheque", Part(Of TextBox)(form, "TextBoxRemarks").Text)
 
-            ' Deductions of the head picked; a line removed is no longer deducted.
-            Part(Of TextBox)(form, "TextBoxBillAmount").Text = "100000"
-            Part(Of ComboBox)(form, "ComboBoxDeductionHeads").Text = "VAT & Tax"
-            Dim deductions As DataGridView = Part(Of DataGridView)(form, "DataGridViewDeductions")
-            deductions("DeductionAmount", 0).Value = "5000"
-            deductions("DeductionAmount", 1).Value = "7500"
-            Assert.Equal("87500", Part(Of TextBox)(form, "TextBoxNetAmount").Text)
-            deductions.Rows.RemoveAt(1)
-            Assert.Equal("95000", Part(Of TextBox)(form, "TextBoxNetAmount").Text)
+            ' The accounts of each head picked are given amounts and added (an account once only); a line removed is no longer deducted.
+            Part(Of TextBox)(form, "TextBoxBillAmount").Text = "50000"
+            Dim accounts As DataGridView = Part(Of DataGridView)(form, "DataGridViewDeductionAccounts")
+            For Each deduction In {("Income Tax", "2500"), ("VAT", "3750")}
+                Part(Of ComboBox)(form, "ComboBoxDeductionHeads").Text = deduction.Item1
+                accounts("dgvDeductionAmount", 0).Value = deduction.Item2
+                Part(Of Button)(form, "ButtonAddDeduction").PerformClick()
+            Next
+            Part(Of Button)(form, "ButtonAddDeduction").PerformClick()
+            Assert.Equal("43750", Part(Of TextBox)(form, "TextBoxNetAmount").Text)
+            Part(Of DataGridView)(form, "DataGridViewDeductions").Rows.RemoveAt(1)
+            Assert.Equal("47500", Part(Of TextBox)(form, "TextBoxNetAmount").Text)
+            Part(Of Button)(form, "ButtonAddDeduction").PerformClick()
+            Assert.Equal("43750", Part(Of TextBox)(form, "TextBoxNetAmount").Text)
+            Part(Of ComboBox)(form, "ComboBoxSupplier").SelectedIndex = 0
+            Assert.Equal("S7", Part(Of TextBox)(form, "TextBoxSupplierID").Text)
             Part(Of Button)(form, "btnSave").PerformClick()
-            Assert.Equal("1 100000 95000 Cleaning of the wards 2025-2026 bill 1 Income Tax 5000", TestDatabase.Scalar("select b.BillNo || ' ' || BillAmount || ' ' || NetAmount || ' ' || BillFor || ' ' || BillStatus || ' ' || DeductionAccountName || ' ' || DeductionAmount from BudgetBill b join BudgetBillDeductions d on d.BillNo = b.BillNo"))
+            Assert.Equal("1 50000 43750 S7 Clean Care Ltd Cleaning of the wards 2025-2026 bill 1", TestDatabase.Scalar("select BillNo || ' ' || BillAmount || ' ' || NetAmount || ' ' || SupplierID || ' ' || SupplierName || ' ' || BillFor || ' ' || BillStatus from BudgetBill"))
+            Assert.Equal("Income Tax 3311 2500, VAT 3312 3750", TestDatabase.Scalar("select group_concat(DeductionHead || ' ' || DeductionFinancialCode || ' ' || DeductionAmount, ', ') from (select * from BudgetBillDeductions where BillNo = '1' order by DeductionFinancialCode)"))
 
             Part(Of Button)(form, "ButtonExpenseBill").PerformClick()
             Dim shown As Report = Application.OpenForms.OfType(Of Report)().Last()
             Dim bill As ReportDocument = DirectCast(Part(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)(shown, "CrystalReportViewer1").ReportSource, ReportDocument)
             shown.Close()
             Assert.IsType(Of CrystalReportBudgetExpenseBill)(bill)
-            Assert.Equal("95000 VAT & Tax", bill.Tables(0).Rows(0)("NetAmount") & " " & bill.Tables(0).Rows(0)("DeductionHead"))
+            Assert.Equal({"43750 Clean Care Ltd Income Tax 2500", "43750 Clean Care Ltd VAT 3750"}, bill.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("NetAmount") & " " & r("SupplierName") & " " & r("DeductionHead") & " " & r("DeductionAmount")).OrderBy(Function(x) x).ToArray())
 
             Part(Of Button)(form, "ButtonVoid").PerformClick()
             Part(Of TextBox)(form, "TextBoxVoidFor").Text = "Amount typed wrong"
