@@ -95,17 +95,57 @@ Partial Public Class PMS_TestSetup
     ''' <summary>Saves the test over its old row of the same code.</summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        ' Days as the registration desk reads them (1 = Sunday ... 7 = Saturday); the ticked reports by
+        ' code and departments by name, comma separated, as result entry and the lists match them.
+        AvaliableTestDays = ""
+        Dim Days As CheckBox() = {CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday, CheckBoxSaturday}
+        For d As Integer = 0 To 6
+            If Days(d).Checked Then AvaliableTestDays &= (d + 1)
+        Next
+        ReportList = DataGridView2.Rows.Cast(Of DataGridViewRow).Where(Function(r) CBool(r.Cells("SelectItem").Value)).Select(Function(r) CStr(r.Cells("CodeReport").Value)).ToArray()
+        DepartmentList = DataGridView3.Rows.Cast(Of DataGridViewRow).Where(Function(r) CBool(r.Cells("DepartmentSelect").Value)).Select(Function(r) CStr(r.Cells("DepartmentName").Value)).ToArray()
         Conn.Open()
         cmd = New OleDb.OleDbCommand("delete from TestSetup where TEST_CODE=?", Conn)
         cmd.Parameters.AddWithValue("@TEST_CODE", TextBoxCode.Text)
         cmd.ExecuteNonQuery()
-        cmd = New OleDb.OleDbCommand("insert into TestSetup (TEST_CODE,TEST_TITLE,TEST_NAME,TEST_TYPE,TEST_FEE,TEST_DESCRIPTION,TEST_NORMAL_RANGE,TEST_UNIT,TEST_MIN_VALUE,TEST_MAX_VALUE,TEST_MIN_VALUE_FEMALE,TEST_MAX_VALUE_FEMALE,TEST_MIN_VALUE_CHILD,TEST_MAX_VALUE_CHILD,ReportFormatFileName) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
-        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, TextBoxTestName.Text, ComboBoxTestType.Text, Val(TextBoxTestFee.Text), TextBoxDescription.Text, TextBoxNormalRange.Text, RichTextBoxTestUnit.Text, TextBoxTestMinValue.Text, TextBoxTestMaxValue.Text, TextBoxTestMinValueFemale.Text, TextBoxTestMaxValueFemale.Text, TextBoxTestMinValueChild.Text, TextBoxTestMaxValueChild.Text, TextBoxReportFormatFileName.Text}
+        cmd = New OleDb.OleDbCommand("insert into TestSetup (TEST_CODE,TEST_TITLE,TEST_NAME,TEST_TYPE,TEST_FEE,TEST_DESCRIPTION,TEST_NORMAL_RANGE,TEST_UNIT,TEST_MIN_VALUE,TEST_MAX_VALUE,TEST_MIN_VALUE_FEMALE,TEST_MAX_VALUE_FEMALE,TEST_MIN_VALUE_CHILD,TEST_MAX_VALUE_CHILD,ReportFormatFileName," &
+            "TEST_TITLE_DISPLAY,TEST_AVAILALE_DAYS,TEST_MAX_LIMIT_PER_DAY,TEST_REPORTS,TEST_SUNDAY_MAX,TEST_MONDAY_MAX,TEST_TUESDAY_MAX,TEST_WEDNESDAY_MAX,TEST_THURSDAY_MAX,TEST_FRIDAY_MAX,TEST_SATURDAY_MAX,TEST_MACHINE_1_EN,TestDisplayOrder,TEST_DEPARTMENTS,TestResultRoundTo,TEST_NAME_SEQUENCE,TEST_FINDINGS,ResultMultiplyBy,SingleTo2Digit,ShowComma,NumberofSpace,Methodology) values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)", Conn)
+        For Each Value As Object In New Object() {TextBoxCode.Text, TextBoxTestTitle.Text, TextBoxTestName.Text, ComboBoxTestType.Text, Val(TextBoxTestFee.Text), TextBoxDescription.Text, TextBoxNormalRange.Text, RichTextBoxTestUnit.Text, TextBoxTestMinValue.Text, TextBoxTestMaxValue.Text, TextBoxTestMinValueFemale.Text, TextBoxTestMaxValueFemale.Text, TextBoxTestMinValueChild.Text, TextBoxTestMaxValueChild.Text, TextBoxReportFormatFileName.Text,
+                TextBoxTEST_TITLE_DISPLAY.Text, AvaliableTestDays, TextBoxMaxTestPerDay.Text, String.Join(",", ReportList), TextBoxSundayMaxLimit.Text, TextBoxMondayMaxLimit.Text, TextBoxTuesMaxLimit.Text, TextBoxWednesdayMaxLimit.Text, TextBoxThursdayMaxLimit.Text, TextBoxFridayMaxLimit.Text, TextBoxSaturdayMaxLimit.Text, CheckBoxMachine1En.Checked, TextBoxTestDisplayOrder.Text, String.Join(",", DepartmentList),
+                IIf(ComboBoxRoundLength.Text.Trim = "", DBNull.Value, Val(ComboBoxRoundLength.Text)), ComboBoxTestNameSequence.Text, RichTextBoxFindings.Text, IIf(TextBoxResultMultiplyBy.Text.Trim = "", DBNull.Value, Val(TextBoxResultMultiplyBy.Text)), CheckBoxSingleTo2Digit.Checked, CheckBoxShowComma.Checked, ComboBoxNumberofSpace.Text, TextBoxMethodology.Text}
             cmd.Parameters.AddWithValue("@Value", Value)
         Next
         cmd.ExecuteNonQuery()
         Conn.Close()
         MessageBox.Show("Saved", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>Shows the clicked test in the fields, its days, reports and departments ticked, to be edited and saved again.</summary>
+    Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        With DataGridView1.Rows(e.RowIndex)
+            For Each Box As KeyValuePair(Of Control, String) In New Dictionary(Of Control, String) From {{TextBoxCode, "Code"}, {TextBoxTestTitle, "TestTitle"}, {TextBoxTEST_TITLE_DISPLAY, "TEST_TITLE_DISPLAY"}, {TextBoxTestName, "TestName"}, {ComboBoxTestNameSequence, "TEST_NAME_SEQUENCE"}, {ComboBoxTestType, "TestType"}, {RichTextBoxTestUnit, "TEST_UNIT"}, {TextBoxTestFee, "TestFee"}, {TextBoxDescription, "TestDescription"}, {TextBoxNormalRange, "NormalRange"}, {TextBoxMaxTestPerDay, "MaxTestPerDay"},
+                    {TextBoxSundayMaxLimit, "TEST_SUNDAY_MAX"}, {TextBoxMondayMaxLimit, "TEST_MONDAY_MAX"}, {TextBoxTuesMaxLimit, "TEST_TUESDAY_MAX"}, {TextBoxWednesdayMaxLimit, "TEST_WEDNESDAY_MAX"}, {TextBoxThursdayMaxLimit, "TEST_THURSDAY_MAX"}, {TextBoxFridayMaxLimit, "TEST_FRIDAY_MAX"}, {TextBoxSaturdayMaxLimit, "TEST_SATURDAY_MAX"}, {TextBoxTestDisplayOrder, "TestDisplayOrder"}, {ComboBoxRoundLength, "TestResultRoundTo"}, {RichTextBoxFindings, "TEST_FINDINGS"},
+                    {TextBoxTestMinValue, "TEST_MIN_VALUE"}, {TextBoxTestMaxValue, "TEST_MAX_VALUE"}, {TextBoxTestMinValueFemale, "TEST_MIN_VALUE_FEMALE"}, {TextBoxTestMaxValueFemale, "TEST_MAX_VALUE_FEMALE"}, {TextBoxTestMinValueChild, "TEST_MIN_VALUE_CHILD"}, {TextBoxTestMaxValueChild, "TEST_MAX_VALUE_CHILD"}, {TextBoxResultMultiplyBy, "ResultMultiplyBy"}, {TextBoxReportFormatFileName, "ReportFormatFileName"}, {ComboBoxNumberofSpace, "NumberofSpace"}, {TextBoxMethodology, "Methodology"}}
+                Box.Key.Text = .Cells(Box.Value).Value & ""
+            Next
+            For Each Box As KeyValuePair(Of CheckBox, String) In New Dictionary(Of CheckBox, String) From {{CheckBoxMachine1En, "TEST_MACHINE_1_EN"}, {CheckBoxSingleTo2Digit, "SingleTo2Digit"}, {CheckBoxShowComma, "ShowComma"}}
+                Box.Key.Checked = Not IsDBNull(.Cells(Box.Value).Value) AndAlso CBool(.Cells(Box.Value).Value)
+            Next
+            AvaliableTestDays = .Cells("AvailableDays").Value & ""
+            Dim Days As CheckBox() = {CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday, CheckBoxSaturday}
+            For d As Integer = 0 To 6
+                Days(d).Checked = AvaliableTestDays.Contains(CStr(d + 1))
+            Next
+            ReportList = Split(.Cells("TestReports").Value & "", ",")
+            DepartmentList = Split(.Cells("TestDepartments").Value & "", ",")
+        End With
+        For Each Row As DataGridViewRow In DataGridView2.Rows
+            If Not Row.IsNewRow Then Row.Cells("SelectItem").Value = Array.IndexOf(ReportList, Row.Cells("CodeReport").Value & "") >= 0
+        Next
+        For Each Row As DataGridViewRow In DataGridView3.Rows
+            If Not Row.IsNewRow Then Row.Cells("DepartmentSelect").Value = Array.IndexOf(DepartmentList, Row.Cells("DepartmentName").Value & "") >= 0
+        Next
     End Sub
 
 End Class

@@ -24,7 +24,7 @@ Partial Public Class PMS_TestSetup
         If FileName <> TextBoxReportFormatFileName.Text Then TextBoxReportFormatFileName.Text = FileName
     End Sub
 
-    ''' <summary>The test is offered among the services (ServiceSetup, type T) under its own code, title and fee.</summary>
+    ''' <summary>The test is offered among the services (ServiceSetup, type T) under its own code, title and fee; a new one is offered on every day with no RF or daily limit, as the desk's own new service is.</summary>
     Private Sub ButtonTestInServices_Click(sender As Object, e As EventArgs) Handles ButtonTestInServices.Click
         If TextBoxCode.Text.Trim = "" Or TextBoxTestTitle.Text.Trim = "" Then
             MessageBox.Show("Provide Code and Title", belnelor)
@@ -39,7 +39,7 @@ Partial Public Class PMS_TestSetup
                 cmd.Parameters.AddWithValue("?", Value)
             Next
             If cmd.ExecuteNonQuery() = 0 Then
-                cmd.CommandText = "insert into ServiceSetup (ServiceTitle, ServiceFee, ServiceType, ServiceCode, ServiceStatus) values (?,?,'T',?,1)"
+                cmd.CommandText = "insert into ServiceSetup (ServiceTitle, ServiceFee, ServiceType, ServiceCode, ServiceStatus, ServiceAvailableDays, ServiceMaxLimitPerDay, RF, ReportAfterDays) values (?,?,'T',?,1,'1234567','0','0',1)"
                 cmdresults = cmd.ExecuteNonQuery()
             End If
             Conn.Close()

@@ -307,16 +307,16 @@ Partial Class PMS_TestSetup
         Me.RichTextBoxTestUnit.Name = "RichTextBoxTestUnit"
         Me.LayoutPanel.Controls.Add(Me.RichTextBoxTestUnit)
         Me.SelectItem.Name = "SelectItem"
-        Me.DataGridView3.Columns.Add(Me.SelectItem)
+        Me.DataGridView2.Columns.Add(Me.SelectItem)
         Me.CodeReport.Name = "CodeReport"
         Me.CodeReport.HeaderText = "Code Report"
-        Me.DataGridView3.Columns.Add(Me.CodeReport)
+        Me.DataGridView2.Columns.Add(Me.CodeReport)
         Me.NameReport.Name = "NameReport"
         Me.NameReport.HeaderText = "Name Report"
-        Me.DataGridView3.Columns.Add(Me.NameReport)
+        Me.DataGridView2.Columns.Add(Me.NameReport)
         Me.DescriptionReport.Name = "DescriptionReport"
         Me.DescriptionReport.HeaderText = "Description Report"
-        Me.DataGridView3.Columns.Add(Me.DescriptionReport)
+        Me.DataGridView2.Columns.Add(Me.DescriptionReport)
         Me.ComboBoxRoundLength.Name = "ComboBoxRoundLength"
         Me.LayoutPanel.Controls.Add(Me.ComboBoxRoundLength)
         Me.Label10.Name = "Label10"
@@ -333,10 +333,10 @@ Partial Class PMS_TestSetup
         Me.LayoutPanel.Controls.Add(Me.ComboBoxTestNameSequence)
         Me.TestResult.Name = "TestResult"
         Me.TestResult.HeaderText = "Test Result"
-        Me.DataGridView3.Columns.Add(Me.TestResult)
+        Me.DataGridViewTestResult.Columns.Add(Me.TestResult)
         Me.TestResultDisplayOrder.Name = "TestResultDisplayOrder"
         Me.TestResultDisplayOrder.HeaderText = "Test Result Display Order"
-        Me.DataGridView3.Columns.Add(Me.TestResultDisplayOrder)
+        Me.DataGridViewTestResult.Columns.Add(Me.TestResultDisplayOrder)
         Me.Label12.Name = "Label12"
         Me.Label12.AutoSize = True
         Me.LayoutPanel.Controls.Add(Me.Label12)

@@ -12,7 +12,7 @@ Public Class RegistrationTests
         Return DirectCast(form.GetType().GetProperty(name, Flags).GetValue(form), T)
     End Function
 
-    Private Shared Sub Run(ByVal form As Object, ByVal name As String)
+    Friend Shared Sub Run(ByVal form As Object, ByVal name As String)
         Dim method As MethodInfo = form.GetType().GetMethod(name, Flags)
         method.Invoke(form, If(method.GetParameters().Length = 2, New Object() {form, EventArgs.Empty}, Nothing))
         Application.DoEvents()
@@ -31,7 +31,7 @@ Public Class RegistrationTests
     End Function
 
     ''' <summary>What Registered_Load fills before and after its licence check, as far as the jobs need.</summary>
-    Private Shared Sub LoadRegistration(ByVal form As Form)
+    Friend Shared Sub LoadRegistration(ByVal form As Form)
         Dim data As DataSet = Local(form)
         data.Tables.Add("DefaultPMS").Columns.AddRange({New DataColumn("PatientAppointmentReportOnTime"), New DataColumn("BarCodeHeight")})
         data.Tables("DefaultPMS").Rows.Add("19:00:00", "50")
@@ -45,7 +45,7 @@ Public Class RegistrationTests
         Part(Of CheckBox)(form, "CheckBoxMoneyReceiptPrint").Checked = False
     End Sub
 
-    Private Shared Sub FillPatient(ByVal form As Form, ByVal name As String)
+    Friend Shared Sub FillPatient(ByVal form As Form, ByVal name As String)
         Part(Of TextBox)(form, "TextBoxPatientName").Text = name
         Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
         Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
@@ -54,7 +54,7 @@ Public Class RegistrationTests
         Part(Of TextBox)(form, "TextBoxMobile").Text = "01711000000"
     End Sub
 
-    Private Shared Sub PickService(ByVal form As Form, ByVal title As String)
+    Friend Shared Sub PickService(ByVal form As Form, ByVal title As String)
         Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxTests")
         services.SelectedIndex = services.FindStringExact(title)
     End Sub
