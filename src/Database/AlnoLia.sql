@@ -3787,9 +3787,153 @@ VALUES ('', '', '', '', 'Department 1', 'Department 2', 'Department 3');
 INSERT INTO DefaultSettingStudent (ServerName, UploadPortNo, UploadUserName, UploadUserPassword)
 VALUES ('', '', '', '');
 
+-- The reports of the filter forms: one row per report name that the form's own code handles (the names its
+-- ReportOperation/ButtonShowReport compares Me.Text with), titled the same, in the order the code lists them.
+-- ReportOrder is text, so it is written with two digits to sort as the code lists them.
+-- Hotel Management: 3 reports (FilterHotelManagement).
+INSERT INTO AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) VALUES
+    ('Hotel Reservation Payment', 'Hotel Reservation Payment', 1, '01', 'Hotel Management', 'Normal User'),
+    ('Hotel Reservation Deleted', 'Hotel Reservation Deleted', 1, '02', 'Hotel Management', 'Normal User'),
+    ('Hotel Food Sales', 'Hotel Food Sales', 1, '03', 'Hotel Management', 'Normal User');
+
+-- Airline Management: 9 reports (FilterAirlineManagement).
+INSERT INTO AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) VALUES
+    ('EBT Collection', 'EBT Collection', 1, '01', 'Airline Management', 'Normal User'),
+    ('Mail Parcel Payments', 'Mail Parcel Payments', 1, '02', 'Airline Management', 'Normal User'),
+    ('Customer Mail Parcel', 'Customer Mail Parcel', 1, '03', 'Airline Management', 'Normal User'),
+    ('EBT & Mail Parcel', 'EBT & Mail Parcel', 1, '04', 'Airline Management', 'Normal User'),
+    ('Collection & Deposit', 'Collection & Deposit', 1, '05', 'Airline Management', 'Normal User'),
+    ('Collection & Deposit 2', 'Collection & Deposit 2', 1, '06', 'Airline Management', 'Normal User'),
+    ('Excess Baggage', 'Excess Baggage', 1, '07', 'Airline Management', 'Normal User'),
+    ('Mail Parcel Statement', 'Mail Parcel Statement', 1, '08', 'Airline Management', 'Normal User'),
+    ('EBT Statement', 'EBT Statement', 1, '09', 'Airline Management', 'Normal User');
+
+-- Office Management: 13 reports (FilterOfficeManagement).
+INSERT INTO AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) VALUES
+    ('OMS Employee Salary Sheet', 'OMS Employee Salary Sheet', 1, '01', 'Office Management', 'Normal User'),
+    ('OMS Employee Pay Slip', 'OMS Employee Pay Slip', 1, '02', 'Office Management', 'Normal User'),
+    ('OMS Employee Irregular Attendance', 'OMS Employee Irregular Attendance', 1, '03', 'Office Management', 'Normal User'),
+    ('OMS Employee Leaves', 'OMS Employee Leaves', 1, '04', 'Office Management', 'Normal User'),
+    ('OMS Employee Job Card', 'OMS Employee Job Card', 1, '05', 'Office Management', 'Normal User'),
+    ('OMS Employee Attendance', 'OMS Employee Attendance', 1, '06', 'Office Management', 'Normal User'),
+    ('OMS Employee Allowance & Deduction', 'OMS Employee Allowance & Deduction', 1, '07', 'Office Management', 'Normal User'),
+    ('OMS Employee Payment History', 'OMS Employee Payment History', 1, '08', 'Office Management', 'Normal User'),
+    ('OMS Employee Daily Duty Roster', 'OMS Employee Daily Duty Roster', 1, '09', 'Office Management', 'Normal User'),
+    ('OMS Employee Education & Allegations', 'OMS Employee Education & Allegations', 1, '10', 'Office Management', 'Normal User'),
+    ('OMS Employee Position Area Wise', 'OMS Employee Position Area Wise', 1, '11', 'Office Management', 'Normal User'),
+    ('OMS USER Machine Access', 'OMS USER Machine Access', 1, '12', 'Office Management', 'Normal User'),
+    ('OMS Deceased List', 'OMS Deceased List', 1, '13', 'Office Management', 'Normal User');
+
+-- Other Management: 3 reports (FilterOtherManagement).
+INSERT INTO AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) VALUES
+    ('OtherManagement Members Payments', 'OtherManagement Members Payments', 1, '01', 'Other Management', 'Normal User'),
+    ('OtherManagement Individual Member Payments', 'OtherManagement Individual Member Payments', 1, '02', 'Other Management', 'Normal User'),
+    ('OtherManagement Company Fund In', 'OtherManagement Company Fund In', 1, '03', 'Other Management', 'Normal User');
+
+-- Patient Management: 98 reports (FilterPatientManagement (ReportOperation)).
+INSERT INTO AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) VALUES
+    ('Registration Payments', 'Registration Payments', 1, '01', 'Patient Management', 'Normal User'),
+    ('Service Wise Sales Report', 'Service Wise Sales Report', 1, '02', 'Patient Management', 'Normal User'),
+    ('User Wise Sales', 'User Wise Sales', 1, '03', 'Patient Management', 'Normal User'),
+    ('Service Wise Summary', 'Service Wise Summary', 1, '04', 'Patient Management', 'Normal User'),
+    ('Number of Appointment (Service Wise)', 'Number of Appointment (Service Wise)', 1, '05', 'Patient Management', 'Normal User'),
+    ('Number of Services (Test Type Wise)', 'Number of Services (Test Type Wise)', 1, '06', 'Patient Management', 'Normal User'),
+    ('Number of Test', 'Number of Test', 1, '07', 'Patient Management', 'Normal User'),
+    ('Test Type Wise Services Given', 'Test Type Wise Services Given', 1, '08', 'Patient Management', 'Normal User'),
+    ('Date Wise Service, Patient Appointment and Payment Status', 'Date Wise Service, Patient Appointment and Payment Status', 1, '09', 'Patient Management', 'Normal User'),
+    ('Patient Referred By (Details)', 'Patient Referred By (Details)', 1, '10', 'Patient Management', 'Normal User'),
+    ('Patient Referred By', 'Patient Referred By', 1, '11', 'Patient Management', 'Normal User'),
+    ('Patient Management Expenses', 'Patient Management Expenses', 1, '12', 'Patient Management', 'Normal User'),
+    ('Patient Management Expenses (User wise)', 'Patient Management Expenses (User wise)', 1, '13', 'Patient Management', 'Normal User'),
+    ('Top Doctor Payments', 'Top Doctor Payments', 1, '14', 'Patient Management', 'Normal User'),
+    ('Top Care of Payments', 'Top Care of Payments', 1, '15', 'Patient Management', 'Normal User'),
+    ('Patient Services', 'Patient Services', 1, '16', 'Patient Management', 'Normal User'),
+    ('Doctor Reference', 'Doctor Reference', 1, '17', 'Patient Management', 'Normal User'),
+    ('CareOf Reference', 'CareOf Reference', 1, '18', 'Patient Management', 'Normal User'),
+    ('Marketing Reference', 'Marketing Reference', 1, '19', 'Patient Management', 'Normal User'),
+    ('Registration Dues Only', 'Registration Dues Only', 1, '20', 'Patient Management', 'Normal User'),
+    ('General Patient Dues Only', 'General Patient Dues Only', 1, '21', 'Patient Management', 'Normal User'),
+    ('Registration Union Wise', 'Registration Union Wise', 1, '22', 'Patient Management', 'Normal User'),
+    ('Patient Registration', 'Patient Registration', 1, '23', 'Patient Management', 'Normal User'),
+    ('Registration Discount Report', 'Registration Discount Report', 1, '24', 'Patient Management', 'Normal User'),
+    ('Registration Summary', 'Registration Summary', 1, '25', 'Patient Management', 'Normal User'),
+    ('Patient Registration Edit', 'Patient Registration Edit', 1, '26', 'Patient Management', 'Normal User'),
+    ('Patient Accommodation Details', 'Patient Accommodation Details', 1, '27', 'Patient Management', 'Normal User'),
+    ('Patient Accommodation Payments', 'Patient Accommodation Payments', 1, '28', 'Patient Management', 'Normal User'),
+    ('Patient Accommodation and Other Charge', 'Patient Accommodation and Other Charge', 1, '29', 'Patient Management', 'Normal User'),
+    ('Patient Accommodation Department Wise', 'Patient Accommodation Department Wise', 1, '30', 'Patient Management', 'Normal User'),
+    ('Analysis Patient Payment', 'Analysis Patient Payment', 1, '31', 'Patient Management', 'Normal User'),
+    ('Patient Pathological Data 1', 'Patient Pathological Data 1', 1, '32', 'Patient Management', 'Normal User'),
+    ('Patient Pathological Data 2', 'Patient Pathological Data 2', 1, '33', 'Patient Management', 'Normal User'),
+    ('Department wise Registration Services', 'Department wise Registration Services', 1, '34', 'Patient Management', 'Normal User'),
+    ('Department Registration Services (Group Wise)', 'Department Registration Services (Group Wise)', 1, '35', 'Patient Management', 'Normal User'),
+    ('Department Wise Services With Test Result', 'Department Wise Services With Test Result', 1, '36', 'Patient Management', 'Normal User'),
+    ('Department Lab Work Sheet', 'Department Lab Work Sheet', 1, '37', 'Patient Management', 'Normal User'),
+    ('Patient Discount Report', 'Patient Discount Report', 1, '38', 'Patient Management', 'Normal User'),
+    ('Service Wise Registration', 'Service Wise Registration', 1, '39', 'Patient Management', 'Normal User'),
+    ('Patient Non-Generated Reports', 'Patient Non-Generated Reports', 1, '40', 'Patient Management', 'Normal User'),
+    ('Income Statement Patient Management', 'Income Statement Patient Management', 1, '41', 'Patient Management', 'Normal User'),
+    ('Monthly Income Statement', 'Monthly Income Statement', 1, '42', 'Patient Management', 'Normal User'),
+    ('Monthly Income Statement - Hospital', 'Monthly Income Statement - Hospital', 1, '43', 'Patient Management', 'Normal User'),
+    ('Monthly Income Statement - All', 'Monthly Income Statement - All', 1, '44', 'Patient Management', 'Normal User'),
+    ('Doctor Appointment', 'Doctor Appointment', 1, '45', 'Patient Management', 'Normal User'),
+    ('Analysis Number of Patient', 'Analysis Number of Patient', 1, '46', 'Patient Management', 'Normal User'),
+    ('Charge Collection Book', 'Charge Collection Book', 1, '47', 'Patient Management', 'Normal User'),
+    ('Charge Distribution Book', 'Charge Distribution Book', 1, '48', 'Patient Management', 'Normal User'),
+    ('Charge Collection Department Wise', 'Charge Collection Department Wise', 1, '49', 'Patient Management', 'Normal User'),
+    ('PMS Health Card With CareOf', 'PMS Health Card With CareOf', 1, '50', 'Patient Management', 'Normal User'),
+    ('PMS Health Card With CareOf by Card Type', 'PMS Health Card With CareOf by Card Type', 1, '51', 'Patient Management', 'Normal User'),
+    ('PMS Service Type Wise Registration', 'PMS Service Type Wise Registration', 1, '52', 'Patient Management', 'Normal User'),
+    ('PMS Diagnostic Report Records', 'PMS Diagnostic Report Records', 1, '53', 'Patient Management', 'Normal User'),
+    ('PMS Service Type Wise Registration Payment', 'PMS Service Type Wise Registration Payment', 1, '54', 'Patient Management', 'Normal User'),
+    ('Health Services Record', 'Health Services Record', 1, '55', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Area Wise', 'PMS Careof Commission Area Wise', 1, '56', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Summary Area Wise', 'PMS Careof Commission Summary Area Wise', 1, '57', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Service Group Wise', 'PMS Careof Commission Service Group Wise', 1, '58', 'Patient Management', 'Normal User'),
+    ('PMS Careof IPD Commission Area Wise', 'PMS Careof IPD Commission Area Wise', 1, '59', 'Patient Management', 'Normal User'),
+    ('PMS Careof IPD Commission Summary Area Wise', 'PMS Careof IPD Commission Summary Area Wise', 1, '60', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Area Wise On NetBill', 'PMS Careof Commission Area Wise On NetBill', 1, '61', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Summary Area Wise On NetBill', 'PMS Careof Commission Summary Area Wise On NetBill', 1, '62', 'Patient Management', 'Normal User'),
+    ('PMS Careof Commission Service Group Wise On NetBill', 'PMS Careof Commission Service Group Wise On NetBill', 1, '63', 'Patient Management', 'Normal User'),
+    ('User Wise Bill Receive and Discount', 'User Wise Bill Receive and Discount', 1, '64', 'Patient Management', 'Normal User'),
+    ('User Wise Revenue & Expense', 'User Wise Revenue & Expense', 1, '65', 'Patient Management', 'Normal User'),
+    ('PMS Package Registration Report', 'PMS Package Registration Report', 1, '66', 'Patient Management', 'Normal User'),
+    ('PMS Registration Payment and Refund', 'PMS Registration Payment and Refund', 1, '67', 'Patient Management', 'Normal User'),
+    ('PMS Registration Payment and Refund Evening', 'PMS Registration Payment and Refund Evening', 1, '68', 'Patient Management', 'Normal User'),
+    ('PMS Refund', 'PMS Refund', 1, '69', 'Patient Management', 'Normal User'),
+    ('PMS Test Report Generated', 'PMS Test Report Generated', 1, '70', 'Patient Management', 'Normal User'),
+    ('PMS Service Report Generated', 'PMS Service Report Generated', 1, '71', 'Patient Management', 'Normal User'),
+    ('Accommodation Item Charge Type Bill', 'Accommodation Item Charge Type Bill', 1, '72', 'Patient Management', 'Normal User'),
+    ('PMS IPD Patient Medicine Bill Report', 'PMS IPD Patient Medicine Bill Report', 1, '73', 'Patient Management', 'Normal User'),
+    ('IPD Patient Total Bill', 'IPD Patient Total Bill', 1, '74', 'Patient Management', 'Normal User'),
+    ('IPD Income Item Wise', 'IPD Income Item Wise', 1, '75', 'Patient Management', 'Normal User'),
+    ('Hospital Revenue', 'Hospital Revenue', 1, '76', 'Patient Management', 'Normal User'),
+    ('Patient Management Accounts Ledger', 'Patient Management Accounts Ledger', 1, '77', 'Patient Management', 'Normal User'),
+    ('Patient Management Receipt & Payment', 'Patient Management Receipt & Payment', 1, '78', 'Patient Management', 'Normal User'),
+    ('Patient Management Cash Book', 'Patient Management Cash Book', 1, '79', 'Patient Management', 'Normal User'),
+    ('Patient Management Bank Book', 'Patient Management Bank Book', 1, '80', 'Patient Management', 'Normal User'),
+    ('PMS Service Void', 'PMS Service Void', 1, '81', 'Patient Management', 'Normal User'),
+    ('PMS Registration By Age Group', 'PMS Registration By Age Group', 1, '82', 'Patient Management', 'Normal User'),
+    ('PMS Registration By Age Group Evening', 'PMS Registration By Age Group Evening', 1, '83', 'Patient Management', 'Normal User'),
+    ('Patient B2B Registration', 'Patient B2B Registration', 1, '84', 'Patient Management', 'Normal User'),
+    ('PMS Test Wise Report', 'PMS Test Wise Report', 1, '85', 'Patient Management', 'Normal User'),
+    ('PMS Due Payment History', 'PMS Due Payment History', 1, '86', 'Patient Management', 'Normal User'),
+    ('OPD Registration', 'OPD Registration', 1, '87', 'Patient Management', 'Normal User'),
+    ('Patient Billing Type Registration', 'Patient Billing Type Registration', 1, '88', 'Patient Management', 'Normal User'),
+    ('Daily Registration Report', 'Daily Registration Report', 1, '89', 'Patient Management', 'Normal User'),
+    ('PMS CareOf Fund In', 'PMS CareOf Fund In', 1, '90', 'Patient Management', 'Normal User'),
+    ('PMS Patient Fund In', 'PMS Patient Fund In', 1, '91', 'Patient Management', 'Normal User'),
+    ('PMS Miscellaneous Fund In', 'PMS Miscellaneous Fund In', 1, '92', 'Patient Management', 'Normal User'),
+    ('Doctor RFPayments By ServiceType', 'Doctor RFPayments By ServiceType', 1, '93', 'Patient Management', 'Normal User'),
+    ('Care-of RFPayments By ServiceType', 'Care-of RFPayments By ServiceType', 1, '94', 'Patient Management', 'Normal User'),
+    ('Doctor RFPayments Summary By ServiceType', 'Doctor RFPayments Summary By ServiceType', 1, '95', 'Patient Management', 'Normal User'),
+    ('Care-of RFPayments Summary By ServiceType', 'Care-of RFPayments Summary By ServiceType', 1, '96', 'Patient Management', 'Normal User'),
+    ('RF Payments By ServiceType', 'RF Payments By ServiceType', 1, '97', 'Patient Management', 'Normal User'),
+    ('RF Payments Summary By ServiceType', 'RF Payments Summary By ServiceType', 1, '98', 'Patient Management', 'Normal User');
 -- The administrator: user name admin, password admin (stored as typed, as insertdbusers receives it).
 -- USER_MODULE_ACCESS holds every key that Main and the forms look up with UserModuleAccess.IndexOf, joined by '#'
--- as FormUsers joins them.
+-- as FormUsers joins them; USER_REPORT_ACCESS holds every report above, joined by '#' in the table's order as FormUsers
+-- joins the report names it grants.
 INSERT INTO DBUSERS (USER_NAME, USER_PASSWORD, USER_TYPE, USER_DISCOUNT_PERCENT, USER_SIGN, USER_MODULE_ACCESS, USER_REPORT_ACCESS,
     USER_SYSTEM_ENTRY_STATUS, USER_SYSTEM_ENTRY_TILL, USER_SYSTEM_ENTRY_SCHEDULE_NO,
     USER_SYSTEM_ENTRY_FROM_1, USER_SYSTEM_ENTRY_TO_1, USER_SYSTEM_ENTRY_FROM_2, USER_SYSTEM_ENTRY_TO_2,
@@ -3826,7 +3970,7 @@ VALUES ('admin', 'admin', 'Administrator', 100, 'admin',
     'MenuItemTestReportGenerationAuto#MenuItemTestReportGenerationWord#MenuItemTestReportPublish#MenuItemTestReportStatus#' ||
     'MenuItemUnpreparedTestReport#MenuItemUserDiscountLimit#MenuItemUserWiseNetIncome#MenuItemUsersEdit#PMSDefaultSetting#' ||
     'SCM_DefaultSetting#StudentDefaultSetting',
-    '',
+    (SELECT group_concat(ReportName, '#') FROM AlnoLiaReports),
     1, '2099-12-31 00:00:00', '1', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '12:00 AM', '11:59 PM', '', '', 1);
 
 -- Patient messages: Main counts the unread ones (MessageStatus 0) in its status bar.

@@ -19,7 +19,6 @@ Public Class AirlineReportTests
     <Fact>
     Public Sub EachAirlineReportReturnsTheMonthsRecords()
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) values ('EBT Collection', 'EBT Collection', 1, '1', 'Airline Management', 'Normal User'), ('Mail Parcel Statement', 'Mail Parcel Statement', 1, '2', 'Airline Management', 'Normal User')")
         TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, Currency, CashPayment, OtherPayment, OtherPaymentMethod, ORG, DEST, FlightNumber, EntryBy, PaymentStatus) values ('EC1', '2026-01-10 00:00:00', 'Passenger', 'Rahim', 'BDT', 1000, 200, 'Bank Card', 'DAC', 'CXB', 'BG101', 'admin', 1), ('EC2', '2026-02-10 00:00:00', 'Passenger', 'Karim', 'BDT', 700, 0, '', 'DAC', 'CXB', 'BG101', 'admin', 1), ('MR1', '2026-01-11 00:00:00', 'MR', 'Sky', 'BDT', 900, 0, '', '', '', '', 'admin', 1)")
         TestDatabase.Scalar("insert into Airline_Mail_Parcel (ParcelID, ParcelDate, ParcelSender, Sector, FlightNo, NetBill, CashPayment, OtherPayment, Due, EntryBy, Active) values ('1', '2026-01-12 00:00:00', 'Acme', 'DAC-CXB', 'BG101', 825, 825, 0, 0, 'admin', 1), ('2', '2026-01-13 00:00:00', 'Acme', 'DAC-CXB', 'BG101', 500, 500, 0, 0, 'admin', 0)")
         TestDatabase.Scalar("insert into Airline_CollectionBankDeposit (DepositID, DepositDate, DepositAmount, DepositStatus) values ('BD1', '2026-01-15 00:00:00', 1000, 1)")

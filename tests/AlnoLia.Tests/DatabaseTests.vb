@@ -117,7 +117,8 @@ Public Class DatabaseTests
         ' FilterAirlineManagement.vb:186: 'True' compared with the bit column.
         SqlText = "SELECT [ReportName],[ReportTitle],[ReportActive],[ReportOrder],[ReportForModule],[ReportVisiableFor] FROM [AlnoLiaReports] Where ReportActive='True' and ReportForModule='Airline Management' order by ReportOrder"
         Dim table As DataTable = Fill("Reports")
-        Assert.Equal({"AgencyLedger"}, Column(table, "ReportName"))
+        Assert.Contains("AgencyLedger", Column(table, "ReportName"))
+        Assert.DoesNotContain("OldLedger", Column(table, "ReportName"))
         Assert.True(CBool(table.Rows(0)("ReportActive")))
     End Sub
 

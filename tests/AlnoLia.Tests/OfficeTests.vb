@@ -132,8 +132,7 @@ Public Class OfficeTests
             "insert into EmployeeSalary (SalaryOn, Remarks, EmployeeID) values ('2026-05-31 00:00:00', 'May', 'E1');" &
             "insert into SALES (INVOICE_NUMBER, SALES_DATE, CustomerId, SALE_AMOUNT, TOTAL_AMOUNT, SALES_STATUS) values (1, '2026-05-10 10:00:00', 'M9', 500, 480, 'A'), (2, '2026-05-11 10:00:00', 'M9', 300, 300, 'A'), (3, '2026-05-12 10:00:00', 'M9', 900, 900, 'V');" &
             "insert into MembershipPayments (MemberID, ReceiptNo, PaymentOn, PaymentFor, Amount) values ('M9', '7', '2026-05-02 11:00:00', 'May', 300);" &
-            "insert into CompanyFundIn (OwnerName, FundDate, Capital, VoucherNo) values ('Director A', '2026-05-03 12:00:00', 500000, 'V-1');" &
-            "insert into AlnoLiaReports (ReportName, ReportTitle, ReportActive, ReportOrder, ReportForModule, ReportVisiableFor) values ('OtherManagement Members Payments', 'Members Payments', 1, '1', 'Other Management', 'Normal User'), ('OtherManagement Company Fund In', 'Company Fund In', 1, '2', 'Other Management', 'Normal User')")
+            "insert into CompanyFundIn (OwnerName, FundDate, Capital, VoucherNo) values ('Director A', '2026-05-03 12:00:00', 500000, 'V-1')")
         ' E1 logs in: with login records on, the machine is kept.
         Using prompts As New Prompts, login As New LogIn
             TestDatabase.Scalar("insert into DBUSERS (USER_NAME, USER_PASSWORD, USER_TYPE, USER_SYSTEM_ENTRY_STATUS, USER_SYSTEM_ENTRY_TILL, USER_COMPUTER_ACCESS) values ('E1', 'e1', 'Normal User', 1, '2099-01-01', 'PC-7')")
