@@ -4,7 +4,8 @@
 ' or of a text (EXEC (@sql)) and every other statement after TSqlRewriter has put it into
 ' SQLite. Each SELECT gives a result set, read whole into a DataTable.
 '
-' Stored procedures: "exec name args" runs Procedures/<name>.sql (name matched ignoring case).
+' Stored procedures: "exec name args" runs Procedures/<name>.sql (name matched ignoring case);
+' so does "name args" as the first statement of a batch, as SQL Server allows.
 ' Its first line names the parameters in order ("-- params: @DateFrom, @DateTo"); positional
 ' and @name= arguments are bound to them, missing ones are NULL. Lines "-- when <condition>"
 ' (e.g. "-- when @ReportName = 'X'") start sections; the text before the first one always runs,
@@ -51,6 +52,8 @@ Namespace Global.System.Data.OleDb
                 End If
             Next
             TSqlRewriter.DropDbo(t)
+            ' A batch whose first word names a procedure calls it, as if EXEC stood before it.
+            If t.Count > 0 AndAlso t(0).Kind = "I"c AndAlso ProcedureFile(t(0).Name) IsNot Nothing Then t.Insert(0, New SqlToken("I"c, "EXEC"))
             RunStatements(TSqlRewriter.SplitStatements(t))
         End Sub
 

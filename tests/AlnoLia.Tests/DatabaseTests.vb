@@ -246,6 +246,15 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub AProcedureNamedFirstInTheBatchRunsWithoutExec()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee) values ('S2', 'Radiology', 'X-Ray', 700), ('S1', 'Pathology', 'CBC', 500)")
+        ' FilterPatientManagement.2.vb:57 (Patient Services) calls spServiceSetup without exec.
+        SqlText = "spServiceSetup"
+        Assert.Equal({"CBC", "X-Ray"}, Column(Fill("Reports"), "ServiceTitle"))
+    End Sub
+
+    <Fact>
     Public Sub RolledBackDeleteLeavesTheRows()
         TestDatabase.Fresh()
         SqlText = "INSERT INTO CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType) VALUES (?, ?)"

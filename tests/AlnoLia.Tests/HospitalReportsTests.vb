@@ -246,6 +246,55 @@ Public Class HospitalReportsTests
     End Sub
 
     <Fact>
+    Public Sub TestTypeWiseServicesGivenListsEachServiceOfTheRangeUnderItsType()
+        Dim v = Visits()
+        ' :47 Test Type Wise Services Given; to noon only the morning's visit.
+        Assert.Equal({"Consultancy " & v.Karim & " Karim Mia Dr. Hasan 300", "Pathology " & v.Rahima & " Rahima Begum CBC 500", "Radiology " & v.Karim & " Karim Mia X-Ray Chest 700"},
+                     Rows(Report("spTestTypeWiseServicesGiven '{F}','{T}'"), "ServiceType", "TrackNumber", "PatientName", "ServiceTitle", "NetAmount"))
+        Assert.Equal({"Pathology Rahima Begum CBC"}, Rows(Report("spTestTypeWiseServicesGiven '{F}','" & CStr(DayFrom.AddHours(12)) & "'"), "ServiceType", "PatientName", "ServiceTitle"))
+    End Sub
+
+    <Fact>
+    Public Sub DateWiseAppointmentAndPaymentGivesTheChosenServicesPatientsAndWhatTheyOwe()
+        Dim v = Visits()
+        ' :48 with the party "S002 (Test)", "S001 (Test)" and the doctor "D01".
+        Assert.Equal({Day & " 10:00 AM " & v.Karim & " Karim Mia X-Ray Chest 700 900 600 300 Due"},
+                     Rows(Report("spDateWiseAppointmentandPayment '{F}','{T}','S002','Test'"), "AppointmentDate", "AppointmentTime", "TrackNumber", "PatientName", "ServiceTitle", "Amount", "NetBill", "TotalPayment", "DueAmount", "PaymentStatus"))
+        Assert.Equal({"Rahima Begum CBC 500 0 Paid"}, Rows(Report("spDateWiseAppointmentandPayment '{F}','{T}','S001','Test'"), "PatientName", "ServiceTitle", "TotalPayment", "DueAmount", "PaymentStatus"))
+        Assert.Equal({"Karim Mia Dr. Hasan 300 Due"}, Rows(Report("spDateWiseAppointmentandPayment '{F}','{T}','D01','Consultency'"), "PatientName", "ServiceTitle", "Amount", "PaymentStatus"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientReferredByListsTheChosenDoctorsPatientsWithTheirServices()
+        Dim v = Visits()
+        TestDatabase.Scalar("insert into DoctorSetup (DOCTOR_CODE, Doctor_Name) values ('D02', 'Dr. Rina')")
+        Dim salma As String = Register("Salma Khatun", "F", "0400000", 700, 0, {("T", "S002", 700D)}, careOf:="C01", referredBy:="D02")
+        ' :49/:50 Patient Referred By (Details) and Patient Referred By, with D01 and with no doctor chosen.
+        Assert.Equal({"D01 Dr. Hasan " & v.Karim & " Karim Mia Dr. Hasan 300 900 600 300", "D01 Dr. Hasan " & v.Karim & " Karim Mia X-Ray Chest 700 900 600 300"},
+                     Rows(Report("spPatientReferrence '{F}','{T}','D01'"), "ReferredBy", "ReferredByName", "TrackNumber", "PatientName", "ServiceTitle", "Amount", "NetBill", "TotalPayment", "DueAmount"))
+        Assert.Equal({"Dr. Hasan Karim Mia", "Dr. Hasan Karim Mia", "Dr. Rina Salma Khatun"}, Rows(Report("spPatientReferrence '{F}','{T}',''"), "ReferredByName", "PatientName"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientManagementExpensesListTheRangesExpensesOfEveryUserOrOfTheChosenOne()
+        Payments()
+        TestDatabase.Scalar("insert into PatientManagementExpenses (ExpenseFor, ExpenseAmount, ExpenseDate, ExpenseBy, ExpenseDescription, EntryBy) values ('Cleaning', 120, '" & Day & " 14:00:00', 'Ward', 'Floor', 'cashier'), ('Fuel', 60, '" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 14:00:00', 'Driver', 'Ambulance', 'cashier')")
+        ' :51 Patient Management Expenses; :52 (User wise) with the user "cashier".
+        Assert.Equal({"Stationery 80 Store admin", "Cleaning 120 Ward cashier"}, Rows(Report("spPatientManagementExpenses '{F}','{T}'"), "ExpenseFor", "ExpenseAmount", "ExpenseBy", "EntryBy"))
+        Assert.Equal({"Cleaning 120 Floor cashier"}, Rows(Report("spPatientManagementExpenses '{F}','{T}','cashier'"), "ExpenseFor", "ExpenseAmount", "ExpenseDescription", "EntryBy"))
+    End Sub
+
+    <Fact>
+    Public Sub TopPaymentsRankTheReferringDoctorsAndCareOfsByWhatTheirPatientsPaid()
+        Dim v = Payments()
+        TestDatabase.Scalar("insert into DoctorSetup (DOCTOR_CODE, Doctor_Name) values ('D02', 'Dr. Rina')")
+        Register("Salma Khatun", "F", "0400000", 1000, 0, {("T", "S002", 700D), ("T", "S001", 500D)}, careOf:="C01", referredBy:="D02")
+        ' :55 Top Doctor Payments: D02's patient paid 1000 of 1200, D01's 800 of 900; :56 Top Care of Payments.
+        Assert.Equal({"D02 Dr. Rina 1 1200 1000 200", "D01 Dr. Hasan 1 900 800 100"}, Rows(Report("spTopPayments '{F}','{T}','Doctor'"), "Code", "Name", "NumberOfPatient", "NetBill", "TotalPayment", "DueAmount"))
+        Assert.Equal({"C01 Green Pharmacy 2 1700 1400 300"}, Rows(Report("spTopPayments '{F}','{T}','Care of'"), "Code", "Name", "NumberOfPatient", "NetBill", "TotalPayment", "DueAmount"))
+    End Sub
+
+    <Fact>
     Public Sub TheMailToListIsSavedAndSendingNeedsTheMailModuleAndAnAccount()
         TestDatabase.Fresh()
         Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.Yes), form As New FilterPatientManagement
