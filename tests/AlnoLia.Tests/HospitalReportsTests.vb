@@ -104,7 +104,7 @@ Public Class HospitalReportsTests
     Public Sub RegistrationReportsListCountAndGroupTheDaysVisits()
         Dim v = Visits()
         Dim rahima As String = v.Rahima, karim As String = v.Karim
-        TestDatabase.Scalar("insert into AlnoLiaReports values ('Patient Registration', 'Patient Registration', 1, '1', 'Patient Management', 'Normal User'), " &
+        TestDatabase.Scalar("delete from AlnoLiaReports; insert into AlnoLiaReports values ('Patient Registration', 'Patient Registration', 1, '1', 'Patient Management', 'Normal User'), " &
             "('Department Lab Work Sheet', 'Lab Work Sheet', 1, '2', 'Patient Management', 'Normal User'), ('PMS Refund', 'Refund', 1, '3', 'Patient Management', 'Administrator'), " &
             "('Hotel Sales', 'Hotel Sales', 1, '4', 'Hotel Management', 'Normal User')")
         UserReportAccess = "Patient Registration#Department Lab Work Sheet#PMS Refund"
