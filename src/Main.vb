@@ -20,11 +20,6 @@ Partial Public Class Main
     Private ReadOnly oRptDraftIPD As New ReportDocument
     Private ReadOnly oRptIPDBill As New ReportDocument 'IPD bill report
     Private ReadOnly oRptAdvanceReceiptIPD As New ReportDocument 'IPD advance receipt report
-    ' Registration slip, two-copy slip, POS slip and token reports, loaded by Main_Shown.
-    Private ReadOnly oRpt As New ReportDocument
-    Private ReadOnly oRptDBL As New ReportDocument
-    Private ReadOnly oRptPOS As New ReportDocument
-    Private ReadOnly oRptToken As New ReportDocument
     ' The open any-ID report generator and LIS data import window.
     Dim frmPMS_TestReportGenerateAnyID As PMS_TestReportGenerateAnyID
     Dim frmDataImport As PMS_DataImport

@@ -41,10 +41,6 @@ Partial Public Class PMS_AppointmentEvening
     Private AutoCompletePatient As New AutoCompleteStringCollection()
     Public UserAccessFrom As String = ""
     Private IsConsultancyTypeMandatory As Boolean = False
-    ''' <summary>
-    ''' The receipt layouts PrintMoneyReceiptLocal fills: single, double copy and POS.
-    ''' </summary>
-    Public oRpt, oRptDBL, oRptPOS As New ReportDocument
 
     Public Sub New()
         InitializeComponent()

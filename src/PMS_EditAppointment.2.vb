@@ -6,6 +6,8 @@ Partial Public Class PMS_EditAppointment
     Dim lastClick As Date = Now
     Dim TestAvailableDays As String = ""
     Dim formStatus As Integer = 0
+    ' What each service type of the track was paid before the edit (RegistrationPaymentOnServiceType).
+    Dim PaidOnServiceType As New Dictionary(Of String, Double)
 
     Public Sub New()
         InitializeComponent()

@@ -51,6 +51,15 @@ Partial Public Class PMS_EditAppointment
     ''' referrer, care-of and the rest.
     ''' </summary>
     Private Sub LoadRegistration(ByVal Track As String)
+        cmd = New OleDbCommand("select ServiceType, sum(coalesce(Payment,0)) as Paid from RegistrationPaymentOnServiceType where TrackNumber=? group by ServiceType", Conn)
+        cmd.Parameters.AddWithValue("@TrackNumber", Track)
+        da.SelectCommand = cmd
+        If ds.Tables("EditPaidOnServiceType") IsNot Nothing Then ds.Tables.Remove("EditPaidOnServiceType")
+        da.Fill(ds, "EditPaidOnServiceType")
+        PaidOnServiceType.Clear()
+        For Each Row As DataRow In ds.Tables("EditPaidOnServiceType").Rows
+            PaidOnServiceType(Row("ServiceType") & "") = Val(Row("Paid") & "")
+        Next
         SqlText = "select r.*, coalesce((select sum(PaymentAmount) from " & T("RegistrationPayments") & " where TrackNumber=r.TrackNumber),0) as Paid, (select Doctor_Name + ' (' + Doctor_Status + ')' from DoctorSetup where DOCTOR_CODE=r.ReferredBy) as ReferredByName, (select CAREOf_NAME from CareofSetup where CAREOF_CODE=r.CareOf) as CareOfName, (select MARKETING_NAME from MarketingSetup where MARKETING_CODE=r.MarketingBy) as MarketingName from " & T("Registration") & " r where TrackNumber=?"
         cmd = New OleDbCommand(SqlText, Conn)
         cmd.Parameters.AddWithValue("@TrackNumber", Track)
@@ -133,6 +142,23 @@ Partial Public Class PMS_EditAppointment
             DataGridView1.Item("Discount", r).Value = Pair.Value(2)
         Next
         TextBoxTotalRegistrationCharge.Text = Total
+        SetServiceTypePaymentAmount()
+    End Sub
+
+    ''' <summary>
+    ''' Each service type keeps what it was paid before the edit; the amount received now is spread
+    ''' over the rows in order, each up to its bill less discount and paid, as the registration form
+    ''' spreads its payment.
+    ''' </summary>
+    Private Sub SetServiceTypePaymentAmount()
+        Dim RemainingPayment As Double = Val(TextBoxReceivedAmount.Text)
+        For r As Integer = 0 To DataGridView1.Rows.Count - 1
+            Dim Paid As Double = 0
+            PaidOnServiceType.TryGetValue(DataGridView1.Item("ServiceType", r).Value & "", Paid)
+            Dim AmountToAdjust As Double = Math.Max(0, Math.Min(RemainingPayment, Val(DataGridView1.Item("Bill", r).Value) - Val(DataGridView1.Item("Discount", r).Value) - Paid))
+            DataGridView1.Item("Payment", r).Value = Paid + AmountToAdjust
+            RemainingPayment -= AmountToAdjust
+        Next
     End Sub
 
     ''' <summary>
@@ -141,6 +167,7 @@ Partial Public Class PMS_EditAppointment
     Private Sub CalculateBill(sender As Object, e As EventArgs) Handles TextBoxTotalRegistrationCharge.TextChanged, TextBoxDiscountAmount.TextChanged, TextBoxAdvance.TextChanged, TextBoxReceivedAmount.TextChanged
         TextBoxTotalBill.Text = Val(TextBoxTotalRegistrationCharge.Text) - Val(TextBoxDiscountAmount.Text)
         TextBoxChangeAmount.Text = Val(TextBoxAdvance.Text) + Val(TextBoxReceivedAmount.Text) - Val(TextBoxTotalBill.Text)
+        SetServiceTypePaymentAmount()
     End Sub
 
     Private Sub TextBoxPatientId_TextChanged(sender As Object, e As EventArgs) Handles TextBoxPatientId.TextChanged
@@ -267,12 +294,6 @@ Partial Public Class PMS_EditAppointment
             Total += Val(DataGridView1.Item("Discount", r).Value)
         Next
         TextBoxDiscountAmount.Text = Total
-    End Sub
-
-    Private Sub DataGridView1_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles DataGridView1.RowsAdded
-        For r As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
-            DataGridView1.Item("Payment", r).Value = 0
-        Next
     End Sub
 
     Private Sub DateTimePickerPaymentDate_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePickerPaymentDate.ValueChanged

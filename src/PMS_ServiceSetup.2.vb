@@ -53,8 +53,10 @@ Partial Public Class PMS_ServiceSetup
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If MessageBox.Show("Do you want to save?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         AvaliableTestDays = ""
-        For Each Day As CheckBox In {CheckBoxSaturday, CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday}
-            If Day.Checked Then AvaliableTestDays &= Day.Text & ","
+        ' Each ticked day adds its digit, Sunday=1 through Saturday=7, as on PMS_Ambulance.
+        Dim Days As CheckBox() = {CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday, CheckBoxSaturday}
+        For d As Integer = 0 To 6
+            If Days(d).Checked Then AvaliableTestDays &= CStr(d + 1)
         Next
         ' A service is saved over its old row of the same code.
         Conn.Open()
@@ -101,9 +103,10 @@ Partial Public Class PMS_ServiceSetup
             TextBoxMaxTestPerDay.Text = .Cells("ServiceMaxLimitPerDay").Value & ""
             TextBoxServiceRoom.Text = .Cells("ServiceRoom").Value & ""
             ComboBoxReportAfterDays.Text = .Cells("ReportAfterDays").Value & ""
-            CheckBoxServiceStatus.Checked = Val(.Cells("ServiceStatus").Value & "") <> 0
-            For Each Day As CheckBox In {CheckBoxSaturday, CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday}
-                Day.Checked = InStr(.Cells("ServiceAvailableDays").Value & "", Day.Text) > 0
+            CheckBoxServiceStatus.Checked = .Cells("ServiceStatus").Value & "" = "True" Or .Cells("ServiceStatus").Value & "" = "1"
+            Dim Days As CheckBox() = {CheckBoxSunday, CheckBoxMonday, CheckBoxTuesday, CheckBoxWednesday, CheckBoxThursday, CheckBoxFriday, CheckBoxSaturday}
+            For d As Integer = 0 To 6
+                Days(d).Checked = InStr(.Cells("ServiceAvailableDays").Value & "", CStr(d + 1)) > 0
             Next
         End With
     End Sub

@@ -22,7 +22,7 @@ Partial Public Class PatientDeathRecord
         TextBoxPatientId.Text = GetSingleData("Registration", "PatientID", "Select PatientID From Registration Where TrackNumber='" & TextBoxTrackNumber.Text.Replace("'", "''") & "'")
         ' The coalesce calls turn null Ward, Bed and Cabin into empty strings so they can go
         ' straight into the text boxes. Unit comes from the first matching AccommodationAllocation
-        ' row.
+        ' row, and is empty for a track never admitted.
         SqlText = "Select top 1 TrackDate, coalesce(PatientTrackAge,'300000') as PatientTrackAge,coalesce(Ward,'') as Ward, coalesce(Bed,'') as Bed, coalesce(Cabin,'') as Cabin, (select top 1 Unit from AccommodationAllocation aa Where aa.TrackNumber=Registration.TrackNumber) as Unit from Registration where TrackNumber=?"
         cmd = New OleDbCommand(SqlText, Conn)
         ' OLE DB matches parameters to the ? marks by position, not name, so the order of Add
@@ -44,7 +44,7 @@ Partial Public Class PatientDeathRecord
                 TextBoxWard.Text = .Item("Ward")
                 TextBoxBed.Text = .Item("Bed")
                 TextBoxCabin.Text = .Item("Cabin")
-                ComboBoxUnit.Text = .Item("Unit")
+                ComboBoxUnit.Text = .Item("Unit") & ""
             End With
         End If
     End Sub

@@ -49,6 +49,13 @@ Namespace Global.ClassLibraryMicrosoftVisualStudio
         Public BarCodePrinterName As String = ""
         Public TagPrinterName As String = ""
 
+        ' Registration slip, two-copy slip, POS slip and token layouts: Main_Shown loads them, the
+        ' registration forms fill and print them.
+        Public oRpt As New ReportDocument
+        Public oRptDBL As New ReportDocument
+        Public oRptPOS As New ReportDocument
+        Public oRptToken As New ReportDocument
+
         ' Search forms hand their choice back in gSearchValue.
         Public gSearchValue As String = ""
 

@@ -23,6 +23,8 @@ Public Class PatientCareTests
     <Fact>
     Public Sub ADeathIsRecordedReplacedPrintedAndDeleted()
         Admit()
+        ' An outpatient's track: never admitted, so it has no unit.
+        TestDatabase.Scalar("delete from AccommodationAllocation")
         Using prompts As New Prompts(DialogResult.Yes), form As New PatientDeathRecord
             form.Show()
             Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"

@@ -31,7 +31,7 @@ Public Class RegistrationTests
     End Function
 
     ''' <summary>What Registered_Load fills before and after its licence check, as far as the jobs need.</summary>
-    Private Shared Sub LoadRegistration(ByVal form As Form)
+    Friend Shared Sub LoadRegistration(ByVal form As Form)
         Dim data As DataSet = Local(form)
         data.Tables.Add("DefaultPMS").Columns.AddRange({New DataColumn("PatientAppointmentReportOnTime"), New DataColumn("BarCodeHeight")})
         data.Tables("DefaultPMS").Rows.Add("19:00:00", "50")
@@ -45,7 +45,7 @@ Public Class RegistrationTests
         Part(Of CheckBox)(form, "CheckBoxMoneyReceiptPrint").Checked = False
     End Sub
 
-    Private Shared Sub FillPatient(ByVal form As Form, ByVal name As String)
+    Friend Shared Sub FillPatient(ByVal form As Form, ByVal name As String)
         Part(Of TextBox)(form, "TextBoxPatientName").Text = name
         Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text = "35"
         Part(Of ComboBox)(form, "ComboBoxPatientAgeMonth").Text = "0"
@@ -54,7 +54,7 @@ Public Class RegistrationTests
         Part(Of TextBox)(form, "TextBoxMobile").Text = "01711000000"
     End Sub
 
-    Private Shared Sub PickService(ByVal form As Form, ByVal title As String)
+    Friend Shared Sub PickService(ByVal form As Form, ByVal title As String)
         Dim services As ComboBox = Part(Of ComboBox)(form, "ComboBoxTests")
         services.SelectedIndex = services.FindStringExact(title)
     End Sub
@@ -132,7 +132,10 @@ Public Class RegistrationTests
     Public Sub TheEveningShiftRegistersAPatientWithItsOwnTrackAndReceipt()
         TestDatabase.Fresh()
         AddServices()
-        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentEvening
+        Using prompts As New Prompts(DialogResult.Yes), main As New Main, form As New PMS_AppointmentEvening
+            ' Main of the Patient Management module loads the receipt layouts when it is shown.
+            main.Text = "Patient Management"
+            Run(main, "Main_Shown")
             LoadRegistration(form)
             Run(form, "Appointment_Shown")
             Dim receipts As List(Of DataTable) = Capture(Local(form), "PateintRegistrationReport")
@@ -148,6 +151,9 @@ Public Class RegistrationTests
             Assert.Equal(track, Part(Of TextBox)(form, "TextBoxLastTrackNumber").Text)
             Assert.Equal(track & " Karim Mia X-Ray Chest 800 800 0", String.Join(" ", receipts.Last().Rows(0)("TrackNumber"), receipts.Last().Rows(0)("PatientName"), receipts.Last().Rows(0)("ServiceTitle"), receipts.Last().Rows(0)("NetBill"), receipts.Last().Rows(0)("TotalPayment"), receipts.Last().Rows(0)("DueAmount")))
             Assert.Equal(track & " Karim Mia X-Ray Chest", String.Join(" ", slips.Last().Rows(0)("TrackNumber"), slips.Last().Rows(0)("PatientName"), slips.Last().Rows(0)("ServiceTitle")))
+            Dim receipt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Part(Of Object)(Application.OpenForms.OfType(Of Report)().Last(), "CrystalReportViewer1").ReportSource
+            Assert.EndsWith("\Reports\CrystalReportPMSInvoiceSlip.rpt", receipt.FileName)
+            Assert.Equal(track, receipt.Tables(0).Rows(0)("TrackNumber"))
             ' Add Service opens the edit form on the evening track.
             Part(Of TextBox)(form, "TextBoxTrackNumber").Text = track
             Run(form, "ButtonAddService_Click")
@@ -307,6 +313,7 @@ Public Class RegistrationTests
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate, EntryBy, TotalRegistrationCharge, DiscountAmount, TotalPayment) values ('26000001', '26000001', datetime('now'), 'admin', 500, 0, 300)")
         TestDatabase.Scalar("insert into RegistrationItems (TrackNumber, JobType, Description, Amount, ItemDiscountAmount, AppointmentDate) values ('26000001', 'T', 'S001', 500, 0, date('now'))")
         TestDatabase.Scalar("insert into RegistrationPayments (TrackNumber, PaymentOn, PaymentAmount, PaymentType, EntryBy) values ('26000001', datetime('now'), 300, 'Cash', 'admin')")
+        TestDatabase.Scalar("insert into RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment) values ('26000001', 'Pathology', 1, 500, 0, 300)")
         Using prompts As New Prompts(DialogResult.Yes), form As New PMS_EditAppointment
             form.Show()
             Run(form, "PMS_EditAppointment_Shown")
@@ -327,7 +334,8 @@ Public Class RegistrationTests
             Assert.Equal({"Money Recipt - Before Edit: CBC 500 300", "Money Recipt - After Edit: CBC X-Ray Chest 1200 1200", "Money Receipt: CBC X-Ray Chest 1200 1200"}, Application.OpenForms.OfType(Of Report)().Select(Function(f) Receipt(f)))
             Assert.Equal("1300 100 1200", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from Registration"))
             Assert.Equal("S001 500 0|S002 800 0", TestDatabase.Scalar("select group_concat(Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by Description)"))
-            Assert.Equal("Pathology 500 0|Radiology 800 100", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
+            ' The 300 paid at the desk stays on Pathology; the 900 pays its rest and the X-ray.
+            Assert.Equal("Pathology 500 0 500|Radiology 800 100 700", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
             Assert.Equal("300|900", TestDatabase.Scalar("select group_concat(PaymentAmount, '|') from (select * from RegistrationPayments order by PaymentAmount)"))
             Run(form, "ButtonVoid_Click")
             Assert.Equal({"Do you want to update?", "Do you want to void this registration?"}, prompts.Messages)

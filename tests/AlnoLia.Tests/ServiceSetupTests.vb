@@ -19,12 +19,14 @@ Public Class ServiceSetupTests
             Part(Of TextBox)(form, "TextBoxTestFee").Text = "450"
             Part(Of TextBox)(form, "TextBoxRF").Text = "10"
             Part(Of TextBox)(form, "TextBoxServiceRoom").Text = "Lab 2"
-            Part(Of CheckBox)(form, "CheckBoxMonday").Checked = True
+            For Each Day As String In {"Sunday", "Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday"}
+                Part(Of CheckBox)(form, "CheckBox" & Day).Checked = True
+            Next
             Part(Of CheckBox)(form, "CheckBoxServiceStatus").Checked = True
             Part(Of Button)(form, "btnSave").PerformClick()
             Application.DoEvents()
             Assert.Equal({"Do you want to save?", "Saved"}, prompts.Messages.ToArray())
-            Assert.Equal("CBC Pathology Haematology 450 10 Lab 2 Monday, 1", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceType || ' ' || ServiceGroup || ' ' || ServiceFee || ' ' || RF || ' ' || ServiceRoom || ' ' || ServiceAvailableDays || ' ' || ServiceStatus from ServiceSetup where ServiceCode = 'S101'"))
+            Assert.Equal("CBC Pathology Haematology 450 10 Lab 2 1234567 1", TestDatabase.Scalar("select ServiceTitle || ' ' || ServiceType || ' ' || ServiceGroup || ' ' || ServiceFee || ' ' || RF || ' ' || ServiceRoom || ' ' || ServiceAvailableDays || ' ' || ServiceStatus from ServiceSetup where ServiceCode = 'S101'"))
 
             Part(Of TextBox)(form, "TextBoxSearchValue").Text = "cb"
             Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
@@ -41,6 +43,17 @@ Public Class ServiceSetupTests
             Application.DoEvents()
             Assert.Equal("1 500", TestDatabase.Scalar("select count(*) || ' ' || max(ServiceFee) from ServiceSetup"))
         End Using
+        ' The service is open on every day, so the desk can pick and register it today.
+        Using prompts As New Prompts(DialogResult.Yes), desk As New PMS_AppointmentSinglePage
+            RegistrationTests.LoadRegistration(desk)
+            RegistrationTests.FillPatient(desk, "Rahima Begum")
+            RegistrationTests.PickService(desk, "CBC # Charge: 500")
+            Part(Of TextBox)(desk, "TextBoxReceivedAmount").Text = "500"
+            desk.GetType().GetMethod("ButtonAddNew_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(desk, {desk, EventArgs.Empty})
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages.ToArray())
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("T S101 500", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount from RegistrationItems"))
     End Sub
     <Fact>
     Public Sub AServicesTestsPreparationAndOffDayAreSavedReloadedAndListed()
