@@ -189,7 +189,7 @@ Partial Public Class PMS_AppointmentEvening
     Private Sub ComboBoxCareOf_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxCareOf.SelectedIndexChanged
         If datasetLocal.Tables("CAREOF") Is Nothing Then Exit Sub
         Dim Rows() As DataRow = datasetLocal.Tables("CAREOF").Select("CAREOF_NAME = '" & ComboBoxCareOf.Text.Replace("'", "''") & "'")
-        TextBoxCareOfCode.Text = IIf(Rows.Length > 0, Rows(0)("CAREOF_CODE").ToString, "")
+        TextBoxCareOfCode.Text = If(Rows.Length > 0, Rows(0)("CAREOF_CODE").ToString, "")
     End Sub
 
     Private Sub TextBoxMarketingByCode_TextChanged(sender As Object, e As EventArgs) Handles TextBoxMarketingByCode.TextChanged

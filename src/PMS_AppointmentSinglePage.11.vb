@@ -284,6 +284,15 @@ Partial Public Class PMS_AppointmentSinglePage
                 DataGridViewServiceTypeBill.Item("Discount", r).Value = RemainingDiscount
                 RemainingDiscount = 0
             End If
+            ' The row's discount is spread over its own items in grid order, each taking at most
+            ' its amount, so the item discounts add up to the header discount too.
+            Dim TypeDiscount As Double = Val(DataGridViewServiceTypeBill.Item("Discount", r).Value)
+            For i As Integer = 0 To DataGridViewItemBill.Rows.Count - 1
+                If DataGridViewItemBill.Item("ServiceType1", i).Value & "" = DataGridViewServiceTypeBill.Item("ServiceType", r).Value & "" Then
+                    DataGridViewItemBill.Item("ItemDiscountAmount", i).Value = Math.Min(TypeDiscount, Val(DataGridViewItemBill.Item("Amount", i).Value))
+                    TypeDiscount = TypeDiscount - DataGridViewItemBill.Item("ItemDiscountAmount", i).Value
+                End If
+            Next
         Next
         ' Discount left over after every row is capped is taken off the header. Example: 300
         ' against caps 100 and 100 leaves 100, so the box becomes 200. This write fires

@@ -296,6 +296,13 @@ Partial Public Class PMS_EditAppointment
         TextBoxDiscountAmount.Text = Total
     End Sub
 
+    ''' <summary>
+    ''' A service-type row added shows what its type was paid, with its share of the amount received.
+    ''' </summary>
+    Private Sub DataGridView1_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles DataGridView1.RowsAdded
+        SetServiceTypePaymentAmount()
+    End Sub
+
     Private Sub DateTimePickerPaymentDate_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePickerPaymentDate.ValueChanged
         If DateTimePickerPaymentDate.Value.Date < DateTimePickerTrackDate.Value.Date Then DateTimePickerPaymentDate.Value = DateTimePickerTrackDate.Value.Date
     End Sub

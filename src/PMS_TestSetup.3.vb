@@ -39,7 +39,8 @@ Partial Public Class PMS_TestSetup
                 cmd.Parameters.AddWithValue("?", Value)
             Next
             If cmd.ExecuteNonQuery() = 0 Then
-                cmd.CommandText = "insert into ServiceSetup (ServiceTitle, ServiceFee, ServiceType, ServiceCode, ServiceStatus, ServiceAvailableDays, ServiceMaxLimitPerDay, RF, ReportAfterDays) values (?,?,'T',?,1,'1234567','0','0',1)"
+                cmd.CommandText = "insert into ServiceSetup (ServiceTitle, ServiceFee, ServiceType, ServiceCode, ServiceStatus, ServiceAvailableDays, ServiceMaxLimitPerDay, RF, ReportAfterDays) values (?,?,'T',?,1,'1234567',?,'0',1)"
+                cmd.Parameters.AddWithValue("?", TextBoxMaxTestPerDay.Text)
                 cmdresults = cmd.ExecuteNonQuery()
             End If
             Conn.Close()

@@ -190,6 +190,63 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub ANewCareOfTypedAtTheDeskIsSavedAndAnUnlistedNameClearsTheCode()
+        TestDatabase.Fresh()
+        AddServices()
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            ' The care-of list as Load fills it: the blank row only on a fresh database.
+            Local(form).Tables.Add("CAREOF").Columns.AddRange({New DataColumn("CAREOF_NAME"), New DataColumn("CAREOF_CODE"), New DataColumn("CAREOF_STATUS")})
+            Local(form).Tables("CAREOF").Rows.Add("", "", "")
+            Dim careOf As ComboBox = Part(Of ComboBox)(form, "ComboBoxCareOf")
+            PopulateComboV2(careOf, Local(form).Tables("CAREOF"), "CAREOF_NAME", "CAREOF_CODE")
+            careOf.Text = "Green Pharmacy"
+            Run(form, "ComboBoxCareOf_LostFocus")
+            Assert.Equal({"The Careof is not in the list, Do you want to save this?"}, prompts.Messages)
+            Assert.Equal("101", Part(Of TextBox)(form, "TextBoxCareOfCode").Text)
+            ' A name typed over it that is not in the list leaves no code behind.
+            careOf.Text = "Popular Diagnostic"
+            Run(form, "ComboBoxCareOf_SelectedIndexChanged")
+            Assert.Equal("", Part(Of TextBox)(form, "TextBoxCareOfCode").Text)
+            careOf.Text = "Green Pharmacy"
+            Run(form, "ComboBoxCareOf_SelectedIndexChanged")
+            FillPatient(form, "Rahima Begum")
+            PickService(form, "CBC # Charge: 500")
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "500"
+            Run(form, "SetServiceTypePaymentAmount")
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal("Do you want to Save?", prompts.Messages.Last())
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("101 Green Pharmacy External 1 admin", TestDatabase.Scalar("select CAREOF_CODE || ' ' || CAREOF_NAME || ' ' || CAREOF_STATUS || ' ' || CareofActive || ' ' || SETUP_BY from CareofSetup"))
+        Assert.Equal("Pathology 500 101", TestDatabase.Scalar("select ServiceType || ' ' || Payment || ' ' || CareOf from RegistrationPaymentOnServiceType"))
+    End Sub
+
+    <Fact>
+    Public Sub ADiscountTypedForTheBillIsSpreadOverServiceTypesAndItems()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("insert into PatientUserDiscountLimit (UserName, ServiceFor, ServiceType, DiscountLimitP, OverallDiscountLimitP) values ('admin', 'Diagnostic', 'Pathology', '10', 10)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New PMS_AppointmentSinglePage
+            LoadRegistration(form)
+            FillPatient(form, "Rahima Begum")
+            PickService(form, "CBC # Charge: 500")
+            PickService(form, "X-Ray Chest # Charge: 800")
+            ' 130 typed in the discount box: CBC takes its 10 % cap, the X-ray the rest.
+            Part(Of TextBox)(form, "TextBoxDiscountAmount").Text = "130"
+            Run(form, "SetServiceTypeDiscountAmount") ' as typing in the box does
+            Part(Of TextBox)(form, "TextBoxReceivedAmount").Text = "1170"
+            Run(form, "SetServiceTypePaymentAmount")
+            Run(form, "ButtonAddNew_Click")
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages)
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+        Assert.Equal("1300 130 1170", TestDatabase.Scalar("select TotalRegistrationCharge || ' ' || DiscountAmount || ' ' || TotalPayment from Registration"))
+        Assert.Equal("S001 500 50|S002 800 80", TestDatabase.Scalar("select group_concat(Description || ' ' || Amount || ' ' || ItemDiscountAmount, '|') from (select * from RegistrationItems order by Description)"))
+        Assert.Equal("Pathology 500 50 450|Radiology 800 80 720", TestDatabase.Scalar("select group_concat(ServiceType || ' ' || Bill || ' ' || Discount || ' ' || Payment, '|') from (select * from RegistrationPaymentOnServiceType order by ServiceType)"))
+    End Sub
+
+    <Fact>
     Public Sub ANewServiceTypedAtTheDeskIsSetUpAndBilled()
         TestDatabase.Fresh()
         AddServices()

@@ -28,14 +28,15 @@ Public Class TestSetupTests
                 Part(Of RichTextBox)(form, "RichTextBoxTestUnit").Text = "mmol/L"
                 Part(Of TextBox)(form, "TextBoxNormalRange").Text = Test(3)
                 Part(Of TextBox)(form, "TextBoxTestDisplayOrder").Text = Test(4)
+                Part(Of TextBox)(form, "TextBoxMaxTestPerDay").Text = "5"
                 Part(Of Button)(form, "btnSave").PerformClick()
                 Part(Of Button)(form, "ButtonTestInServices").PerformClick()
             Next
             Application.DoEvents()
             Assert.Equal({"Do you want to save?", "Saved", "Do you want to add the test in services?", "Saved"}, prompts.Messages.Take(4).ToArray())
             Assert.Equal("Blood Glucose Biochemistry 300 mmol/L 3.9 - 5.6 R1 Lab 1 2|Urea Biochemistry 250 mmol/L 2.5 - 7.1 R1 Lab 2 2", TestDatabase.Scalar("select group_concat(TEST_TITLE || ' ' || TEST_TYPE || ' ' || TEST_FEE || ' ' || TEST_UNIT || ' ' || TEST_NORMAL_RANGE || ' ' || TEST_REPORTS || ' ' || TEST_DEPARTMENTS || ' ' || TestDisplayOrder || ' ' || TEST_AVAILALE_DAYS, '|') from (select * from TestSetup order by TEST_CODE)"))
-            ' Offered every day, with no RF or daily limit, as the desk's own new service.
-            Assert.Equal("G1 Blood Glucose 300 T 1234567 0 0 1|U1 Urea 250 T 1234567 0 0 1", TestDatabase.Scalar("select group_concat(ServiceCode || ' ' || ServiceTitle || ' ' || ServiceFee || ' ' || ServiceType || ' ' || ServiceAvailableDays || ' ' || RF || ' ' || ServiceMaxLimitPerDay || ' ' || ReportAfterDays, '|') from (select * from ServiceSetup order by ServiceCode)"))
+            ' Offered every day, with no RF and the test's own daily maximum.
+            Assert.Equal("G1 Blood Glucose 300 T 1234567 0 5 1|U1 Urea 250 T 1234567 0 5 1", TestDatabase.Scalar("select group_concat(ServiceCode || ' ' || ServiceTitle || ' ' || ServiceFee || ' ' || ServiceType || ' ' || ServiceAvailableDays || ' ' || RF || ' ' || ServiceMaxLimitPerDay || ' ' || ReportAfterDays, '|') from (select * from ServiceSetup order by ServiceCode)"))
         End Using
         ' Opened on the test as PMS_TestReportGenerate3's "EditTest" does: the grid lists it, and its row brings it back with its report and department ticked.
         Using again As New PMS_TestSetup With {.Checker = 2, .pTestCode = "G1"}
@@ -60,9 +61,16 @@ Public Class TestSetupTests
             RegistrationTests.Run(desk, "ButtonAddNew_Click")
             Assert.Equal({"Do you want to Save?"}, prompts.Messages)
             Assert.Equal(track, Part(Of TextBox)(desk, "TextBoxLastTrackNumber").Text)
+            ' A second patient the same day: one of five glucose tests is taken, so it is billed.
+            RegistrationTests.FillPatient(desk, "Mita Roy")
+            RegistrationTests.PickService(desk, "Blood Glucose # Charge: 300")
+            Part(Of TextBox)(desk, "TextBoxReceivedAmount").Text = "300"
+            RegistrationTests.Run(desk, "SetServiceTypePaymentAmount")
+            RegistrationTests.Run(desk, "ButtonAddNew_Click")
+            Assert.Equal({"Do you want to Save?", "Do you want to Save?"}, prompts.Messages)
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
-        Assert.Equal("T G1 300|T U1 250", TestDatabase.Scalar("select group_concat(JobType || ' ' || Description || ' ' || Amount, '|') from (select * from RegistrationItems order by Description)"))
+        Assert.Equal("T G1 300|T G1 300|T U1 250", TestDatabase.Scalar("select group_concat(JobType || ' ' || Description || ' ' || Amount, '|') from (select * from RegistrationItems order by Description)"))
         ' Result entry lists them under their report, glucose first, and makes the report.
         Using prompts As New Prompts(DialogResult.Yes), form As New PMS_TestReportGenerate3
             form.Show()
