@@ -15,18 +15,20 @@ Public Class ASTMControl1
         Server = New System.Net.Sockets.TcpListener(ServerIP, ServerPort)
         Server.Start()
         CommThread = New System.Threading.Thread(AddressOf Listening)
+        CommThread.IsBackground = True
         CommThread.Start()
     End Sub
 
     Private Sub Listening()
         Dim i As Int32
+        RegisterMicrosoftVisualStudio.MessageSave = ""
         While IsListining
             Try
                 Try
                     'Loop to receive all the data
-                    RegisterMicrosoftVisualStudio.MessageSave = ""
-                    While True
+                    While IsListining
                         If Server.Pending Then
+                            If Not IsNothing(Client) Then Client.Close()
                             Client = Server.AcceptTcpClient
                             stream = Client.GetStream()
                         End If
@@ -81,6 +83,10 @@ Public Class ASTMControl1
                     End While
                 Catch ex As Exception
                     RegisterMicrosoftVisualStudio.MessageSave = "ASTM Control 1 Error" & ex.Message
+                    If Not IsNothing(Client) Then Client.Close()
+                    Client = Nothing
+                    stream = Nothing
+                    i = 0
                 End Try
             Finally
 
@@ -88,5 +94,7 @@ Public Class ASTMControl1
 
             System.Threading.Thread.Sleep(50)
         End While
+        If Not IsNothing(Client) Then Client.Close()
+        Server.Stop()
     End Sub
 End Class
