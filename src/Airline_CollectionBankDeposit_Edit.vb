@@ -239,7 +239,6 @@ Public Class Airline_CollectionBankDeposit_Edit
         End Try
         Conn.Close()
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        TextBoxParcelStatusUpdateFor.Text = ""
         ' The list is refreshed before mailing, so it already shows the save if the mail fails.
         FillRecords()
         ' Mail goes out only after a new request row was inserted. An existing request exits
@@ -247,6 +246,7 @@ Public Class Airline_CollectionBankDeposit_Edit
         If ButtonVoid.Text = "Send VOID Request" Then
             SendEmail_MailParcel()
         End If
+        TextBoxParcelStatusUpdateFor.Text = ""
     End Sub
 
     Private Sub ButtonShow_Click(sender As Object, e As EventArgs) Handles ButtonShow.Click
@@ -532,15 +532,17 @@ Public Class Airline_CollectionBankDeposit_Edit
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        ' A content click only picks the search column and sets the button. The ID, date and For
-        ' boxes are filled by a row-header double-click.
+        ' A content click only picks the search column and, on the row whose ID is in the ID box,
+        ' sets the button. The ID, date and For boxes are filled by a row-header double-click.
         If e.ColumnIndex <> -1 Then
             GroupBoxSearch.Text = "Search by - " & DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
-            If Me.Text = "Prepare VOID Request" Then
-                ButtonVoid.Enabled = IIf(DataGridView1.Item("DepositStatus", e.RowIndex).Value, True, False)
-            Else
-                ButtonVoid.Text = IIf(DataGridView1.Item("DepositStatus", e.RowIndex).Value, "Void", "Unvoid")
+            If Convert.ToString(DataGridView1.Item("DepositID", e.RowIndex).Value) = TextBoxParcelID.Text Then
+                If Me.Text = "Prepare VOID Request" Then
+                    ButtonVoid.Enabled = IIf(DataGridView1.Item("DepositStatus", e.RowIndex).Value, True, False)
+                Else
+                    ButtonVoid.Text = IIf(DataGridView1.Item("DepositStatus", e.RowIndex).Value, "Void", "Unvoid")
+                End If
             End If
         End If
 
