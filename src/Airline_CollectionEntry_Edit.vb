@@ -116,7 +116,7 @@ Public Class Airline_CollectionEntry_Edit
         Dim searchval As String = "*" + TextBoxSearchValue.Text.ToUpper() + "*"
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             ' col is the last column clicked in the main grid, and column 0 is used until then.
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString().ToUpper() Like searchval, True, False)
+            DataGridView1.Rows(i).Visible = IIf(Convert.ToString(DataGridView1.Item(col, i).Value).ToUpper() Like searchval, True, False)
         Next
 
     End Sub
@@ -241,6 +241,7 @@ Public Class Airline_CollectionEntry_Edit
     ''' the on-screen box, so unsaved edits are used.
     ''' </summary>
     Private Sub SendEmail_MailParcel()
+        Dim SmtpServer As SmtpClient = Nothing
         Try
             SqlText = "SELECT [EmailFor],[NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Airline Collection Entry Void'"
 
@@ -255,8 +256,6 @@ Public Class Airline_CollectionEntry_Edit
                 MessageBox.Show("Please contact with belnelor for email credential setting.")
                 Exit Sub
             End If
-
-            Dim SmtpServer As New SmtpClient
 
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
@@ -310,6 +309,8 @@ Designation: " & UserDesignation
             Next
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
+        Finally
+            If SmtpServer IsNot Nothing Then SmtpServer.Dispose()
         End Try
     End Sub
 
