@@ -207,13 +207,13 @@ Public Class Airline_CollectionFundDepositEdit
         Conn.Close()
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
 
-        TextBoxParcelStatusUpdateFor.Text = ""
-        FillRecords()
         ' The request email goes out only after the insert succeeds, because a failed execute has
         ' already left this method.
         If ButtonVoid.Text = "Send VOID Request" Then
             SendEmail_MailParcel()
         End If
+        TextBoxParcelStatusUpdateFor.Text = ""
+        FillRecords()
     End Sub
 
     Private Sub ButtonShow_Click(sender As System.Object, e As System.EventArgs) Handles ButtonShow.Click
@@ -247,7 +247,7 @@ Public Class Airline_CollectionFundDepositEdit
                 Exit Sub
             End If
 
-            Dim SmtpMail As New System.Net.Mail.SmtpClient
+            Dim SmtpMail As System.Net.Mail.SmtpClient
 
             Dim strNetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialUserName")
             Dim strNetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialPassword")
@@ -284,13 +284,17 @@ Public Class Airline_CollectionFundDepositEdit
             ' MailTo is split on commas, and each address is trimmed and checked. Invalid entries
             ' are skipped without notice. Each recipient gets a separate message. An exception
             ' stops the rest of the list, because the Catch sits outside the loop.
-            For Each ToEmail In TextBoxEmailTo.Text.ToString.Split(",")
-                If rexp.IsValidEmail((ToEmail.Trim)) Then
-                    Dim Mailmessage As New System.Net.Mail.MailMessage(strMailFrom, ToEmail.Trim, strMailSubject, strMailBody)
-                    SmtpMail.Send(Mailmessage)
-                    Mailmessage.Dispose()
-                End If
-            Next
+            Try
+                For Each ToEmail In TextBoxEmailTo.Text.ToString.Split(",")
+                    If rexp.IsValidEmail((ToEmail.Trim)) Then
+                        Using Mailmessage As New System.Net.Mail.MailMessage(strMailFrom, ToEmail.Trim, strMailSubject, strMailBody)
+                            SmtpMail.Send(Mailmessage)
+                        End Using
+                    End If
+                Next
+            Finally
+                SmtpMail.Dispose()
+            End Try
 
 
         Catch ex As Exception
