@@ -136,7 +136,7 @@ Public Class Airline_CollectionFundTransfer_Edit
         Dim key As String = "*" + Me.TextBoxSearchValue.Text.ToUpper() + "*"
         For r As Integer = 0 To DataGridView1.Rows.Count - 1
             ' Filters on the column last clicked in the grid, held in col.
-            DataGridView1.Rows(r).Visible = IIf(DataGridView1.Item(col, r).Value.ToString.ToUpper() Like key, True, False)
+            DataGridView1.Rows(r).Visible = IIf(Convert.ToString(DataGridView1.Item(col, r).Value).ToUpper() Like key, True, False)
         Next
     End Sub
 
@@ -230,12 +230,12 @@ Public Class Airline_CollectionFundTransfer_Edit
 
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
 
-        Me.TextBoxParcelStatusUpdateFor.Text = ""
         FillRecords()
         ' Email is sent only after the request row is saved and the lists are refreshed.
         If Me.ButtonVoid.Text = "Send VOID Request" Then
             SendEmail_MailParcel()
         End If
+        Me.TextBoxParcelStatusUpdateFor.Text = ""
     End Sub
 
     Private Sub ButtonShow_Click(sender As Object, e As EventArgs) Handles ButtonShow.Click
