@@ -236,9 +236,9 @@ Partial Class Airline_CreateInvoice
         '
         'Remarks
         '
-        DataGridViewCellStyle1.Format = "N2"
+        DataGridViewCellStyle1.Format = "0.00"
         DataGridViewCellStyle1.NullValue = Nothing
-        Me.Remarks.DefaultCellStyle = DataGridViewCellStyle1
+        Me.Amount.DefaultCellStyle = DataGridViewCellStyle1
         Me.Remarks.HeaderText = "Remarks"
         Me.Remarks.Name = "Remarks"
         Me.Remarks.Width = 120
