@@ -115,7 +115,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
                 ' comma, so Val("1,500") would give 1. Every amount read here drops the commas
                 ' first.
                 If Val(DataGridViewPayments.Item("PaymentSettleAmount", i).Value.ToString.Replace(",", "")) > 0 Then
-                    ReceiptsNos = "# " & DataGridViewPayments.Item("ReceiptNo", i).Value
+                    ReceiptsNos &= "# " & DataGridViewPayments.Item("ReceiptNo", i).Value
                     ' A zero balance means the whole receipt is used, so it is flagged settled and
                     ' its full received amount is recorded.
                     If Val(DataGridViewPayments.Item("Balance", i).Value.ToString.Replace(",", "")) = 0 Then
@@ -158,6 +158,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
             End If
         Next
         'Update Not Settled Invoice Status
+        If DataGridViewInvoice.CurrentRow Is Nothing Then Exit Sub
         SettleAmount = Val(DataGridViewInvoice.Item("PreviousInvoiceSettle", DataGridViewInvoice.CurrentRow.Index).Value.ToString.Replace(",", "")) + Val(DataGridViewInvoice.Item("SettlementInvoiceAmount", DataGridViewInvoice.CurrentRow.Index).Value.ToString.Replace(",", ""))
         UpdateQuery &= " Update Airline_Invoice set IsSettled=?,SettlementOn=getdate(),SettlementBy=?, SettlementBranch=?,SettlementLocation=?,SettlementAmount=?,SettlementRemarks=?,SettlementReceipts=? Where InvoiceNumber=? and InvoiceTo=?;"
         cmd.Parameters.AddWithValue("?", CStr(IIf(Val(DataGridViewInvoice.Item("UnsettlementInvoiceAmount", DataGridViewInvoice.CurrentRow.Index).Value.ToString.Replace(",", "")) = 0, True, False)))
@@ -181,10 +182,14 @@ Partial Public Class Airline_InvoiceCollectionSettlement
         ' The connection is opened only for this batch and is closed on both the success and the
         ' error path. All queued statements run as one command.
         Conn.Open()
+        Dim tx As OleDb.OleDbTransaction = Conn.BeginTransaction()
+        cmd.Transaction = tx
         Try
             result = cmd.ExecuteNonQuery()
+            tx.Commit()
 
         Catch ex As Exception
+            tx.Rollback()
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
@@ -225,7 +230,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
             Exit Sub
         End If
         LoadTransactionRecords(ComboBoxCustomerName.Text)
-        DisplayPaymentData("IC", ComboBoxCustomerName.Text)
+        DisplayPaymentData(ComboboxReceiveFromType.Text.Trim, ComboBoxCustomerName.Text)
     End Sub
 
     Private Sub LoadTransactionRecords(ByVal CustomerName As String)
@@ -235,7 +240,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
             'LOAD TOTAL INVOICE AMOUNT
             LabelTotalInvoiceAmount.Text = Val(GetSingleValue("TotalInvoiceAmount", "select sum(InvoiceAmount) as TotalInvoiceAmount from Airline_Invoice Where InvoiceTo=?", CustomerName)).ToString("N0")
             'LOAD TOTAL PAYMENT AMOUNT
-            LabelTotalPaymentReceive.Text = Val(GetSingleValue("TotalPayment", "SELECT sum([CashPayment]+[OtherPayment]) as TotalPayment FROM [Airline_Payment_Collection] where PaymentStatus=1 and ReceiveFromType='IC' and ReceiveFrom=?", CustomerName)).ToString("N0")
+            LabelTotalPaymentReceive.Text = Val(GetSingleValue("TotalPayment", "SELECT sum([CashPayment]+[OtherPayment]) as TotalPayment FROM [Airline_Payment_Collection] where PaymentStatus=1 and ReceiveFromType=? and ReceiveFrom=?", ComboboxReceiveFromType.Text.Trim, CustomerName)).ToString("N0")
             ' The labels are rounded to whole numbers by N0 and then parsed back, so the due and
             ' unsettled figures come from rounded totals. For example, 1,250.6 shows and is used
             ' as 1,251.
@@ -274,7 +279,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
                 DataGridViewInvoice.Item("InvoiceTo", iRow).Value = DaTable.Rows(i)("InvoiceTo")
                 DataGridViewInvoice.Item("InvoiceBranch", iRow).Value = DaTable.Rows(i)("Branch")
                 DataGridViewInvoice.Item("dgvLocation", iRow).Value = DaTable.Rows(i)("Location")
-                DataGridViewInvoice.Item("SettlementInvoiceAmount", iRow).Value = IIf(IsDBNull(DaTable.Rows(i)("SettlementAmount")), "", DaTable.Rows(i)("SettlementAmount"))
+                DataGridViewInvoice.Item("SettlementInvoiceAmount", iRow).Value = ""
                 DataGridViewInvoice.Item("SettlementInvoiceRemarks", iRow).Value = IIf(IsDBNull(DaTable.Rows(i)("SettlementRemarks")), "", DaTable.Rows(i)("SettlementRemarks"))
 
                 iRow += 1
@@ -290,7 +295,7 @@ Partial Public Class Airline_InvoiceCollectionSettlement
     End Sub
 
     Private Sub ButtonShowPaymentRecords_Click(sender As Object, e As EventArgs) Handles ButtonShowPaymentRecords.Click
-        DisplayPaymentData("IC", ComboBoxCustomerName.Text)
+        DisplayPaymentData(ComboboxReceiveFromType.Text.Trim, ComboBoxCustomerName.Text)
     End Sub
 
     ''' <summary>

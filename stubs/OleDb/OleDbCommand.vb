@@ -111,6 +111,7 @@ Namespace Global.System.Data.OleDb
         Private Function Run(method As String) As TSqlBatch
             If _connection Is Nothing Then Throw New InvalidOperationException(method & ": Connection property has not been initialized.")
             If _connection.State <> ConnectionState.Open Then Throw New InvalidOperationException(method & " requires an open and available Connection. The connection's current state is closed.")
+            If _transaction IsNot Nothing AndAlso _transaction.Finished Then _transaction = Nothing
             If _connection.CurrentTransaction IsNot Nothing AndAlso _transaction Is Nothing Then Throw New InvalidOperationException(method & " requires the command to have a transaction when the connection assigned to the command is in a pending local transaction.  The Transaction property of the command has not been initialized.")
             Dim batch As New TSqlBatch(_connection.Lite, If(_transaction Is Nothing, Nothing, _transaction.Lite), _connection.DataSource)
             Try

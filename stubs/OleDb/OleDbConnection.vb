@@ -111,6 +111,8 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly _connection As OleDbConnection
         Friend ReadOnly Lite As SqliteTransaction
+        ' Set by Commit and Rollback: a command drops a finished transaction, as OleDb does.
+        Friend Finished As Boolean
 
         Friend Sub New(connection As OleDbConnection, lite As SqliteTransaction)
             _connection = connection
@@ -119,11 +121,13 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Sub Commit()
             Lite.Commit()
+            Finished = True
             _connection.CurrentTransaction = Nothing
         End Sub
 
         Public Overrides Sub Rollback()
             Lite.Rollback()
+            Finished = True
             _connection.CurrentTransaction = Nothing
         End Sub
 
