@@ -20,8 +20,7 @@ Partial Public Class Airline_MailParcel
         Dim Totalheight As Double = 0
         Try
             With DataGridView1
-                ' Only these boxes are reset for an empty grid; the Display copies and
-                ' TextBoxNetAmount keep their previous text.
+                ' An empty grid resets these boxes, the Display copies and TextBoxNetAmount.
                 If .Rows.Count < 1 Then
                     TextBoxTotalQuantity.Text = totalqty
                     TextBoxTotalVAT.Text = totalvat
@@ -34,6 +33,10 @@ Partial Public Class Airline_MailParcel
 
                     TextBoxTotalServiceCharge.Text = totalcharge
                     TextBoxTotalDiscount.Text = totaldiscount
+                    TextBoxTotalVATDisplay.Text = totalvat
+                    TextBoxTotalServiceChargeDisplay.Text = totalcharge
+                    TextBoxTotalDiscountDisplay.Text = totaldiscount
+                    TextBoxNetAmount.Text = 0
 
                     Exit Sub
                 End If
@@ -97,7 +100,7 @@ Partial Public Class Airline_MailParcel
                     .Item("NetItemTotal", rindex).Value = Val(.Item("SubTotal", rindex).Value) + Val(.Item("ItemCharge", rindex).Value) - Val(.Item("ItemDiscount", rindex).Value)
                     ' The unit price comes from the net total before rounding, so it can differ
                     ' from the rounded NetItemTotal divided by the quantity.
-                    .Item("ItemUnitPriceA", rindex).Value = Math.Round(Val(.Item("NetItemTotal", rindex).Value) / netqty, 2)
+                    .Item("ItemUnitPriceA", rindex).Value = If(netqty = 0, 0, Math.Round(Val(.Item("NetItemTotal", rindex).Value) / netqty, 2))
 
                     .Item("NetItemTotal", rindex).Value = SetRoundingModifiedValue(Val(.Item("NetItemTotal", rindex).Value), .Item("RoundingType", rindex).Value)
 
@@ -187,8 +190,8 @@ Partial Public Class Airline_MailParcel
 
         Try
 
-            ' All inputs are read once here, so amounts written to disabled boxes below do not
-            ' reach this call's due and change; they count on the next call.
+            ' All inputs are read once here; an amount written to a disabled box below also
+            ' replaces the value used for this call's due and change.
             Dim totalamt As Double = IIf(IsNumeric(TextBoxTotalAmount.Text), TextBoxTotalAmount.Text, 0)
             Dim totalvat As Double = IIf(IsNumeric(TextBoxTotalVAT.Text), TextBoxTotalVAT.Text, 0)
             Dim totalservicecharge As Double = IIf(IsNumeric(TextBoxTotalServiceCharge.Text), TextBoxTotalServiceCharge.Text, 0)
@@ -222,6 +225,7 @@ Partial Public Class Airline_MailParcel
             If TextBoxTotalVAT.Enabled Then
             Else
                 TextBoxTotalVAT.Text = calculatedamount.ToString("N2")
+                totalvat = TextBoxTotalVAT.Text
             End If
 
             calculatedamount = IIf(totalamount = 0, 0, (totalservicecharge * 100) / totalamount)
@@ -233,6 +237,7 @@ Partial Public Class Airline_MailParcel
             If TextBoxTotalServiceCharge.Enabled Then
             Else
                 TextBoxTotalServiceCharge.Text = calculatedamount.ToString("N2")
+                totalservicecharge = TextBoxTotalServiceCharge.Text
             End If
 
             calculatedamount = IIf(totalamount = 0, 0, (totaldiscount * 100) / totalamount)
@@ -244,6 +249,7 @@ Partial Public Class Airline_MailParcel
             If TextBoxTotalDiscount.Enabled Then
             Else
                 TextBoxTotalDiscount.Text = calculatedamount.ToString("N2")
+                totaldiscount = TextBoxTotalDiscount.Text
             End If
 
 
@@ -258,6 +264,7 @@ Partial Public Class Airline_MailParcel
             If TextBoxCustomerDiscountAmount.Enabled Then
             Else
                 TextBoxCustomerDiscountAmount.Text = calculatedamount.ToString("N2")
+                CustomerDiscount = TextBoxCustomerDiscountAmount.Text
             End If
 
 
@@ -280,7 +287,7 @@ Partial Public Class Airline_MailParcel
     End Sub
 
 
-    Private Sub TextBoxTotalVAT_MouseMove(sender As Object, e As MouseEventArgs) Handles TextBoxTotalVAT.MouseMove
+    Private Sub TextBoxTotalVAT_MouseMove(sender As Object, e As MouseEventArgs) Handles TextBoxTotalVAT.MouseClick
         TextBoxTotalVAT.SelectAll()
     End Sub
 
