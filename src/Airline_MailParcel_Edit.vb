@@ -190,14 +190,18 @@ Public Class Airline_MailParcel_Edit
         If GroupBoxSearch.Text = "Search by - Barcode Qty" Then Exit Sub
         Dim str As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
         ' The search runs on the column last clicked, starting with column 0 (ParcelID).
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like str, True, False)
-        Next
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like str, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern leaves the rows as they were until the text is valid again.
+        End Try
     End Sub
 
     ''' <summary>
-    ''' Header row and row-header clicks are ignored. A cell click changes the search column and
-    ''' updates the Void button for that row.
+    ''' Header row and row-header clicks are ignored. A cell click changes the search column and,
+    ''' on the row of the parcel loaded by the row header, updates the Void button.
     ''' </summary>
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If e.RowIndex = -1 Then Exit Sub
@@ -206,6 +210,7 @@ Public Class Airline_MailParcel_Edit
         GroupBoxSearch.Text = "Search by - " & DataGridView1.Columns(e.ColumnIndex).HeaderText
         col = e.ColumnIndex
 
+        If Convert.ToString(DataGridView1.Item("ParcelID", e.RowIndex).Value) <> TextBoxParcelID.Text Then Exit Sub
         If Me.Text = "Prepare VOID Request" Then
             ButtonVoid.Enabled = IIf(DataGridView1.Item("Active", e.RowIndex).Value, True, False)
         Else
@@ -338,11 +343,11 @@ Public Class Airline_MailParcel_Edit
 
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
 
-        TextBoxParcelStatusUpdateFor.Text = ""
         FillRecords()
 
         ' The e-mail is sent only after the insert succeeded and the lists were reloaded.
         If ButtonVoid.Text = "Send VOID Request" Then SendEmail_MailParcel()
+        TextBoxParcelStatusUpdateFor.Text = ""
 
     End Sub
 
