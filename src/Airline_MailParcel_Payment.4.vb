@@ -117,6 +117,10 @@ Partial Public Class Airline_MailParcel_Payment
             MessageBox.Show("Please enter the amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             TextBoxCashPayment.Focus()
             Return True
+        ElseIf Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text) <= 0 Then
+            MessageBox.Show("Please enter the amount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            TextBoxCashPayment.Focus()
+            Return True
         ElseIf Val(TextBoxCashPayment.Text) > 0 And Val(TextBoxOtherPayment.Text) > 0 Then
             MessageBox.Show("When paying cash can not use other", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             TextBoxCashPayment.Focus()
