@@ -265,7 +265,7 @@ Partial Public Class Airline_Payment_Collection
                                         "N'" & " " & "'" & "," & _
                                         "N'" & " " & "'" & "," & _
                                         "N'" & " " & "'" & ");"
-        CustomerId = CustomerCode
+        CustomerId = CStr(CInt(CustomerCode) + 1)
         cmd = New System.Data.OleDb.OleDbCommand(SqlText, Conn)
         ' The connection is opened here and closed on both the success path and the failure path.
         Conn.Open()
