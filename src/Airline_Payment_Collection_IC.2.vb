@@ -118,7 +118,7 @@ Partial Public Class Airline_Payment_Collection_IC
           "([ReceiptNo],[ReceiveDate],[ReceiveFromType],[ReceiveFrom],[ReceiveFromContact],[Currency],[CashPayment],[OtherPayment],[OtherPaymentMethod],[OtherPaymentDetails],[Note]," &
              "[EntryBy],[InvoiceNumber],[PNR],[FlightNumber],[ExcessWeight],[Station],[Sector],[TicketNo],[FlightDate],[Branch],[Location],[ORG],[DEST]," &
              "[BankCardNo],[AuthorizationCode],[ReceiveFromID],[PSSRefNo])" &
-          " VALUES(@ReceiptNo,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'','',?,?,?,?,?,?,?,?,?,''); Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Name=?; Select @ReceiptNo as MoneyReceipt;"
+          " VALUES(@ReceiptNo,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'','',?,?,?,?,?,?,?,?,?,''); Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Code=?; Select @ReceiptNo as MoneyReceipt;"
 
         Try
             ' OLE DB parameters are positional. Each AddWithValue below must follow the order of
@@ -161,7 +161,7 @@ Partial Public Class Airline_Payment_Collection_IC
             ' Credit drops by cash plus other payment. Val turns blank or non-numeric text into 0,
             ' so a blank field adds nothing.
             cmd.Parameters.AddWithValue("?", Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text))
-            cmd.Parameters.AddWithValue("?", ComboBoxReceiveFrom.Text)
+            cmd.Parameters.AddWithValue("?", ToAccount)
             da.SelectCommand = cmd
             If ds.Tables("ReceiptNo") IsNot Nothing Then ds.Tables("ReceiptNo").Clear()
             ' The insert, the credit update and the final SELECT run as one batch. Fill keeps only
