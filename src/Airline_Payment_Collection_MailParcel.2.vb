@@ -119,7 +119,7 @@ Partial Public Class Airline_Payment_Collection_MailParcel
             SqlText = "Declare @ReceiptNo varchar(12)=(select ? + right(Year(getdate()),2) + (select right('00000000'+cast(isnull(max(right(ReceiptNo,8)),0)+1 as varchar(10)),8) as ReceiptNo from [Airline_Payment_Collection] where ReceiveFromType=? and year(EntryOn)=Year(getdate()))); " &
                 "INSERT INTO [Airline_Payment_Collection]([ReceiptNo],[ReceiveDate],[ReceiveFromType],[ReceiveFrom],[ReceiveFromContact],[Currency],[CashPayment],[OtherPayment],[OtherPaymentMethod],[OtherPaymentDetails],[Note],[EntryBy],[InvoiceNumber],[PNR],[FlightNumber],[ExcessWeight],[Station],[Sector],[TicketNo],[FlightDate],[Branch],[Location],[ORG],[DEST],[BankCardNo],[AuthorizationCode],[ReceiveFromID],[PSSRefNo]) VALUES(" &
                 "@ReceiptNo,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'','',?,?,?,?,?,?,?,?,?,'');" &
-                " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Name=?;" &
+                " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Code=?;" &
                 " Select @ReceiptNo as MoneyReceipt;"
 
             Try
@@ -163,9 +163,9 @@ Partial Public Class Airline_Payment_Collection_MailParcel
                 cmd.Parameters.AddWithValue("@AuthorizationCode", TextBoxAuthorizationCode.Text)
                 cmd.Parameters.AddWithValue("@ReceiveFromID", ReceiveFromID)
                 ' The customer's credit is lowered by cash plus other payment. The update matches
-                ' on Customer_Name, not on the code looked up above.
+                ' on the code looked up above.
                 cmd.Parameters.AddWithValue("@CurrentCredit", CurrentCredit)
-                cmd.Parameters.AddWithValue("@Customer_Name", ComboBoxReceiveFrom.Text)
+                cmd.Parameters.AddWithValue("@Customer_Code", ReceiveFromID)
                 da.SelectCommand = cmd
                 If ds.Tables("ReceiptNo") IsNot Nothing Then ds.Tables("ReceiptNo").Clear()
                 ' The batch ends with a SELECT of the new number, and that is the row read back
