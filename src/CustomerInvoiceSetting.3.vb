@@ -30,7 +30,7 @@ Partial Public Class CustomerInvoiceSetting
         NetworkCredentialUserName = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
         NetworkCredentialPassword = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
         SMTPHost = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
-        SMTPPort = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+        SMTPPort = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
         MailFrom = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
         MailSubject = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
         MailBody = ds.Tables("EmailCommunicationTable").Rows(0)("MailBody")
