@@ -30,11 +30,11 @@ Partial Public Class CustomerInvoiceSetting
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim pString As String
-        pString = "*" & TextBoxSearchValue.Text.ToUpper() & "*"
+        pString = "*" & TextBoxSearchValue.Text.ToUpper().Replace("[", "[[]") & "*"
         For i = 0 To DataGridView1.Rows.Count - 1
             ' Like with * on both sides is a substring match, made case-insensitive by ToUpper. An
-            ' empty search gives "**" and shows every row. The characters ?, # and [ in the search
-            ' text act as Like wildcards.
+            ' empty search gives "**" and shows every row. The characters ? and # in the search
+            ' text act as Like wildcards, and [ is matched as itself.
             DataGridView1.Rows(i).Visible = IIf(DataGridView1(col, i).Value.ToString.ToUpper Like pString, True, False)
         Next
     End Sub
@@ -71,6 +71,7 @@ Partial Public Class CustomerInvoiceSetting
     End Sub
 
     Private Sub ButtonItemDelete_Click(sender As Object, e As EventArgs) Handles ButtonItemDelete.Click
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         DataGridView2.Rows.RemoveAt(DataGridView2.CurrentRow.Index)
         ' The subtracted amount comes from the edit boxes, which CellClick filled from the last
         ' clicked row.
@@ -139,6 +140,8 @@ Partial Public Class CustomerInvoiceSetting
         End If
     End Sub
 
+    Private lastGeneratedInvoiceNumber As String = ""
+
     ''' <summary>
     ''' Inserts one invoice, builds its report from the stored rows, and saves it as a PDF named
     ''' after the invoice number. It mails the PDF only when the send-mail box is ticked. Exceptions
@@ -149,9 +152,14 @@ Partial Public Class CustomerInvoiceSetting
         Try
             Timer1.Enabled = False
             ' The invoice number is local time down to the second followed by the customer code.
-            ' "hh" is the 12-hour clock, so customer C01 at 2:05:09 PM ends in "020509C01". The
-            ' same customer within the same second gets the same number.
-            xlst_imageNumber = Date.Now.ToString("yyyy") & Now.ToString("MM") & Date.Now.ToString("dd") & Date.Now.ToString("hh") & Date.Now.ToString("mm") & Date.Now.ToString("ss") & pCustomerID
+            ' "HH" is the 24-hour clock, so customer C01 at 2:05:09 PM ends in "140509C01". A
+            ' number equal to the last one made here waits for the next second.
+            xlst_imageNumber = Date.Now.ToString("yyyyMMddHHmmss") & pCustomerID
+            Do While xlst_imageNumber = lastGeneratedInvoiceNumber
+                Threading.Thread.Sleep(100)
+                xlst_imageNumber = Date.Now.ToString("yyyyMMddHHmmss") & pCustomerID
+            Loop
+            lastGeneratedInvoiceNumber = xlst_imageNumber
             SqlText = "INSERT INTO CustomerInvoice ([InvoiceNumber],[InvoiceDate],[InvoiceForCustomer],[InvoiceType],[EntryBy]) VALUES ('" & Replace(xlst_imageNumber, "'", "''") & "','" & pInvoiceDate & "','" & Replace(pCustomerID, "'", "''") & "','" & Replace(pInvoiceType, "'", "''") & "','" & Replace(UserName, "'", "''") & "')"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
