@@ -11,17 +11,19 @@ Public Class DefaultSettingSCM
         ' read row.
         If ds.Tables("Default_Setting") IsNot Nothing Then ds.Tables("Default_Setting").Clear()
         da.Fill(ds, "Default_Setting")
-        ' Throws if DefaultSettingSCM is empty; a NULL column also fails the string conversion
-        ' below.
-        Dim dtrow As DataRow = ds.Tables("Default_Setting").Rows(0)
-        TextBoxServerName.Text = dtrow("ServerName")
-        TextBoxUploadPortNo.Text = dtrow("UploadPortNo")
-        TextBoxUploadUserName.Text = dtrow("UploadUserName")
-        TextBoxUploadUserPassword.Text = dtrow("UploadUserPassword")
-        TextBoxDept1Name.Text = dtrow("Dept1Name")
-        TextBoxDept2Name.Text = dtrow("Dept2Name")
-        TextBoxDept3Name.Text = dtrow("Dept3Name")
-        dtrow = Nothing
+        ' An empty DefaultSettingSCM leaves the boxes blank; a NULL column reads as an empty
+        ' string.
+        If ds.Tables("Default_Setting").Rows.Count > 0 Then
+            Dim dtrow As DataRow = ds.Tables("Default_Setting").Rows(0)
+            TextBoxServerName.Text = dtrow("ServerName").ToString()
+            TextBoxUploadPortNo.Text = dtrow("UploadPortNo").ToString()
+            TextBoxUploadUserName.Text = dtrow("UploadUserName").ToString()
+            TextBoxUploadUserPassword.Text = dtrow("UploadUserPassword").ToString()
+            TextBoxDept1Name.Text = dtrow("Dept1Name").ToString()
+            TextBoxDept2Name.Text = dtrow("Dept2Name").ToString()
+            TextBoxDept3Name.Text = dtrow("Dept3Name").ToString()
+            dtrow = Nothing
+        End If
 
         ' Setting Checked raises CheckedChanged when the stored value is true, which writes that
         ' value straight back to AdminPage.
