@@ -54,6 +54,11 @@ Public Class DefaultSettingStudent
         Conn.Open()
         Try
             rowsaffected = Cmd.ExecuteNonQuery()
+            If rowsaffected = 0 Then
+                ' No settings row exists yet, so add one with the same four values in the same order.
+                Cmd.CommandText = "INSERT INTO [DefaultSettingStudent] ([ServerName],[UploadPortNo],[UploadUserName],[UploadUserPassword]) VALUES (?, ?, ?, ?)"
+                rowsaffected = Cmd.ExecuteNonQuery()
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Conn.Close()
