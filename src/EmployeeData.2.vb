@@ -12,10 +12,10 @@ Partial Public Class EmployeeData
         Dim mLunchTimeTo As DateTime
         ' Only hour, minute and AM/PM survive the format. Seconds and the picker's date part are
         ' dropped before the text is converted back to a DateTime.
-        mOfficeTimeFrom = Format(DateTimePickerOfficeTimeFrom.Value, "HH:mm tt")
-        mOfficeTimeTo = Format(DateTimePickerOfficeTimeTo.Value, "HH:mm tt")
-        mLunchTimeFrom = Format(DateTimePickerLunchTimeFrom.Value, "HH:mm tt")
-        mLunchTimeTo = Format(DateTimePickerLunchTimeTo.Value, "HH:mm tt")
+        mOfficeTimeFrom = Format(DateTimePickerOfficeTimeFrom.Value, "hh:mm tt")
+        mOfficeTimeTo = Format(DateTimePickerOfficeTimeTo.Value, "hh:mm tt")
+        mLunchTimeFrom = Format(DateTimePickerLunchTimeFrom.Value, "hh:mm tt")
+        mLunchTimeTo = Format(DateTimePickerLunchTimeTo.Value, "hh:mm tt")
 
         SqlText = "SELECT EmployeeID FROM EmployeeData where [EmployeeID]=? and JoiningDateTime =?"
 
