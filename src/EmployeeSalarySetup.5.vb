@@ -107,9 +107,20 @@ Partial Class EmployeeSalarySetup
             Next
         End With
         ' The edit fields are filled only when rows came back. With zero rows the grid is empty,
-        ' but the text boxes keep whatever the previous lookup put there.
+        ' and the edit fields are cleared so no values from the previous lookup remain.
         If DSEmployeeSetup.Tables("SalarySetup").Rows.Count > 0 Then
             LoadDataFromGrid()
+        Else
+            For Each tb As TextBox In New TextBox() {TextBoxOTRate, TextBoxHonorium, TextBoxBasicSalary, TextBoxHouseRent, TextBoxConvAllowance, TextBoxMedicalAllowance, TextBoxFoodAllowance, TextBoxDearnessAllowance, TextBoxEntertainmentAllowance, TextBoxTravelAllowance, _
+                    TextBoxFestivalBonus, TextBoxPFContribution, TextBoxPPay, TextBoxArrear, TextBoxAttendanceBonus, TextBoxWeekendDutyRate, TextBoxHolidayDutyRate, TextBoxNoWorkRate, TextBoxLeaveRate, TextBoxTiffinAndNightAllowance, TextBoxLunchAllowance, TextBoxShiftAllowance, _
+                    TextBoxLossTimeOTRate, TextBoxProductionRate, TextBoxProductionBonus, TextBoxGainSalary, TextBoxOtherAllowance, TextBoxOtherAllowance2, TextBoxOtherAllowance3, TextBoxOtherAllowance4, TextBoxOtherAllowance5, TextBoxOtherAllowance6, TextBoxOtherAllowance7, _
+                    TextBoxOtherAllowance8, TextBoxOtherAllowance9, TextBoxOtherAllowance10, TextBoxOtherAllowance11, TextBoxExtraOTRate, TextBoxAdvance, TextBoxAIT, TextBoxTax, TextBoxAbsentFineRate, TextBoxPFContributionBoth, TextBoxWellfareFund, TextBoxGroupInsurance, _
+                    TextBoxStampDeduction, TextBoxLossSalaryDeduction, TextBoxWithoutPayLeaveDeduction, TextBoxLunchDeduction, TextBoxOtherDeduction, TextBoxOtherDeduction2, TextBoxOtherDeduction3, TextBoxOtherDeduction4, TextBoxOtherDeduction5, TextBoxOtherDeduction6, _
+                    TextBoxOtherDeduction7, TextBoxOtherDeduction8, TextBoxOtherDeduction9, TextBoxOtherDeduction10}
+                tb.Text = ""
+            Next
+            ComboBoxAutoCalculation.Text = ""
+            CheckBoxNoAttendanceCount.Checked = False
         End If
 
     End Sub
