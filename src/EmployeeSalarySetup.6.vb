@@ -68,10 +68,12 @@ Partial Public Class EmployeeSalarySetup
         ' the cell. Both sides are upper-cased, so the match ignores case. Since it is a Like
         ' pattern, ?, # and [ typed into the search box act as wildcards, not literal characters.
         cellLoop = "*" + CStr(TextBoxSearchValue.Text.ToUpper()) + "*"
+        DataGridView1.CurrentCell = Nothing
         For rowLoop = 0 To DataGridView1.Rows.Count - 1
+            If DataGridView1.Rows(rowLoop).IsNewRow Then Continue For
             ' Rows are only hidden or shown, never removed, so clearing the search box shows every
             ' row again.
-            DataGridView1.Rows(rowLoop).Visible = IIf(DataGridView1(col, rowLoop).Value.ToString.ToUpper() Like cellLoop, True, False)
+            DataGridView1.Rows(rowLoop).Visible = IIf(Convert.ToString(DataGridView1(col, rowLoop).Value).ToUpper() Like cellLoop, True, False)
         Next
 
     End Sub
