@@ -18,8 +18,12 @@ Partial Public Class EmployeeSalarySetup
     ''' </summary>
     Private Sub ButtonPositionWiseUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPositionWiseUpdate.Click
 
-        Dim EmpCode As String = DataGridView1.Item("EmployeeID", DataGridView1.CurrentRow.Index).Value
-        Dim EmpPosition As String = DataGridView1.Item("EmployeePosition", DataGridView1.CurrentRow.Index).Value
+        If DataGridView1.CurrentRow Is Nothing Then
+            MessageBox.Show("Select Employee First.", belnelor)
+            Return
+        End If
+        Dim EmpCode As String = Convert.ToString(DataGridView1.Item("EmployeeID", DataGridView1.CurrentRow.Index).Value)
+        Dim EmpPosition As String = Convert.ToString(DataGridView1.Item("EmployeePosition", DataGridView1.CurrentRow.Index).Value)
         If EmpCode = "" Or EmpPosition = "" Then
             MessageBox.Show("Select Employee First.", belnelor)
             Return
@@ -56,6 +60,8 @@ Partial Public Class EmployeeSalarySetup
         ' ExecuteNonQuery needs an open connection, unlike the adapter's Fill; it is closed on
         ' both the error and the success path.
         Conn.Open()
+        Dim Tran As OleDbTransaction = Conn.BeginTransaction()
+        cmd.Transaction = Tran
         Try
 
             For I = 0 To DSEmployeeSetup.Tables("EmployeesForSalarySetup").Rows.Count - 1
@@ -76,10 +82,12 @@ Partial Public Class EmployeeSalarySetup
                 cmdresults = cmd.ExecuteNonQuery
 
             Next
+            Tran.Commit()
 
         Catch ex As Exception
-            ' An error stops the loop. Employees handled before it keep their new setup, and those
-            ' after it have no setup row once the delete has run.
+            ' An error stops the loop and rolls back the delete and every insert, so all employees
+            ' keep their previous setup.
+            Tran.Rollback()
             MessageBox.Show(ex.Message)
             Conn.Close()
             Return
