@@ -39,7 +39,15 @@ Public Class FileReceiver
                         ' read file name from client 
                         Dim fileNameByteLength As Integer = networkStream.ReadByte()
                         Dim fileNameBytes As Byte() = New Byte(fileNameByteLength - 1) {}
-                        networkStream.Read(fileNameBytes, 0, fileNameByteLength)
+                        Dim nameRead As Integer = 0
+                        Do While nameRead < fileNameByteLength
+                            Dim n As Integer = networkStream.Read(fileNameBytes, nameRead, fileNameByteLength - nameRead)
+                            If n = 0 Then
+                                tcpClient.Close()
+                                Continue While
+                            End If
+                            nameRead += n
+                        Loop
 
                         Dim filename As String = Encoding.Unicode.GetString(fileNameBytes)
                         Dim targetPath As String = ResolveImagePath(filename)
@@ -47,21 +55,31 @@ Public Class FileReceiver
                             tcpClient.Close()
                             Continue While
                         End If
-                        Using fileStream As FileStream = File.OpenWrite(targetPath)
-                            Dim buffer As Byte() = New Byte(BUFFER_SIZE - 1) {}
-                            While True
-                                Dim bytesRead As Integer = networkStream.Read(buffer, 0, BUFFER_SIZE)
-                                If bytesRead = 0 Then
-                                    Exit While
-                                End If
-                                fileStream.Write(buffer, 0, bytesRead)
-                            End While
+                        Using fileStream As FileStream = File.Create(targetPath)
+                            Try
+                                Dim buffer As Byte() = New Byte(BUFFER_SIZE - 1) {}
+                                While True
+                                    Dim bytesRead As Integer = networkStream.Read(buffer, 0, BUFFER_SIZE)
+                                    If bytesRead = 0 Then
+                                        Exit While
+                                    End If
+                                    fileStream.Write(buffer, 0, bytesRead)
+                                End While
+                            Catch
+                                fileStream.Close()
+                                File.Delete(targetPath)
+                                Throw
+                            End Try
                         End Using
 
                     End Using
                     tcpClient.Close()
 
                 End While
+            Catch ex As SocketException
+                Exit While
+            Catch ex As InvalidOperationException
+                Exit While
             Catch ex As Exception
             End Try
         End While
