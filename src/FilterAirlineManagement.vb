@@ -7,6 +7,7 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Public Class FilterAirlineManagement
     Private dFromDateTime As Date
     Private dToDateTime As Date
+    Private dGuaranteeNoticeDate As Date
     ''' <summary>
     ''' Me.Text holds the selected ReportName and chooses both the query and the .rpt template, so
     ''' each name must match the strings below exactly. OperationType "Show" opens a viewer. Any
@@ -118,6 +119,10 @@ Public Class FilterAirlineManagement
             ReportForm.MdiParent = Me.MdiParent
             If OperationType = "Show" Then
                 ReportForm.Show()
+                AddHandler ReportForm.FormClosed, Sub(s As Object, a As FormClosedEventArgs)
+                                                      rptDoc.Close()
+                                                      rptDoc.Dispose()
+                                                  End Sub
             Else
                 Dim diskOpts As New DiskFileDestinationOptions()
                 Dim pdfFormatOpts As New PdfRtfWordFormatOptions()
@@ -133,7 +138,14 @@ Public Class FilterAirlineManagement
                     .DestinationOptions = diskOpts
                     .FormatOptions = pdfFormatOpts
                 End With
-                rptDoc.Export()
+                System.IO.File.Delete(diskOpts.DiskFileName)
+                Try
+                    rptDoc.Export()
+                Finally
+                    ReportForm.Dispose()
+                    rptDoc.Close()
+                    rptDoc.Dispose()
+                End Try
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -346,8 +358,11 @@ Public Class FilterAirlineManagement
                             End If
 
 
-                            Smtp_Server.Send(e_mail)
-                            e_mail.Dispose()
+                            Try
+                                Smtp_Server.Send(e_mail)
+                            Finally
+                                e_mail.Dispose()
+                            End Try
                         End If
                     Next
                 End If
@@ -358,7 +373,7 @@ Public Class FilterAirlineManagement
     End Sub
     ''' <summary>
     ''' Runs four passes, one per guarantee slot 1 to 4. Each pass mails the agencies whose expiry
-    ''' equals dateadd(month,1,getdate()) evaluated on the server.
+    ''' date equals the date part of dateadd(month,1,getdate()) evaluated on the server.
     ''' </summary>
     Private Sub Send_Airline_Agent_Guarantee_Expire_Notice()
         Try
@@ -401,15 +416,15 @@ Public Class FilterAirlineManagement
             Dim iRowAffected As Integer = 0
             Dim objRegex As New RegexUtilities
 
-            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where Bank1GuaranteeExpireDate=dateadd(month,1,getdate())"
+            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where cast(Bank1GuaranteeExpireDate as date)=cast(dateadd(month,1,getdate()) as date)"
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If Not ds.Tables("BankGuarantee") Is Nothing Then ds.Tables("BankGuarantee").Clear()
             da.Fill(ds, "BankGuarantee")
             For i = 0 To ds.Tables("BankGuarantee").Rows.Count - 1
-                ' A NULL AGENCY_EMAIL cannot convert to String. The exception ends all remaining
-                ' passes and is shown by the catch.
-                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL")
+                ' A NULL AGENCY_EMAIL becomes an empty string, which fails IsValidEmail and is
+                ' skipped.
+                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL").ToString
                 ' Each agency's address is joined with every address in TextBoxEmailTo, so those
                 ' recipients get one message per matching agency.
                 Dim MailToList As String() = (MailTo & "," & TextBoxEmailTo.Text).ToString.Split(",")
@@ -423,13 +438,13 @@ Public Class FilterAirlineManagement
                     End If
                 Next otherEmail
             Next
-            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where Bank2GuaranteeExpireDate=dateadd(month,1,getdate())"
+            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where cast(Bank2GuaranteeExpireDate as date)=cast(dateadd(month,1,getdate()) as date)"
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If Not ds.Tables("BankGuarantee") Is Nothing Then ds.Tables("BankGuarantee").Clear()
             da.Fill(ds, "BankGuarantee")
             For i = 0 To ds.Tables("BankGuarantee").Rows.Count - 1
-                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL")
+                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL").ToString
                 Dim MailToList As String() = (MailTo & "," & TextBoxEmailTo.Text).ToString.Split(",")
                 MailSubject = "Bank Guarantee 2 Expire Note"
                 MailBody = ds.Tables("BankGuarantee").Rows(i)("AGENCY_NAME") & vbNewLine & "Bank Guarantee 2 will be expire on next month"
@@ -441,13 +456,13 @@ Public Class FilterAirlineManagement
                     End If
                 Next otherEmail
             Next
-            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where Bank3GuaranteeExpireDate=dateadd(month,1,getdate())"
+            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where cast(Bank3GuaranteeExpireDate as date)=cast(dateadd(month,1,getdate()) as date)"
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If Not ds.Tables("BankGuarantee") Is Nothing Then ds.Tables("BankGuarantee").Clear()
             da.Fill(ds, "BankGuarantee")
             For i = 0 To ds.Tables("BankGuarantee").Rows.Count - 1
-                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL")
+                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL").ToString
                 Dim MailToList As String() = (MailTo & "," & TextBoxEmailTo.Text).ToString.Split(",")
                 MailSubject = "Bank Guarantee 3 Expire Note"
                 MailBody = ds.Tables("BankGuarantee").Rows(i)("AGENCY_NAME") & vbNewLine & "Bank Guarantee 3 will be expire on next month"
@@ -459,13 +474,13 @@ Public Class FilterAirlineManagement
                     End If
                 Next otherEmail
             Next
-            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where Bank4GuaranteeExpireDate=dateadd(month,1,getdate())"
+            SqlText = "select AGENCY_CODE, AGENCY_NAME, AGENCY_EMAIL from Airline_Agency Where cast(Bank4GuaranteeExpireDate as date)=cast(dateadd(month,1,getdate()) as date)"
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If Not ds.Tables("BankGuarantee") Is Nothing Then ds.Tables("BankGuarantee").Clear()
             da.Fill(ds, "BankGuarantee")
             For i = 0 To ds.Tables("BankGuarantee").Rows.Count - 1
-                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL")
+                MailTo = ds.Tables("BankGuarantee").Rows(i)("AGENCY_EMAIL").ToString
                 Dim MailToList As String() = (MailTo & "," & TextBoxEmailTo.Text).ToString.Split(",")
                 MailSubject = "Bank Guarantee 4 Expire Note"
                 MailBody = ds.Tables("BankGuarantee").Rows(i)("AGENCY_NAME") & vbNewLine & "Bank Guarantee 4 will be expire on next month"
@@ -498,9 +513,10 @@ Public Class FilterAirlineManagement
         If CheckBoxAutoSend.Checked = True And Now.ToShortTimeString = Me.DateTimePickerEmailSendingTime.Value.ToShortTimeString Then
             Send_PMS_Report_EMail()
         End If
-        ' The guarantee notice has no time check. It runs on every tick, about once a minute,
-        ' while its box is checked, and the box is checked by default.
-        If CheckBoxAgentBankGuaranteeExpireNotice.Checked = True Then
+        ' The guarantee notice has no time check. It runs on the first tick of each day while its
+        ' box is checked, and the box is checked by default.
+        If CheckBoxAgentBankGuaranteeExpireNotice.Checked = True AndAlso dGuaranteeNoticeDate <> Now.Date Then
+            dGuaranteeNoticeDate = Now.Date
             Send_Airline_Agent_Guarantee_Expire_Notice()
         End If
     End Sub

@@ -41,6 +41,15 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             End If
         End Sub
 
+        ''' <summary>Lets go of the layout and what it was given, as Crystal's Close does.</summary>
+        Public Sub Close()
+            FileName = ""
+            Name = ""
+            dataTables.Clear()
+            parameterValues.Clear()
+            subreportItems.Clear()
+        End Sub
+
         Public Sub SetParameterValue(ByVal name As String, ByVal val As Object)
             parameterValues(name) = val
         End Sub
