@@ -74,8 +74,9 @@ Public Class FilterHotelManagement
         End Try
 
 
+        Dim RPT As ReportDocument = Nothing
         Try
-            Dim RPT As ReportDocument = New ReportDocument()
+            RPT = New ReportDocument()
             If Me.Text = "Hotel Reservation Payment" Then
                 RPT.Load(ResourcePath + "\Reports\CrystalReportHotelReservationPayment.rpt")
             End If
@@ -103,6 +104,10 @@ Public Class FilterHotelManagement
             frmReport.Show()
             ds.Tables("Reports").Clear()
         Catch ex As Exception
+            If RPT IsNot Nothing Then
+                RPT.Close()
+                RPT.Dispose()
+            End If
             MessageBox.Show(ex.Message)
         End Try
         Cursor = Cursors.Default
