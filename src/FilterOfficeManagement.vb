@@ -51,6 +51,10 @@ Public Class FilterOfficeManagement
         If Me.Text = "OMS Employee Daily Duty Roster" Then
             ' Roster entries are built as date + "#" + RosterType with no space. Part 0 is parsed
             ' back into a date and part 1 is passed as the roster type.
+            If ComboBoxRosterDate.Text.IndexOf("#") < 0 Then
+                MessageBox.Show("No Roster Date Selected.")
+                Exit Sub
+            End If
             SqlText = "exec spEmployeeRoster '" & CDate(ComboBoxRosterDate.Text.Split("#")(0)) & "',?"
             SqlValues.Add(ComboBoxRosterDate.Text.Split("#")(1))
         End If
@@ -92,7 +96,7 @@ Public Class FilterOfficeManagement
                     da.SelectCommand = New OleDbCommand(SqlText, Conn)
                     da.SelectCommand.Parameters.AddWithValue("?", ds.Tables("DempartmentEmployees").Rows(I).Item("EmployeeID").ToString())
                     If ds.Tables("Reports") IsNot Nothing Then
-                        ds.Tables("Reports").Clear()
+                        ds.Tables("Reports").Reset()
                     End If
                     da.Fill(ds, "Reports")
                 Else
