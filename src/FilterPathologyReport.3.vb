@@ -78,6 +78,8 @@ Partial Public Class FilterPathologyReport
                 Dim index As Integer = eRtbReport.Find("<BarCode>")
                 If index >= 0 Then
                     eRtbReport.Rtf = eRtbReport.Rtf.Replace("<BarCode>", "")
+                    eRtbReport.SelectionStart = index
+                    eRtbReport.SelectionLength = 0
                     ' The barcode is inserted through the clipboard, so whatever the clipboard
                     ' held before is replaced.
                     Clipboard.SetImage(PictureBoxTrackNumberBarcode.Image)
@@ -102,7 +104,7 @@ Partial Public Class FilterPathologyReport
                     PatientWardBed = ""
                     PatientWardBedStation = ""
                     PatientWardBedStationType = ""
-                    PatientAddress = .Rows(0).Item("PatientAddressLine1")
+                    PatientAddress = .Rows(0).Item("PatientAddressLine1").ToString
                 Else
                     If InStr(PatientWard, "Bed:") <> 0 Then
                         ' Ward text sits between "Ward:" (5 characters, so it starts at position
@@ -137,25 +139,25 @@ Partial Public Class FilterPathologyReport
                     End If
                 End If
                 Dim Sex = "Male"
-                If .Rows(0).Item("PatientSex") = "M" Then
+                If .Rows(0).Item("PatientSex").ToString = "M" Then
                     Sex = "Male"
-                ElseIf .Rows(0).Item("PatientSex") = "F" Then
+                ElseIf .Rows(0).Item("PatientSex").ToString = "F" Then
                     Sex = "Female"
                 Else
                     Sex = "Undefined"
                 End If
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<ServiceList>", .Rows(0).Item("ServiceList"))
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Head1>", .Rows(0).Item("Head1"))
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Head2>", .Rows(0).Item("Head2"))
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<ServiceList>", .Rows(0).Item("ServiceList").ToString)
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Head1>", .Rows(0).Item("Head1").ToString)
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Head2>", .Rows(0).Item("Head2").ToString)
                 ' <CDate> comes from the appointment date and <DDate> from the report date. Both
                 ' are written as dd/MM/yyyy.
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<CDate>", CDate(GetSingleData("RegistrationItems", "AppointmentDate", "select top 1 AppointmentDate from RegistrationItems where trackNumber='" & Replace(TrackNumber, "'", "''") & "'")).ToString("dd/MM/yyyy"))
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<DDate>", CDate(.Rows(0).Item("PF_ReportDateTime")).ToString("dd/MM/yyyy"))
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<PatientName>", .Rows(0).Item("PatientName"))
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Age>", .Rows(0).Item("PatientCalculatedAge"))
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Sex>", .Rows(0).Item("PatientSex"))
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<PatientName>", .Rows(0).Item("PatientName").ToString)
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Age>", .Rows(0).Item("PatientCalculatedAge").ToString)
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Sex>", Sex)
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Address>", PatientAddress)
-                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Phone>", .Rows(0).Item("PatientPhone2"))
+                eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Phone>", .Rows(0).Item("PatientPhone2").ToString)
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<ReferredBy>", .Rows(0).Item("ReferredBy"))
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Ward>", PatientWardBed)
                 eRtbReport.Rtf = eRtbReport.Rtf.Replace("<Bed>", PatientWardBedStation)
@@ -321,11 +323,18 @@ Partial Public Class FilterPathologyReport
             ' processed output.
             request.Headers.Add("Translate", "F")
             Dim response As Net.HttpWebResponse = request.GetResponse()
-            Dim stream As System.IO.Stream = response.GetResponseStream
-            Dim length As Long = response.ContentLength
+            Dim memory As New System.IO.MemoryStream()
+            Try
+                Dim stream As System.IO.Stream = response.GetResponseStream
+                Dim length As Long = response.ContentLength
+                stream.CopyTo(memory)
+            Finally
+                response.Close()
+            End Try
+            memory.Position = 0
             ' Image.FromStream needs the stream to stay readable for as long as the image is in
             ' use.
-            PictureBoxPathologyTest.Image = Image.FromStream(stream)
+            PictureBoxPathologyTest.Image = Image.FromStream(memory)
             PictureBoxPathologyTest.Refresh()
         Catch ex As Exception
             ' Failures are returned as the message text, and this method never throws. Callers
