@@ -17,7 +17,7 @@ Public Class FormProjectorPatientQueue
         Dim i As Integer = 0
         Dim Blist1 As String = PatientList.ToString
         ' Each entry must be "serial#name#age". An entry with fewer than three fields throws.
-        Dim splitB As String() = Blist1.Split(CChar(vbCrLf))
+        Dim splitB As String() = Blist1.Split(New String() {vbCrLf}, StringSplitOptions.None)
         For j As Integer = 0 To splitB.Length - 1
             ' Entries at odd positions go to the left grid and even ones to the right. Empty
             ' entries still count, so they shift this split.
