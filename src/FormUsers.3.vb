@@ -70,7 +70,7 @@ Partial Public Class FormUsers
                         End If
                     End If
 
-                    If AlnoLiaModule = "Supply" Then
+                    If AlnoLiaModule = "SCM" Then
                         If .Rows(i).Item("ReportForModule") = "SCM" Or .Rows(i).Item("ReportForModule") = "Other Management" Then
                             DataGridViewReportAccess.Rows(X).Visible = True
                         End If
@@ -154,10 +154,9 @@ Partial Public Class FormUsers
         End Try
         Conn.Close()
 
-        SqlText = "SELECT USER_NAME, USER_TYPE, USER_DISCOUNT_PERCENT,USER_MODULE_ACCESS,USER_REPORT_ACCESS, USER_SIGN, USER_SYSTEM_ENTRY_STATUS,USER_SYSTEM_ENTRY_TILL, USER_SYSTEM_ENTRY_SCHEDULE_NO, USER_SYSTEM_ENTRY_FROM_1, USER_SYSTEM_ENTRY_TO_1, USER_SYSTEM_ENTRY_FROM_2, USER_SYSTEM_ENTRY_TO_2, USER_SYSTEM_ENTRY_FROM_3, USER_SYSTEM_ENTRY_TO_3, USER_NOTE, USER_COMPUTER_ACCESS, CreditSale FROM DBUSERS where user_name=?"
+        SqlText = "SELECT USER_NAME, USER_TYPE, USER_DISCOUNT_PERCENT,USER_MODULE_ACCESS,USER_REPORT_ACCESS, USER_SIGN, USER_SYSTEM_ENTRY_STATUS,USER_SYSTEM_ENTRY_TILL, USER_SYSTEM_ENTRY_SCHEDULE_NO, USER_SYSTEM_ENTRY_FROM_1, USER_SYSTEM_ENTRY_TO_1, USER_SYSTEM_ENTRY_FROM_2, USER_SYSTEM_ENTRY_TO_2, USER_SYSTEM_ENTRY_FROM_3, USER_SYSTEM_ENTRY_TO_3, USER_NOTE, USER_COMPUTER_ACCESS, CreditSale FROM DBUSERS where user_name<>'admin' and USER_TYPE in ('Administrator','Advance User','Normal User')"
 
         Dim UserSelectCommand As New OleDbCommand(SqlText, Conn)
-        UserSelectCommand.Parameters.AddWithValue("?", Trim(txtUserName.Text))
         LoadDataP(UserSelectCommand)
         MessageBox.Show("Record saved properly.", belnelor)
 
