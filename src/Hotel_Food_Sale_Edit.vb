@@ -107,6 +107,10 @@ Public Class Hotel_Food_Sale_Edit
             Exit Sub
         End Try
         Conn.Close()
+        If Cnt = 0 Then
+            MessageBox.Show("No record was updated.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
         ' This runs only after a successful update. The grid is then reloaded for the same date
         ' range.
