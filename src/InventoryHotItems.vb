@@ -54,6 +54,14 @@ Public Class InventoryHotItems
             da.Fill(dsHotItems, "InventoryHotItems")
             ' Old buttons are removed even when the new query returns no rows, leaving the panel
             ' empty.
+            For idx As Integer = PanelTools.Controls.Count - 1 To 0 Step -1
+                Dim oldCtrl As Control = PanelTools.Controls(idx)
+                Dim oldFont As Font = If(oldCtrl.Font IsNot PanelTools.Font, oldCtrl.Font, Nothing)
+                Dim oldImage As Image = oldCtrl.BackgroundImage
+                oldCtrl.Dispose()
+                If oldFont IsNot Nothing Then oldFont.Dispose()
+                If oldImage IsNot Nothing Then oldImage.Dispose()
+            Next
             PanelTools.Controls.Clear()
             If dsHotItems.Tables("InventoryHotItems").Rows.Count > 0 Then
                 ShowHotItems(dsHotItems.Tables("InventoryHotItems"))
@@ -180,11 +188,17 @@ Public Class InventoryHotItems
         CType(sender, Button).Focus()
     End Sub
 
+    Dim hoverOriginalForeColor As Color = Color.Black
     Private Sub ButtonArray_hover(ByVal sender As System.Object, ByVal e As System.Object)
+        If CType(sender, Button).ForeColor <> Color.Maroon Then
+            hoverOriginalForeColor = CType(sender, Button).ForeColor
+        End If
         CType(sender, Button).ForeColor = Color.Maroon
     End Sub
     Private Sub ButtonArray_leave(ByVal sender As System.Object, ByVal e As System.Object)
-        CType(sender, Button).ForeColor = Color.Black
+        If CType(sender, Button).ForeColor = Color.Maroon Then
+            CType(sender, Button).ForeColor = hoverOriginalForeColor
+        End If
     End Sub
 
     Private Sub cboCategory_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboCategory.SelectedIndexChanged
