@@ -172,11 +172,15 @@ Public Class InventoryItemReceiveStatus
         ' becomes "*AB*". Typed *, ?, # or [ act as pattern characters.
         Dim strSearch As String = "*" & TextBoxSearchValue.Text.ToUpper() & "*"
 
-        For I As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Hides rows whose cell in the chosen column does not match. Cells filled from data
-            ' rows hold DBNull rather than Nothing when empty.
-            DataGridView1.Rows(I).Visible = IIf(DataGridView1.Item(col, I).Value.ToString().ToUpper Like strSearch, True, False)
-        Next
+        Try
+            For I As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Hides rows whose cell in the chosen column does not match. Cells filled from data
+                ' rows hold DBNull rather than Nothing when empty.
+                DataGridView1.Rows(I).Visible = IIf(DataGridView1.Item(col, I).Value.ToString().ToUpper Like strSearch, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, e.g. a lone "[", leaves the rows as they are.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
@@ -278,7 +282,7 @@ Public Class InventoryItemReceiveStatus
                 da.Fill(ds, "BRANCH_DB_NAME")
 
                 With ds.Tables("BRANCH_DB_NAME")
-                    SqlText = "select m.*,r.BATCH,r.ExpireDate,r.PRICE,r.PRODUCT_CODE,r.QUANTITY,r.VAT , (Select PARTY_NAME from PARTY Where PARTY_CODE=m.SUPPLIER) as SupplierName, (Select PRODUCT_NAME_DISPLAY from Product where Product.PRODUCT_CODE=r.PRODUCT_CODE) as ProductName, (Select top 1 COMPANY_TITLE from Company) as CompanyTitle from STOCK_IN_PRODUCT_RECEIVE_MASTER m inner join STOCK_IN_PRODUCT_RECEIVE r on m.CHALLAN_NUMBER=r.CHALLAN_NUMBER and m.SUPPLIER=r.SUPPLIER Where m.RECEIVE_DATE>='1/1/2000' and m.RECEIVE_DATE <='1/1/2020';"
+                    SqlText = "select m.*,r.BATCH,r.ExpireDate,r.PRICE,r.PRODUCT_CODE,r.QUANTITY,r.VAT , (Select PARTY_NAME from PARTY Where PARTY_CODE=m.SUPPLIER) as SupplierName, (Select PRODUCT_NAME_DISPLAY from Product where Product.PRODUCT_CODE=r.PRODUCT_CODE) as ProductName, (Select top 1 COMPANY_TITLE from Company) as CompanyTitle from STOCK_IN_PRODUCT_RECEIVE_MASTER m inner join STOCK_IN_PRODUCT_RECEIVE r on m.CHALLAN_NUMBER=r.CHALLAN_NUMBER and m.SUPPLIER=r.SUPPLIER Where 1=0;"
                     cmd = New OleDbCommand(SqlText, Conn)
                     da.SelectCommand = cmd
                     If Not ds.Tables("AL_BRANCH_SALES_DATA") Is Nothing Then ds.Tables("AL_BRANCH_SALES_DATA").Clear()
@@ -336,8 +340,9 @@ Public Class InventoryItemReceiveStatus
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' There is no USE here. The query runs in whatever database Conn is set to, which an
-            ' earlier USE on this form may have changed.
+            ' An earlier USE on this form may have changed the database of Conn, so the
+            ' connection's own database is selected again first.
+            UseHomeDatabase()
             SqlText = "exec spInventoryReport1 '" & DTFrom & "','" & DTTo & "','ItemReceiveReport','',''"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
@@ -370,6 +375,13 @@ Public Class InventoryItemReceiveStatus
         Me.Cursor = Cursors.Default
     End Sub
 
+    Private Sub UseHomeDatabase()
+        Dim homeDb As Object = Nothing
+        If Conn.State = ConnectionState.Open AndAlso New OleDbConnectionStringBuilder(Conn.ConnectionString).TryGetValue("Initial Catalog", homeDb) AndAlso Convert.ToString(homeDb) <> "" Then
+            Conn.ChangeDatabase(Convert.ToString(homeDb))
+        End If
+    End Sub
+
     ''' <summary>
     ''' Opens the receipt report for one GRN. At head office the branch is taken from
     ''' ComboBoxStatusOf, so the caller must leave it set.
@@ -378,13 +390,13 @@ Public Class InventoryItemReceiveStatus
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            If GRN = "" Then Exit Sub
+            If GRN = "" Then Me.Cursor = Cursors.Default : Exit Sub
             Dim ChallanNumner As String = GetSingleData("STOCK_IN_PRODUCT_RECEIVE_MASTER", "Challan_Number", "select top 1 Challan_Number from STOCK_IN_PRODUCT_RECEIVE_MASTER Where GRN='" & Replace(GRN, "'", "''") & "'")
             Dim Supplier As String = GetSingleData("STOCK_IN_PRODUCT_RECEIVE_MASTER", "Supplier", "select top 1 Supplier from STOCK_IN_PRODUCT_RECEIVE_MASTER Where GRN='" & Replace(GRN, "'", "''") & "'")
 
             If TextBoxCompanyType.Text.ToUpper() = "HEAD OFFICE" Then
                 Dim BranchDBName As String = GetSingleData("branches", "BRANCH_DB_NAME", "select Top 1 BRANCH_DB_NAME from branches where BRANCH_TITLE='" & Replace(ComboBoxStatusOf.Text, "'", "''") & "'")
-                If BranchDBName = "" Then MessageBox.Show("Contact with Belnelor.", belnelor) : Exit Sub
+                If BranchDBName = "" Then Me.Cursor = Cursors.Default : MessageBox.Show("Contact with Belnelor.", belnelor) : Exit Sub
                 SqlText = "use " & BranchDBName & ";  exec [SpInventoryBillPrint] '" & Replace(ChallanNumner, "'", "''") & "','2/23/2016 9:25:48 AM',0,'" & Replace(Supplier, "'", "''") & "','InventoryStockReceiveAndReturn'"
             Else
                 SqlText = "exec [SpInventoryBillPrint] '" & Replace(ChallanNumner, "'", "''") & "','2/23/2016 9:25:48 AM',0,'" & Replace(Supplier, "'", "''") & "','InventoryStockReceiveAndReturn'"
@@ -435,6 +447,7 @@ Public Class InventoryItemReceiveStatus
         Try
             Me.Cursor = Cursors.WaitCursor
 
+            UseHomeDatabase()
             SqlText = "select m.*,r.BATCH,r.ExpireDate,r.PRICE,r.PRODUCT_CODE,r.QUANTITY,r.VAT , (Select PARTY_NAME from PARTY Where PARTY_CODE=m.SUPPLIER) as SupplierName, (Select PRODUCT_NAME_DISPLAY from Product where Product.PRODUCT_CODE=r.PRODUCT_CODE) as ProductName, (Select top 1 COMPANY_TITLE from Company) as CompanyTitle from STOCK_IN_PRODUCT_RECEIVE_MASTER m inner join STOCK_IN_PRODUCT_RECEIVE r on m.CHALLAN_NUMBER=r.CHALLAN_NUMBER and m.SUPPLIER=r.SUPPLIER Where m.RECEIVE_DATE>='" & DTFrom & "' and m.RECEIVE_DATE <='" & DTTo & "';"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
@@ -469,7 +482,7 @@ Public Class InventoryItemReceiveStatus
 
     Private Sub DataGridView1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentDoubleClick
         ' Only a double-click in the GRN column opens a receipt.
-        If e.ColumnIndex = DataGridView1.Columns("GRN").Index Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = DataGridView1.Columns("GRN").Index Then
             ShowItemReceive(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value)
         End If
     End Sub
