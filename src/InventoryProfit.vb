@@ -118,11 +118,15 @@ Public Class InventoryProfit
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim searchvalue As String
         searchvalue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Like with * on both sides acts as a contains match, and upper-casing both sides
-            ' makes it case-insensitive. Any ?, # or [ typed in the box act as Like wildcards.
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like searchvalue, True, False)
-        Next
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Like with * on both sides acts as a contains match, and upper-casing both sides
+                ' makes it case-insensitive. Any ?, # or [ typed in the box act as Like wildcards.
+                DataGridView1.Rows(i).Visible = IIf(If(DataGridView1.Item(col, i).Value, "").ToString.ToUpper Like searchvalue, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed bracket, leaves the rows as they are.
+        End Try
     End Sub
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         ' Header clicks have row index -1 and do not change the search column.
