@@ -99,7 +99,7 @@ Public Class InventoryStockStatus
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         ' Both sides are upper-cased so matching ignores case; the text sits between * wildcards
         ' for a contains match under Like.
-        Dim searchValue As String = "*" + TextBoxSearchValue.Text.ToUpper + "*"
+        Dim searchValue As String = "*" + TextBoxSearchValue.Text.ToUpper.Replace("[", "[[]") + "*"
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             ' Only the column last picked by a cell click is searched; hidden rows stay in the
             ' grid.
