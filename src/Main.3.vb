@@ -316,7 +316,7 @@ Partial Public Class Main
                     ' this menu finally follows MenuItemHospitalRegistration only.
                     MainMenuAccommodationAndOther.Visible = IIf(UserModuleAccess.IndexOf("MenuItemHospitalRegistration") = -1, False, True)
 
-                    If UserModuleAccess.IndexOf("MainMenuAccommodationAndOther") <> -1 And UserModuleAccess.IndexOf("MenuItemHospitalRegistration") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuPatientRegistration") <> -1 And UserModuleAccess.IndexOf("MainMenuAccommodationAndOther") <> -1 And UserModuleAccess.IndexOf("MenuItemHospitalRegistration") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientRegistration", True)(0)), TreeNode).Nodes.Add("MainMenuAccommodationAndOther", "IPD, Admission & Billing")
                     End If
                     MenuItemPatientInformation.Visible = IIf(UserModuleAccess.IndexOf("MenuItemPatientInformation") = -1, False, True)
@@ -376,22 +376,22 @@ Partial Public Class Main
                     If UserModuleAccess.IndexOf("MainMenuPatientDiagnosis") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientDiagnosis", True)(0)), TreeNode).Nodes.Add("MenuItemReportCollection", "Report Collection")
                     End If
-                    If UserModuleAccess.IndexOf("MenuItemReportDelivery") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuPatientDiagnosis") <> -1 And UserModuleAccess.IndexOf("MenuItemReportDelivery") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientDiagnosis", True)(0)), TreeNode).Nodes.Add("MenuItemReportDelivery", "Report Delivery")
                     End If
                     If UserModuleAccess.IndexOf("MainMenuPatientDiagnosis") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientDiagnosis", True)(0)), TreeNode).Nodes.Add("LabTestAdjustmentToolStripMenuItem", "Lab Test Adjustment")
                     End If
-                    If UserModuleAccess.IndexOf("MenuItemTestReportPublish") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuPatientDiagnosis") <> -1 And UserModuleAccess.IndexOf("MenuItemTestReportPublish") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientDiagnosis", True)(0)), TreeNode).Nodes.Add("MenuItemTestReportPublish", "Report Publish")
                     End If
-                    If UserModuleAccess.IndexOf("MenuItemTestReportStatus") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuPatientDiagnosis") <> -1 And UserModuleAccess.IndexOf("MenuItemTestReportStatus") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuPatientDiagnosis", True)(0)), TreeNode).Nodes.Add("MenuItemTestReportStatus", "Report Status")
                     End If
 
                     ' IPD management, the operation list and the operation node all depend on the
                     ' same two keys.
-                    If UserModuleAccess.IndexOf("MainMenuAdmittedPatient") <> -1 And UserModuleAccess.IndexOf("MenuItemPatientOperation") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuAdmittedPatient") <> -1 And UserModuleAccess.Replace("MenuItemPatientOperationAgreement", "").IndexOf("MenuItemPatientOperation") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuAdmittedPatient", True)(0)), TreeNode).Nodes.Add("MainMenuIPDManagement", "Patient IPD Management")
                         CType((TreeView1.Nodes.Find("MainMenuAdmittedPatient", True)(0)), TreeNode).Nodes.Add("MenuItemPatientOperationList", "Patient Operation List")
                         CType((TreeView1.Nodes.Find("MainMenuAdmittedPatient", True)(0)), TreeNode).Nodes.Add("MenuItemPatientOperation", "Patient Operation")
@@ -404,7 +404,7 @@ Partial Public Class Main
 
                     ' The Patient Progress node needs only MainMenuAdmittedPatient; it does not
                     ' test MenuItemPatientOperation.
-                    MenuItemPatientOperation.Visible = IIf(UserModuleAccess.IndexOf("MenuItemPatientOperation") = -1, False, True)
+                    MenuItemPatientOperation.Visible = IIf(UserModuleAccess.Replace("MenuItemPatientOperationAgreement", "").IndexOf("MenuItemPatientOperation") = -1, False, True)
                     If UserModuleAccess.IndexOf("MainMenuAdmittedPatient") <> -1 Then
                         CType((TreeView1.Nodes.Find("MainMenuAdmittedPatient", True)(0)), TreeNode).Nodes.Add("MenuItemPatientProgress", "Patient Progress")
                     End If
@@ -453,7 +453,7 @@ Partial Public Class Main
                     If UserModuleAccess.IndexOf("MainMenuPatientPayment") <> -1 Then
                         CType((TreeView2.Nodes.Find("MainMenuPatientPayment", True)(0)), TreeNode).Nodes.Add("FundInToolStripMenuItem", "Fund In")
                     End If
-                    If UserModuleAccess.IndexOf("MainMenuPMSCalCulation") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuPatientPayment") <> -1 And UserModuleAccess.IndexOf("MainMenuPMSCalCulation") <> -1 Then
                         CType((TreeView2.Nodes.Find("MainMenuPatientPayment", True)(0)), TreeNode).Nodes.Add("CalculationToolStripMenuItem", "Calculation")
                     End If
                     If UserModuleAccess.IndexOf("MainMenuPatientPayment") <> -1 Then
@@ -495,7 +495,7 @@ Partial Public Class Main
                     If UserModuleAccess.IndexOf("MainMenuReportsAndPrinting") <> -1 Then
                         CType((TreeView2.Nodes.Find("MainMenuReportsAndPrinting", True)(0)), TreeNode).Nodes.Add("PrintBarcodeToolStripMenuItem", "Print Barcode")
                     End If
-                    If UserModuleAccess.IndexOf("MenuItemTestReportDeliveryOnApproval") <> -1 Then
+                    If UserModuleAccess.IndexOf("MainMenuReportsAndPrinting") <> -1 And UserModuleAccess.IndexOf("MenuItemTestReportDeliveryOnApproval") <> -1 Then
                         CType((TreeView2.Nodes.Find("MainMenuReportsAndPrinting", True)(0)), TreeNode).Nodes.Add("MenuItemTestReportDeliveryOnApproval", "Report Delivery On Approval")
                     End If
 
