@@ -439,8 +439,8 @@ Partial Public Class Main
    ''' report files.
    ''' </summary>
    Private Sub Main_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-       ' An exception from any Load ends the block at that point and is discarded. Templates after
-       ' the one that failed stay unloaded, and the window still opens normally.
+       ' A template that cannot be loaded is reported and skipped. The other templates still
+       ' load, and the window still opens normally.
        Try
            ' The window title has the form "<module> - Version: <version>", so the text before the
            ' first hyphen, trimmed, is the module name. For example, "Patient Management -
@@ -449,17 +449,24 @@ Partial Public Class Main
            If Me.Text.Split("-"c)(0).Trim() = "Patient Management" Then
                ' Each path is ResourcePath followed by "\Reports\" and the file name, so every
                ' template must sit in a Reports folder directly under that path.
-               oRpt.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMSInvoiceSlip.rpt")
-               oRptDBL.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMSInvoiceSlip2Copy.rpt")
-               oRptPOS.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMSInvoiceSlipPOSPrint.rpt")
-               oRptIPD.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMS_IPD_Invoice.rpt")
-               oRptDBLIPD.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMS_IPD_Invoice2Copy.rpt")
-               oRptDraftIPD.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMS_IPD_Invoice_Draft.rpt")
-               oRptIPDBill.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMSPatientIPDBill.rpt")
-               oRptAdvanceReceiptIPD.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMS_IPD_AdvanceReceipt.rpt")
-               oRptToken.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\CrystalReportPMS_Token.rpt")
+               LoadReportTemplate(oRpt, "CrystalReportPMSInvoiceSlip.rpt")
+               LoadReportTemplate(oRptDBL, "CrystalReportPMSInvoiceSlip2Copy.rpt")
+               LoadReportTemplate(oRptPOS, "CrystalReportPMSInvoiceSlipPOSPrint.rpt")
+               LoadReportTemplate(oRptIPD, "CrystalReportPMS_IPD_Invoice.rpt")
+               LoadReportTemplate(oRptDBLIPD, "CrystalReportPMS_IPD_Invoice2Copy.rpt")
+               LoadReportTemplate(oRptDraftIPD, "CrystalReportPMS_IPD_Invoice_Draft.rpt")
+               LoadReportTemplate(oRptIPDBill, "CrystalReportPMSPatientIPDBill.rpt")
+               LoadReportTemplate(oRptAdvanceReceiptIPD, "CrystalReportPMS_IPD_AdvanceReceipt.rpt")
+               LoadReportTemplate(oRptToken, "CrystalReportPMS_Token.rpt")
            End If
        Catch ex As Exception
+       End Try
+   End Sub
+   Private Sub LoadReportTemplate(oReport As ReportDocument, sFileName As String)
+       Try
+           oReport.Load(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ResourcePath & "\Reports\" & sFileName)
+       Catch ex As Exception
+           MessageBox.Show("Report template " & sFileName & " could not be loaded." & vbCrLf & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
        End Try
    End Sub
    Private Sub GiveLoanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GiveLoanToolStripMenuItem.Click
