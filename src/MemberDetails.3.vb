@@ -62,11 +62,18 @@ Partial Public Class MemberDetails
             cmd.Parameters.AddWithValue("?", value)
         Next
         Conn.Open()
+        Dim tx As OleDbTransaction = Conn.BeginTransaction()
+        cmd.Transaction = tx
         ' On failure the message is shown and the connection is closed before leaving, so the next
         ' save can open it again.
         Try
             cmdresults = cmd.ExecuteNonQuery
+            tx.Commit()
         Catch ex As Exception
+            Try
+                tx.Rollback()
+            Catch
+            End Try
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
@@ -128,9 +135,16 @@ Partial Public Class MemberDetails
             cmd.Parameters.AddWithValue("?", value)
         Next
         Conn.Open()
+        Dim tx As OleDbTransaction = Conn.BeginTransaction()
+        cmd.Transaction = tx
         Try
             cmdresults = cmd.ExecuteNonQuery
+            tx.Commit()
         Catch ex As Exception
+            Try
+                tx.Rollback()
+            Catch
+            End Try
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
