@@ -115,9 +115,10 @@ Partial Public Class Members
 
     Public Function UploadFile(ByVal sourceFile As String, ByVal fileName As String, ByVal address As String, ByVal portNo As String, ByVal userName As String, ByVal password As String) As String
         Dim mstrmOutput As MemoryStream = New MemoryStream()
+        Dim fstream As Stream = Nothing
 
         Try
-            Dim fstream As Stream = File.Open(sourceFile, FileMode.OpenOrCreate, FileAccess.Read)
+            fstream = File.Open(sourceFile, FileMode.Open, FileAccess.Read)
             fstream.CopyTo(mstrmOutput)
 
             Dim contentLength As Long = mstrmOutput.Length
@@ -151,12 +152,15 @@ Partial Public Class Members
 
 
             Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
+            response.Close()
 
             fstream.Dispose()
             mstrmOutput.Dispose()
 
         Catch ex As Exception
             Return ex.Message
+        Finally
+            If fstream IsNot Nothing Then fstream.Dispose()
         End Try
 
         Return "Success"
@@ -188,9 +192,9 @@ Partial Public Class Members
 
             Dim wResp As System.Net.WebResponse = wReq.GetResponse
             If Not wResp Is Nothing Then
-                Dim sResp As System.IO.Stream
-                Dim sFile As System.IO.FileStream
-
+                Dim sResp As System.IO.Stream = Nothing
+                Dim sFile As System.IO.FileStream = Nothing
+                Try
                 sResp = wResp.GetResponseStream
                 sFile = File.Create("C:\Users\Public\Downloads\" + fileName)
 
@@ -205,7 +209,11 @@ Partial Public Class Members
                 End While
                 sFile.Dispose()
                 sResp.Dispose()
-
+                Finally
+                    If sFile IsNot Nothing Then sFile.Dispose()
+                    If sResp IsNot Nothing Then sResp.Dispose()
+                    wResp.Close()
+                End Try
             End If
 
         Catch ex As Exception
