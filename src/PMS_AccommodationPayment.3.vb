@@ -88,9 +88,14 @@ Partial Public Class PMS_AccommodationPayment
         ' Both sides are upper-cased for a case-insensitive Like match. Empty text gives "**",
         ' which shows every row, and "?", "#" or "[" typed here act as Like patterns.
         SearchText = "*" & Me.TextBoxSearchValue.Text.ToUpper & "*"
-        For k = 0 To DataGridView3.Rows.Count - 1
-            DataGridView3.Rows(k).Visible = IIf(DataGridView3(col, k).Value.ToString.ToUpper Like SearchText, True, False)
-        Next
+        Try
+            For k = 0 To DataGridView3.Rows.Count - 1
+                DataGridView3.Rows(k).Visible = IIf(DataGridView3(col, k).Value.ToString.ToUpper Like SearchText, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
     Private Sub DataGridView3_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellContentClick
 
