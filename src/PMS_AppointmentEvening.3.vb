@@ -113,6 +113,10 @@ Partial Public Class PMS_AppointmentEvening
                 TextBoxHealthCard.Text = ""
                 LabelHealthCardType.Text = ""
                 TextBoxPatientEmail.Text = ""
+                TextBoxFather.Text = ""
+                TextBoxSpouse.Text = ""
+                TextBoxNID.Text = ""
+                ComboBoxPatientType.Text = "New"
                 ComboBoxPatientBloodGroup.Text = ""
 
                 TextBoxWard.Text = ""
