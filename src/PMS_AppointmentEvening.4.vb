@@ -271,6 +271,6 @@ Partial Public Class PMS_AppointmentEvening
 
         ' "Free" means net charge is zero or less, for example a charge of 800 with 800 discount.
         ' Only the current user's registrations for today are counted.
-        LabelUserNoFreePatient.Text = RegisterMicrosoftVisualStudio.GetSingleData("RegistrationEvening", "NoOfFullFreePatient", "select count(TrackNumber) as NoOfFullFreePatient from Registration Where Convert(date,EntryOn)='" & Now.Date & "' and EntryBy='" & RegisterMicrosoftVisualStudio.UserName.Replace("'", "''") & "' and TotalRegistrationCharge-DiscountAmount<=0")
+        LabelUserNoFreePatient.Text = RegisterMicrosoftVisualStudio.GetSingleData("RegistrationEvening", "NoOfFullFreePatient", "select count(TrackNumber) as NoOfFullFreePatient from RegistrationEvening Where Convert(date,EntryOn)='" & Now.Date & "' and EntryBy='" & RegisterMicrosoftVisualStudio.UserName.Replace("'", "''") & "' and TotalRegistrationCharge-DiscountAmount<=0")
     End Sub
 End Class
