@@ -269,7 +269,7 @@ Partial Public Class PMS_AppointmentEvening
         ' code is matched against the Description column.
         If ValidNumberOfAppointment(GetSingleData("RegistrationEvening", "NumberOfAppointment", "select COUNT(RegistrationEvening.TrackNumber) 'NumberOfAppointment' from " & _
         "RegistrationEvening inner join RegistrationItemsEvening on RegistrationEvening.TrackNumber = RegistrationItemsEvening.TrackNumber " & _
-        "where appointmentdate = '" & DateTimePickerAppointment.Value & "' and JobType='C' and [Description]='" & Replace(selectedServiceCode, "'", "''") & "'")) = False Then
+        "where appointmentdate = '" & DateTimePickerAppointment.Value.Date & "' and JobType='C' and [Description]='" & Replace(selectedServiceCode, "'", "''") & "'")) = False Then
             MessageBox.Show("Appoinment has reached the maximum limit for the selected day.")
             DateTimePickerAppointment.Focus()
             Return True
