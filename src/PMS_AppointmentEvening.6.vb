@@ -117,15 +117,15 @@ Partial Public Class PMS_AppointmentEvening
         End If
 
         If DataGridView1.Rows.Count > 0 Then
-            Dim DiscountAmount = 0.0
+            Dim DiscountAmount As Decimal = 0D
             Dim PaymentAmount = 0.0
             For Counter = 0 To DataGridView1.Rows.Count - 1
-                DiscountAmount = DiscountAmount + Val(DataGridView1.Item("Discount", Counter).Value)
+                DiscountAmount = DiscountAmount + CDec(Val(DataGridView1.Item("Discount", Counter).Value))
                 PaymentAmount = PaymentAmount + Val(DataGridView1.Item("Payment", Counter).Value)
 
             Next
             ' The per-service-type discounts must add up exactly to the total discount entered.
-            If DiscountAmount <> Val(TextBoxDiscountAmount.Text) Then
+            If DiscountAmount <> CDec(Val(TextBoxDiscountAmount.Text)) Then
                 MessageBox.Show("Service type discount not equal to total discount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 TextBoxDiscountAmount.Focus()
                 Return True
