@@ -242,6 +242,7 @@ Partial Public Class PMS_AppointmentEvening
             ' Status 0 prints from the last-entry barcode picture; any other status uses the
             ' current track barcode.
             If status = 0 Then
+                DrawBarCode(TrackNumber, PictureBoxLastEntryTrackNumberBarcode, 1, 18)
                 TrackNumberBarCode = ConvertImagetoBytes(PictureBoxLastEntryTrackNumberBarcode.Image)
             Else
                 TrackNumberBarCode = ConvertImagetoBytes(PictureBoxTrackNumberBarcode.Image)
@@ -336,6 +337,7 @@ Partial Public Class PMS_AppointmentEvening
             dtp.CustomFormat = "dd/MM/yyyy"
             ' Editing starts from the cell's date, or today when the cell holds no valid date.
             dtp.Text = IIf(IsDate(DataGridView2.CurrentCell.Value), DataGridView2.CurrentCell.Value, Now.Date)
+            RemoveHandler dtp.TextChanged, AddressOf DtpParticularsDate_TextChanged
             AddHandler dtp.TextChanged, AddressOf DtpParticularsDate_TextChanged
         End If
 
