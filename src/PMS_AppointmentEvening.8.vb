@@ -210,8 +210,7 @@ Partial Public Class PMS_AppointmentEvening
     End Sub
     ''' <summary>
     ''' Stops one short of the last grid row and leaves the loop at the first row whose
-    ''' SupportingItemParent is not blank, whether or not it matched SupportingParent, so at most
-    ''' one row is removed per call.
+    ''' SupportingItemParent matches SupportingParent, so at most one row is removed per call.
     ''' </summary>
     Private Sub RemoveSupportingItems()
         Try
@@ -220,8 +219,8 @@ Partial Public Class PMS_AppointmentEvening
                     If SupportingParent = DataGridView2.Item("SupportingItemParent", I).Value Then
                         ' Removing a row here raises DataGridView2.RowsRemoved again.
                         DataGridView2.Rows.Remove(DataGridView2.Rows(I))
+                        Exit For
                     End If
-                    Exit For
                 End If
             Next
         Catch ex As Exception
@@ -392,8 +391,9 @@ Partial Public Class PMS_AppointmentEvening
             Exit Sub
         End Try
 
+        Dim cryRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
-            Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            cryRpt = New CrystalDecisions.CrystalReports.Engine.ReportDocument
             MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip.rpt"
             If DoubleReceipt Then MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip2Copy.rpt"
             cryRpt.Load(MoneyReceipt)
@@ -437,12 +437,15 @@ Partial Public Class PMS_AppointmentEvening
                 End If
 
                 ReportForm.Show()
+                ' The viewer now holds the document, so it is not closed here.
+                cryRpt = Nothing
             End If
             ' The report table is cleared for reuse; the report document has already been given
             ' the data it needs for display.
             datasetLocal.Tables("PateintRegistrationReport").Clear()
-            If Not IsNothing(cryRpt) Then cryRpt = Nothing
+            If Not IsNothing(cryRpt) Then cryRpt.Close() : cryRpt.Dispose() : cryRpt = Nothing
         Catch ex As Exception
+            If Not IsNothing(cryRpt) Then cryRpt.Close() : cryRpt.Dispose()
             Cursor = Cursors.Default
             MessageBox.Show(ex.Message, belnelor)
         End Try
