@@ -367,7 +367,11 @@ Partial Public Class PMS_AppointmentEvening
             ReferredBy = ""
             Exit Sub
         End If
-        foundRows = datasetLocal.Tables("DoctorSetupRef").Select("Doctor_Name = '" & ComboBoxRefferedBy.Text & "'")
+        foundRows = datasetLocal.Tables("DoctorSetupRef").Select("Doctor_Name = '" & ComboBoxRefferedBy.Text.Replace("'", "''") & "'")
+        If foundRows.Length = 0 Then
+            ReferredBy = ""
+            Exit Sub
+        End If
         ReferredBy = foundRows(0)("DOCTOR_CODE")
         TextBoxDoctorCode.Text = foundRows(0)("DOCTOR_CODE")
     End Sub
@@ -412,7 +416,7 @@ Partial Public Class PMS_AppointmentEvening
 
             ' Removes the room from the list and appends it at the end, so it appears once, e.g.
             ' "12 5" with room "12" becomes "5 12".
-            If foundRows(0)("ServiceRoom") <> "" Then TextBoxRoomNumber.Text = CStr(roomNumbers.Replace(foundRows(0)("ServiceRoom"), "").Trim & " " & foundRows(0)("ServiceRoom")).Trim
+            If foundRows(0)("ServiceRoom") <> "" Then TextBoxRoomNumber.Text = CStr((" " & roomNumbers & " ").Replace(" " & foundRows(0)("ServiceRoom") & " ", " ").Trim & " " & foundRows(0)("ServiceRoom")).Trim
             LabelMaxTestPerDay.Text = foundRows(0)("ServiceMaxLimitPerDay")
 
             TestAvailableDays = ""
