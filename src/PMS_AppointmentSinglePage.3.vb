@@ -63,9 +63,9 @@ Partial Public Class PMS_AppointmentSinglePage
         With datasetLocal.Tables("AppointmentPatient")
             If .Rows.Count > 0 Then
                 ComboBoxPatientType.Text = "Old"
-                TextBoxFather.Text = .Rows(0)("PatientFather")
-                TextBoxSpouse.Text = .Rows(0)("PatientSpouse")
-                TextBoxNID.Text = .Rows(0)("NID")
+                TextBoxFather.Text = .Rows(0)("PatientFather").ToString()
+                TextBoxSpouse.Text = .Rows(0)("PatientSpouse").ToString()
+                TextBoxNID.Text = .Rows(0)("NID").ToString()
                 TextBoxPatientAddress.Text = .Rows(0)("PatientAddressLine1")
                 ' The police station and city are shown as one value, e.g. "Station, City".
                 ComboBoxPoliceStation.Text = .Rows(0)("PatientPoliceStation") & ", " & .Rows(0)("PatientCity")
@@ -84,8 +84,8 @@ Partial Public Class PMS_AppointmentSinglePage
                 ' This is set only when the patient row is found. Every ID change resets it to
                 ' empty first.
                 existingPatientid = TextBoxPatientId.Text
-                ComboBoxCareOf.Text = .Rows(0)("PatientCareOf")
-                LabelHealthCardType.Text = .Rows(0)("HealthCardType")
+                ComboBoxCareOf.Text = .Rows(0)("PatientCareOf").ToString()
+                LabelHealthCardType.Text = .Rows(0)("HealthCardType").ToString()
                 TextBoxPatientEmail.Text = .Rows(0)("PatientEmailAddress")
                 ComboBoxPatientBloodGroup.Text = .Rows(0)("PatientBloodGroup")
                 ' Only the newest registration by TrackDate is used. Coalesce turns a missing
@@ -100,12 +100,15 @@ Partial Public Class PMS_AppointmentSinglePage
                     datasetLocal.Tables("PatientTrackRecrod").Clear()
                 End If
                 RegisterMicrosoftVisualStudio.da.Fill(datasetLocal, "PatientTrackRecrod")
-                ' With no registration rows, the ward, bed and cabin boxes keep whatever text they
-                ' already had.
+                ' With no registration rows, the ward, bed and cabin boxes are cleared.
                 If datasetLocal.Tables("PatientTrackRecrod").Rows.Count > 0 Then
                     TextBoxWard.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Ward")
                     TextBoxBed.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Bed")
                     TextBoxCabin.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Cabin")
+                Else
+                    TextBoxWard.Text = ""
+                    TextBoxBed.Text = ""
+                    TextBoxCabin.Text = ""
                 End If
 
 
@@ -121,6 +124,17 @@ Partial Public Class PMS_AppointmentSinglePage
                 TextBoxWard.Text = ""
                 TextBoxBed.Text = ""
                 TextBoxCabin.Text = ""
+                TextBoxFather.Text = ""
+                TextBoxSpouse.Text = ""
+                TextBoxNID.Text = ""
+                ComboBoxPoliceStation.Text = ""
+                ComboBoxPatientUnion.Text = ""
+                ComboBoxSex.Text = ""
+                ComboBoxPatientAgeYear.Text = ""
+                ComboBoxPatientAgeMonth.Text = ""
+                ComboBoxPatientAgeDay.Text = ""
+                ComboBoxCareOf.Text = ""
+                ComboBoxPatientType.Text = "New"
             End If
         End With
     End Sub
