@@ -40,7 +40,7 @@ Partial Public Class PMS_AppointmentSinglePage
             If NotValiedSubDataConsultency(service, serviceCode) Then
                 ComboBoxConsultency.SelectedIndex = -1
             Else
-                Dim DiscountPercent = 0
+                Dim DiscountPercent As Double = 0
                 Dim CardFacilityRow() As DataRow = datasetLocal.Tables("CardFacility").Select("HealthCardType = '" & LabelHealthCardType.Text & "' and ServiceType='Consultency'")
                 ' The first matching CardFacility row wins. With no row the discount stays 0%.
                 If CardFacilityRow.Length <> 0 Then DiscountPercent = CardFacilityRow(0).Item("DiscountPercent")
@@ -84,7 +84,7 @@ Partial Public Class PMS_AppointmentSinglePage
         If NotValiedSubDataTest(service, serviceCode) Then
             ComboBoxTests.SelectedIndex = -1
         Else
-            Dim DiscountPercent = 0
+            Dim DiscountPercent As Double = 0
             Dim CardFacilityRow() As DataRow = datasetLocal.Tables("CardFacility").Select("HealthCardType = '" & LabelHealthCardType.Text & "' and ServiceType='" & ServiceType & "'")
             If CardFacilityRow.Length <> 0 Then DiscountPercent = CardFacilityRow(0).Item("DiscountPercent")
             Dim s As Integer = DataGridViewItemBill.Rows.Add()
@@ -255,9 +255,8 @@ Partial Public Class PMS_AppointmentSinglePage
             End If
 
 
-            ' Unlike the other date parameters, this passes the full picker value; CStr includes
-            ' the time part when it is not midnight.
-            If Not ValidNumberOfTest(GetSingleValue("Registration", "NumberOfService", "select COUNT(Registration.TrackNumber) 'NumberOfService' from Registration inner join RegistrationItems on Registration .TrackNumber = RegistrationItems.TrackNumber where appointmentdate = ? and JobType='T' and [Description]=?", CStr(DateTimePickerAppointment.Value), If(serviceCode, ""))) Then
+            ' The count covers the whole selected day, whatever time part the stored dates hold.
+            If Not ValidNumberOfTest(GetSingleValue("Registration", "NumberOfService", "select COUNT(Registration.TrackNumber) 'NumberOfService' from Registration inner join RegistrationItems on Registration .TrackNumber = RegistrationItems.TrackNumber where appointmentdate >= ? and appointmentdate < ? and JobType='T' and [Description]=?", CStr(DateTimePickerAppointment.Value.Date), CStr(DateTimePickerAppointment.Value.Date.AddDays(1)), If(serviceCode, ""))) Then
                 MessageBox.Show("Selected Service has reached the maximum limit for the selected day.")
                 DateTimePickerAppointment.Focus()
                 Return True
