@@ -51,23 +51,6 @@ Partial Public Class PMS_AppointmentSinglePage
                     End If
 
 
-                    If Val(DataGridViewItemBill.Item("RDO", i).Value) <> Val(DataGridViewItemBill.Item("RD", i).Value) Then
-                        Dim PlusValue As Double = 0
-                        PlusValue = 1 + (Val(ComboBoxServiceIncreasePercent.Text) * 0.01)
-                        SqlText = "Update ServiceSetup Set ReportAfterDays='" & Val(DataGridViewItemBill.Item("RD", i).Value) & "' Where ServiceCode=?; select '' as ServiceCode,'' as ServiceType, '' as ServiceTitle, 0 as ServiceFee, '' as ServiceAvailableDays, 0 as ServiceMaxLimitPerDay, '' as ServiceRoom, 1 as ReportAfterDays Union select ServiceCode,ServiceType, ServiceTitle + ' # Charge: ' + cast(ServiceFee as varchar(15)),Round(ServiceFee*" & PlusValue & ",0) as ServiceFee, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, coalesce(ReportAfterDays,1) as ReportAfterDays from ServiceSetup where ServiceStatus=1"
-                        If ComboBoxChargeIncreaseType.Text.Trim = "Tk" Then
-                            SqlText = "Update ServiceSetup Set ReportAfterDays='" & Val(DataGridViewItemBill.Item("RD", i).Value) & "' Where ServiceCode=?; select '' as ServiceCode,'' as ServiceType, '' as ServiceTitle, 0 as ServiceFee, '' as ServiceAvailableDays, 0 as ServiceMaxLimitPerDay, '' as ServiceRoom, 1 as ReportAfterDays Union select ServiceCode,ServiceType, ServiceTitle + ' # Charge: ' + cast(ServiceFee as varchar(15)),Round(ServiceFee+" & Val(ComboBoxServiceIncreasePercent.Text) & ",0) as ServiceFee, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, coalesce(ReportAfterDays,1) as ReportAfterDays from ServiceSetup where ServiceStatus=1"
-                        End If
-                        cmd = New OleDbCommand(SqlText, Conn)
-                        cmd.Parameters.AddWithValue("@ServiceCode", CStr(DataGridViewItemBill.Item("ServiceCode", i).Value))
-                        da.SelectCommand = cmd
-                        If datasetLocal.Tables("NETSERVICELIST") Is Nothing = False Then datasetLocal.Tables("NETSERVICELIST").Clear()
-                        da.Fill(datasetLocal, "NETSERVICELIST")
-                        If datasetLocal.Tables("NETSERVICELIST").Rows.Count > 0 Then
-                            Call PopulateComboV2(ComboBoxTests, datasetLocal.Tables("NETSERVICELIST"), "ServiceTitle", "ServiceCode")
-                        End If
-                    End If
-
                     ItemSql = ItemSql & ",  (''@TrackNumber'',''" & IIf(DataGridViewItemBill.Item("Jobtype", i).Value = "Test", "T", "C") & "'',''" & DataGridViewItemBill.Item("ServiceCode", i).Value & "''," & DataGridViewItemBill.Item("Amount", i).Value & "," & Val(DataGridViewItemBill.Item("ItemDiscountAmount", i).Value) & ",''" & CDate(DataGridViewItemBill.Item("AppointmentDate", i).Value) & "'',''" & DataGridViewItemBill.Item("AppointmentTime", i).Value & "'',''0'',''0'',''" & DataGridViewItemBill.Item("ItemNote", i).Value & "'')"
                 Next
                 ItemSql = " INSERT INTO RegistrationItems ([TrackNumber],[JobType],[Description],[Amount],[ItemDiscountAmount],[AppointmentDate],[AppointmentTime],[SampleCollection],[ReportGeneration],[ItemNote]) VALUES " & Mid(ItemSql, 2)
@@ -126,6 +109,24 @@ Partial Public Class PMS_AppointmentSinglePage
                     TextBoxLastTrackNumber.Text = LastTrackNumber
                     TextBoxTrackNumber.Text = LastTrackNumber
                     TextBoxTrackNumber.SelectAll()
+                    For i = 0 To DataGridViewItemBill.RowCount - 1
+                        If Val(DataGridViewItemBill.Item("RDO", i).Value) <> Val(DataGridViewItemBill.Item("RD", i).Value) Then
+                            Dim PlusValue As Double = 0
+                            PlusValue = 1 + (Val(ComboBoxServiceIncreasePercent.Text) * 0.01)
+                            SqlText = "Update ServiceSetup Set ReportAfterDays='" & Val(DataGridViewItemBill.Item("RD", i).Value) & "' Where ServiceCode=?; select '' as ServiceCode,'' as ServiceType, '' as ServiceTitle, 0 as ServiceFee, '' as ServiceAvailableDays, 0 as ServiceMaxLimitPerDay, '' as ServiceRoom, 1 as ReportAfterDays Union select ServiceCode,ServiceType, ServiceTitle + ' # Charge: ' + cast(ServiceFee as varchar(15)),Round(ServiceFee*" & PlusValue & ",0) as ServiceFee, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, coalesce(ReportAfterDays,1) as ReportAfterDays from ServiceSetup where ServiceStatus=1"
+                            If ComboBoxChargeIncreaseType.Text.Trim = "Tk" Then
+                                SqlText = "Update ServiceSetup Set ReportAfterDays='" & Val(DataGridViewItemBill.Item("RD", i).Value) & "' Where ServiceCode=?; select '' as ServiceCode,'' as ServiceType, '' as ServiceTitle, 0 as ServiceFee, '' as ServiceAvailableDays, 0 as ServiceMaxLimitPerDay, '' as ServiceRoom, 1 as ReportAfterDays Union select ServiceCode,ServiceType, ServiceTitle + ' # Charge: ' + cast(ServiceFee as varchar(15)),Round(ServiceFee+" & Val(ComboBoxServiceIncreasePercent.Text) & ",0) as ServiceFee, ServiceAvailableDays, ServiceMaxLimitPerDay, ServiceRoom, coalesce(ReportAfterDays,1) as ReportAfterDays from ServiceSetup where ServiceStatus=1"
+                            End If
+                            cmd = New OleDbCommand(SqlText, Conn)
+                            cmd.Parameters.AddWithValue("@ServiceCode", CStr(DataGridViewItemBill.Item("ServiceCode", i).Value))
+                            da.SelectCommand = cmd
+                            If datasetLocal.Tables("NETSERVICELIST") Is Nothing = False Then datasetLocal.Tables("NETSERVICELIST").Clear()
+                            da.Fill(datasetLocal, "NETSERVICELIST")
+                            If datasetLocal.Tables("NETSERVICELIST").Rows.Count > 0 Then
+                                Call PopulateComboV2(ComboBoxTests, datasetLocal.Tables("NETSERVICELIST"), "ServiceTitle", "ServiceCode")
+                            End If
+                        End If
+                    Next
                     If CheckBoxB2B.Checked And ComboBoxB2BOrganization.Text <> "" Then Call InsertB2B(LastTrackNumber, ComboBoxB2BOrganization.Text)
                     CheckBoxB2B.Checked = False
                     ClearAll()
