@@ -51,7 +51,7 @@ Partial Public Class PMS_Claims
         If ds.Tables("Patient").Rows.Count > 0 Then
             With ds.Tables("Patient").Rows(0)
                 TextBoxPatientName.Text = .Item("PatientName")
-                TextBoxPatientCity.Text = .Item("PatientCity")
+                TextBoxPatientCity.Text = .Item("PatientCity").ToString()
                 ' A six-character age is read as two digits each of years, months and days, so
                 ' "450312" shows 45, 03 and 12.
                 If Len(PatientTrackAge) = 6 Then
@@ -66,7 +66,7 @@ Partial Public Class PMS_Claims
                     ComboBoxPatientAgeDay.Text = Mid(PatientTrackAge, 6, 2)
                 End If
                 ComboBoxSex.Text = .Item("PatientSex")
-                TextBoxMobile.Text = .Item("PatientPhone2")
+                TextBoxMobile.Text = .Item("PatientPhone2").ToString()
             End With
         End If
 
