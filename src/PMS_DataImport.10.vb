@@ -76,7 +76,7 @@ Partial Public Class PMS_DataImport
                                 Dim sqlBasicTestCode() As DataRow = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' And TEST_NAME_SEQUENCE=2"),
                                    ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' AND TEST_NAME_SEQUENCE=1"))
 
-                                If Not sqlBasicTestCode Is Nothing Then
+                                If Not sqlBasicTestCode Is Nothing AndAlso sqlBasicTestCode.Length > 0 Then
                                     ' Only the first matching code is used here. The ASTM handler
                                     ' adds a row for every match.
                                     TestCode = sqlBasicTestCode(0)("Test_Code")
