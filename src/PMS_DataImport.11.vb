@@ -252,11 +252,11 @@ Partial Public Class PMS_DataImport
 
     Private Sub SaveLISTestImage(TrackNumber As String, ImageName As String, ImageDescription As String, ReportName As String)
         Try
-            Dim LISImage As Bitmap = ConvertBlackToWhite(New Bitmap(ImageName))
+            Using SourceImage As New Bitmap(ImageName), LISImage As Bitmap = ConvertBlackToWhite(SourceImage)
 
             SqlText = "Delete from TrackImages Where TrackNumber=? and ImageName=?; " &
                       "INSERT INTO [TrackImages] ([TrackNumber],[ImageName],[EntryBy],[EntryOn], [ImageDescription],[TrackImage],[ReportName]) VALUES (" &
-                      "?,?,?,'" & Now() & "',?,?,?)"
+                      "?,?,?,getdate(),?,?,?)"
             cmd = New OleDbCommand(SqlText, Conn)
             cmd.CommandText = SqlText
 
@@ -275,6 +275,7 @@ Partial Public Class PMS_DataImport
 
             If ds.Tables("InsertImage") IsNot Nothing Then ds.Tables("InsertImage").Clear()
             da.Fill(ds, "InsertImage")
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, belnelor)
