@@ -123,6 +123,7 @@ Partial Public Class PMS_DataImport
             IntTemp = UBound(LISResult) - 1
 
             For I = 0 To IntTemp
+                Try
                 'Left side of the each result
                 FirstChar = Microsoft.VisualBasic.Right(LISResult(I).Split("|"c)(0).Trim, 1)
 
@@ -325,6 +326,9 @@ Partial Public Class PMS_DataImport
                     ' The save runs after every R record, whether or not a result was added.
                     SaveLISImportedData()
                 End If
+                Catch ex As Exception
+                    UpdateText(TextBoxLISData, "HandleData: " + ex.Message + vbCrLf, True)
+                End Try
             Next
             LISResult = Nothing
             FirstChar = Nothing
