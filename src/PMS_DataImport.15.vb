@@ -59,7 +59,7 @@ Partial Public Class PMS_DataImport
 
                 If STX = "Q" Then
 
-                    ' Q records with five or fewer components in the third field get no reply.
+                    ' Q records with four or fewer components in the third field get no reply.
                     If LisRecord(i).Trim.Split("|")(2).Split("^").Length > 4 Then
 
                         Dim QBuffer1 As String = ""
@@ -71,9 +71,9 @@ Partial Public Class PMS_DataImport
                         SampleID = Mid(LisRecord(i).Trim.Split("|")(2).Split("^")(2).Trim, 9)
                         LisAssayName = Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(3).Trim)
                         LisAssayCode = Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(4).Trim)
-                        LISUnit = Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(5).Trim)
-                        LISResult = Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(7).Trim)
-                        LISFlag = Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(8).Trim)
+                        LISUnit = If(LisRecord(i).Trim.Split("|")(2).Split("^").Length > 5, Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(5).Trim), "")
+                        LISResult = If(LisRecord(i).Trim.Split("|")(2).Split("^").Length > 7, Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(7).Trim), "")
+                        LISFlag = If(LisRecord(i).Trim.Split("|")(2).Split("^").Length > 8, Trim(LisRecord(i).Trim.Split("|")(2).Split("^")(8).Trim), "")
 
                         If LISBarcode8Bit = "1" Then
                             SampleID = Microsoft.VisualBasic.Right(TrackNumber.Trim, 1)
@@ -225,7 +225,7 @@ Partial Public Class PMS_DataImport
                         LISMachineTestTime = getLISMachineTestTime(LisRecord(i), 12)
                         ' Pads with zeros and keeps the last four characters, so "72" gives
                         ' "0072".
-                        LISTestCode = Microsoft.VisualBasic.Right("000" & LisRecord(i).Split("|")(2).Split("^")(3), 4)
+                        LISTestCode = Microsoft.VisualBasic.Right("000" & LisRecord(i).Split("|")(2).Split("^")(4), 4)
                         LISPatientResult = LisRecord(i).Split("|")(3)
 
                         If LISPatientResult <> "" Then
