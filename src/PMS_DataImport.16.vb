@@ -74,7 +74,7 @@ Partial Public Class PMS_DataImport
 
                         LISSampleID = Trim(strMessageArray(i).Trim.Split("|")(2).Split("^")(3).Trim)
                         LISPatientID = Trim(strMessageArray(i).Trim.Split("|")(2).Split("^")(4).Trim)
-                        LISOrderTrack = Trim(strMessageArray(i).Trim.Split("|")(2).Split("^")(5).Trim)
+                        LISOrderTrack = If(strMessageArray(i).Trim.Split("|")(2).Split("^").Length > 5, Trim(strMessageArray(i).Trim.Split("|")(2).Split("^")(5).Trim), "")
 
                         If LISBarcode8Bit = "1" Then
                             'Barcode is 8 Bit And the first character is year
@@ -365,9 +365,9 @@ Partial Public Class PMS_DataImport
                     If LISBarcode8Bit = "1" Then
                         'Barcode is 8 Bit And the first character is year
                         SampleID = Strings.Right(TrackNumber.Trim, 1)
-                        ' In 8-bit mode the last 7 characters are the track and the last character
-                        ' is the sample ID.
-                        TrackNumber = Strings.Right(strMessageArray(i).Split(Chr(16))(0), 7)
+                        ' In 8-bit mode the first 7 characters, after a year digit, are the track
+                        ' and the last character is the sample ID.
+                        TrackNumber = Mid(Date.Now.ToString("yy"), 1, 1) & Strings.Left(TrackNumber.Trim, 7)
 
                     ElseIf LISBarcode8Bit = "0" Then
 
