@@ -48,8 +48,8 @@ Partial Public Class PMS_DataImport
                         ' next eight are the track. For example, "0312345678" gives sample "03",
                         ' track "12345678" and LIS track "0312345678". Any other setting keeps the
                         ' plain 8-character split.
-                        TrackNumber = Strings.Mid(Records(i).Split("|")(2).Split("^")(0), 3, 8)
-                        SampleID = Strings.Mid(Records(i).Split("|")(2).Split("^")(0), 1, 2)
+                        TrackNumber = Strings.Mid(Records(i).Split("|")(2).Split("^")(1), 3, 8)
+                        SampleID = Strings.Mid(Records(i).Split("|")(2).Split("^")(1), 1, 2)
                         LISTrackNumber = SampleID & TrackNumber
                     End If
                 End If
