@@ -157,9 +157,10 @@ Partial Public Class PMS_DataImport
                     TestName = OBX(3)
                     LISTestCode = TestName
                     ' The result is the second component of OBX-5, first repetition. Example:
-                    ' "A^12.5~B" gives "12.5". A value with no "^" throws, which ends the whole
-                    ' message at the Catch.
-                    result = OBX(5).Split("^")(1).Split("~")(0)
+                    ' "A^12.5~B" gives "12.5". A value with no "^" gives an empty result, so the
+                    ' line is skipped.
+                    Dim OBX5Parts As String() = OBX(5).Split("^")
+                    result = If(OBX5Parts.Length > 1, OBX5Parts(1), "").Split("~")(0)
                     If result <> "" Then
                         UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & result & ControlChars.NewLine, True)
                     End If
@@ -203,7 +204,7 @@ Partial Public Class PMS_DataImport
 
     ''' <summary>
     ''' Handles result messages and order queries. A QRD line triggers a test list lookup and builds
-    ''' the reply frames, and OBX results are rounded before storing.
+    ''' the reply frames, and numeric OBX results are rounded before storing.
     ''' </summary>
     Private Sub HandleHL7Data_Alinity(ByVal QBuffer As String)
         Dim QBArray As String() = QBuffer.Split(ControlChars.Cr)
@@ -373,10 +374,10 @@ Partial Public Class PMS_DataImport
                     LISTestCode = TestName
                     result = OBX(5)
                     If result <> "" Then
-                        ' Val reads only a leading number, so a non-numeric result is shown and
-                        ' stored as 0. The value is rounded to 2 decimals, e.g. "5.678" becomes
+                        ' A non-numeric result is shown and stored as its text. A numeric
+                        ' value is rounded to 2 decimals, e.g. "5.678" becomes
                         ' 5.68. The empty check above still uses the raw text.
-                        UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & Math.Round(Val(result), 2) & ControlChars.NewLine, True)
+                        UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & IIf(IsNumeric(result), Math.Round(Val(result), 2), result) & ControlChars.NewLine, True)
                     End If
 
                     Dim aryTestList As DataRow()
@@ -392,7 +393,7 @@ Partial Public Class PMS_DataImport
 
                             If TestCode <> "" And result <> "" Then
                                 If ExistsDataTableSameRecord(TrackNumber, TestCode) = False Then
-                                    dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, Math.Round(Val(result), 2), LISTestCode, "", LISMachineTestTime, "", "")
+                                    dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, IIf(IsNumeric(result), Math.Round(Val(result), 2), result), LISTestCode, "", LISMachineTestTime, "", "")
 
                                     If dtLISResult.Rows.Count > 900 Then
                                         SaveLISImportedData()
