@@ -162,7 +162,7 @@ Partial Public Class PMS_DataImport
                         LISTestCode = TestName
                         result = OBX(5)
                         If result <> "" Then
-                            UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & Math.Round(Val(result), 2) & vbCrLf, True)
+                            UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & IIf(IsNumeric(result), Math.Round(Val(result), 2), result) & vbCrLf, True)
                         End If
 
                         ' Sample ID "02" uses the sequence-2 code mapping and every other ID uses
@@ -176,10 +176,10 @@ Partial Public Class PMS_DataImport
                                     TestCode = FindRows(i)("Test_Code")
                                     If TestCode <> "" And result <> "" Then
                                         If ExistsDataTableSameRecord(TrackNumber, TestCode) = False Then
-                                            ' Val returns 0 for text with no leading number, so
-                                            ' "<5" is stored as 0. Results are rounded to 2
+                                            ' Non-numeric results such as "<5" are stored as
+                                            ' sent. Numeric results are rounded to 2
                                             ' places, so 7.126 becomes 7.13.
-                                            dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, Math.Round(Val(result), 2), LISTestCode, "", LISMachineTestTime, "", "B")
+                                            dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, IIf(IsNumeric(result), Math.Round(Val(result), 2), result), LISTestCode, "", LISMachineTestTime, "", "B")
                                             ' Rows are flushed once the batch exceeds 900, so one
                                             ' buffer can cause several saves.
                                             If dtLISResult.Rows.Count > 900 Then
