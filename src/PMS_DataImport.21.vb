@@ -240,11 +240,10 @@ Partial Public Class PMS_DataImport
 
                     If result <> "" Then
 
-                        ' Val reads only the leading number, so "4.386" is shown and stored as
-                        ' 4.39, and a non-numeric result such as "<0.1" becomes 0. Only this
-                        ' handler rounds; the others keep the result text as sent. IIf shows
-                        ' TrackNumber when it has 8 characters and LISTrackNumber otherwise.
-                        UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & Math.Round(Val(result), 2) & vbCrLf, True)
+                        ' The result is shown and stored as the text sent, like the other
+                        ' handlers. IIf shows TrackNumber when it has 8 characters and
+                        ' LISTrackNumber otherwise.
+                        UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & result & vbCrLf, True)
 
                     End If
 
@@ -276,7 +275,7 @@ Partial Public Class PMS_DataImport
                                     ' Values follow dtLISResult's column order: analyzer track,
                                     ' database track, test code, analyzer test name, value,
                                     ' analyzer code.
-                                    dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, Math.Round(Val(result), 2), LISTestCode, "", LISMachineTestTime, "", "")
+                                    dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, result, LISTestCode, "", LISMachineTestTime, "", "")
                                     ' The pending table is written out once it passes 900 rows, on
                                     ' the 901st, and then cleared, so a long message is saved in
                                     ' batches. Whatever remains is saved after the loop.
@@ -315,8 +314,8 @@ Partial Public Class PMS_DataImport
     'HL7 handling SCIKEY LIS
 
     ''' <summary>
-    ''' Works like the Mindray handler, except the barcode comes from PID-3, the test name from
-    ''' OBX-3, and the result is stored as text without rounding.
+    ''' Works like the Mindray handler, except the barcode comes from PID-3 and the test name from
+    ''' OBX-3.
     ''' </summary>
     Private Sub HandleHL7Data_SCIKEY(ByVal QBuffer As String)
 
