@@ -132,7 +132,7 @@ Partial Public Class PMS_DataImport
             If RadioButtonSerial.Checked = True Then
                 If MachineName.Split("#")(0) = "ARCHITECT" Then AnalyzeBufferDataArchitect(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt"))
                 If MachineName.Split("#")(0) = "Cell Dyn Rubi" Then AnalyzeBufferDataCellDynRuby(File.ReadAllText("C:\Windows\Temp\SydaNixLISLog.txt"))
-                File.WriteAllText("C:\Windows\Temp\SydaNixLISLog.txt", "")
+                If MachineName.Split("#")(0) = "ARCHITECT" OrElse MachineName.Split("#")(0) = "Cell Dyn Rubi" Then File.WriteAllText("C:\Windows\Temp\SydaNixLISLog.txt", "")
             Else
                 HandleHL7Data(File.ReadAllText("C:\Windows\Temp\SydaNixLISHL7Log.txt").ToString)
                 File.WriteAllText("C:\Windows\Temp\SydaNixLISHL7Log.txt", "")
