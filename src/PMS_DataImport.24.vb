@@ -40,10 +40,10 @@ Partial Public Class PMS_DataImport
                     SampleID = Mid(AR(RowNumber).Split("|")(3), 9)
                     PatientID = AR(RowNumber).Split("|")(3)
 
-                    ' IIf evaluates both arms, so field 14 is read for S2 lines too; any S2 or CH2
-                    ' line with fewer than 15 pipe fields throws, and the Catch then skips every
+                    ' If evaluates only the chosen arm, so field 14 is read for CH2 lines only; a
+                    ' CH2 line with fewer than 15 pipe fields throws, and the Catch then skips every
                     ' later line in the buffer.
-                    SearchData = IIf(IsCHStarted = "S2", AR(RowNumber).Split("|")(5), AR(RowNumber).Split("|")(14).Split("^")(0))
+                    SearchData = If(IsCHStarted = "S2", AR(RowNumber).Split("|")(5), AR(RowNumber).Split("|")(14).Split("^")(0))
 
                     If LISBarcode8Bit = "1" Then
                         SampleID = Microsoft.VisualBasic.Right(TrackNumber.Trim, 1)
