@@ -31,7 +31,7 @@ Partial Public Class PMS_DataImport
                     PatientID = TempLISBuffer(i).Split("|")(3)
                     ' S2 records take the type from field 5. CH2 records take it from the first
                     ' caret part of field 14.
-                    TempLISType = IIf(strLine = "S2", TempLISBuffer(i).Split("|")(5), TempLISBuffer(i).Split("|")(14).Split("^")(0))
+                    TempLISType = If(strLine = "S2", TempLISBuffer(i).Split("|")(5), TempLISBuffer(i).Split("|")(14).Split("^")(0))
 
 
                     ' Track "12345678" gives SampleID "8" and TrackNumber = first digit of the
