@@ -104,10 +104,12 @@ Partial Public Class PMS_DataImport
     Private Sub AutoImportData()
         If RadioButtonTextFile.Checked Then
             If System.IO.File.Exists(TextBoxTextFile.Text) Then
-                TextBoxResponseMessage.Text = System.IO.File.ReadAllText(TextBoxTextFile.Text).ToString
                 ' Emptying the file after reading it keeps the next timer tick from importing the
-                ' same messages again.
-                System.IO.File.WriteAllText(TextBoxTextFile.Text, "")
+                ' same messages again. The file is held exclusively from the read to the emptying.
+                Using fs As New System.IO.FileStream(TextBoxTextFile.Text, System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite, System.IO.FileShare.None)
+                    TextBoxResponseMessage.Text = New System.IO.StreamReader(fs).ReadToEnd
+                    fs.SetLength(0)
+                End Using
             End If
         ElseIf RadioButtonExcelFile.Checked Then
             If System.IO.File.Exists(TextBoxExcelFile.Text) Then
