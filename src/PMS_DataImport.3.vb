@@ -4,6 +4,8 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Partial Public Class PMS_DataImport
     Inherits System.Windows.Forms.Form
 
+    Private TextImportFailed As Boolean
+
     Sub GetAccessData(ByVal UID As String, ByVal pwd As String, ByVal tblName As String)
         Dim ConAccessFile As New OleDbConnection
         Dim sqlcon As String
@@ -51,22 +53,22 @@ Partial Public Class PMS_DataImport
                 For i = 0 To .Rows.Count - 1
                     DataGridView1.Rows.Add()
 
-                    DataGridView1(" Field1", j).Value = .Rows(i).Item(0)
-                    DataGridView1(" Field2", j).Value = .Rows(i).Item(1)
-                    DataGridView1(" Field3", j).Value = IIf(IsDBNull(.Rows(i).Item(2)), "", .Rows(i).Item(2))
-                    DataGridView1(" Field4", j).Value = IIf(RowsColumnCount > 3, .Rows(i).Item(3), "")
-                    DataGridView1(" Field5", j).Value = IIf(RowsColumnCount > 4, .Rows(i).Item(4), "")
-                    DataGridView1(" Field6", j).Value = IIf(RowsColumnCount > 5, .Rows(i).Item(5), "")
-                    DataGridView1(" Field7", j).Value = IIf(RowsColumnCount > 6, .Rows(i).Item(6), "")
-                    DataGridView1(" Field8", j).Value = IIf(RowsColumnCount > 7, .Rows(i).Item(7), "")
-                    DataGridView1(" Field9", j).Value = IIf(RowsColumnCount > 8, .Rows(i).Item(8), "")
-                    DataGridView1(" Field10", j).Value = IIf(IsDBNull(.Rows(i).Item(4)), "", .Rows(i).Item(4))
-                    DataGridView1(" Field11", j).Value = IIf(RowsColumnCount > 10, .Rows(i).Item(10), "")
-                    DataGridView1(" Field12", j).Value = IIf(RowsColumnCount > 11, .Rows(i).Item(11), "")
-                    DataGridView1(" Field13", j).Value = IIf(RowsColumnCount > 12, .Rows(i).Item(12), "")
-                    DataGridView1(" Field14", j).Value = IIf(RowsColumnCount > 13, .Rows(i).Item(13), "")
-                    DataGridView1(" Field15", j).Value = IIf(RowsColumnCount > 14, .Rows(i).Item(14), "")
-                    DataGridView1(" Field16", j).Value = IIf(IsDBNull(.Rows(i).Item(15)), "", .Rows(i).Item(15))
+                    DataGridView1("Field1", j).Value = .Rows(i).Item(0)
+                    DataGridView1("Field2", j).Value = .Rows(i).Item(1)
+                    DataGridView1("Field3", j).Value = IIf(IsDBNull(.Rows(i).Item(2)), "", .Rows(i).Item(2))
+                    DataGridView1("Field4", j).Value = IIf(RowsColumnCount > 3, .Rows(i).Item(3), "")
+                    DataGridView1("Field5", j).Value = IIf(RowsColumnCount > 4, .Rows(i).Item(4), "")
+                    DataGridView1("Field6", j).Value = IIf(RowsColumnCount > 5, .Rows(i).Item(5), "")
+                    DataGridView1("Field7", j).Value = IIf(RowsColumnCount > 6, .Rows(i).Item(6), "")
+                    DataGridView1("Field8", j).Value = IIf(RowsColumnCount > 7, .Rows(i).Item(7), "")
+                    DataGridView1("Field9", j).Value = IIf(RowsColumnCount > 8, .Rows(i).Item(8), "")
+                    DataGridView1("Field10", j).Value = IIf(IsDBNull(.Rows(i).Item(9)), "", .Rows(i).Item(9))
+                    DataGridView1("Field11", j).Value = IIf(RowsColumnCount > 10, .Rows(i).Item(10), "")
+                    DataGridView1("Field12", j).Value = IIf(RowsColumnCount > 11, .Rows(i).Item(11), "")
+                    DataGridView1("Field13", j).Value = IIf(RowsColumnCount > 12, .Rows(i).Item(12), "")
+                    DataGridView1("Field14", j).Value = IIf(RowsColumnCount > 13, .Rows(i).Item(13), "")
+                    DataGridView1("Field15", j).Value = IIf(RowsColumnCount > 14, .Rows(i).Item(14), "")
+                    DataGridView1("Field16", j).Value = IIf(IsDBNull(.Rows(i).Item(15)), "", .Rows(i).Item(15))
                     j = j + 1
                 Next
             End With
@@ -224,7 +226,9 @@ Partial Public Class PMS_DataImport
             DataGridView1.Rows.Clear()
             Me.Cursor = Cursors.Default
         Else
+            TextImportFailed = False
             SaveTextFileImportedData()
+            If TextImportFailed Then Exit Sub
         End If
 
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
@@ -292,6 +296,7 @@ Partial Public Class PMS_DataImport
             cmd.Parameters.AddWithValue("@UserName", UserName)
             i = cmd.ExecuteNonQuery
         Catch ex As Exception
+            TextImportFailed = True
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
