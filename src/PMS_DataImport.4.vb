@@ -12,12 +12,15 @@ Partial Public Class PMS_DataImport
         Dim EntryOn As Date = GetSingleData("AdminPage", "CurrentDate", "Select getdate() as CurrentDate from AdminPage")
         Dim multiTestCode As String()
         Dim TestTime As Date = EntryOn
+        Dim Tran As OleDb.OleDbTransaction = Nothing
         Try
             SqlText = "INSERT INTO DataImportData (DataFrom, EntryOn, EntryBy, Field1, Field2, Field3, Field4, Field5, Field6, Field7, Field8, Field9, Field10, Field11, Field12, Field13, Field14, Field15, Field16, TestTime) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
             If dtLISResult.Rows.Count < 1 Then Exit Sub
             SaveCommand.CommandType = CommandType.Text
             SaveCommand.CommandText = SqlText
             Conn.Open()
+            Tran = Conn.BeginTransaction()
+            SaveCommand.Transaction = Tran
             For Cnt As Integer = 0 To dtLISResult.Rows.Count - 1
                 multiTestCode = dtLISResult.Rows(Cnt).Item("TestCode").ToString.Split(",")
                 TestTime = IIf(IsDate(dtLISResult.Rows(Cnt).Item("TestTime")), dtLISResult.Rows(Cnt).Item("TestTime"), TestTime)
@@ -51,6 +54,7 @@ Partial Public Class PMS_DataImport
             SaveCommand.Parameters.AddWithValue("@EntryOn", CStr(EntryOn))
             SaveCommand.Parameters.AddWithValue("@UserName", UserName)
             RecordAffected = SaveCommand.ExecuteNonQuery
+            Tran.Commit()
 
             multiTestCode = Nothing
             SaveCommand = Nothing
@@ -58,6 +62,7 @@ Partial Public Class PMS_DataImport
             RecordAffected = Nothing
         Catch ex As Exception
             multiTestCode = Nothing
+            If Tran IsNot Nothing Then Tran.Rollback()
             MessageBox.Show(ex.Message, "SaveLISImportedData")
             Conn.Close()
             Exit Sub
@@ -126,6 +131,8 @@ Partial Public Class PMS_DataImport
         If ComboBoxTestFileTestName.Text = "CBC" And MachineName.Split("#")(0) = "Cell Dyn Rubi" Then
             Dim R As StreamReader
             R = New StreamReader(TextBoxTextFile.Text)
+            Dim LineData As String
+            Try
             Dim columns() As String = R.ReadLine.Split(",")
             ds.Tables.Clear()
             ds.Tables.Add("ImportedTemporyData")
@@ -147,7 +154,10 @@ Partial Public Class PMS_DataImport
                     End If
                 End While
             Next
-            Dim LineData As String = R.ReadToEnd
+            LineData = R.ReadToEnd
+            Finally
+                R.Close()
+            End Try
             Dim Lines() As String = LineData.Split(New String() {Chr(13) & New String(vbLf)}, StringSplitOptions.None)
             Dim row() As String
             For Each l As String In Lines
@@ -167,7 +177,11 @@ Partial Public Class PMS_DataImport
                             DataGridView1.Item("Field2", cnt).Value = ""
                             DataGridView1.Item("Field3", cnt).Value = .Rows(s).Item(1)
                             DataGridView1.Item("Field4", cnt).Value = .Rows(s).Item(3)
+                            If IsNumeric(Replace(.Rows(s).Item(.Columns(ColumnIndex).ColumnName).ToString, "*", "")) Then
                             DataGridView1.Item("Field5", cnt).Value = Math.Round(CDbl(Replace(.Rows(s).Item(.Columns(ColumnIndex).ColumnName), "*", "")), CInt(GetSingleData("Testsetup", "TestResultRoundTo", "select top 1 coalesce(TestResultRoundTo,5) as TestResultRoundTo from TestSetup Where Test_Code='" & TestCode & "'")))
+                            Else
+                                DataGridView1.Item("Field5", cnt).Value = ""
+                            End If
                             DataGridView1.Item("Field6", cnt).Value = .Columns(ColumnIndex).ColumnName
                             DataGridView1.Item("Field7", cnt).Value = ""
                             DataGridView1.Item("Field8", cnt).Value = ""
@@ -219,8 +233,8 @@ Partial Public Class PMS_DataImport
         With openFileDlg
             .CheckFileExists = True
             .ShowReadOnly = False
-            .Filter = "Abbott Files (*)|*.P01;*.P01;*.*"
-            .FilterIndex = 2
+            .Filter = "Excel Files (*.xls;*.xlsx)|*.xls;*.xlsx|All Files (*.*)|*.*"
+            .FilterIndex = 1
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 TextBoxExcelFile.Text = openFileDlg.FileName
             End If
