@@ -423,6 +423,8 @@ Partial Public Class PMS_DataImport
                     SerialPortVitek.Open()
                 End If
 
+            Else
+                Throw New ArgumentException("No serial port settings for machine '" & RegisterMicrosoftVisualStudio.MachineName & "'.")
             End If
 
             ' The log text is replaced, not appended, so earlier lines in TextBoxLISData are
