@@ -208,7 +208,7 @@ Partial Public Class PMS_DataImport
         If ComboBoxStopBits.Text = "One" Then
             Return 1
         ElseIf ComboBoxStopBits.Text = "OnePointFive" Then
-            Return 2
+            Return 3
         ElseIf ComboBoxStopBits.Text = "Two" Then
             Return 2
         Else
