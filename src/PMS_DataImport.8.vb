@@ -78,9 +78,9 @@ Partial Public Class PMS_DataImport
                     If ds.Tables("PatientTestList") IsNot Nothing Then ds.Tables("PatientTestList").Clear()
                     da.Fill(ds, "PatientTestList")
                     With ds.Tables("PatientTestList")
-                        ' With no ordered tests this leaves the whole method, so any later records
-                        ' in the buffer are not handled and BufferData is not reset.
-                        If .Rows.Count < 1 Then Exit Sub
+                        ' With no ordered tests this query is skipped and the next record in the
+                        ' buffer is handled.
+                        If .Rows.Count < 1 Then Continue For
                         ' Only the first word of the name is sent, cut to 20 characters.
                         PatientName = Mid(.Rows(0)("PatientName").Split(" ")(0), 1, 20)
                         PatientBirthdate = .Rows(0)("PatientBirthdate")
@@ -229,8 +229,7 @@ Partial Public Class PMS_DataImport
                     End If
                 End If ' EndIF Receive Result
             Next i
-            ' BufferData is cleared only after a full pass; an exception or the early exit above
-            ' leaves it as it was.
+            ' BufferData is cleared only after a full pass; an exception leaves it as it was.
             BufferData = "" ' After processing the Received Data, Reset BufferData = ""
             TempRL = Nothing
             RL = Nothing
