@@ -138,8 +138,7 @@ Partial Public Class PMS_DataImport
     End Sub
 
     ''' <summary>
-    ''' Same flow as the Erba handler, but it has no field-count guard and leaves the last column
-    ''' empty.
+    ''' Same flow as the Erba handler, but it leaves the last column empty.
     ''' </summary>
     Private Sub HandleHL7Data_Diarad(QBuffer As String)
         'OBR|1|12345678201002001010||GLUCOSE||20100105121000
@@ -174,9 +173,8 @@ Partial Public Class PMS_DataImport
                     '01|						    ? OBX|
                     OBX = Curr1(Data).Split("|")
 
-                    ' An OBX line with fewer than 6 fields throws here. The catch then abandons
-                    ' the rest of the buffer.
-                    If OBX(2) = "NM" Then
+                    ' An OBX line with fewer than 6 fields is skipped.
+                    If OBX.Length > 5 AndAlso OBX(2) = "NM" Then
                         '03|	4	        Observation Identifier	                                                    ? 05|						? OBX.5
                         TestName = OBX(3).Split("^")(1)
                         LISTestCode = TestName
@@ -251,8 +249,8 @@ Partial Public Class PMS_DataImport
                 End If
 
                 ' Every OBX line is processed whatever its value type. A line with fewer than 6
-                ' fields ends the buffer through the catch.
-                If InStr(Curr1(Data), "OBX|") > 0 Then
+                ' fields is skipped.
+                If InStr(Curr1(Data), "OBX|") > 0 AndAlso Curr1(Data).Split("|").Length > 5 Then
                     'OBX||NM|ALC^ALC^Hellena||80.74 %|55−70|H|||F||EZY_DEMO|20151027133308||ADM|LIQUID
                     '01|						    ? OBX|
                     OBX = Curr1(Data).Split("|")
@@ -339,6 +337,7 @@ Partial Public Class PMS_DataImport
                     'OBX||NM|ALC^ALC^Hellena||80.74 %|55−70|H|||F||EZY_DEMO|20151027133308||ADM|LIQUID
                     '01|						    ? OBX|
                     OBX = Curr1(Data).Split("|")
+                    If OBX.Length < 6 Then Continue For
 
                     '04|5 	    Test Name		                                            ? OBX.4
                     TestName = OBX(4)
@@ -403,7 +402,7 @@ Partial Public Class PMS_DataImport
                 With dtLISResult
                     ' Matches on TrackNumber, not LISTrackNumber. Sample IDs sharing a track
                     ' number therefore count as the same record.
-                    If .Rows(nrow).Item("TrackNumber") = trackNo And .Rows(nrow).Item("TestCode") = testcode Then
+                    If "" & .Rows(nrow).Item("TrackNumber") = trackNo And "" & .Rows(nrow).Item("TestCode") = testcode Then
                         Return True
                     End If
                 End With
@@ -411,9 +410,8 @@ Partial Public Class PMS_DataImport
             Return False
 
         Catch ex As Exception
-            ' A failed comparison, such as a DBNull cell, counts as a duplicate, so the row is not
-            ' added.
-            Return True
+            ' A failed comparison does not count as a duplicate, so the row is still added.
+            Return False
         End Try
     End Function
 
@@ -462,10 +460,10 @@ Partial Public Class PMS_DataImport
 
             MyCommand.CommandType = CommandType.Text
             MyCommand.CommandText = SqlText
-            ' Conn must be closed on entry, since Open is called unconditionally.
-            Conn.Open()
+            ' Conn is opened inside the Try unless it is already open.
             Dim MyTransaction As OleDbTransaction = Nothing
             Try
+                If Conn.State <> ConnectionState.Open Then Conn.Open()
                 MyTransaction = Conn.BeginTransaction()
                 MyCommand.Transaction = MyTransaction
                 For nrow = 0 To DataGridView2.Rows.Count - 1
