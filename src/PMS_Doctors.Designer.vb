@@ -309,9 +309,9 @@ Partial Class PMS_Doctors
         Me.Label3.Location = New System.Drawing.Point(3, 519)
         Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(48, 16)
+        Me.Label3.Size = New System.Drawing.Size(29, 16)
         Me.Label3.TabIndex = 16
-        Me.Label3.Text = "Mobile"
+        Me.Label3.Text = "Fax"
         '
         'Label4
         '
@@ -395,9 +395,9 @@ Partial Class PMS_Doctors
         Me.Label11.Location = New System.Drawing.Point(369, 495)
         Me.Label11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(29, 16)
+        Me.Label11.Size = New System.Drawing.Size(48, 16)
         Me.Label11.TabIndex = 24
-        Me.Label11.Text = "Fax"
+        Me.Label11.Text = "Mobile"
         '
         'Label12
         '
