@@ -85,6 +85,10 @@ Public Class PMS_FileUploadForDoctorFeedback
             TextBoxWard.Text = ""
             TextBoxBed.Text = ""
             TextBoxPatientEmail.Text = ""
+            TextBoxCabin.Text = ""
+            TextBoxAge.Text = ""
+            ComboBoxSex.Text = ""
+            ComboBoxPoliceStation.Text = ""
         Else
             ' The parameter name is ignored; OLE DB fills the single ? by position.
             SqlText = "select top 1 PatientName, PatientAddressLine1, PatientAddressLine2 as HealthCard, PatientCity, dbo.getYearMonthDayV3(PatientBirthDate, CURRENT_TIMESTAMP) as PatientAge,PatientSex,PatientPhone2,EntryOn, PatientCareOf, HealthCardType, coalesce(PatientEmailAddress,'') as PatientEmailAddress, coalesce(PatientBloodGroup,'') as PatientBloodGroup, PatientFather, PatientSpouse, PatientCity, PatientPoliceStation from patient where patientID=?"
@@ -99,10 +103,10 @@ Public Class PMS_FileUploadForDoctorFeedback
                     TextBoxPatientAddress.Text = .Rows(0).Item("PatientAddressLine1")
                     ComboBoxPoliceStation.Text = .Rows(0).Item("PatientPoliceStation")
                     TextBoxPatientName.Text = .Rows(0).Item("PatientName")
-                    ComboBoxPatientDistrict.Text = .Rows(0).Item("PatientCity")
-                    ComboBoxSex.Text = .Rows(0).Item("PatientSex")
+                    ComboBoxPatientDistrict.Text = .Rows(0).Item("PatientCity").ToString
+                    ComboBoxSex.Text = .Rows(0).Item("PatientSex").ToString
                     TextBoxAge.Text = .Rows(0).Item("PatientAge")
-                    TextBoxMobile.Text = .Rows(0).Item("PatientPhone2")
+                    TextBoxMobile.Text = .Rows(0).Item("PatientPhone2").ToString
                     TextBoxHealthCard.Text = .Rows(0).Item("HealthCard")
                     TextBoxPatientEmail.Text = .Rows(0).Item("PatientEmailAddress")
 
@@ -119,6 +123,10 @@ Public Class PMS_FileUploadForDoctorFeedback
                         TextBoxWard.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0).Item("Ward")
                         TextBoxBed.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0).Item("Bed")
                         TextBoxCabin.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0).Item("Cabin")
+                    Else
+                        TextBoxWard.Text = ""
+                        TextBoxBed.Text = ""
+                        TextBoxCabin.Text = ""
                     End If
                 Else
                     TextBoxPatientName.Text = ""
@@ -194,7 +202,8 @@ Public Class PMS_FileUploadForDoctorFeedback
                     TextBoxFileName.Text = System.IO.Path.GetFileNameWithoutExtension(.FileName)
                     ComboBoxFileType.Text = System.IO.Path.GetExtension(.FileName)
                     ' The match is case-sensitive, so only a lower-case .dcm shows the placeholder
-                    ' icon. Any load error here is swallowed by the empty Catch below.
+                    ' icon. Any load error here is reported by the Catch below.
+                    ReleaseLogoImage()
                     If System.IO.Path.GetExtension(.FileName) = ".dcm" Then
                         PictureBoxLogo.Image = PictureBoxDicom.Image
                     Else
@@ -209,7 +218,13 @@ Public Class PMS_FileUploadForDoctorFeedback
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, belnelor)
         End Try
+    End Sub
+    Private Sub ReleaseLogoImage()
+        Dim oldImage As System.Drawing.Image = PictureBoxLogo.Image
+        PictureBoxLogo.Image = Nothing
+        If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBoxDicom.Image Then oldImage.Dispose()
     End Sub
     Private Sub ButtonAddTrack_Click(sender As Object, e As EventArgs) Handles ButtonAddTrack.Click
         ' Checks run in this order and stop at the first missing field, moving focus there.
@@ -392,14 +407,14 @@ Public Class PMS_FileUploadForDoctorFeedback
         End Try
     End Sub
     Private Sub LabelClear_Click(sender As Object, e As EventArgs) Handles LabelClear.Click
-        PictureBoxLogo.Image = Nothing
+        ReleaseLogoImage()
         TextBoxFileName.Text = ""
         TextBoxFile.Text = ""
     End Sub
     Private Sub LabelClearGrid_Click(sender As Object, e As EventArgs) Handles LabelClearGrid.Click
         ' Clearing the grid drops queued rows, but their prefixed copies stay on disk.
         DataGridView1.Rows.Clear()
-        PictureBoxLogo.Image = Nothing
+        ReleaseLogoImage()
         TextBoxFileName.Text = ""
         TextBoxFile.Text = ""
         TextBoxTrackNumber.Text = ""
