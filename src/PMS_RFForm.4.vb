@@ -211,6 +211,8 @@ Partial Public Class PMS_RFForm
             ' With no qualifying rows, the user gets a message and no report window opens.
             If PMSRFBillDataTable.Rows.Count = 0 Then
                 MessageBox.Show("No Records")
+                PMSRFBillCrystalDocument.Close()
+                PMSRFBillCrystalDocument.Dispose()
                 Exit Sub
             End If
 
@@ -433,6 +435,8 @@ Partial Public Class PMS_RFForm
             ' The empty check comes after Load, as in the fee bill.
             If PMSRFBillDataTable.Rows.Count = 0 Then
                 MessageBox.Show("No Records")
+                PMSRFBillCrystalDocument.Close()
+                PMSRFBillCrystalDocument.Dispose()
                 Exit Sub
             End If
 
@@ -680,6 +684,8 @@ Partial Public Class PMS_RFForm
             ' is ticked.
             If PMSRFBillDataTable.Rows.Count = 0 Then
                 MessageBox.Show("No Records")
+                PMSRFBillCrystalDocument.Close()
+                PMSRFBillCrystalDocument.Dispose()
                 Exit Sub
             End If
             PMSRFBillCrystalDocument.SetDataSource(PMSRFBillDataTable)
