@@ -22,9 +22,9 @@ Public Class PMS_TemporarySuspendedTracks
                 ' count toward k.
                 If Tracks(i).Trim <> "" Then
                     TracksList = TracksList & ", ?"
-                    ' Only the LF is removed. Surrounding spaces stay in the value sent to the
-                    ' database.
-                    TrackValues.Add(Tracks(i).Replace(vbLf, ""))
+                    ' The LF and any surrounding spaces or tabs are removed before the value is sent
+                    ' to the database.
+                    TrackValues.Add(Tracks(i).Trim)
                 End If
                 k = k + 1
                 ' k counts every line, blank or not, so each batch holds at most 1001
@@ -86,7 +86,7 @@ Public Class PMS_TemporarySuspendedTracks
             For i As Integer = 0 To Tracks.Length - 1
                 If Tracks(i).Trim <> "" Then
                     TracksList = TracksList & ", ?"
-                    TrackValues.Add(Tracks(i).Replace(vbLf, ""))
+                    TrackValues.Add(Tracks(i).Trim)
                 End If
                 k = k + 1
                 If k = 1001 Then
@@ -135,12 +135,11 @@ Public Class PMS_TemporarySuspendedTracks
     End Sub
 
     Private Sub TextBoxSupendTracks_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSupendTracks.TextChanged
-        ' This counts CR characters, not track numbers. A final line with no trailing newline is
-        ' not counted, and blank lines are. For example, "A" + vbNewLine + "B" shows 1.
-        LabelTotalSuspand.Text = TextBoxSupendTracks.Text.Split(vbNewLine).Length - 1
+        ' This counts the non-blank lines, which are the track numbers sent to the database.
+        LabelTotalSuspand.Text = Array.FindAll(TextBoxSupendTracks.Text.Split(vbNewLine), Function(t) t.Trim <> "").Length
     End Sub
 
     Private Sub TextBoxUnsuspendTracks_TextChanged(sender As Object, e As EventArgs) Handles TextBoxUnsuspendTracks.TextChanged
-        LabelTotalUnsuspand.Text = TextBoxUnsuspendTracks.Text.Split(vbNewLine).Length - 1
+        LabelTotalUnsuspand.Text = Array.FindAll(TextBoxUnsuspendTracks.Text.Split(vbNewLine), Function(t) t.Trim <> "").Length
     End Sub
 End Class
