@@ -57,7 +57,7 @@ Partial Public Class PMS_TestReportGenerate
         ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.getAutoRTF(RichTextBoxComments, e)
     End Sub
     Private Sub ButtonFontTimeNewRoman_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonFontTimeNewRoman.Click
-        rtb.SelectionFont = New Font("Times New Roman", rtb.SelectionFont.Size)
+        rtb.SelectionFont = New Font("Times New Roman", If(rtb.SelectionFont IsNot Nothing, rtb.SelectionFont.Size, rtb.Font.Size))
     End Sub
     ''' <summary>
     ''' rtb must refer to a RichTextBox before the font and spell check handlers run.
