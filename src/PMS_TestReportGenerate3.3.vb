@@ -168,7 +168,7 @@ Partial Public Class PMS_TestReportGenerate3
             LoadAntibiotics()
 
             '***** Upload Credential
-            SqlText = "select top 1 ServerName, UploadPortNo, UploadUserName, UploadUserPassword, TestResultWBCProfileAutoCal, TestResultAutoFormat, coalesce(SpellCheck,0) as SpellCheck,coalesce(TestResultWBCProfile3Parts,0) as TestResultWBCProfile3Parts, SampleCollectionCheck from DefaultSettingPMS"
+            SqlText = "select top 1 ServerName, UploadPortNo, UploadUserName, UploadUserPassword, coalesce(TestResultWBCProfileAutoCal,0) as TestResultWBCProfileAutoCal, coalesce(TestResultAutoFormat,0) as TestResultAutoFormat, coalesce(SpellCheck,0) as SpellCheck,coalesce(TestResultWBCProfile3Parts,0) as TestResultWBCProfile3Parts, coalesce(SampleCollectionCheck,0) as SampleCollectionCheck from DefaultSettingPMS"
 
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
@@ -182,8 +182,7 @@ Partial Public Class PMS_TestReportGenerate3
 
             ' Rows(0) throws if DefaultSettingPMS has no row. The Catch below then shows the
             ' message and skips the rest of the load, including the report template and remarks.
-            ' SpellCheck and TestResultWBCProfile3Parts are coalesced to 0, but CBool throws on a
-            ' null SampleCollectionCheck, TestResultWBCProfileAutoCal or TestResultAutoFormat.
+            ' The boolean settings are coalesced to 0, so a null setting is read as off.
             CheckBoxSpellCheck.Checked = CBool(dsTestReportGenerate.Tables("UploadCredential").Rows(0)("SpellCheck"))
             TestResultWBCProfile3Parts = CBool(dsTestReportGenerate.Tables("UploadCredential").Rows(0)("TestResultWBCProfile3Parts"))
             SampleCollectionCheck = CBool(dsTestReportGenerate.Tables("UploadCredential").Rows(0)("SampleCollectionCheck"))
