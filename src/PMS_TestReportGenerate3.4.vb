@@ -35,12 +35,12 @@ Partial Public Class PMS_TestReportGenerate3
             SavePathologyTestResult()
             Me.Cursor = Cursors.WaitCursor
 
-            SqlText = "Delete From GeneratedReports" &
+            Dim DeleteText As String = "Delete From GeneratedReports" &
                       " where TrackNumber='" & TextBoxTrackNumber.Text &
                       "' and ReportCode='" & ReportCode &
                       "' and ReportFormat = '" & IIf(TextBoxTestCode.Text.Trim = "", "auto",
-                                                     TextBoxTestCode.Text) & "';" &
-                      "Exec spDynamicTestReport '" & TextBoxTrackNumber.Text & "','" & ReportCode & "'"
+                                                     TextBoxTestCode.Text) & "';"
+            SqlText = "Exec spDynamicTestReport '" & TextBoxTrackNumber.Text & "','" & ReportCode & "'"
 
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
@@ -125,10 +125,15 @@ Partial Public Class PMS_TestReportGenerate3
                             & "')"
                 End If
 
+                ' The old report is deleted in the same transaction as the insert, so a failing
+                ' insert keeps it (closing the connection in the Catch rolls back).
+                SqlText = DeleteText & SqlText
                 cmd = New OleDbCommand(SqlText, Conn)
                 cmd.CommandText = SqlText
                 Conn.Open()
+                cmd.Transaction = Conn.BeginTransaction()
                 cmdresults = cmd.ExecuteNonQuery()
+                cmd.Transaction.Commit()
                 Conn.Close()
             End With
             IncludeTrackLISImages(TextBoxTrackNumber.Text, ComboBoxReportName.Text)
@@ -145,6 +150,7 @@ Partial Public Class PMS_TestReportGenerate3
             ClearPendingList()
         Catch ex As Exception
             If Conn.State = ConnectionState.Open Then Conn.Close()
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, belnelor)
             TextBoxTrackNumber.Focus()
         End Try
