@@ -236,9 +236,15 @@ Partial Class PMS_TestReportGenerate3
             ' Word binds these arguments by position as ConfirmConversions, ReadOnly and
             ' AddToRecentFiles, all False. The document therefore opens writable for the Save
             ' below.
-            aDoc = aDocs.Open(aFile, fileReadOnly, isVisible,
-              False, missing, missing,
-              missing, missing)
+            Try
+                aDoc = aDocs.Open(aFile, fileReadOnly, isVisible,
+                  False, missing, missing,
+                  missing, missing)
+            Catch
+                wordApp.Quit()
+                wordApp = Nothing
+                Throw
+            End Try
 
             ' The dates are inserted exactly as the pickers display them, in the pickers' own
             ' format.
@@ -306,6 +312,8 @@ Partial Class PMS_TestReportGenerate3
             Dim response As WebResponse = request.GetResponse()
             Dim rspStream As Stream
 
+            Try
+
 
             If (Not response Is Nothing) Then
                 rspStream = response.GetResponseStream()
@@ -326,6 +334,10 @@ Partial Class PMS_TestReportGenerate3
                 fs.Dispose()
                 rspStream.Dispose()
             End If
+            Finally
+                If fs IsNot Nothing Then fs.Dispose()
+                If response IsNot Nothing Then response.Close()
+            End Try
 
         Catch ex As Exception
             Return ex.Message
@@ -337,9 +349,9 @@ Partial Class PMS_TestReportGenerate3
     End Function
     Public Function UploadWordFile(ByVal fileName As String, ByVal address As String, ByVal portNo As String, ByVal userName As String, ByVal password As String) As String
         Dim MemoryStreamObj As New MemoryStream()
+        Dim fileStream As Stream = Nothing
 
         Try
-            Dim fileStream As Stream = Nothing
             fileStream = File.Open("C:\Users\Public\Downloads\WordReportFile.doc", FileMode.OpenOrCreate, FileAccess.Read)
 
             fileStream.CopyTo(MemoryStreamObj)
@@ -369,16 +381,22 @@ Partial Class PMS_TestReportGenerate3
             request.SendChunked = True
 
             Dim stream As Stream = request.GetRequestStream()
-            ' GetBuffer can be longer than the data it holds, so only Length bytes are written.
-            stream.Write(MemoryStreamObj.GetBuffer, 0, MemoryStreamObj.Length)
-            stream.Close()
+            Try
+                ' GetBuffer can be longer than the data it holds, so only Length bytes are written.
+                stream.Write(MemoryStreamObj.GetBuffer, 0, MemoryStreamObj.Length)
+            Finally
+                stream.Close()
+            End Try
             response = CType(request.GetResponse(), HttpWebResponse)
+            response.Close()
 
             fileStream.Dispose()
             MemoryStreamObj.Dispose()
         Catch ex As Exception
 
             Return ex.Message
+        Finally
+            If fileStream IsNot Nothing Then fileStream.Dispose()
         End Try
         Return "Success"
 
