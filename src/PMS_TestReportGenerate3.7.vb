@@ -50,7 +50,12 @@ Partial Public Class PMS_TestReportGenerate3
         Dim LTopennewwindow As Object = False
         Dim LTopenfordisplay As Object = False
 
-        aDoc = oDocuments.Open(oDoc, ReadOnly1, LTopennewwindow, LTopenfordisplay, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing)
+        Try
+            aDoc = oDocuments.Open(oDoc, ReadOnly1, LTopennewwindow, LTopenfordisplay, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing)
+        Catch
+            oWord.Quit()
+            Throw
+        End Try
 
         ' The pickers' display text is used, so the date format in the report follows each
         ' picker's Format setting.
@@ -147,8 +152,9 @@ Partial Public Class PMS_TestReportGenerate3
     End Sub
 
     Private Sub ButtonFontTimeNewRoman_Click(sender As System.Object, e As System.EventArgs) Handles ButtonFontTimeNewRoman.Click
-        ' The current selection font size is kept and only the face changes.
-        rtb.SelectionFont = New Font("Times New Roman", rtb.SelectionFont.Size)
+        ' The current selection font size is kept (the control's size for a mixed selection) and
+        ' only the face changes.
+        rtb.SelectionFont = New Font("Times New Roman", If(rtb.SelectionFont IsNot Nothing, rtb.SelectionFont.Size, rtb.Font.Size))
     End Sub
 
     Private Sub ButtonFont_Click(sender As System.Object, e As System.EventArgs) Handles ButtonFont.Click
