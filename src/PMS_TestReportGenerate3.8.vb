@@ -95,7 +95,7 @@ Partial Public Class PMS_TestReportGenerate3
 
     Private Sub ButtonNonPrepareReason_Click(sender As Object, e As EventArgs) Handles ButtonNonPrepareReason.Click
         Try
-            ' Without rows, CurrentRow below would be Nothing, so stop before building the update.
+            ' Without rows there is no proper track, so stop before building the update.
             If DataGridView1.Rows.Count = 0 Then
                 MessageBox.Show("Select Proper Track Number.", belnelor)
                 Exit Sub
@@ -105,10 +105,10 @@ Partial Public Class PMS_TestReportGenerate3
                 ComboBoxNotGenerateReason.Focus()
                 Exit Sub
             End If
-            ' The service code comes from the grid's current row, not from LabelServiceCode. Only
+            ' The service code comes from LabelServiceCode, not from the grid's current row. Only
             ' items of this track with JobType 'T' and a matching Description get the reason.
             ' Quotes in each value are doubled so they stay inside the SQL string literals.
-            SqlText = "update RegistrationItems set NonPreparationExplanation = '" & ComboBoxNotGenerateReason.Text.Replace("'", "''") & "' where TrackNumber='" + TextBoxTrackNumber.Text.Replace("'", "''") + "' and JobType='T' and Description='" & Convert.ToString(DataGridView1.Item("ServiceCode", DataGridView1.CurrentRow.Index).Value).Replace("'", "''") & "';"
+            SqlText = "update RegistrationItems set NonPreparationExplanation = '" & ComboBoxNotGenerateReason.Text.Replace("'", "''") & "' where TrackNumber='" + TextBoxTrackNumber.Text.Replace("'", "''") + "' and JobType='T' and Description='" & LabelServiceCode.Text.Replace("'", "''") & "';"
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If dsTestReportGenerate.Tables("NonPreparationExplanation") IsNot Nothing Then dsTestReportGenerate.Tables("NonPreparationExplanation").Clear()
