@@ -126,6 +126,7 @@ Partial Public Class PMS_TestReportGenerateAnyID
                 ' amounts, so the on-screen chart returns to its size.
                 Chart1.Height = Chart1.Height + 140
                 Chart1.Width = Chart1.Width + 270
+                Try
 
                 For RptNumber = 0 To ds.Tables("TrackTestImages").Rows.Count - 1
                     Dim ImageStream As MemoryStream
@@ -150,9 +151,11 @@ Partial Public Class PMS_TestReportGenerateAnyID
                     ds.Tables("TrackTestImages").Rows(RptNumber)("TrackImages") = ImageStream.ToArray()
 
                 Next
-                ' This undoes the enlargement above once every image has been captured.
+                Finally
+                ' This undoes the enlargement above once the loop ends, even when it fails.
                 Chart1.Height = Chart1.Height - 140
                 Chart1.Width = Chart1.Width - 270
+                End Try
 
 
             Else
@@ -836,9 +839,9 @@ Partial Public Class PMS_TestReportGenerateAnyID
             End If
 
             ' The file name joins the sample ID, the report name and the sample date, not the
-            ' appointment date. Day, month and year are added as numbers with no padding or
-            ' separators, so 5 March 2024 becomes 532024.
-            DiskOpt.DiskFileName = "D:\Belnelor\ERPReports\PatientReports\" & TextBoxSampleID.Text & "_" & ComboBoxReportName.Text & "_" & DateTimePickerSampleDate.Value.Day & DateTimePickerSampleDate.Value.Month & DateTimePickerSampleDate.Value.Year & ".pdf"
+            ' appointment date. Day and month are padded to two digits and the year follows, with
+            ' no separators, so 5 March 2024 becomes 05032024.
+            DiskOpt.DiskFileName = "D:\Belnelor\ERPReports\PatientReports\" & TextBoxSampleID.Text & "_" & ComboBoxReportName.Text & "_" & DateTimePickerSampleDate.Value.Day.ToString("00") & DateTimePickerSampleDate.Value.Month.ToString("00") & DateTimePickerSampleDate.Value.Year & ".pdf"
 
             Dim exportOpts As ExportOptions
 
