@@ -183,10 +183,10 @@ Partial Public Class PMS_TestReportStatus
             da.Fill(ds, "ReportsSetupGetData")
             If ds.Tables("ReportsSetupGetData").Rows.Count > 0 Then
                 With ds.Tables("ReportsSetupGetData").Rows(0)
-                    ' A null field leaves the box as it was. The text from the last report viewed
-                    ' can stay visible.
-                    If IsDBNull(.Item("PF_Findings")) = False Then RichTextBoxFindings.Rtf = .Item("PF_Findings")
-                    If IsDBNull(.Item("PF_Comments")) = False Then RichTextBoxComments.Rtf = .Item("PF_Comments")
+                    ' A null field empties the box, so text from the last report viewed is not
+                    ' kept.
+                    If IsDBNull(.Item("PF_Findings")) = False Then RichTextBoxFindings.Rtf = .Item("PF_Findings") Else RichTextBoxFindings.Clear()
+                    If IsDBNull(.Item("PF_Comments")) = False Then RichTextBoxComments.Rtf = .Item("PF_Comments") Else RichTextBoxComments.Clear()
                 End With
             End If
             ShowTestResultinGrid(DataGridView2("TrackNumber", e.RowIndex).Value, DataGridView2("ReportName", e.RowIndex).Value)
