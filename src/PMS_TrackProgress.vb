@@ -39,9 +39,11 @@ Public Class PMS_TrackProgress
             DataGridViewPaymentProgress.Item("EntryBy", j).Value = DT.Rows(i)("EntryBy")
             j = j + 1
         Next
-        ' When no rows come back, the total label keeps whatever it showed before.
+        ' When no rows come back, the total label shows zero.
         If DT.Rows.Count > 0 Then
             LabelTotalAmount.Text = DT.Rows(0)("TotalPayment")
+        Else
+            LabelTotalAmount.Text = 0
         End If
 
         DT = Nothing
@@ -71,6 +73,8 @@ Public Class PMS_TrackProgress
         Next
         If DT.Rows.Count > 0 Then
             LabelTotalAccommodationAmount.Text = DT.Rows(0)("TotalAccommodationAmount")
+        Else
+            LabelTotalAccommodationAmount.Text = 0
         End If
 
         DT = Nothing
@@ -100,6 +104,8 @@ Public Class PMS_TrackProgress
         Next
         If DT.Rows.Count > 0 Then
             LabelTotalExpense.Text = DT.Rows(0)("TotalExpense")
+        Else
+            LabelTotalExpense.Text = 0
         End If
 
         DT = Nothing
