@@ -43,7 +43,7 @@ Partial Public Class PatientDischarge
                 TextBoxPatientName.Text = .Item("PatientName")
                 ' This placeholder text is stripped from the address before display.
                 TextBoxPatientAddress.Text = .Item("PatientAddressLine1").ToString.Replace("Ward: Bed: Cabin:", "")
-                TextBoxPatientCity.Text = .Item("PatientCity")
+                TextBoxPatientCity.Text = .Item("PatientCity").ToString
 
                 ' Age is worked out at admission, not today. A missing birth date is replaced by
                 ' today's date. The result is read by position: characters 1-3 are years, 4-5
@@ -54,8 +54,8 @@ Partial Public Class PatientDischarge
                 ComboBoxPatientAgeYear.Text = IIf(Strings.Left(Mid(AgeArray, 1, 3), 1) = "0", Strings.Right(Mid(AgeArray, 1, 3), 2), Mid(AgeArray, 1, 3))
                 ComboBoxPatientAgeMonth.Text = Mid(AgeArray, 4, 2)
                 ComboBoxPatientAgeDay.Text = Mid(AgeArray, 6, 2)
-                ComboBoxSex.Text = .Item("PatientSex")
-                TextBoxMobile.Text = .Item("PatientPhone2")
+                ComboBoxSex.Text = .Item("PatientSex").ToString
+                TextBoxMobile.Text = .Item("PatientPhone2").ToString
 
             End With
             ShowPatientDischargeRecords()
@@ -78,10 +78,10 @@ Partial Public Class PatientDischarge
                 For i As Integer = 0 To ds.Tables("TrackTestResult").Rows.Count - 1
                     ' Rows with an empty test title are not shown.
                     If ds.Tables("TrackTestResult").Rows(i)("TEST_TITLE") <> "" Then
-                        DataGridViewPathologyTest.Rows.Add()
-                        DataGridViewPathologyTest("dgvColRemoveInvestigation", i).Value = "X"
-                        DataGridViewPathologyTest("PathologyTestTitle", i).Value = ds.Tables("TrackTestResult").Rows(i)("TEST_TITLE")
-                        DataGridViewPathologyTest("TestResult", i).Value = ds.Tables("TrackTestResult").Rows(i)("EstimatedValue")
+                        Dim n As Integer = DataGridViewPathologyTest.Rows.Add()
+                        DataGridViewPathologyTest("dgvColRemoveInvestigation", n).Value = "X"
+                        DataGridViewPathologyTest("PathologyTestTitle", n).Value = ds.Tables("TrackTestResult").Rows(i)("TEST_TITLE")
+                        DataGridViewPathologyTest("TestResult", n).Value = ds.Tables("TrackTestResult").Rows(i)("EstimatedValue")
                     End If
                 Next
                 ' The stored comments are assigned as RTF, and only the report with the highest
@@ -97,10 +97,10 @@ Partial Public Class PatientDischarge
                 ' Lines without "#" or with an empty name are skipped, so "#" is always present
                 ' when field 1 is read.
                 If InStr(arrDiagnosis(x), "#") > 0 And arrDiagnosis(x).Split("#")(0) <> "" Then
-                    DataGridViewDiagnosis.Rows.Add()
-                    DataGridViewDiagnosis("dgvColRemoveDiagnosis", DataGridViewDiagnosis.Rows.Count - 1).Value = "X"
-                    DataGridViewDiagnosis("DiagnosisName", x).Value = arrDiagnosis(x).Split("#")(0)
-                    DataGridViewDiagnosis("DiagnosisCode", x).Value = arrDiagnosis(x).Split("#")(1)
+                    Dim n As Integer = DataGridViewDiagnosis.Rows.Add()
+                    DataGridViewDiagnosis("dgvColRemoveDiagnosis", n).Value = "X"
+                    DataGridViewDiagnosis("DiagnosisName", n).Value = arrDiagnosis(x).Split("#")(0)
+                    DataGridViewDiagnosis("DiagnosisCode", n).Value = arrDiagnosis(x).Split("#")(1)
                 End If
             Next
         Else
