@@ -90,9 +90,8 @@ Partial Public Class Product
                     strProductBrand(intK) = strBrand & DataGridView1.Rows(i).Cells("PRODUCT_BRAND").Value
                     strProductModel(intK) = strmodel & DataGridView1.Rows(i).Cells("PRODUCT_MODEL").Value
                     strProductSlNo(intK) = strSerialNo & DataGridView1.Rows(i).Cells("PRODUCT_SERIAL_NUMBER").Value
-                    ' Date.Parse runs outside any Try block, so an empty or unparsable expiry cell
-                    ' raises out of this method with the wait cursor still set.
-                    strProductExpireDate(intK) = strExpireDate & Date.Parse(DataGridView1.Rows(i).Cells("PRODUCT_EXPIRY_DATE").Value).ToString("dd-MMM-yyyy")
+                    ' An empty or unparsable expiry cell leaves only the caption in the expiry text.
+                    strProductExpireDate(intK) = strExpireDate & If(IsDate(DataGridView1.Rows(i).Cells("PRODUCT_EXPIRY_DATE").Value), Date.Parse(DataGridView1.Rows(i).Cells("PRODUCT_EXPIRY_DATE").Value).ToString("dd-MMM-yyyy"), "")
                     strProductPrice(intK) = strPrice & DataGridView1.Rows(i).Cells("PRODUCT_SALES_PRICE").Value
 
                     ' The barcode is drawn into the shared PictureBox, which the next label
@@ -100,7 +99,9 @@ Partial Public Class Product
                     ' its own before that happens.
                     RegisterMicrosoftVisualStudio.DrawBarCode(DataGridView1.Rows(i).Cells("PRODUCT_CODE").Value, PictureBoxProductIDBarcode, 2, 40)
                     CodeBytes = ConvertImagetoBytes(PictureBoxProductIDBarcode.Image)
-                    FaceBox = New Bitmap(Image.FromStream(ConvertBytesToMemoryStream(CodeBytes)))
+                    Using msCode As System.IO.Stream = ConvertBytesToMemoryStream(CodeBytes), imgCode As Image = Image.FromStream(msCode)
+                        FaceBox = New Bitmap(imgCode)
+                    End Using
                     ' DrawImage without a size scales by the source resolution against the
                     ' target's. With 300 dpi on both the barcode and the strip, the barcode is
                     ' drawn pixel for pixel.
@@ -262,11 +263,10 @@ Partial Public Class Product
                         If intRowQty = 0 Then X = 0
                         'Setup barcode Image
                         If CheckBoxLogo.Checked = True Then
-                            ' Drawing advances by the logo's own pixel height, while the strip
-                            ' height above reserves ComboBoxLogoHeight. A taller logo therefore
-                            ' pushes the lower lines further down than was planned.
-                            GrfxFile.DrawImage(imageLogo, X, Y)
-                            Y = Y + imageLogo.Height
+                            ' The logo is scaled to ComboBoxLogoHeight, the height the strip
+                            ' reserves above, with its width kept in proportion.
+                            GrfxFile.DrawImage(imageLogo, X, Y, CInt(imageLogo.Width * Val(ComboBoxLogoHeight.Text) / imageLogo.Height), CInt(Val(ComboBoxLogoHeight.Text)))
+                            Y = Y + CInt(Val(ComboBoxLogoHeight.Text))
                         End If
 
                         If CheckBoxCompanyName.Checked = True Then
@@ -325,6 +325,7 @@ Partial Public Class Product
                         ' so that part of the image falls outside the bitmap.
                         GrfxFile.DrawImage(CodeImage(intK), X - 5, Y)
                         Y = Y + CodeImage(intK).Height + 1
+                        CodeImage(intK).Dispose()
                         If CheckBoxCode.Checked = True Then
                             GrfxFile.DrawString(strProductCode(intK), FontBarCode, BlackBrush, X + 2, Y)
                             Y = Y + FontBarCode.Height + CDbl(ComboBoxY.Text)
