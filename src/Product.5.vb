@@ -14,9 +14,9 @@ Partial Public Class Product
         If str1 = "" Then
             Exit Sub
         End If
-        ' FindString matches a prefix without regard to case, so typed text counts as new only if
-        ' no item starts with it.
-        If cboSalesUnit.FindString(str1) < 0 Then
+        ' FindStringExact matches the whole text without regard to case, so typed text counts as new only if
+        ' no item equals it.
+        If cboSalesUnit.FindStringExact(str1) < 0 Then
             If MessageBox.Show("New list value, Do you want to save this?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
             tblName = "PRODUCT_UNIT"
             InsertNewValue(tblName, "Code", "Select max(Code) Code from " & tblName & " where isnumeric(Code)<>0", str1, " ")
@@ -110,10 +110,14 @@ Partial Public Class Product
         searchvalue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
         ' Without a chosen grid the search uses DataGridView1 and the column held in col.
         If dgv Is Nothing Then dgv = DataGridView1
-        For i = 0 To dgv.Rows.Count - 1 Step +1
-            ' Non-matching rows are hidden, not removed, so clearing the search brings them back.
-            dgv.Rows(i).Visible = IIf(dgv.Item(col, i).Value.ToString.ToUpper Like searchvalue, True, False)
-        Next
+        Try
+            For i = 0 To dgv.Rows.Count - 1 Step +1
+                ' Non-matching rows are hidden, not removed, so clearing the search brings them back.
+                dgv.Rows(i).Visible = IIf(dgv.Item(col, i).Value.ToString.ToUpper Like searchvalue, True, False)
+            Next
+        Catch ex As ArgumentException
+            Exit Sub
+        End Try
 
     End Sub
 
@@ -208,12 +212,16 @@ Partial Public Class Product
             .FilterIndex = 2
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Image.FromFile keeps the file locked while the image is in use.
+                Dim oldImage As Image = Me.PictureBoxInventory.Image
                 Me.PictureBoxInventory.Image = Image.FromFile(.FileName)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         End With
     End Sub
     Private Sub LabelClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelClear.Click
+        Dim oldImage As Image = PictureBoxInventory.Image
         PictureBoxInventory.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub TextBoxProductName_TextChanged(sender As Object, e As EventArgs) Handles TextBoxProductName.TextChanged
