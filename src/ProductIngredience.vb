@@ -271,7 +271,7 @@ Public Class ProductIngredience
         With Me.DataGridView1
 
             TextBoxProductName.Text = .Item("PRODUCT_NAME", CurrentRow).Value
-            TextBoxDescription.Text = .Item("DESCRIPTION", CurrentRow).Value
+            TextBoxDescription.Text = Convert.ToString(.Item("DESCRIPTION", CurrentRow).Value)
             cboCategory.Text = .Item("CATEGORY", CurrentRow).Value
             cboSalesUnit.Text = .Item("SALES_UNIT", CurrentRow).Value
             TextBoxUnitCost.Text = .Item("UNIT_COST", CurrentRow).Value
@@ -279,7 +279,7 @@ Public Class ProductIngredience
             TextBoxProfit.Text = .Item("PROFIT", CurrentRow).Value
             TextBoxSalesPrice.Text = .Item("SALES_PRICE", CurrentRow).Value
             CheckBoxActive.Checked = .Item("ACTIVE", CurrentRow).Value
-            TextBoxRemarks.Text = .Item("REMARKS", CurrentRow).Value
+            TextBoxRemarks.Text = Convert.ToString(.Item("REMARKS", CurrentRow).Value)
         End With
 
     End Sub
