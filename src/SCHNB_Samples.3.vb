@@ -168,7 +168,7 @@ Partial Public Class SCHNB_Samples
         ClearAllFields()
 
         ' Only the first non-empty search box is used, checked in this order. If every box is
-        ' empty, SqlText keeps the last query built on this form and LoadDataP runs that.
+        ' empty, no search is run.
         If TextBoxSearchBySampleID.Text <> "" Then
             ' The % on both sides of the text gives a substring match.
             SqlText = "SELECT [SampleId],[ID],[Name],[Phone],[City],[SampleCollectionFrom] FROM [SCHNB_Sample_Collection] Where SampleID like '%" & Replace(TextBoxSearchBySampleID.Text, "'", "''") & "%'"
@@ -188,6 +188,8 @@ Partial Public Class SCHNB_Samples
         ElseIf TextBoxSearchByCollectionFrom.Text <> "" Then
             SqlText = "SELECT [SampleId],[ID],[Name],[Phone],[City],[SampleCollectionFrom] FROM [SCHNB_Sample_Collection] Where SampleCollectionFrom like '%" & Replace(TextBoxSearchByCollectionFrom.Text, "'", "''") & "%'"
 
+        Else
+            Exit Sub
         End If
 
         LoadDataP(SqlText)
