@@ -135,8 +135,10 @@ Public Class SalesEdit
         If e.ColumnIndex <> -1 Then
             GroupBoxSearch.Text = "Search by - " + DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
-            ButtonVoid.Text = IIf(DataGridView1.Item("SALES_STATUS", e.RowIndex).Value = "V", "Unvoid", "Void")
-            If SystemLanguage = "BN" Then ButtonVoid.Text = IIf(DataGridView1.Item("SALES_STATUS", e.RowIndex).Value = "V", "আনভয়েড", "ভয়েড")
+            If Convert.ToString(DataGridView1.Item("INVOICE_NUMBER", e.RowIndex).Value) = TextBoxInvoiceNumber.Text AndAlso Convert.ToString(DataGridView1.Item("SALES_DATE", e.RowIndex).FormattedValue) = TextBoxSalesDate.Text Then
+                ButtonVoid.Text = IIf(Convert.ToString(DataGridView1.Item("SALES_STATUS", e.RowIndex).Value) = "V", "Unvoid", "Void")
+                If SystemLanguage = "BN" Then ButtonVoid.Text = IIf(Convert.ToString(DataGridView1.Item("SALES_STATUS", e.RowIndex).Value) = "V", "আনভয়েড", "ভয়েড")
+            End If
         End If
     End Sub
 
