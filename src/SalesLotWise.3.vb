@@ -37,6 +37,7 @@ Partial Public Class SalesLotWise
                     .Item("Total", i).Value = Val(.Item("QTY", i).Value) * .Item("AMOUNT", i).Value
 
                     .Item("VAT", i).Value = Val(.Item("Total", i).Value) * ProductVatp * 0.01
+                    recalculateqty(i, .Columns("QTY").Index)
                     currentRowNumber = i
                     Exit Sub
                 End If
