@@ -69,8 +69,12 @@ Partial Public Class SalesLotWise
                 TextBoxCustomerDiscountAmount.Text = calculatedamount.ToString("N2")
             End If
 
-            ' Uses the amounts read at the start of this pass, not the values just written above.
-            ' Those values come in on the next pass, which the TextChanged handlers start.
+            ' Reads the amounts again, so the values just written above are used.
+            ' Writing them also starts further passes through the TextChanged handlers.
+            totvat = IIf(IsNumeric(TextBoxTotalVAT.Text), TextBoxTotalVAT.Text, 0)
+            totalservicecharge = IIf(IsNumeric(TextBoxTotalServiceCharge.Text), TextBoxTotalServiceCharge.Text, 0)
+            totaldisc = IIf(IsNumeric(TextBoxTotalDiscount.Text), TextBoxTotalDiscount.Text, 0)
+            totcustomeramount = IIf(IsNumeric(TextBoxCustomerDiscountAmount.Text), TextBoxCustomerDiscountAmount.Text, 0)
             calculatedamount = totamount + totvat + totalservicecharge - totaldisc - totcustomeramount - totalreturn
             TextBoxTotalDue.Text = calculatedamount.ToString("N2")
 
@@ -102,7 +106,7 @@ Partial Public Class SalesLotWise
         Else
             ' A total that is not numeric is treated as 1 so the division still runs, e.g. VAT 15
             ' over a total of 200 gives 7.50.
-            calculatedamount = IIf(IsNumeric(TextBoxTotalVAT.Text) = False, 0, TextBoxTotalVAT.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text)
+            calculatedamount = If(IsNumeric(TextBoxTotalAmount.Text) AndAlso CDbl(TextBoxTotalAmount.Text) = 0, 0, IIf(IsNumeric(TextBoxTotalVAT.Text) = False, 0, TextBoxTotalVAT.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text))
         End If
         If TextBoxVATPercent.Enabled = False Then
             TextBoxVATPercent.Text = calculatedamount.ToString("N2")
@@ -124,7 +128,7 @@ Partial Public Class SalesLotWise
             calculatedamount = 0
             TextBoxTotalServiceCharge.Text = "0"
         Else
-            calculatedamount = IIf(IsNumeric(TextBoxTotalServiceCharge.Text) = False, 0, TextBoxTotalServiceCharge.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text)
+            calculatedamount = If(IsNumeric(TextBoxTotalAmount.Text) AndAlso CDbl(TextBoxTotalAmount.Text) = 0, 0, IIf(IsNumeric(TextBoxTotalServiceCharge.Text) = False, 0, TextBoxTotalServiceCharge.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text))
         End If
         If TextBoxServiceChargePercent.Enabled = False Then
             TextBoxServiceChargePercent.Text = calculatedamount.ToString("N2")
@@ -143,7 +147,7 @@ Partial Public Class SalesLotWise
             calculatedamount = 0
             TextBoxTotalDiscount.Text = "0"
         Else
-            calculatedamount = IIf(IsNumeric(TextBoxTotalDiscount.Text) = False, 0, TextBoxTotalDiscount.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text)
+            calculatedamount = If(IsNumeric(TextBoxTotalAmount.Text) AndAlso CDbl(TextBoxTotalAmount.Text) = 0, 0, IIf(IsNumeric(TextBoxTotalDiscount.Text) = False, 0, TextBoxTotalDiscount.Text * 100) / IIf(IsNumeric(TextBoxTotalAmount.Text) = False, 1, TextBoxTotalAmount.Text))
         End If
         If TextBoxDiscountPercent.Enabled = False Then
             TextBoxDiscountPercent.Text = calculatedamount.ToString("N2")
