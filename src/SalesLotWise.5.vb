@@ -15,8 +15,10 @@ Partial Public Class SalesLotWise
         If dsSales.Tables("spStockStatus") IsNot Nothing Then dsSales.Tables("spStockStatus").Clear()
         da.Fill(dsSales, "spStockStatus")
         PopulateComboV2(ComboBoxItemName, dsSales.Tables("spStockStatus"), "ProductSaleDisplay", Nothing)
-        ButtonStockStatus.ForeColor = IIf(dsSales.Tables("spStockStatus").Rows(0)("BelowItemExists"), Color.Red, Color.Green)
-        LabelStockStatus.Text = dsSales.Tables("spStockStatus").Rows(0)("StockStatusList")
+        If dsSales.Tables("spStockStatus").Rows.Count > 0 Then
+            ButtonStockStatus.ForeColor = IIf(dsSales.Tables("spStockStatus").Rows(0)("BelowItemExists"), Color.Red, Color.Green)
+            LabelStockStatus.Text = dsSales.Tables("spStockStatus").Rows(0)("StockStatusList")
+        End If
         DisplayStatus = 1
     End Sub
     Private Function LastInvoiceNumber() As Integer
@@ -293,6 +295,11 @@ Partial Public Class SalesLotWise
 
     End Sub
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+        Dim etb As TextBox = TryCast(e.Control, TextBox)
+        If etb IsNot Nothing Then
+            RemoveHandler etb.PreviewKeyDown, AddressOf TextBoxQty_PreviewKeyDown
+            RemoveHandler etb.TextChanged, AddressOf TextBoxQty_TextChanged
+        End If
         If DataGridView1.CurrentCell.ColumnIndex = DataGridView1.Columns("QTY").Index Then
 
             Dim tb As TextBox = e.Control
