@@ -53,6 +53,8 @@ Partial Public Class SalesLotWise
             ' Writing "0" raises this handler again. On that second pass the text is numeric, so
             ' the percent is computed as zero.
             TextBoxCustomerDiscountAmount.Text = "0"
+        ElseIf IsNumeric(TextBoxTotalAmount.Text) AndAlso CDbl(TextBoxTotalAmount.Text) = 0 Then
+            calculatedamount = 0
         Else
             ' Turns the customer discount amount into a percent of the total. For example, 50 on a
             ' total of 1000 gives 5.00. A non-numeric total divides by 1, so the result is then
