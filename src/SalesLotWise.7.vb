@@ -83,7 +83,7 @@ Partial Public Class SalesLotWise
 
             End If
         Next
-        Qry = " INSERT INTO SALES_ITEMS ([INVOICE_NUMBER], [SALES_DATE], [ITEM_CODE], [QTY], [AMT], CostAmount, ReceiveDate, ExpireDate, VAT) VALUES " & Mid(Qry, 2)
+        If Qry <> "" Then Qry = " INSERT INTO SALES_ITEMS ([INVOICE_NUMBER], [SALES_DATE], [ITEM_CODE], [QTY], [AMT], CostAmount, ReceiveDate, ExpireDate, VAT) VALUES " & Mid(Qry, 2)
 
 
         SqlText = UpdateItem + Qry + Revert _
@@ -111,12 +111,21 @@ Partial Public Class SalesLotWise
          ",BILL_NUMBER='" & IIf(TextBoxChallanNumber.Text = "", 0, TextBoxChallanNumber.Text.Replace("'", "''")) & "',CustomerName=N'" & TextBoxCustomerName.Text.Replace("'", "''") & "', CustomerAddress=N'" & TextBoxCustomerAddress.Text.Replace("'", "''") & "', SalesNote=N'" & TextBoxRemarks.Text.Replace("'", "''") & "', InventoryCost='" & TotalInventoryCost & "' where INVOICE_NUMBER = '" & EscapeSqlString(InvNumber) & "' and SALES_DATE ='" & EscapeSqlString(SalesDateTime) & "';"
         cmd.CommandText = SqlText & "; " & Invoice
         Conn.Open()
+        Dim tran As OleDb.OleDbTransaction = Conn.BeginTransaction()
+        cmd.Transaction = tran
         Try
             cmdresults = cmd.ExecuteNonQuery
+            tran.Commit()
         Catch ex As Exception
+            Try
+                tran.Rollback()
+            Catch
+            End Try
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
+        Finally
+            cmd.Transaction = Nothing
         End Try
         Conn.Close()
         SearchInvoice.PrintReport(SalesDateTime, InvNumber, CheckBoxPadPrint.Checked, CheckBoxPOSPrint.Checked, "", Me.MdiParent, False, "")
