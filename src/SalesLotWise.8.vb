@@ -12,7 +12,7 @@ Partial Public Class SalesLotWise
     Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
         Dim oCurrentCell As DataGridViewCell = DataGridView2.CurrentCell
         ' A row without a product code, such as the blank new row, is ignored.
-        If IsDBNull(DataGridView2("PRODUCT_CODE", oCurrentCell.RowIndex).Value) Then
+        If IsDBNull(DataGridView2("PRODUCT_CODE", oCurrentCell.RowIndex).Value) OrElse DataGridView2("PRODUCT_CODE", oCurrentCell.RowIndex).Value Is Nothing Then
             Exit Sub
         End If
         selecteditems(DataGridView2("PRODUCT_CODE", oCurrentCell.RowIndex).Value, DataGridView2("PRODUCT_NAME", oCurrentCell.RowIndex).Value, DataGridView2("PRODUCT_SALES_PRICE", oCurrentCell.RowIndex).Value, DataGridView2("PRODUCT_SAVINGS", oCurrentCell.RowIndex).Value, DataGridView2("OfferFrom", oCurrentCell.RowIndex).Value, DataGridView2("OfferTo", oCurrentCell.RowIndex).Value, DataGridView2("OfferDetails", oCurrentCell.RowIndex).Value, DataGridView2("PRODICT_RED_LEVEL", oCurrentCell.RowIndex).Value, DataGridView2("Product_Unit_cost", oCurrentCell.RowIndex).Value, DataGridView2("STOCK", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity1p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice1p", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity2p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice2p", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity3p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice3p", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity4p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice4p", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity5p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice5p", oCurrentCell.RowIndex).Value, DataGridView2("ProductQuantity6p", oCurrentCell.RowIndex).Value, DataGridView2("ProductPrice6p", oCurrentCell.RowIndex).Value, DataGridView2("ProductVatP", oCurrentCell.RowIndex).Value)
@@ -81,8 +81,8 @@ Partial Public Class SalesLotWise
                 LabelProductQuantity6.Text = Val(row(i)("ProductQuantity6"))
                 LabelProductPrice6.Text = Val(Val(row(i)("ProductQuantity6")) * Val(row(i)("ProductPrice6"))).ToString("N2")
                 ' The offer is highlighted only while the current time is strictly between
-                ' OfferFrom and OfferTo. And evaluates both sides, so both dates must convert.
-                If CDate(row(i)("OfferFrom")) < Now And CDate(row(i)("OfferTo")) > Now Then
+                ' OfferFrom and OfferTo. A row missing either date is not highlighted.
+                If Not IsDBNull(row(i)("OfferFrom")) AndAlso Not IsDBNull(row(i)("OfferTo")) AndAlso CDate(row(i)("OfferFrom")) < Now AndAlso CDate(row(i)("OfferTo")) > Now Then
                     DataGridView2.Rows(c).DefaultCellStyle.BackColor = Color.LightCyan
                 End If
                 c += 1
@@ -90,7 +90,7 @@ Partial Public Class SalesLotWise
             If row.Length > 0 Then
                 ' The first match is selected at once, with the tier totals computed the same way
                 ' as in the grid.
-                selecteditems(row(0)("PRODUCT_CODE"), row(0)("PRODUCT_NAME"), row(0)("PRODUCT_SALES_PRICE"), row(0)("PRODUCT_SAVINGS"), row(0)("OfferFrom"), row(0)("OfferTo"), row(0)("OfferDetails"), row(0)("PRODICT_RED_LEVEL"), row(0)("Product_Unit_cost"), row(0)("PRODUCT_STOCK_IN_HAND"), row(0)("ProductQuantity1"), row(0)("ProductPrice1") * row(0)("ProductQuantity1"), row(0)("ProductQuantity2"), row(0)("ProductPrice2") * row(0)("ProductQuantity2"), row(0)("ProductQuantity3"), row(0)("ProductPrice3") * row(0)("ProductQuantity3"), row(0)("ProductQuantity4"), row(0)("ProductPrice4") * row(0)("ProductQuantity4"), row(0)("ProductQuantity5"), row(0)("ProductPrice5") * row(0)("ProductQuantity5"), row(0)("ProductQuantity6"), row(0)("ProductPrice6") * row(0)("ProductQuantity6"), row(0)("PRODUCT_VAT"))
+                selecteditems(row(0)("PRODUCT_CODE"), row(0)("PRODUCT_NAME"), row(0)("PRODUCT_SALES_PRICE"), row(0)("PRODUCT_SAVINGS"), Convert.ToString(row(0)("OfferFrom")), Convert.ToString(row(0)("OfferTo")), row(0)("OfferDetails"), row(0)("PRODICT_RED_LEVEL"), row(0)("Product_Unit_cost"), row(0)("PRODUCT_STOCK_IN_HAND"), row(0)("ProductQuantity1"), row(0)("ProductPrice1") * row(0)("ProductQuantity1"), row(0)("ProductQuantity2"), row(0)("ProductPrice2") * row(0)("ProductQuantity2"), row(0)("ProductQuantity3"), row(0)("ProductPrice3") * row(0)("ProductQuantity3"), row(0)("ProductQuantity4"), row(0)("ProductPrice4") * row(0)("ProductQuantity4"), row(0)("ProductQuantity5"), row(0)("ProductPrice5") * row(0)("ProductQuantity5"), row(0)("ProductQuantity6"), row(0)("ProductPrice6") * row(0)("ProductQuantity6"), row(0)("PRODUCT_VAT"))
             End If
             ' Focus moves to the quantity cell of the current sale row so the next keystrokes
             ' enter the quantity.
@@ -161,7 +161,7 @@ Partial Public Class SalesLotWise
                 .Item("PRODUCT_CATEGORY", c).Value = row(i)("PRODUCT_CATEGORY")
 
 
-                If CDate(row(i)("OfferFrom")) < Now And CDate(row(i)("OfferTo")) > Now Then
+                If Not IsDBNull(row(i)("OfferFrom")) AndAlso Not IsDBNull(row(i)("OfferTo")) AndAlso CDate(row(i)("OfferFrom")) < Now AndAlso CDate(row(i)("OfferTo")) > Now Then
                     DataGridView2.Rows(c).DefaultCellStyle.BackColor = Color.LightCyan
                 End If
                 c += 1
