@@ -212,7 +212,7 @@ Partial Public Class SalesLotWise
             ",N' '" &
             ",N' ');"
 
-        CustomerId = tempCustomerId
+        CustomerId = CInt(tempCustomerId) + 1
         cmd = New OleDbCommand(SqlText, Conn)
         ' OleDb binds parameters by position, so these must follow the ? order: title, name,
         ' address. The name fills both title and name.
@@ -260,15 +260,15 @@ Partial Public Class SalesLotWise
 
                 ' Rows with an empty PRODUCT_NAME pass every filter, so the blank entry stays in
                 ' the item list.
-                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_CATEGORY = '" & ProductCategory & "'")
+                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_CATEGORY = '" & ProductCategory.ToString.Replace("'", "''") & "'")
             ElseIf ProductModel <> "" And ProductCategory = "" Then
 
-                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_MODEL = '" & ProductModel & "'")
+                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_MODEL = '" & ProductModel.ToString.Replace("'", "''") & "'")
             Else
 
                 ' AND binds tighter than OR in DataTable filter expressions, so this keeps
                 ' blank-name rows plus rows that match both model and category.
-                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_MODEL = '" & ProductModel & "' AND PRODUCT_CATEGORY = '" & ProductCategory & "'")
+                drKey = dsSales.Tables("spStockStatus").Select("PRODUCT_NAME = '' OR PRODUCT_MODEL = '" & ProductModel.ToString.Replace("'", "''") & "' AND PRODUCT_CATEGORY = '" & ProductCategory.ToString.Replace("'", "''") & "'")
             End If
             ' When nothing matches, the item list is left as it was, not emptied.
             If drKey.Length > 0 Then
@@ -361,7 +361,7 @@ Partial Public Class SalesLotWise
                 Exit Sub
             End If
             Dim drKey() As Data.DataRow
-            drKey = dsSales.Tables("ProductPackagesSales").Select("PackageTitle = '" & ComboBoxProductPackages.Text & "'")
+            drKey = dsSales.Tables("ProductPackagesSales").Select("PackageTitle = '" & ComboBoxProductPackages.Text.Replace("'", "''") & "'")
             ' PackageItemRange holds comma-separated product codes, each trimmed before lookup;
             ' "P01, P02" gives "P01" and "P02". A missing package or code throws on drKey(0) and
             ' lands in the Catch, after earlier codes have been applied.
