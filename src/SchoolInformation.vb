@@ -226,7 +226,7 @@ Public Class SchoolInformation
                     "SchoolAddress = ?," & _
                     "SchoolDisplayName=?" & _
                     " WHERE  SchoolName = ?"
-            SqlValues = New Object() {Me.TextBoxChairmanName.Text, Me.TextBoxSchoolAddress.Text, Me.TextBoxSchoolDisplayName.Text, Me.TextBoxSchoolName.Text}
+            SqlValues = New Object() {Me.TextBoxChairmanName.Text, Me.TextBoxSchoolAddress.Text, Me.TextBoxSchoolDisplayName.Text, DefaultValue}
 
         End If
 
@@ -626,6 +626,23 @@ Public Class SchoolInformation
             Me.TextBoxExam8Marks.Text = IIf(IsDBNull(SchoolMarksDistributionRecord.Rows(0)("Exam8Marks")), "", SchoolMarksDistributionRecord.Rows(0)("Exam8Marks"))
 
             SchoolMarksDistributionRecord = Nothing
+        Else
+            Me.TextBoxExam1Title.Text = ""
+            Me.TextBoxExam1Marks.Text = ""
+            Me.TextBoxExam2Title.Text = ""
+            Me.TextBoxExam2Marks.Text = ""
+            Me.TextBoxExam3Title.Text = ""
+            Me.TextBoxExam3Marks.Text = ""
+            Me.TextBoxExam4Title.Text = ""
+            Me.TextBoxExam4Marks.Text = ""
+            Me.TextBoxExam5Title.Text = ""
+            Me.TextBoxExam5Marks.Text = ""
+            Me.TextBoxExam6Title.Text = ""
+            Me.TextBoxExam6Marks.Text = ""
+            Me.TextBoxExam7Title.Text = ""
+            Me.TextBoxExam7Marks.Text = ""
+            Me.TextBoxExam8Title.Text = ""
+            Me.TextBoxExam8Marks.Text = ""
         End If
         ' This is called unconditionally, so visibility matches the count even when the count was
         ' already the same and no SelectedIndexChanged fired.
@@ -839,7 +856,7 @@ Public Class SchoolInformation
             Conn.Open()
             cmdresults = cmd.ExecuteNonQuery
             Conn.Close()
-            ShowSchoolDepartments(TextBoxSchoolName.Text)
+            ShowSchoolMarksDistribution(TextBoxSchoolName.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Conn.Close()
