@@ -129,6 +129,11 @@ Partial Public Class StockInProductReceiveMulty
             ds.Tables("MotherProduct").Clear()
         End If
         da.Fill(ds, "MotherProduct")
+        If ds.Tables("MotherProduct").Rows.Count = 0 Then
+            MessageBox.Show("Provide Item Name")
+            ComboBoxMotherProduct.Focus()
+            Exit Sub
+        End If
 
         ' The parent lookup has already run, but nothing is written unless the user answers Yes.
         If MessageBox.Show("Do you want to save new item?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
@@ -252,6 +257,8 @@ Partial Public Class StockInProductReceiveMulty
         LoadOrderItems()
     End Sub
 
+    Private OrderItemsShown As Boolean
+
     Private Sub LoadOrderItems()
         Try
 
@@ -266,10 +273,11 @@ Partial Public Class StockInProductReceiveMulty
                 ds.Tables("ExistingInvoiceRecords").Clear()
             End If
             da.Fill(ds, "ExistingInvoiceRecords")
-            ' The grid is cleared only when the order has items. An order number with no items
-            ' leaves the previous rows in place.
+            ' The grid is cleared when the order has items, and when it still shows the items of
+            ' the order typed before; items entered by hand stay for an order number with none.
+            If ds.Tables("ExistingInvoiceRecords").Rows.Count > 0 Or OrderItemsShown Then DataGridView1.Rows.Clear()
+            OrderItemsShown = ds.Tables("ExistingInvoiceRecords").Rows.Count > 0
             If ds.Tables("ExistingInvoiceRecords").Rows.Count > 0 Then
-                DataGridView1.Rows.Clear()
                 With ds.Tables("ExistingInvoiceRecords")
                     ' r indexes grid rows and s indexes data rows. Both start at zero and step
                     ' together, so row r shows record s.
