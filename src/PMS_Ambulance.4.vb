@@ -103,9 +103,13 @@ Partial Public Class PMS_Ambulance
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim t As String = "*" + TextBoxSearchValue.Text.ToUpper + "*"
-        For Each Row As DataGridViewRow In DataGridView1.Rows
-            If Not Row.IsNewRow Then Row.Visible = (Row.Cells(col).Value & "").ToString.ToUpper Like t
-        Next
+        Try
+            For Each Row As DataGridViewRow In DataGridView1.Rows
+                If Not Row.IsNewRow Then Row.Visible = (Row.Cells(col).Value & "").ToString.ToUpper Like t
+            Next
+        Catch ex As ArgumentException
+            ' An unclosed "[" is not yet a valid pattern; the rows stay as they are.
+        End Try
     End Sub
 
     ''' <summary>Enter opens the first ambulance the search leaves listed.</summary>
