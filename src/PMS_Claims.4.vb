@@ -265,10 +265,14 @@ Partial Public Class PMS_Claims
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim t As String = "*" + TextBoxSearchValue.Text.ToUpper + "*"
-        For r As Integer = 0 To DataGridView1.Rows.Count - 1
-            If DataGridView1.Rows(r).IsNewRow Then Continue For
-            DataGridView1.Rows(r).Visible = (DataGridView1.Item(col, r).Value & "").ToString.ToUpper Like t
-        Next
+        Try
+            For r As Integer = 0 To DataGridView1.Rows.Count - 1
+                If DataGridView1.Rows(r).IsNewRow Then Continue For
+                DataGridView1.Rows(r).Visible = (DataGridView1.Item(col, r).Value & "").ToString.ToUpper Like t
+            Next
+        Catch ex As ArgumentException
+            ' An unclosed "[" is not yet a valid pattern; the rows stay as they are.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
