@@ -208,7 +208,7 @@ Partial Public Class Product
     Private Sub ComboBoxGroup_LostFocus(sender As Object, e As EventArgs) Handles ComboBoxGroup.LostFocus, ComboBoxSubGroup.LostFocus, ComboBoxStyle.LostFocus, ComboBoxSize.LostFocus, ComboBoxColor.LostFocus, ComboBoxModel.LostFocus, cboCategory.LostFocus, ComboBoxBrand.LostFocus, ComboBoxSupplier.LostFocus
         Dim combo As ComboBox = CType(sender, ComboBox)
         Dim str1 As String = Trim(combo.Text)
-        If str1 = "" OrElse combo.FindString(str1) >= 0 Then Exit Sub
+        If str1 = "" OrElse combo.FindStringExact(str1) >= 0 Then Exit Sub
         If MessageBox.Show("New list value, Do you want to save this?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
         If combo Is ComboBoxSupplier Then
             Dim code As String = GetSingleData("PARTY", "Code", "Select max(PARTY_CODE) Code from PARTY where isnumeric(PARTY_CODE)<>0")
