@@ -18,14 +18,16 @@ Public Class DefaultSettingHotel
 
         RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, "Default_Setting")
 
-        ' Throws if the table has no rows, so at least one settings row must exist. A null column
-        ' also throws when assigned to Text.
-        With RegisterMicrosoftVisualStudio.ds.Tables("Default_Setting").Rows(0)
-            TextBoxServerName.Text = .Item("ServerName")
-            TextBoxUploadPortNo.Text = .Item("UploadPortNo")
-            TextBoxUploadUserName.Text = .Item("UploadUserName")
-            TextBoxUploadUserPassword.Text = .Item("UploadUserPassword")
-        End With
+        ' An empty DefaultSettingHotel leaves the boxes blank; a NULL column reads as an empty
+        ' string.
+        If RegisterMicrosoftVisualStudio.ds.Tables("Default_Setting").Rows.Count > 0 Then
+            With RegisterMicrosoftVisualStudio.ds.Tables("Default_Setting").Rows(0)
+                TextBoxServerName.Text = .Item("ServerName").ToString()
+                TextBoxUploadPortNo.Text = .Item("UploadPortNo").ToString()
+                TextBoxUploadUserName.Text = .Item("UploadUserName").ToString()
+                TextBoxUploadUserPassword.Text = .Item("UploadUserPassword").ToString()
+            End With
+        End If
 
         CheckBoxAutoUpdateERPSoftware.Checked = RegisterMicrosoftVisualStudio.GetSingleData("AdminPage", "AutoUpdateCheck", "select coalesce(AutoUpdateCheck,0) as AutoUpdateCheck from AdminPage")
         ' ToUpper makes the match ignore case, so "support" also enables the box.
