@@ -113,7 +113,7 @@ Partial Public Class Inventory_PaymentAdjustmentMultiInvoice
     End Sub
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
-        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
+        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper.Replace("[", "[[]") & "*"
         For Each row As DataGridViewRow In DataGridView1.Rows
             row.Visible = (row.Cells(col).Value & "").ToUpper Like SearchValue
         Next
