@@ -109,7 +109,7 @@ Partial Public Class StockInProductReturn
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
 
-        Dim str As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
+        Dim str As String = "*" & TextBoxSearchValue.Text.ToUpper.Replace("[", "[[]") & "*"
         If dgv Is Nothing Then
             dgv = DataGridView1
         End If
