@@ -87,7 +87,7 @@ Partial Public Class StockOutProductPartyReturn
     ''' <summary>Shows only the rows of the chosen list whose clicked column holds the typed text.</summary>
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         If dgv Is Nothing Then dgv = DataGridView1
-        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
+        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper.Replace("[", "[[]") & "*"
         For Each r As DataGridViewRow In dgv.Rows
             If Not r.IsNewRow Then r.Visible = (r.Cells(col).Value & "").ToUpper Like SearchValue
         Next
