@@ -163,7 +163,7 @@ Partial Public Class Customer
 
     ''' <summary>Shows only the grid rows whose search column (chosen by clicking a cell) holds the typed text.</summary>
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
-        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
+        SearchValue = "*" & TextBoxSearchValue.Text.ToUpper.Replace("[", "[[]") & "*"
         For Each r As DataGridViewRow In DataGridView1.Rows
             If Not r.IsNewRow Then r.Visible = r.Cells(col).Value.ToString.ToUpper Like SearchValue
         Next
