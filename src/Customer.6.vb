@@ -156,7 +156,7 @@ Partial Public Class Customer
     ''' <summary>Mails the guarantees near or past expiry (the Credit Limit Expire list) to the addresses in the box.</summary>
     Private Sub ButtonSendEmail_Click(sender As Object, e As EventArgs) Handles ButtonSendEmail.Click
         Try
-            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],coalesce([SMTPPort],465) as SMTPPort FROM [EmailCommunication] Where EmailFor='Customer Bank Guarantee Expire'"
+            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],coalesce([SMTPPort],587) as SMTPPort FROM [EmailCommunication] Where EmailFor='Customer Bank Guarantee Expire'"
             da.SelectCommand = New OleDbCommand(SqlText, Conn)
             If ds.Tables("EmailCommunicationTable") IsNot Nothing Then ds.Tables("EmailCommunicationTable").Clear()
             da.Fill(ds, "EmailCommunicationTable")
