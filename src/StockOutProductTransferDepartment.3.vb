@@ -493,7 +493,7 @@ Partial Public Class StockOutProductTransferDepartment
     ''' </summary>
     Private Sub Send_File_Transfer_EMail()
         Try
-            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],coalesce([SMTPPort],465) as SMTPPort FROM [EmailCommunication] Where EmailFor='Inventory File Transfer'"
+            SqlText = "SELECT [NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],coalesce([SMTPPort],587) as SMTPPort FROM [EmailCommunication] Where EmailFor='Inventory File Transfer'"
             da.SelectCommand = New OleDbCommand(SqlText, Conn)
             If ds.Tables("EmailCommunicationTable") IsNot Nothing Then ds.Tables("EmailCommunicationTable").Clear()
             da.Fill(ds, "EmailCommunicationTable")
