@@ -365,9 +365,9 @@ Partial Public Class PMS_DataImport
                         LISTestCode = TestName
                         ' Only the first component of the value field is kept, trimmed.
                         ResultValue = Lines(c).Split("|")(3).Split("^")(0).Trim
-                        ' Val reads the leading number and returns 0 for non-numeric text.
-                        ' Rounding to 2 places turns "5.678" into 5.68.
-                        If ResultValue <> "" Then UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & Math.Round(Val(ResultValue), 2) & vbCrLf, True)
+                        ' Non-numeric text is kept as sent. Rounding to 2 places turns
+                        ' "5.678" into 5.68.
+                        If ResultValue <> "" Then UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & IIf(IsNumeric(ResultValue), Math.Round(Val(ResultValue), 2), ResultValue) & vbCrLf, True)
                         Dim Dr() As DataRow = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' And TEST_NAME_SEQUENCE=2"), ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' AND TEST_NAME_SEQUENCE=1"))
                         If Dr IsNot Nothing Then
                             For dCount As Integer = 0 To Dr.GetUpperBound(0)
@@ -376,9 +376,9 @@ Partial Public Class PMS_DataImport
                                     ' This exact value is still displayed but never stored.
                                     If ResultValue <> "-268435455.000000" Then
                                         If Not ExistsDataTableSameRecord(TrackNumber, TestCode) Then
-                                            ' The stored value is the rounded number, and the last
+                                            ' A numeric value is stored rounded, and the last
                                             ' column is "B".
-                                            dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, Math.Round(Val(ResultValue), 2), LISTestCode, "", LISMachineTestTime, "", "B")
+                                            dtLISResult.Rows.Add(LISTrackNumber, TrackNumber, TestCode, TestName, IIf(IsNumeric(ResultValue), Math.Round(Val(ResultValue), 2), ResultValue), LISTestCode, "", LISMachineTestTime, "", "B")
                                             If dtLISResult.Rows.Count > 900 Then
                                                 SaveLISImportedData()
                                             End If
