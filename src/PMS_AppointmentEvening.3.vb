@@ -61,9 +61,9 @@ Partial Public Class PMS_AppointmentEvening
             If .Rows.Count > 0 Then
 
                 ComboBoxPatientType.Text = "Old"
-                TextBoxFather.Text = .Rows(0)("PatientFather")
-                TextBoxSpouse.Text = .Rows(0)("PatientSpouse")
-                TextBoxNID.Text = .Rows(0)("NID")
+                TextBoxFather.Text = .Rows(0)("PatientFather").ToString()
+                TextBoxSpouse.Text = .Rows(0)("PatientSpouse").ToString()
+                TextBoxNID.Text = .Rows(0)("NID").ToString()
                 TextBoxPatientAddress.Text = .Rows(0)("PatientAddressLine1")
                 ComboBoxPoliceStation.Text = .Rows(0)("PatientPoliceStation") & ", " & .Rows(0)("PatientCity")
                 ComboBoxPatientUnion.Text = .Rows(0)("PatientUnion")
@@ -81,8 +81,8 @@ Partial Public Class PMS_AppointmentEvening
                 TextBoxHealthCard.Text = .Rows(0)("HealthCard")
                 ' Set only after a matching row is found, so it stays empty for unknown IDs.
                 existingPatientid = TextBoxPatientId.Text
-                ComboBoxCareOf.Text = .Rows(0)("PatientCareOf")
-                LabelHealthCardType.Text = .Rows(0)("HealthCardType")
+                ComboBoxCareOf.Text = .Rows(0)("PatientCareOf").ToString()
+                LabelHealthCardType.Text = .Rows(0)("HealthCardType").ToString()
                 TextBoxPatientEmail.Text = .Rows(0)("PatientEmailAddress")
                 ComboBoxPatientBloodGroup.Text = .Rows(0)("PatientBloodGroup")
 
@@ -102,6 +102,10 @@ Partial Public Class PMS_AppointmentEvening
                     TextBoxWard.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Ward")
                     TextBoxBed.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Bed")
                     TextBoxCabin.Text = datasetLocal.Tables("PatientTrackRecrod").Rows(0)("Cabin")
+                Else
+                    TextBoxWard.Text = ""
+                    TextBoxBed.Text = ""
+                    TextBoxCabin.Text = ""
                 End If
 
                 Exit Sub
@@ -118,6 +122,13 @@ Partial Public Class PMS_AppointmentEvening
                 TextBoxNID.Text = ""
                 ComboBoxPatientType.Text = "New"
                 ComboBoxPatientBloodGroup.Text = ""
+                ComboBoxPoliceStation.Text = ""
+                ComboBoxPatientUnion.Text = ""
+                ComboBoxSex.Text = ""
+                ComboBoxPatientAgeYear.Text = ""
+                ComboBoxPatientAgeMonth.Text = ""
+                ComboBoxPatientAgeDay.Text = ""
+                ComboBoxCareOf.Text = ""
 
                 TextBoxWard.Text = ""
                 TextBoxBed.Text = ""
