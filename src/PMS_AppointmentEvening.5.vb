@@ -56,7 +56,7 @@ Partial Public Class PMS_AppointmentEvening
             End If
 
 
-            Dim DPercent As Integer
+            Dim DPercent As Double
             Dim DrPercent As DataRow()
             DPercent = 0
             ' Only the first matching card row is used.
@@ -114,9 +114,7 @@ Partial Public Class PMS_AppointmentEvening
             Exit Sub
         End If
 
-        ' DPercent is an Integer, so a fractional DiscountPercent from the table is rounded to a
-        ' whole number before it is used.
-        Dim DPercent As Integer
+        Dim DPercent As Double
         Dim DrPercent As DataRow()
         DPercent = 0
         DrPercent = datasetLocal.Tables("CardFacility").Select("HealthCardType = '" & LabelHealthCardType.Text & "' and ServiceType='" & ServiceType & "'")
@@ -337,7 +335,7 @@ Partial Public Class PMS_AppointmentEvening
         ' The test limit is counted from the Registration tables, not the evening ones.
         If ValidNumberOfTest(GetSingleData("Registration", "NumberOfService", "select COUNT(Registration.TrackNumber) 'NumberOfService' from " & _
         "Registration inner join RegistrationItems on Registration .TrackNumber = RegistrationItems.TrackNumber " & _
-        "where appointmentdate = '" & DateTimePickerAppointment.Value & "' and JobType='T' and [Description]='" & Replace(selectedServiceCode, "'", "''") & "'")) = False Then
+        "where appointmentdate >= ? and appointmentdate < ? and JobType='T' and [Description]='" & Replace(selectedServiceCode, "'", "''") & "'", DateTimePickerAppointment.Value.Date, DateTimePickerAppointment.Value.Date.AddDays(1))) = False Then
             MessageBox.Show("Selected Service has reached the maximum limit for the selected day.")
             DateTimePickerAppointment.Focus()
             Return True
