@@ -106,23 +106,22 @@ Partial Public Class PMS_AppointmentSinglePage
                     End If
                 End If
                 ' When service types are listed, both the service-type discounts and the item
-                ' discounts must add up to exactly the header discount. The comparison is an exact
-                ' Double match, so rounding differences fail it.
+                ' discounts must add up to exactly the header discount.
                 If DataGridViewServiceTypeBill.Rows.Count > 0 Then
 
 
-                    Dim DiscountServiceTypeTotal As Double = 0
+                    Dim DiscountServiceTypeTotal As Decimal = 0D
                     Dim TotalPayment As Double = 0
-                    Dim ItemDiscountTotal As Double = 0
+                    Dim ItemDiscountTotal As Decimal = 0D
 
 
                     For RowIndex As Integer = 0 To DataGridViewServiceTypeBill.Rows.Count - 1
 
-                        DiscountServiceTypeTotal = DiscountServiceTypeTotal + Val(DataGridViewServiceTypeBill.Item("Discount", RowIndex).Value)
+                        DiscountServiceTypeTotal = DiscountServiceTypeTotal + CDec(Val(DataGridViewServiceTypeBill.Item("Discount", RowIndex).Value))
                         TotalPayment = TotalPayment + Val(DataGridViewServiceTypeBill.Item("Payment", RowIndex).Value)
                     Next
 
-                    If DiscountServiceTypeTotal <> Val(TextBoxDiscountAmount.Text) Then
+                    If DiscountServiceTypeTotal <> CDec(Val(TextBoxDiscountAmount.Text)) Then
                         MessageBox.Show("Service type discount not equal to total discount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                         NotValidData = True
                         TextBoxDiscountAmount.Focus()
@@ -130,9 +129,9 @@ Partial Public Class PMS_AppointmentSinglePage
                     End If
 
                     For RowIndex As Integer = 0 To DataGridViewItemBill.Rows.Count - 1
-                        ItemDiscountTotal = ItemDiscountTotal + Val(DataGridViewItemBill.Item("ItemDiscountAmount", RowIndex).Value)
+                        ItemDiscountTotal = ItemDiscountTotal + CDec(Val(DataGridViewItemBill.Item("ItemDiscountAmount", RowIndex).Value))
                     Next
-                    If ItemDiscountTotal <> Val(TextBoxDiscountAmount.Text) Then
+                    If ItemDiscountTotal <> CDec(Val(TextBoxDiscountAmount.Text)) Then
                         MessageBox.Show("Item discount not equal to total discount", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                         NotValidData = True
                         TextBoxDiscountAmount.Focus()
