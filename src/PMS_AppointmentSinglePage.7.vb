@@ -239,6 +239,7 @@ Partial Public Class PMS_AppointmentSinglePage
             Dim TrackNumberBarCode As Byte() = Nothing
             Dim PatientIDBarCode As Byte() = Nothing
             If status = 0 Then
+                DrawBarCode(TrackNumber, PictureBoxLastEntryTrackNumberBarcode, 1, 18)
                 TrackNumberBarCode = ConvertImagetoBytes(PictureBoxLastEntryTrackNumberBarcode.Image)
             Else
                 TrackNumberBarCode = ConvertImagetoBytes(PictureBoxTrackNumberBarcode.Image)
