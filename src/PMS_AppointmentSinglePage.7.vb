@@ -310,8 +310,9 @@ Partial Public Class PMS_AppointmentSinglePage
             MessageBox.Show(exp.Message, "Print Money Receipt First Part")
             Exit Sub
         End Try
+        Dim cryRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
-            Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            cryRpt = New CrystalDecisions.CrystalReports.Engine.ReportDocument
             MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip.rpt"
             If DoubleReceipt Then MoneyReceipt = ResourcePath & "\Reports\" & "CrystalReportPMSInvoiceSlip2Copy.rpt"
             cryRpt.Load(MoneyReceipt)
@@ -341,9 +342,13 @@ Partial Public Class PMS_AppointmentSinglePage
                     ReportForm.MdiParent = Me.MdiParent
                 End If
                 ReportForm.Show()
+                ' The viewer now holds the document, so it is not closed here.
+                cryRpt = Nothing
             End If
             datasetLocal.Tables("PateintRegistrationReport").Clear()
+            If Not IsNothing(cryRpt) Then cryRpt.Close() : cryRpt.Dispose() : cryRpt = Nothing
         Catch ex As Exception
+            If Not IsNothing(cryRpt) Then cryRpt.Close() : cryRpt.Dispose()
             Cursor = Cursors.Default
             MessageBox.Show(ex.Message, belnelor)
         End Try
