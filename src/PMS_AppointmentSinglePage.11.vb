@@ -374,6 +374,7 @@ Partial Public Class PMS_AppointmentSinglePage
             dtp.CustomFormat = "dd/MM/yyyy"
             ' Editing starts from the cell's date, or today when the cell holds no valid date.
             dtp.Text = IIf(IsDate(DataGridViewItemBill.CurrentCell.Value), DataGridViewItemBill.CurrentCell.Value, Now.Date)
+            RemoveHandler dtp.TextChanged, AddressOf DtpParticularsDate_TextChanged
             AddHandler dtp.TextChanged, AddressOf DtpParticularsDate_TextChanged
         End If
 
