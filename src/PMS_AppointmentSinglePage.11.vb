@@ -206,8 +206,7 @@ Partial Public Class PMS_AppointmentSinglePage
     End Sub
     ''' <summary>
     ''' Stops one short of the last grid row and leaves the loop at the first row whose
-    ''' SupportingItemParent is not blank, whether or not it matched SupportingParent, so at most
-    ''' one row is removed per call.
+    ''' SupportingItemParent matches SupportingParent, so at most one row is removed per call.
     ''' </summary>
     Private Sub RemoveSupportingItems()
         Try
@@ -216,8 +215,8 @@ Partial Public Class PMS_AppointmentSinglePage
                     If SupportingParent = DataGridViewItemBill.Item("SupportingItemParent", I).Value Then
                         ' Removing a row here raises DataGridViewItemBill.RowsRemoved again.
                         DataGridViewItemBill.Rows.Remove(DataGridViewItemBill.Rows(I))
+                        Exit For
                     End If
-                    Exit For
                 End If
             Next
         Catch ex As Exception
