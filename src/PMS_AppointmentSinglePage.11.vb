@@ -709,7 +709,11 @@ Partial Public Class PMS_AppointmentSinglePage
             ReferredBy = ""
             Exit Sub
         End If
-        foundRows = datasetLocal.Tables("DoctorSetupRef").Select("Doctor_Name = '" & ComboBoxRefferedBy.Text & "'")
+        foundRows = datasetLocal.Tables("DoctorSetupRef").Select("Doctor_Name = '" & ComboBoxRefferedBy.Text.Replace("'", "''") & "'")
+        If foundRows.Length = 0 Then
+            ReferredBy = ""
+            Exit Sub
+        End If
         ReferredBy = foundRows(0)("DOCTOR_CODE")
         TextBoxDoctorCode.Text = foundRows(0)("DOCTOR_CODE")
     End Sub
