@@ -326,7 +326,7 @@ Partial Public Class PMS_AppointmentSinglePage
             TextBoxAmount.Text = foundRows(0)("ServiceFee")
             ' The service's room goes to the end of the room list, once.
             Dim room As String = foundRows(0)("ServiceRoom").ToString
-            If room <> "" Then TextBoxRoomNumber.Text = (TextBoxRoomNumber.Text.Replace(room, "").Trim & " " & room).Trim
+            If room <> "" Then TextBoxRoomNumber.Text = ((" " & TextBoxRoomNumber.Text & " ").Replace(" " & room & " ", " ").Trim & " " & room).Trim
             LabelMaxTestPerDay.Text = foundRows(0)("ServiceMaxLimitPerDay").ToString
             TestAvailableDays = foundRows(0)("ServiceAvailableDays").ToString
             AddServiceTypeDiscount(foundRows(0)("ServiceType"))
