@@ -99,7 +99,7 @@ Partial Public Class PMS_AppointmentEvening
                         If .Rows(0)("Email") <> "" Then TextBoxPatientEmail.Text = .Rows(0)("Email")
 
 
-                        If CheckBoxLoadAppService.Checked Then
+                        If CheckBoxLoadAppService.Checked AndAlso .Columns.Contains("ServiceCodeList") Then
                             ' Each code is written into the box in turn, so the box ends up
                             ' holding only the last code.
                             For ic As Integer = 0 To .Rows(0)("ServiceCodeList").ToString.Split(",").Length - 1
