@@ -18,15 +18,19 @@ Public Class FormSearchValue
             Exit Sub
         End If
 
-        For r = 0 To dgv.Rows.Count - 1
-            ' Upper-casing both sides ignores case; Like treats typed ?, # and [ as patterns.
-            If dgv(Col, r).Value IsNot Nothing AndAlso dgv(Col, r).Value.ToString.ToUpper Like ("*" + TextBoxSearchValue.Text.ToUpper + "*") Then
-                Me.Close()
-                dgv.CurrentCell = dgv.Item(Col, r)
-                dgv.Rows(r).Selected = True
-                Exit Sub
-            End If
-        Next
+        Try
+            For r = 0 To dgv.Rows.Count - 1
+                ' Upper-casing both sides ignores case; Like treats typed ?, # and [ as patterns.
+                If dgv(Col, r).Value IsNot Nothing AndAlso dgv(Col, r).Value.ToString.ToUpper Like ("*" + TextBoxSearchValue.Text.ToUpper + "*") Then
+                    Me.Close()
+                    dgv.CurrentCell = dgv.Item(Col, r)
+                    dgv.Rows(r).Selected = True
+                    Exit Sub
+                End If
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", finds no value.
+        End Try
 
         MessageBox.Show("Value no found")
 
