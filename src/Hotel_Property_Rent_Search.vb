@@ -127,16 +127,21 @@ Public Class Hotel_Property_Rent_Search
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim s = "*" + TextBoxSearchValue.Text.ToUpper + "*"
 
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            With DataGridView1
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                With DataGridView1
 
-                ' Both sides are upper-cased so the match ignores case. The search text is a Like
-                ' pattern, so characters such as ?, # and [ in it act as wildcards. Column col
-                ' starts at 0 until a cell is clicked.
-                .Rows(i).Visible = IIf(.Item(col, i).Value.ToString.ToUpper Like s, True, False)
+                    ' Both sides are upper-cased so the match ignores case. The search text is a Like
+                    ' pattern, so characters such as ?, # and [ in it act as wildcards. Column col
+                    ' starts at 0 until a cell is clicked.
+                    .Rows(i).Visible = IIf(.Item(col, i).Value.ToString.ToUpper Like s, True, False)
 
-            End With
-        Next
+                End With
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     ''' <summary>
