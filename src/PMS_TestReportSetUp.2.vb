@@ -191,9 +191,14 @@ Partial Public Class PMS_TestReportSetUp
         ' so the search ignores case. For example, "ab" becomes "*AB*", which matches "LAB".
         ' Characters such as ?, # and [ in the search text act as pattern symbols.
         Searchstring = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1(col, i).Value.ToString.ToUpper Like Searchstring, True, False)
-        Next i
+        Try
+            For i = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Rows(i).Visible = IIf(DataGridView1(col, i).Value.ToString.ToUpper Like Searchstring, True, False)
+            Next i
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
