@@ -267,9 +267,14 @@ Partial Public Class PMS_TestReportStatus
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim Searchstring As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i As Integer = 0 To DataGridView2.Rows.Count - 1
-            DataGridView2.Rows(i).Visible = (DataGridView2(col, i).Value & "").ToUpper Like Searchstring
-        Next
+        Try
+            For i As Integer = 0 To DataGridView2.Rows.Count - 1
+                DataGridView2.Rows(i).Visible = (DataGridView2(col, i).Value & "").ToUpper Like Searchstring
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub TextBoxTrackNo_TextChanged(sender As Object, e As EventArgs) Handles TextBoxTrackNo.TextChanged
