@@ -157,9 +157,14 @@ Public Class PatientCaseCollectionForward
     ''' </summary>
     Private Sub TextBoxSearchValue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim SearchRow As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For m As Integer = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Rows(m).Visible = IIf(DataGridView1.Item(col, m).Value.ToString.ToUpper Like SearchRow, True, False)
-        Next
+        Try
+            For m As Integer = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Rows(m).Visible = IIf(DataGridView1.Item(col, m).Value.ToString.ToUpper Like SearchRow, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
