@@ -266,10 +266,15 @@ Partial Public Class PatientThyroidRecord
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim t As String = "*" + TextBoxSearchValue.Text.ToUpper + "*"
-        For r As Integer = 0 To DataGridView1.Rows.Count - 1
-            If DataGridView1.Rows(r).IsNewRow Then Continue For
-            DataGridView1.Rows(r).Visible = (DataGridView1.Item(col, r).Value & "").ToString.ToUpper Like t
-        Next
+        Try
+            For r As Integer = 0 To DataGridView1.Rows.Count - 1
+                If DataGridView1.Rows(r).IsNewRow Then Continue For
+                DataGridView1.Rows(r).Visible = (DataGridView1.Item(col, r).Value & "").ToString.ToUpper Like t
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
