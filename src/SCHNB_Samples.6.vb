@@ -73,10 +73,15 @@ Partial Public Class SCHNB_Samples
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         Dim Searchstring As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            If DataGridView1.Rows(i).IsNewRow Then Continue For
-            DataGridView1.Rows(i).Visible = (DataGridView1(col, i).Value & "").ToUpper Like Searchstring
-        Next
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                If DataGridView1.Rows(i).IsNewRow Then Continue For
+                DataGridView1.Rows(i).Visible = (DataGridView1(col, i).Value & "").ToUpper Like Searchstring
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
