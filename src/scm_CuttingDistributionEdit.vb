@@ -145,9 +145,14 @@ Public Class scm_CuttingDistributionEdit
         ' "XABY". Like also treats ?, # and [ typed by the user as pattern characters.
         strs = "*" & TextBoxSearchValue.Text.ToUpper & "*"
         Dim i As Integer
-        For i = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like strs, True, False)
-        Next
+        Try
+            For i = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like strs, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     ''' <summary>
