@@ -262,10 +262,15 @@ Partial Public Class scm_ItemReturnToParty
         If dgv Is Nothing Then
             dgv = DataGridView1
         End If
-        For i As Integer = 0 To dgv.Rows.Count - 1
-            ' The column searched is col, set by the last cell click.
-            dgv.Rows(i).Visible = IIf(dgv.Item(col, i).Value.ToString.ToUpper Like searchValue, True, False)
-        Next
+        Try
+            For i As Integer = 0 To dgv.Rows.Count - 1
+                ' The column searched is col, set by the last cell click.
+                dgv.Rows(i).Visible = IIf(dgv.Item(col, i).Value.ToString.ToUpper Like searchValue, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
