@@ -277,14 +277,19 @@ Partial Class scm_Items
         ' Typing "ab" gives the pattern "*AB*", which matches any cell containing AB. An empty box
         ' gives "**", which matches every row.
         Srchstr = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For r As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Rows are hidden rather than removed, so the filter never touches the table and
-            ' clearing the search box shows every row again. Both sides are upper-cased, so the
-            ' match ignores case. The cell is read from the column last clicked (col). Characters
-            ' such as ?, # or [ typed into the box act as Like pattern characters, not literal
-            ' text.
-            DataGridView1.Rows(r).Visible = IIf(DataGridView1.Item(col, r).Value.ToString.ToUpper Like Srchstr, True, False)
-        Next
+        Try
+            For r As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Rows are hidden rather than removed, so the filter never touches the table and
+                ' clearing the search box shows every row again. Both sides are upper-cased, so the
+                ' match ignores case. The cell is read from the column last clicked (col). Characters
+                ' such as ?, # or [ typed into the box act as Like pattern characters, not literal
+                ' text.
+                DataGridView1.Rows(r).Visible = IIf(DataGridView1.Item(col, r).Value.ToString.ToUpper Like Srchstr, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
