@@ -152,9 +152,14 @@ Partial Public Class scm_Styles
 
     Private Sub TextBoxSearchValue_TextChanged(sender As Object, e As EventArgs) Handles TextBoxSearchValue.TextChanged
         SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For r As Integer = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Rows(r).Visible = Convert.ToString(DataGridView1.Item(col, r).Value).ToUpper Like SearchValue
-        Next
+        Try
+            For r As Integer = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Rows(r).Visible = Convert.ToString(DataGridView1.Item(col, r).Value).ToUpper Like SearchValue
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     ''' <summary>Total cost of a style is its unit cost with its VAT and tax.</summary>
