@@ -271,9 +271,14 @@ Public Class SchoolInformation
         Dim search As String
         search = "*" & TextBoxSearchValue.Text.ToUpper & "*"
 
-        For i As Integer = 0 To Me.DataGridView1.Rows.Count - 1
-            Me.DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like search, True, False)
-        Next
+        Try
+            For i As Integer = 0 To Me.DataGridView1.Rows.Count - 1
+                Me.DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like search, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     ''' <summary>
