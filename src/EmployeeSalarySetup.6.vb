@@ -69,12 +69,17 @@ Partial Public Class EmployeeSalarySetup
         ' pattern, ?, # and [ typed into the search box act as wildcards, not literal characters.
         cellLoop = "*" + CStr(TextBoxSearchValue.Text.ToUpper()) + "*"
         DataGridView1.CurrentCell = Nothing
-        For rowLoop = 0 To DataGridView1.Rows.Count - 1
-            If DataGridView1.Rows(rowLoop).IsNewRow Then Continue For
-            ' Rows are only hidden or shown, never removed, so clearing the search box shows every
-            ' row again.
-            DataGridView1.Rows(rowLoop).Visible = IIf(Convert.ToString(DataGridView1(col, rowLoop).Value).ToUpper() Like cellLoop, True, False)
-        Next
+        Try
+            For rowLoop = 0 To DataGridView1.Rows.Count - 1
+                If DataGridView1.Rows(rowLoop).IsNewRow Then Continue For
+                ' Rows are only hidden or shown, never removed, so clearing the search box shows every
+                ' row again.
+                DataGridView1.Rows(rowLoop).Visible = IIf(Convert.ToString(DataGridView1(col, rowLoop).Value).ToUpper() Like cellLoop, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
 
     End Sub
 
