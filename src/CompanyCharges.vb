@@ -226,12 +226,17 @@ Public Class CompanyCharges
 
         'return for this particular column
         t = "*" + TextBoxSearchValue.Text.ToUpper + "*"
-        With DataGridView1
-            For r As Integer = 0 To .Rows.Count - 1
-                s = .Item(col, r).Value.ToString.ToUpper
-                .Rows(r).Visible = IIf(s Like t, True, False)
-            Next
-        End With
+        Try
+            With DataGridView1
+                For r As Integer = 0 To .Rows.Count - 1
+                    s = .Item(col, r).Value.ToString.ToUpper
+                    .Rows(r).Visible = IIf(s Like t, True, False)
+                Next
+            End With
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
