@@ -120,11 +120,16 @@ Public Class SalesEdit
         ' Characters such as ?, # and [ in the search text act as Like pattern characters.
         Dim sSearchString As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
 
-        For Row As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Rows are hidden, not removed, so clearing the search brings them back without a
-            ' reload.
-            DataGridView1.Rows(Row).Visible = IIf(DataGridView1(col, Row).Value.ToString.ToUpper Like sSearchString, True, False)
-        Next
+        Try
+            For Row As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Rows are hidden, not removed, so clearing the search brings them back without a
+                ' reload.
+                DataGridView1.Rows(Row).Visible = IIf(DataGridView1(col, Row).Value.ToString.ToUpper Like sSearchString, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern, such as an unclosed "[", leaves the rows as they are until
+            ' the text forms a valid pattern.
+        End Try
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
