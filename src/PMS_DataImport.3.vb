@@ -182,8 +182,8 @@ Partial Public Class PMS_DataImport
             Cursor = Cursors.WaitCursor
             ImportCmd.CommandType = CommandType.Text
             ImportCmd.CommandText = SqlText
-            Conn.Open()
             Try
+                If Conn.State <> ConnectionState.Open Then Conn.Open()
                 ' The inserts are all or nothing. Rollback followed by Throw reaches the outer
                 ' handler, which skips the delete and the procedure.
                 Dim ImportTrans As OleDbTransaction = Conn.BeginTransaction()
@@ -265,8 +265,8 @@ Partial Public Class PMS_DataImport
 
         cmd.CommandType = CommandType.Text
         cmd.CommandText = SqlText
-        Conn.Open()
         Try
+            If Conn.State <> ConnectionState.Open Then Conn.Open()
             Dim ImportTrans As OleDbTransaction = Conn.BeginTransaction()
             cmd.Transaction = ImportTrans
             Try
