@@ -88,8 +88,9 @@ Partial Public Class PMS_DataImport
                     da.Fill(ds, "PatientTestList")
 
                     Dim PatientTestListTable As DataTable = ds.Tables("PatientTestList")
-                    ' With no tests, no reply frames are built and BufferData is left as it is.
-                    If PatientTestListTable.Rows.Count < 1 Then Exit Sub
+                    ' With no tests this query is skipped and the next record in the buffer is
+                    ' handled.
+                    If PatientTestListTable.Rows.Count < 1 Then Continue For
                     ' Patient data comes from the first row only, keeping the first word of the
                     ' name, up to 20 characters.
                     PatientName = Mid(PatientTestListTable.Rows(0)("PatientName").Split(" ")(0), 1, 20)
