@@ -85,11 +85,10 @@ Partial Public Class PMS_DataImport
                         If ds.Tables("PatientTestList") IsNot Nothing Then ds.Tables("PatientTestList").Clear()
                         da.Fill(ds, "PatientTestList")
                         With ds.Tables("PatientTestList")
-                            ' With no pending tests the method returns before any frame is built,
-                            ' so the gFrame values from the previous query stay set and BufferData
-                            ' is not cleared.
+                            ' With no pending tests no frame is built and the next record in the
+                            ' buffer is handled.
                             If .Rows.Count < 1 Then
-                                Exit Sub
+                                Continue For
                             End If
                             ' Only the first word of the name is kept, capped at 20 characters.
                             PatientName = Mid(.Rows(0)("PatientName").Split(" ")(0), 1, 20)
