@@ -89,10 +89,10 @@ Partial Public Class PMS_DataImport
                     da.Fill(ds, "PatientTestList")
 
                     With ds.Tables("PatientTestList")
-                        ' With no ordered tests, no frames are built, BufferData is not cleared,
-                        ' and the remaining records in this buffer are skipped.
+                        ' With no ordered tests no frames are built and the next record in this
+                        ' buffer is handled.
                         If .Rows.Count < 1 Then
-                            Exit Sub
+                            Continue For
                         End If
 
                         ' Only the first word of the name is sent, cut to 20 characters.
@@ -201,8 +201,8 @@ Partial Public Class PMS_DataImport
                     End If
                 End If
             Next
-            ' Reached only when the whole buffer parses; after an exception or an early exit,
-            ' BufferData keeps its content.
+            ' Reached only when the whole buffer parses; after an exception BufferData keeps its
+            ' content.
             BufferData = ""
             Lines = Nothing
             strHeader = Nothing
@@ -306,7 +306,7 @@ Partial Public Class PMS_DataImport
 
                     With ds.Tables("PatientTestList")
                         If .Rows.Count < 1 Then
-                            Exit Sub
+                            Continue For
                         End If
 
                         PatientName = Mid(.Rows(0)("PatientName").Split(" ")(0), 1, 20)
