@@ -91,31 +91,33 @@ Public Class HL7Control
 
     ''' <summary>
     ''' Binding and listening start in the constructor, so a port already in use throws here. The
-    ''' thread is a foreground thread, so it keeps the process alive until IsListening is False.
+    ''' thread is a background thread, so it does not keep the process alive.
     ''' </summary>
     Public Sub New()
         Server = New TcpListener(ServerIP, ServerPort)
         Server.Start()
         CommThread = New Thread(New ThreadStart(AddressOf Listening))
+        CommThread.IsBackground = True
         CommThread.Start()
     End Sub
 
     Private Client As TcpClient
     Private stream As NetworkStream
     Private Sub Listening()
-        ' The inner loop has no exit, so only an exception leaves it. The client is then closed,
-        ' and after a 50 ms pause listening restarts with MessageSave cleared.
+        ' The inner loop ends when IsListening is False or on an exception. The client is then
+        ' closed, and after a 50 ms pause listening restarts; MessageSave keeps the error.
+        RegisterMicrosoftVisualStudio.MessageSave = ""
         While IsListening
             Try
-                RegisterMicrosoftVisualStudio.MessageSave = ""
                 ' VB array bounds are inclusive, so this buffer holds 2049 bytes.
                 Dim bytes(1024 * 2) As Byte
                 Dim data As String = Nothing
                 Dim i As Int32
-                Do
+                Do While IsListening
                     ' Pending does not block; a waiting connection replaces the previous client
                     ' and stream.
                     If Server.Pending() Then
+                        If Client IsNot Nothing Then Client.Close()
                         Client = Server.AcceptTcpClient()
                         stream = Client.GetStream()
 
@@ -156,6 +158,7 @@ Public Class HL7Control
                 If Client IsNot Nothing Then
                     Client.Close()
                 End If
+                stream = Nothing
             End Try
             Thread.Sleep(50)
         End While
