@@ -48,11 +48,12 @@ Public Class ASTMControl
 
     Private Sub Listening()
         Dim i As Int32
+        RegisterMicrosoftVisualStudio.MessageSave = ""
         While IsListining
             Try
-                RegisterMicrosoftVisualStudio.MessageSave = ""
                 While IsListining
                     If Server.Pending Then
+                        If Not IsNothing(Client) Then Client.Close()
                         Client = Server.AcceptTcpClient
                         stream = Client.GetStream()
                     End If
