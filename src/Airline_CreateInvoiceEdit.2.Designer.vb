@@ -770,9 +770,9 @@ Partial Class Airline_CreateInvoiceEdit
         '
         'Remarks
         '
-        DataGridViewCellStyle3.Format = "N2"
+        DataGridViewCellStyle3.Format = "0.00"
         DataGridViewCellStyle3.NullValue = Nothing
-        Me.Remarks.DefaultCellStyle = DataGridViewCellStyle3
+        Me.Amount.DefaultCellStyle = DataGridViewCellStyle3
         Me.Remarks.HeaderText = "Remarks"
         Me.Remarks.Name = "Remarks"
         Me.Remarks.Width = 120
