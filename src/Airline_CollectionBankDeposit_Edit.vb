@@ -130,10 +130,14 @@ Public Class Airline_CollectionBankDeposit_Edit
         ' Like turns the text into a contains match: "12" becomes "*12*". Characters such as ?, #
         ' and [ in the typed text act as Like patterns, not literals.
         Dim SearchValue As String = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i1 As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Rows are hidden, not removed, so clearing the box shows them all again.
-            DataGridView1.Rows(i1).Visible = IIf(DataGridView1.Item(col, i1).Value.ToString.ToUpper Like SearchValue, True, False)
-        Next
+        Try
+            For i1 As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Rows are hidden, not removed, so clearing the box shows them all again.
+                DataGridView1.Rows(i1).Visible = IIf(Convert.ToString(DataGridView1.Item(col, i1).Value).ToUpper Like SearchValue, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern leaves the rows as they were until the text is valid again.
+        End Try
     End Sub
 
     Private Sub ButtonVoid_Click(sender As Object, e As EventArgs) Handles ButtonVoid.Click
