@@ -114,10 +114,14 @@ Public Class Airline_CollectionEntry_Edit
         ' Both sides are upper-cased, so the match ignores case. For example, "ab" becomes "*AB*"
         ' and matches "xAbY". Characters such as ? # [ typed by the user act as Like wildcards.
         Dim searchval As String = "*" + TextBoxSearchValue.Text.ToUpper() + "*"
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' col is the last column clicked in the main grid, and column 0 is used until then.
-            DataGridView1.Rows(i).Visible = IIf(Convert.ToString(DataGridView1.Item(col, i).Value).ToUpper() Like searchval, True, False)
-        Next
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' col is the last column clicked in the main grid, and column 0 is used until then.
+                DataGridView1.Rows(i).Visible = IIf(Convert.ToString(DataGridView1.Item(col, i).Value).ToUpper() Like searchval, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern leaves the rows as they were until the text is valid again.
+        End Try
 
     End Sub
 
@@ -210,13 +214,13 @@ Public Class Airline_CollectionEntry_Edit
 
         Conn.Close()
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        TextBoxParcelStatusUpdateFor.Text = ""
 
         FillRecords()
 
         ' Email goes out only after a new request row has been stored. FillRecords does not change
         ' ButtonVoid.Text, so this test still sees the caption used for the save.
         If ButtonVoid.Text = "Send VOID Request" Then SendEmail_MailParcel()
+        TextBoxParcelStatusUpdateFor.Text = ""
     End Sub
 
     Private Sub ButtonShow_Click(sender As Object, e As EventArgs) Handles ButtonShow.Click
@@ -511,6 +515,7 @@ Designation: " & UserDesignation
             GroupBoxSearch.Text = "Search by - " + DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
 
+            If Convert.ToString(DataGridView1.Item("dgvCollectionID", e.RowIndex).Value) <> TextBoxParcelID.Text Then Exit Sub
             If Me.Text = "Prepare VOID Request" Then
                 ButtonVoid.Enabled = IIf(DataGridView1.Item("dgvCollectionStatus", e.RowIndex).Value, True, False)
             Else
