@@ -116,12 +116,16 @@ Public Class Airline_CollectionFundDepositEdit
         ' Search is skipped while the header reads "Barcode Qty".
         If GroupBoxSearch.Text = "Search by - Barcode Qty" Then Exit Sub
         Dim SearchValue = "*" & TextBoxSearchValue.Text.ToUpper & "*"
-        For i As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' The Like pattern with * on both sides is a contains match. Uppercasing both sides
-            ' makes it ignore case. col is the last clicked column, and 0 (DepositID) before any
-            ' click.
-            DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like SearchValue, True, False)
-        Next
+        Try
+            For i As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' The Like pattern with * on both sides is a contains match. Uppercasing both sides
+                ' makes it ignore case. col is the last clicked column, and 0 (DepositID) before any
+                ' click.
+                DataGridView1.Rows(i).Visible = IIf(DataGridView1.Item(col, i).Value.ToString.ToUpper Like SearchValue, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern leaves the rows as they were until the text is valid again.
+        End Try
 
     End Sub
     Private Sub ButtonVoid_Click(sender As System.Object, e As System.EventArgs) Handles ButtonVoid.Click
@@ -488,6 +492,7 @@ Public Class Airline_CollectionFundDepositEdit
             GroupBoxSearch.Text = "Search by - " & DataGridView1.Columns(e.ColumnIndex).HeaderText
             ' The clicked column becomes the search column used by TextBoxSearchValue_TextChanged.
             col = e.ColumnIndex
+            If Convert.ToString(DataGridView1.Item("dgvDepositID", e.RowIndex).Value) <> TextBoxParcelID.Text Then Exit Sub
             If Me.Text = "Prepare VOID Request" Then
                 ButtonVoid.Enabled = IIf(DataGridView1.Item("dgvDepositStatus", e.RowIndex).Value, True, False)
             Else
