@@ -134,10 +134,14 @@ Public Class Airline_CollectionFundTransfer_Edit
         ' Like treats ?, # and [ in the typed text as pattern characters. Both sides are
         ' upper-cased so the match ignores case.
         Dim key As String = "*" + Me.TextBoxSearchValue.Text.ToUpper() + "*"
-        For r As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Filters on the column last clicked in the grid, held in col.
-            DataGridView1.Rows(r).Visible = IIf(Convert.ToString(DataGridView1.Item(col, r).Value).ToUpper() Like key, True, False)
-        Next
+        Try
+            For r As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Filters on the column last clicked in the grid, held in col.
+                DataGridView1.Rows(r).Visible = IIf(Convert.ToString(DataGridView1.Item(col, r).Value).ToUpper() Like key, True, False)
+            Next
+        Catch ex As ArgumentException
+            ' An incomplete pattern leaves the rows as they were until the text is valid again.
+        End Try
     End Sub
 
     Private Sub ButtonVoid_Click(sender As Object, e As EventArgs) Handles ButtonVoid.Click
@@ -537,6 +541,7 @@ Public Class Airline_CollectionFundTransfer_Edit
         If Not e.ColumnIndex = -1 Then
             Me.GroupBoxSearch.Text = "Search by - " + Me.DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
+            If Convert.ToString(DataGridView1.Item("dgvTransferID", e.RowIndex).Value) <> TextBoxParcelID.Text Then Exit Sub
             If Me.Text = "Prepare VOID Request" Then
                 ButtonVoid.Enabled = IIf(DataGridView1.Item("dgvTransferStatus", e.RowIndex).Value, True, False)
             Else
