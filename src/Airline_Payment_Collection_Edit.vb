@@ -160,9 +160,13 @@ Public Class Airline_Payment_Collection_Edit
         S = "*" & TextBoxSearchValue.Text.ToUpper & "*"
 
         With DataGridView1
-            For C As Integer = 0 To .Rows.Count - 1
-                .Rows(C).Visible = IIf(.Item(col, C).Value.ToString.ToUpper Like S, True, False)
-            Next
+            Try
+                For C As Integer = 0 To .Rows.Count - 1
+                    .Rows(C).Visible = IIf(.Item(col, C).Value.ToString.ToUpper Like S, True, False)
+                Next
+            Catch ex As ArgumentException
+                ' An incomplete pattern leaves the rows as they were until the text is valid again.
+            End Try
         End With
     End Sub
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
@@ -173,6 +177,7 @@ Public Class Airline_Payment_Collection_Edit
         Else
             GroupBoxSearch.Text = "Search by - " + DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
+            If Convert.ToString(DataGridView1.Item("ReceiptNo", e.RowIndex).Value) <> TextBoxReceiptNumber.Text Then Exit Sub
             If Me.Text = "Prepare EC VOID Request" Then
                 ButtonVoid.Enabled = IIf(DataGridView1.Item("PaymentStatus", e.RowIndex).Value, True, False)
             ElseIf Me.Text = "Prepare MR VOID Request" Then
