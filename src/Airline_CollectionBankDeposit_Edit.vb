@@ -270,6 +270,7 @@ Public Class Airline_CollectionBankDeposit_Edit
         SendEmail_MailParcel()
     End Sub
     Private Sub SendEmail_MailParcel()
+        Dim SmtpMail As System.Net.Mail.SmtpClient = Nothing
         Try
 
             SqlText = "SELECT [EmailFor],[NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Airline Bank Deposit Void'"
@@ -285,7 +286,6 @@ Public Class Airline_CollectionBankDeposit_Edit
                 Exit Sub
             End If
 
-            Dim SmtpMail As New System.Net.Mail.SmtpClient
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
@@ -331,6 +331,8 @@ Public Class Airline_CollectionBankDeposit_Edit
             Next
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If SmtpMail IsNot Nothing Then SmtpMail.Dispose()
         End Try
 
     End Sub
