@@ -261,6 +261,7 @@ Public Class Airline_CollectionFundTransfer_Edit
     End Sub
 
     Private Sub SendEmail_MailParcel()
+        Dim smtp As SmtpClient = Nothing
         Try
             SqlText = "SELECT [EmailFor],[NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Airline Fund Transfer Void'"
             cmd = New OleDbCommand(SqlText, Conn)
@@ -275,7 +276,6 @@ Public Class Airline_CollectionFundTransfer_Edit
                 MessageBox.Show("Please contact with belnelor for email credential setting.")
                 Exit Sub
             End If
-            Dim smtp As New SmtpClient()
 
             Dim networkcredentialusername As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim networkcredentialpw As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
@@ -327,6 +327,8 @@ Public Class Airline_CollectionFundTransfer_Edit
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
+        Finally
+            If smtp IsNot Nothing Then smtp.Dispose()
         End Try
     End Sub
 
