@@ -375,6 +375,7 @@ Public Class Airline_MailParcel_Edit
     ''' to 465 when it is NULL.
     ''' </summary>
     Private Sub SendEmail_MailParcel()
+        Dim SmtpMail As Net.Mail.SmtpClient = Nothing
         Try
             SqlText = "SELECT [EmailFor],[NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Airline Mail Parcel Void'"
 
@@ -390,7 +391,6 @@ Public Class Airline_MailParcel_Edit
                 Exit Sub
             End If
 
-            Dim SmtpMail As Net.Mail.SmtpClient = New Net.Mail.SmtpClient
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString().Trim()
@@ -442,6 +442,8 @@ Public Class Airline_MailParcel_Edit
             Next
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If SmtpMail IsNot Nothing Then SmtpMail.Dispose()
         End Try
     End Sub
 
