@@ -282,6 +282,7 @@ Public Class Airline_Payment_Collection_Edit
         SendEmail_PaymentCollection()
     End Sub
     Private Sub SendEmail_PaymentCollection()
+        Dim SmtpServer As SmtpClient = Nothing
         Try
             SqlText = "SELECT [EmailFor],[NetworkCredentialUserName],[NetworkCredentialPassword],[SMTPHost],[MailFrom],[MailTo],[MailSubject],[MailBody],[SMTPPort] FROM [EmailCommunication] Where EmailFor='Airline EBT Payment Collection Void'"
             If Me.Text = "Prepare MP VOID Request" Or Me.Text = "Edit MP" Then
@@ -303,7 +304,6 @@ Public Class Airline_Payment_Collection_Edit
                 MessageBox.Show("Please contact with belnelor for email credential setting.")
                 Exit Sub
             End If
-            Dim SmtpServer As New SmtpClient()
             Dim SmtpUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim Password As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim HostAddress As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
@@ -342,6 +342,8 @@ Public Class Airline_Payment_Collection_Edit
             Next
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If SmtpServer IsNot Nothing Then SmtpServer.Dispose()
         End Try
     End Sub
     Private Sub ButtonShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonShow.Click
