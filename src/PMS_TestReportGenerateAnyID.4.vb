@@ -200,19 +200,22 @@ Partial Public Class PMS_TestReportGenerateAnyID
             For Each Box As RichTextBox In {RichTextBoxStudyName1, RichTextBoxDose1, RichTextBoxClinicalHistory, RichTextBoxComments, RichTextBoxFindings}
                 If Box.Text.Trim = "" Then Box.Text = "."
             Next
-            cmd = New OleDbCommand("delete from GeneratedReports where TrackNumber=? and ReportCode=? and ReportFormat=? and SampleCollectionDate>=? and SampleCollectionDate<?", Conn)
+            ' Read before the transaction: the delete and the insert below stand or fail together.
+            Dim ReportBy As String = GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME=?", ComboBoxReportByDoctor.Text)
+            cmd = New OleDbCommand("delete from GeneratedReports where TrackNumber=? and ReportCode=? and ReportFormat=? and SampleCollectionDate>=? and SampleCollectionDate<?", Conn, Conn.BeginTransaction())
             For Each Value As Object In New Object() {SampleID, ReportCode, Format, DayFrom, DayTo}
                 cmd.Parameters.AddWithValue("?", Value)
             Next
             cmdresults = cmd.ExecuteNonQuery()
-            cmd = New OleDbCommand("insert into GeneratedReports (ReportCode, TrackNumber, PatientID, DOCTOR_CODE, PF_StudyName1, PF_StudyName2, PF_Dose1, PF_Dose2, PF_Findings, CommentsHead, PF_Comments, PF_ReportDateTime, ReportFooter, EntryBy, CultureReport, DoubleImagePerRow, ReportFormat, ReportByDoctor, SampleCollectionDate) values (?,?,?,?,?,?,?,'1',?,?,?,?,?,?,?,?,?,?,?)", Conn)
+            cmd = New OleDbCommand("insert into GeneratedReports (ReportCode, TrackNumber, PatientID, DOCTOR_CODE, PF_StudyName1, PF_StudyName2, PF_Dose1, PF_Dose2, PF_Findings, CommentsHead, PF_Comments, PF_ReportDateTime, ReportFooter, EntryBy, CultureReport, DoubleImagePerRow, ReportFormat, ReportByDoctor, SampleCollectionDate) values (?,?,?,?,?,?,?,'1',?,?,?,?,?,?,?,?,?,?,?)", Conn, cmd.Transaction)
             For Each Value As Object In New Object() {ReportCode, SampleID, TextBoxPatientId.Text, If(TypeOf ComboBoxRefferedBy.SelectedValue Is String, ComboBoxRefferedBy.SelectedValue, ""),
                     RichTextBoxStudyName1.Rtf, RichTextBoxStudyName2.Rtf, RichTextBoxDose1.Rtf, RichTextBoxFindings.Rtf, RichTextBoxClinicalHistory.Rtf, RichTextBoxComments.Rtf,
                     DateTimePickerReportDate.Value.Date + DateTimePickerReportTime.Value.TimeOfDay, ReportFooterCode, UserName, CheckBoxCulture.Checked, CheckBoxDoubleImagePerRow.Checked, Format,
-                    GetSingleData("DoctorSetup", "DOCTOR_CODE", "select DOCTOR_CODE from DoctorSetup Where DOCTOR_NAME=?", ComboBoxReportByDoctor.Text), DateTimePickerSampleDate.Value}
+                    ReportBy, DateTimePickerSampleDate.Value}
                 cmd.Parameters.AddWithValue("?", Value)
             Next
             cmdresults = cmd.ExecuteNonQuery()
+            cmd.Transaction.Commit()
             If CheckBoxCulture.Checked Then
                 cmd = New OleDbCommand("delete from CultureTestResult where TrackNumber=? and ReportCode=?", Conn)
                 cmd.Parameters.AddWithValue("?", SampleID)
