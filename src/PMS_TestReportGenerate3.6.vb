@@ -73,12 +73,19 @@ Partial Class PMS_TestReportGenerate3
             ' This WebDAV header asks the server for the raw file rather than a processed result.
             request.Headers.Add("Translate", "F")
             Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
-            Dim responseStream As IO.Stream = response.GetResponseStream()
-            Dim length As Long = response.ContentLength
+            Dim memory As New IO.MemoryStream()
+            Try
+                Dim responseStream As IO.Stream = response.GetResponseStream()
+                Dim length As Long = response.ContentLength
+                responseStream.CopyTo(memory)
+            Finally
+                response.Close()
+            End Try
+            memory.Position = 0
 
-            ' GDI+ needs the source stream to stay open for the image's lifetime, so
-            ' responseStream is not disposed here.
-            PictureBoxPathologyTest.Image = Image.FromStream(responseStream)
+            ' GDI+ needs the source stream to stay open for the image's lifetime, so the copy
+            ' in memory is not disposed here.
+            PictureBoxPathologyTest.Image = Image.FromStream(memory)
             PictureBoxPathologyTest.Refresh()
 
 
