@@ -31,8 +31,10 @@ Partial Public Class MemberDetails
         Next
         cmd.CommandText = "Delete from MemberDetails where MemberID=?; Insert into MemberDetails ([MemberID]," & String.Join(",", Columns) & ",[isDead],[DeathDateTime],[isHospitalized],[HIV],[HepatitisB],[HepatitisC]) Values(?" & New String(","c, Columns.Count + 6).Replace(",", ",?") & ")"
         Conn.Open()
+        cmd.Transaction = Conn.BeginTransaction()
         Try
             cmdresults = cmd.ExecuteNonQuery()
+            cmd.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Conn.Close()
