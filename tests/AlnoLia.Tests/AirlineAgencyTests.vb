@@ -24,6 +24,8 @@ Public Class AirlineAgencyTests
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into Airline_Agency (AGENCY_CODE, AGENCY_NAME, AGENCY_TYPE, AGENCY_TITLE, AgencyActive, TotalCreditLimit, OpeningAmount, AGENCY_IMAGE) values ('A01', 'Sky Travels', 'Travel Agency', 'Mr', 1, 80000, 1000, x'89504e470d0a1a0a0000000d49484452000000010000000108000000003a7e9b550000000a49444154789c636000000002000148afa4710000000049454e44ae426082'), ('A02', 'Blue Tours', 'Travel Agency', 'Mr', 1, 5000, 0, null)")
         TestDatabase.Scalar(BlankDetails)
+        ' Sky Travels has no third or fourth bank: their columns are empty.
+        TestDatabase.Scalar("update Airline_Agency set Bank3Name=null, Bank3Branch=null, Bank3GuranteeAmount=null, Bank3GuaranteeExpireDate=null, Bank4Name=null, Bank4Branch=null, Bank4GuranteeAmount=null, Bank4GuaranteeExpireDate=null where AGENCY_CODE='A01'")
         TestDatabase.Scalar("insert into Airline_Invoice (InvoiceNumber, InvoiceTo, InvoiceToID, InvoiceAmount, InvoiceDate) values ('INV1', 'Sky Travels', 'A01', 12000, '2026-01-10 00:00:00'), ('INV2', 'Sky Travels', 'A01', 3000, '2026-02-10 00:00:00')")
         TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveFromType, ReceiveFromID, ReceiveFrom, CashPayment, OtherPayment, ReceiveDate, PaymentStatus) values ('MR1', 'MR', 'A01', 'Sky Travels', 5000, 0, '2026-01-20 00:00:00', 1), ('MR2', 'MR', 'A01', 'Sky Travels', 900, 0, '2026-01-21 00:00:00', 0)")
         Dim outstanding As DataTable = Nothing

@@ -55,7 +55,7 @@ Public Class AirlineReceiptTests
     <InlineData(GetType(Airline_Payment_Collection_MailParcel), "MP")>
     Public Sub ACustomerPaysAgainstItsAccountAndTheCollectionIsReported(ByVal formType As Type, ByVal code As String)
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_TYPE, CUSTOMER_MOBILE, CustomerActive, CurrentCredit) values ('C1', 'Acme Ltd', '" & code & "', '01711000000', 1, 5000)")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_TYPE, CUSTOMER_MOBILE, CustomerActive, CurrentCredit) values ('C1', 'Acme Ltd', '" & code & "', '01711000000', 1, 5000), ('C2', 'Acme Ltd', '" & code & "', '01811000000', 1, 5000)")
         Using prompts As New Prompts(DialogResult.Yes), form As Form = DirectCast(Activator.CreateInstance(formType), Form)
             form.Show()
             Application.DoEvents()
@@ -69,7 +69,8 @@ Public Class AirlineReceiptTests
             Application.DoEvents()
             Dim receipt As String = code & Format(Now, "yy") & "00000001"
             Assert.Equal(receipt & " " & code & " Acme Ltd C1 3000", TestDatabase.Scalar("select ReceiptNo || ' ' || ReceiveFromType || ' ' || ReceiveFrom || ' ' || ReceiveFromID || ' ' || CashPayment from Airline_Payment_Collection"))
-            Assert.Equal(2000L, TestDatabase.Scalar("select CurrentCredit from Customer"))
+            ' Only the customer on the receipt pays, not another one of the same name.
+            Assert.Equal("C1 2000, C2 5000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
             Assert.Equal({receipt}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "ReceiptNo"))
             Part(Of Button)(form, "ButtonPaymentCollectionReport").PerformClick()
             Assert.Equal({receipt & " Acme Ltd 3000"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Tables(0), "ReceiptNo", "ReceiveFrom", "TotalPayment"))

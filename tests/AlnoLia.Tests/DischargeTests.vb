@@ -15,10 +15,14 @@ Public Class DischargeTests
         TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientAddressLine1, PatientCity, PatientBirthDate, PatientSex, PatientPhone2) values ('26000007', 'Karim Uddin', 'Mirpur', 'Dhaka', '1990-01-01', 'Male', '01811000000')")
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, Ward, Bed, EntryBy, EntryOn) values ('26000009', '26000007', 'General Ward', 'B-12', 'admin', '2026-01-10 09:30:00')")
         TestDatabase.Scalar("insert into AccommodationAllocation (TrackNumber, AdmitFor, Unit) values ('26000009', 'Fever', 'Medicine')")
+        ' A lab test during the stay; a result without a test title comes first and is not shown.
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, AdmissionTrackNumber, EntryOn) values ('26000011', '26000007', '26000009', '2026-01-11 08:00:00');" &
+            "insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_TYPE) values ('T1', '', 'Blood'), ('T2', 'Hemoglobin', 'Blood'); insert into TestResult (TrackNumber, TestCode, EstimatedValue) values ('26000011', 'T1', '1'), ('26000011', 'T2', '13.5')")
         Using prompts As New Prompts(DialogResult.Yes), form As New PatientDischarge
             form.Show()
             Part(Of TextBox)(form, "TextBoxTrackNumber").Text = "26000009"
             Assert.Equal("26000007 Karim Uddin Fever", Part(Of TextBox)(form, "TextBoxPatientId").Text & " " & Part(Of TextBox)(form, "TextBoxPatientName").Text & " " & Part(Of ComboBox)(form, "ComboBoxPatientAdmitFor").Text)
+            Assert.Equal("36 Hemoglobin 13.5", Part(Of ComboBox)(form, "ComboBoxPatientAgeYear").Text & " " & Part(Of DataGridView)(form, "DataGridViewPathologyTest")("PathologyTestTitle", 0).Value & " " & Part(Of DataGridView)(form, "DataGridViewPathologyTest")("TestResult", 0).Value)
             Part(Of DateTimePicker)(form, "DateTimePickerPatientDischargeDate").Value = #1/15/2026#
             Part(Of DateTimePicker)(form, "DateTimePickerPatientDischargeTime").Value = #1/15/2026 11:00:00 AM#
             Part(Of RichTextBox)(form, "RichTextBoxDiagnosis").Text = "Typhoid fever#A01.0"

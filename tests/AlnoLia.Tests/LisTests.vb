@@ -70,6 +70,10 @@ Public Class LisTests
             Assert.Equal("127.0.0.1:" & port & ":ASTM", form.Text)
             Assert.Equal(Chr(6), AnalyserPeer.SendTcp(port, "1H|\^&" & vbCr & "2O|1|0126000001||^^^GLU" & vbCr & "3R|1|^^^GLU|4.9|mmol/L" & vbCr & "4L|1|N" & vbCr))
             Assert.Equal("4.9", AnalyserPeer.WaitFor("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T1'"))
+            ' Laura XL: a query for a sample with no ordered tests does not cost the results after it.
+            RegisterMicrosoftVisualStudio.MachineName = "Laura XL"
+            AnalyserPeer.SendTcp(port, "1H|\^&" & vbCr & "2Q|1|0126000002^^S^A" & vbCr & "3O|1|0126000001" & vbCr & "4R|1|^^^GLU|5.1" & vbCr & "5L|1|N" & vbCr)
+            Assert.Equal("5.1", AnalyserPeer.WaitFor("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T1' and EstimatedValue = '5.1'"))
             Part(Of CheckBox)(form, "CheckBoxLIS").Checked = False
 
             ' HL7 over TCP: OBR gives the barcode, OBX the test (field 4) and its value; the answer is an ACK message.
@@ -77,7 +81,7 @@ Public Class LisTests
             Part(Of RadioButton)(form, "RadioButtonTCPIP").Checked = True
             Part(Of CheckBox)(form, "CheckBoxHL7").Checked = True
             Part(Of CheckBox)(form, "CheckBoxLIS").Checked = True
-            Dim answer As String = AnalyserPeer.SendTcp(port, Chr(11) & "MSH|^~\&|LAB||||20261214101500||ORU^R01|7|P|2.3.1" & vbCr & "OBR|1||0126000001|NA" & vbCr & "OBX|1|NM||NA|138|mmol/L" & vbCr & Chr(28) & vbCr)
+            Dim answer As String = AnalyserPeer.SendTcp(port, Chr(11) & "MSH|^~\&|LAB||||20261214101500||ORU^R01|7|P|2.3.1" & vbCr & "OBR|1||0126000001|NA" & vbCr & "OBX|1|NM||NA|138|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr & Chr(28) & vbCr)
             Assert.StartsWith(Chr(11) & "MSH|", answer)
             Assert.Contains("MSA|AA|1", answer)
             Assert.Equal("138", AnalyserPeer.WaitFor("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T2'"))
@@ -128,7 +132,9 @@ Public Class LisTests
 
             ' A Cell Dyn CBC export: four leading columns, one column per test, four trailing ones.
             Dim text As String = IO.Path.GetTempFileName()
-            IO.File.WriteAllText(text, "Seq,Track,Mode,Time,WBC,A,B,C,D" & vbCrLf & "1,26000001,CBC,0900,6.84,,,," & vbCrLf)
+            ' A sample on which the test was not run has an empty cell: it gets no result, not 0.
+            TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('26000002', 'P1', '2026-12-14')")
+            IO.File.WriteAllText(text, "Seq,Track,Mode,Time,WBC,A,B,C,D" & vbCrLf & "1,26000001,CBC,0900,6.84,,,," & vbCrLf & "2,26000002,CBC,0905,,,,," & vbCrLf)
             Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = "Cell Dyn Rubi"
             Part(Of ComboBox)(form, "ComboBoxTestFileTestName").Text = "CBC"
             Part(Of RadioButton)(form, "RadioButtonTextFile").Checked = True
@@ -136,6 +142,7 @@ Public Class LisTests
             Run(form, "ButtonShowData_Click", form, EventArgs.Empty)
             Run(form, "ButtonImportData_Click", form, EventArgs.Empty)
             Assert.Equal("6.8", TestDatabase.Scalar("select EstimatedValue from TestResult where TrackNumber = '26000001' and TestCode = 'T3'"))
+            Assert.Equal(0L, TestDatabase.Scalar("select count(*) from TestResult where TrackNumber = '26000002'"))
             Assert.Equal({"Record saved properly.", "Record saved properly."}, prompts.Messages.ToArray())
             IO.File.Delete(text)
         End Using

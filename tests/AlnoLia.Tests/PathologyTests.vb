@@ -74,6 +74,12 @@ Public Class PathologyTests
             viewer.Close()
             Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100-Biochemistry.pdf"))
             Assert.True(File.Exists("D:/Belnelor/ERPReports/PatientReports/T100_R1.png"))
+            ' A reason not to make a report goes to the service picked by its row header, though another row is current.
+            Run(form, "DataGridView1_RowHeaderMouseClick", grid, New DataGridViewCellMouseEventArgs(-1, 1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            grid.CurrentCell = grid("EstimatedValue", 0)
+            Part(Of ComboBox)(form, "ComboBoxNotGenerateReason").Text = "Sample clotted"
+            Run(form, "ButtonNonPrepareReason_Click", Nothing, EventArgs.Empty)
+            Assert.Equal("U1", TestDatabase.Scalar("select group_concat(Description) from RegistrationItems where NonPreparationExplanation = 'Sample clotted'"))
         End Using
     End Sub
     <Fact>
@@ -276,6 +282,11 @@ Public Class PathologyTests
             Dim pending As DataTable = PickFirst(Sub() Part(Of Button)(form, "ButtonNonGeneratedReports").PerformClick())
             Assert.Equal("T103 Glucose", pending.Rows(0)("TrackNumber") & " " & pending.Rows(0)("Tests"))
             Assert.Equal("T103", Part(Of TextBox)(form, "TextBoxTrackNo").Text)
+            ' A report without comments, opened after T102's, shows none (its approval would store them).
+            TestDatabase.Scalar("update GeneratedReports set PF_Comments = null where TrackNumber = 'T101'")
+            Run(form, "DataGridView2_CellContentClick", list, New DataGridViewCellEventArgs(1, 2))
+            Run(form, "DataGridView2_CellContentClick", list, New DataGridViewCellEventArgs(1, 1))
+            Assert.Equal("", Part(Of RichTextBox)(form, "RichTextBoxComments").Text)
         End Using
     End Sub
     <Fact>
@@ -417,6 +428,12 @@ Public Class PathologyTests
             document.Print()
             Assert.Equal(report.TextLength, CInt(form.GetType().GetField("checkPrint", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)))
             Assert.Empty(prompts.Messages)
+            Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList().ForEach(Sub(f) f.Close())
+            ' A patient without a second phone number gets the report as well.
+            TestDatabase.Scalar("update Patient set PatientPhone2 = null")
+            Run(form, "PrintPreviewPathologyReport", "T100", "R1", "G1", False)
+            Assert.Empty(prompts.Messages)
+            Assert.Matches("^Name: Rina Das\s+Glucose high", report.Text)
             Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList().ForEach(Sub(f) f.Close())
         End Using
     End Sub

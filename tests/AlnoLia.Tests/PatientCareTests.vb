@@ -232,6 +232,8 @@ Partial Public Class PatientCareTests
     <Fact>
     Public Sub AClaimIsCreatedWithinTheDuePrintedAndDeleted()
         Admit()
+        ' A patient without a second phone number.
+        TestDatabase.Scalar("update Patient set PatientPhone2 = null")
         TestDatabase.Scalar("update Registration set TotalRegistrationCharge=3000, DiscountAmount=0, TotalPayment=500")
         TestDatabase.Scalar("insert into RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment) values ('26000009', 'Pathology', 2, 1000, 0, 500), ('26000009', 'Radiology', 1, 2000, 0, 0)")
         Using prompts As New Prompts(DialogResult.Yes), form As New PMS_Claims

@@ -363,6 +363,47 @@ Public Class RegistrationTests
         Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Patient where PatientName = 'Rahima Khatun'"))
     End Sub
     <Fact>
+    Public Sub APatientIdLoadsThePatientAndAnUnknownIdLeavesNothingOfIt()
+        TestDatabase.Fresh()
+        ' Rahima has no father, spouse, NID, care-of or card type recorded (nulls); Karim has.
+        TestDatabase.Scalar("insert into Patient (PatientId, PatientName, PatientAddressLine1, PatientAddressLine2, PatientCity, PatientPoliceStation, PatientSex, PatientPhone2, EntryOn, PatientBirthDate, PatientFather, PatientSpouse, NID) values ('26000001', 'Rahima Begum', '', '', '', '', 'F', '017', datetime('now'), date('now', '-35 years'), null, null, null), ('26000002', 'Karim Mia', '', '', '', '', 'M', '018', datetime('now'), date('now', '-40 years'), 'Abdul Mia', 'Rina', '1990123')")
+        For Each form As Form In {New PMS_AppointmentSinglePage, New PMS_AppointmentEvening}
+            Using prompts As New Prompts(DialogResult.Yes)
+                LoadRegistration(form)
+                Dim id As TextBox = Part(Of TextBox)(form, "TextBoxPatientId")
+                Dim Details As Func(Of String) = Function() String.Join("|", {"TextBoxPatientName", "TextBoxFather", "TextBoxSpouse", "TextBoxNID"}.Select(Function(n) Part(Of TextBox)(form, n).Text)) & "|" & String.Join("|", {"ComboBoxSex", "ComboBoxPatientAgeYear", "ComboBoxPatientType"}.Select(Function(n) Part(Of ComboBox)(form, n).Text))
+                id.Text = "26000001"
+                Assert.Equal("Rahima Begum||||F|35|Old", Details())
+                id.Text = "26000002"
+                Assert.Equal("Karim Mia|Abdul Mia|Rina|1990123|M|40|Old", Details())
+                ' An ID typed in full that no patient has: a new patient, nothing of Karim's stays.
+                id.Text = "26000009"
+                Assert.Equal("||||||New", Details())
+                Assert.Empty(prompts.Messages)
+            End Using
+            form.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EachServicesRoomIsListedOnceAndWhole()
+        TestDatabase.Fresh()
+        AddServices()
+        TestDatabase.Scalar("update ServiceSetup set ServiceRoom = '10' where ServiceCode = 'S002'")
+        For Each form As Form In {New PMS_AppointmentSinglePage, New PMS_AppointmentEvening}
+            Using prompts As New Prompts(DialogResult.Yes)
+                LoadRegistration(form)
+                Run(form, "Appointment_Shown")
+                PickService(form, "CBC # Charge: 500")
+                PickService(form, "X-Ray Chest # Charge: 800")
+                Assert.Equal("101 10", Part(Of TextBox)(form, "TextBoxRoomNumber").Text)
+                Assert.Empty(prompts.Messages)
+            End Using
+            form.Dispose()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AnAppointmentIsEditedPaidReprintedAndVoided()
         TestDatabase.Fresh()
         AddServices()

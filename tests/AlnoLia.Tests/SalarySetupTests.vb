@@ -10,8 +10,8 @@ Public Class SalarySetupTests
     Public Sub ASalaryStructureIsSaved()
         TestDatabase.Fresh()
         TestDatabase.Scalar("update DefaultSettingOMS set OtherAllowanceHead = 'Mobile', OtherDeductionHead = 'Canteen';" &
-            "insert into Members (LoginName, MemberName) values ('E1', 'Rahim Uddin');" &
-            "insert into EmployeeData (EmployeeID, JobID, JoiningDateTime, HRStatus, EmployeePosition, DepartmentName, Active) values ('E1', 'J1', '2020-01-01', 'Permanent', 'Officer', 'Accounts', 1);" &
+            "insert into Members (LoginName, MemberName) values ('E1', 'Rahim Uddin'), ('E2', 'Karim Ali');" &
+            "insert into EmployeeData (EmployeeID, JobID, JoiningDateTime, HRStatus, EmployeePosition, DepartmentName, Active) values ('E1', 'J1', '2020-01-01', 'Permanent', 'Officer', 'Accounts', 1), ('E2', 'J2', '2020-01-01', 'Permanent', 'Clerk', 'Stores', 1);" &
             "insert into EmployeeSalaryAutoCalculationSetting (SalaryAutoCalculation, Active, SalaryAutoCalculationName) values ('B60H30M6T4', 1, 'Basic 60%')")
         ' Opened as Main's Settings > HRM > Salary Setup does (MenuItemSettingHRMSalarySetup_Click), without Main.
         Using prompts As New Prompts(DialogResult.Yes), form As New EmployeeSalarySetup
@@ -35,6 +35,9 @@ Public Class SalarySetupTests
             Assert.Equal("E1 12000 6000 800 1200 0 300 150 115.38 20000 B60H30M6T4", TestDatabase.Scalar("select EmployeeID || ' ' || BasicSalary || ' ' || HouseRent || ' ' || ConvAllowance || ' ' || MedicalAllowance || ' ' || FoodAllowance || ' ' || OtherAllowance || ' ' || OtherDeduction || ' ' || OTRate || ' ' || GrossSalary || ' ' || AutoCalculation from EmployeeSalarySetup"))
             Dim list As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
             Assert.Equal("E1 Rahim Uddin Officer 20000", list("EmployeeID", 0).Value & " " & list("EmployeeName", 0).Value & " " & list("EmployeePosition", 0).Value & " " & list("GrossSalary", 0).Value)
+            ' An employee with no setup yet shows empty boxes, not E1's figures to be saved as E2's.
+            Part(Of ComboBox)(form, "ComboBoxEmployeeID").Text = "E2"
+            Assert.Equal("  ", Part(Of TextBox)(form, "TextBoxBasicSalary").Text & " " & Part(Of TextBox)(form, "TextBoxOtherAllowance").Text & " " & Part(Of TextBox)(form, "TextBoxOTRate").Text)
         End Using
     End Sub
 

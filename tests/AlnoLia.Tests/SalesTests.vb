@@ -97,12 +97,41 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub ANewCustomerBuysTwoUnitsAtTheirTierPrice()
+        TestDatabase.Fresh()
+        Stock("P001", "Green Tea", 100, 0, 5, 0)
+        TestDatabase.Scalar("update PRODUCT set ProductQuantity1 = 2, ProductPrice1 = 90")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME) values ('101', 'Rahim Traders')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New SalesLotWise
+            form.Show()
+            Part(Of TextBox)(form, "txtUserName").Text = "admin"
+            Part(Of TextBox)(form, "txtPassword").Text = "admin"
+            Part(Of Button)(form, "ButtonLogin").PerformClick()
+            Part(Of Button)(form, "ButtonRefreshSaleList").PerformClick()
+            Part(Of TextBox)(form, "TextBoxCustomerName").Text = "Karim Stores"
+            Part(Of Button)(form, "ButtonSaveNewCustomer").PerformClick()
+            ' The discount label clicked to percent mode; 10% and the cash are entered before the items.
+            Part(Of Label)(form, "LabelDiscount").Text = "(-) Discount"
+            form.GetType().GetMethod("LabelDiscount_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, Nothing})
+            Part(Of TextBox)(form, "TextBoxDiscountPercent").Text = "10"
+            Part(Of TextBox)(form, "TextBoxCashAmount").Text = "200"
+            ' The same code scanned twice: its row goes to 2 units, one tier of 2 at 90 each.
+            form.AddProductInList("P001")
+            form.AddProductInList("P001")
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+        End Using
+        Assert.Equal("102 Karim Stores 18 162", TestDatabase.Scalar("select CustomerId || ' ' || CustomerName || ' ' || DISCOUNT_AMOUNT || ' ' || SALE_AMOUNT from SALES"))
+    End Sub
+
+    <Fact>
     Public Sub ASaleIsEditedDownToOneUnitAndThenVoided()
         TestDatabase.Fresh()
         Stock("P001", "Green Tea", 100, 0, 3, 0)
         TestDatabase.Scalar("update PRODUCT set PRODUCT_BEGINING_STOCK = 5")
         Dim sold As String = Now.ToString("yyyy-MM-dd") & " 09:30:00"
         TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALES_PERSON, VAT, SERVICE_CHARGE, DISCOUNT_AMOUNT, CustomerDiscountAmount, TOTAL_AMOUNT, AMOUNT_GIVEN, RETURN_AMOUNT, ENTRY_BY, SALES_STATUS, SALE_AMOUNT, VAT_AMOUNT, SERVICE_CHARGE_AMOUNT, CASH_AMOUNT, BANK_CARD_AMOUNT, CHECK_AMOUNT, CardAmountDetails, CheckAmountDetails, CustomerId, CustomerName, CustomerAddress, SalesNote) values (1, '" & sold & "', '', 0, 0, 0, 0, 200, 200, 0, 'admin', 'A', 200, 0, 0, 200, 0, 0, '', '', '1100001', '', '', '')")
+        TestDatabase.Scalar("insert into SALES (INVOICE_NUMBER, SALES_DATE, SALES_STATUS) values (2, '" & sold & "', 'A')")
         TestDatabase.Scalar("insert into SALES_ITEMS (INVOICE_NUMBER, SALES_DATE, ITEM_CODE, QTY, AMT, CostAmount, ReceiveDate, ExpireDate, VAT, BATCH) values (1, '" & sold & "', 'P001', 2, 100, 30, '2026-01-01 00:00:00', '2028-01-01 00:00:00', 0, '1')")
         Using prompts As New Prompts(DialogResult.Yes), list As New SalesEdit
             list.Show()
@@ -125,6 +154,10 @@ Public Class SalesTests
             Part(Of Button)(list, "ButtonVoid").PerformClick()
             Application.DoEvents()
             Assert.Equal({"Do you want to save?", "Do you want to void? Once you void can not unvoid?", "Record saved properly."}, prompts.Messages.ToArray())
+            ' The voided sale picked again, then a cell of the other sale clicked: Void does not void it twice.
+            list.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {sales, Nothing})
+            list.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {sales, New DataGridViewCellEventArgs(0, 1)})
+            Part(Of Button)(list, "ButtonVoid").PerformClick()
         End Using
         Assert.Equal("V", TestDatabase.Scalar("select SALES_STATUS from SALES"))
         Assert.Equal(5L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))

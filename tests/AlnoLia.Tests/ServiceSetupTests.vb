@@ -56,6 +56,21 @@ Public Class ServiceSetupTests
         Assert.Equal("T S101 500", TestDatabase.Scalar("select JobType || ' ' || Description || ' ' || Amount from RegistrationItems"))
     End Sub
     <Fact>
+    Public Sub ReportDaysChangedAtTheDeskStayUnsavedWhenTheRegistrationIsNot()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee, ServiceStatus, RF, ServiceAvailableDays, ServiceRoom, ServiceMaxLimitPerDay, ReportAfterDays) values ('S001', 'Pathology', 'CBC', 500, 1, '0', '1234567', '101', '20', 1)")
+        Using prompts As New Prompts(DialogResult.No), desk As New PMS_AppointmentSinglePage
+            RegistrationTests.LoadRegistration(desk)
+            RegistrationTests.FillPatient(desk, "Rahima Begum")
+            RegistrationTests.PickService(desk, "CBC # Charge: 500")
+            Part(Of DataGridView)(desk, "DataGridViewItemBill")("RD", 0).Value = 3
+            Part(Of TextBox)(desk, "TextBoxReceivedAmount").Text = "500"
+            RegistrationTests.Run(desk, "ButtonAddNew_Click")
+            Assert.Equal({"Do you want to Save?"}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("0 1", TestDatabase.Scalar("select (select count(*) from Registration) || ' ' || ReportAfterDays from ServiceSetup"))
+    End Sub
+    <Fact>
     Public Sub AServicesTestsPreparationAndOffDayAreSavedReloadedAndListed()
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_TITLE, TEST_NAME, TEST_TYPE) values ('T1', 'Haemoglobin', 'Hb', 'Pathology'), ('T2', 'ESR', 'ESR', 'Pathology'), ('T3', 'Glucose', 'RBS', 'Biochemistry'); insert into Preparation (code, Name) values ('P1', 'Fasting')")

@@ -33,6 +33,18 @@ Public Class StockReceiveTests
         Assert.Equal(15L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
         Assert.Equal(5L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code = 'P001' and BATCH = '1' and Price = 30 and ExpireDate like '2027-12-31%'"))
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_DRAFT"))
+        ' Order number typed key by key: order 1's items must go when order 12 has none.
+        TestDatabase.Scalar("insert into InventoryPurchaseOrderItems (InventoryName, OrderQuantity, Rate, PurchaseOrderNumber) values ('Green Tea', 3, 30, '1')")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockInProductReceiveMulty
+            form.Show()
+            Dim order As TextBox = Part(Of TextBox)(form, "TextBoxOrderNo"), shown As New List(Of Integer)
+            For Each typed As String In {"1", "12"}
+                order.Text = typed
+                form.GetType().GetMethod("TextBoxOrderNo_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {order, New KeyEventArgs(Keys.D1)})
+                shown.Add(Part(Of DataGridView)(form, "DataGridView1").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Next
+            Assert.Equal({1, 0}, shown.ToArray())
+        End Using
     End Sub
 
     <Fact>

@@ -1,0 +1,75 @@
+Imports System.Reflection
+
+''' <summary>
+''' The records of single analysers in the LIS console (PMS_DataImport): the machine's LIS is
+''' started (TCP, a free port on 127.0.0.1) and its parser handed the message, as one received is.
+''' </summary>
+Public Class LisRecordTests
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Part(Of T)(ByVal form As Object, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, Flags).GetValue(form), T)
+    End Function
+
+    ''' <summary>A registered track 26000001 with lab tests GLU (T1), NA (T2), WBC (T3), and the machines.</summary>
+    Private Shared Function Console(ByVal barcode8Bit As String) As PMS_DataImport
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("update DefaultSettingPMS set LISBarcode8Bit = '" & barcode8Bit & "'")
+        TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('26000001', 'P1', '2026-12-14'), ('" & Now.ToString("yy").Substring(0, 1) & "7000001', 'P1', '2026-12-14')")
+        TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_NAME, TEST_TITLE, TEST_DEPARTMENTS, TEST_NAME_SEQUENCE) values ('T1', 'GLU', 'Glucose', 'Biochemistry', '1'), ('T2', 'NA', 'Sodium', 'Biochemistry', '1'), ('T3', 'ESR', 'ESR', 'Haematology', '1')")
+        TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ALINITY', 'GLU', 'GLU', 1), ('CobasPro', '1001', 'GLU', 1), ('MINDRAY', 'NA', 'NA', 1), ('Laura XL', 'GLU', 'GLU', 1), ('URISED', 'NA', 'NA', 1), ('CUBE30TOUCH', 'ESR', 'ESR', 1)")
+        Dim form As New PMS_DataImport
+        form.GetType().GetMethod("PMS_DataImport_Load", Flags).Invoke(form, {form, EventArgs.Empty})
+        Return form
+    End Function
+
+    ''' <summary>Starts the machine's LIS, hands its parser the message and stops the LIS.</summary>
+    Private Shared Sub Receive(ByVal form As PMS_DataImport, ByVal machine As String, ByVal parser As String, ByVal message As String)
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Part(Of TextBox)(form, "TextBoxLISPort").Text = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = machine
+        Part(Of RadioButton)(form, "RadioButtonTCPIP").Checked = True
+        Part(Of CheckBox)(form, "CheckBoxLIS").Checked = True
+        form.GetType().GetMethod(parser, Flags).Invoke(form, {message})
+        Part(Of CheckBox)(form, "CheckBoxLIS").Checked = False
+    End Sub
+
+    Private Shared Function Result(ByVal track As String, ByVal test As String) As Object
+        Return TestDatabase.Scalar("select EstimatedValue from TestResult where TrackNumber = '" & track & "' and TestCode = '" & test & "'")
+    End Function
+
+    <Fact>
+    Public Sub QualifiedHl7ResultsAreStoredAsSent()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console("0")
+            ' A result below or above the measuring range is kept as the analyser's text, not 0.
+            Receive(form, "CobasPro", "HandleHL7Data_CobasPro", "MSH|^~\&|cobas pro" & vbCr & "SAC|||0126000001" & vbCr & "OBX|1|ST|1001^^99ROC||<0.5||||||F" & vbCr)
+            Assert.Equal("<0.5", Result("26000001", "T1"))
+            Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr)
+            Assert.Equal(">180", Result("26000001", "T2"))
+            Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr)
+            Assert.Equal(">30", Result("26000001", "T1"))
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrderAndUrineRecordsReachTheirTrack()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console("0")
+            ' Laura XL: the order record names the 10-character barcode (sample 01, track 26000001) in component 1.
+            Receive(form, "Laura XL", "AnalyzeBufferDataLauraXL", "1H|\^&" & vbCr & "2O|1|^0126000001" & vbCr & "3R|1|^^^GLU|5.5" & vbCr & "4L|1" & vbCr)
+            Assert.Equal("5.5", Result("26000001", "T1"))
+            ' URISED: a sediment (S2) record with fewer than 15 fields is read, not dropped.
+            Receive(form, "URISED", "AnalyzeBufferDataURISED", "S2|1||0126000001||Urine|NA^140^^^^140^" & vbCr)
+            Assert.Equal("140", Result("26000001", "T2"))
+            Assert.Empty(prompts.Messages)
+        End Using
+        ' Cube 30 Touch with 8-character barcodes: the first digit of the year and the first 7 characters are the track.
+        Using prompts As New Prompts(), form As PMS_DataImport = Console("1")
+            Receive(form, "CUBE30TOUCH", "AnalyzeBufferDataCube30Touch", "ESR RESULT POSITION 01 BARCODE 70000011" & Chr(16) & "00000000000015" & vbCr)
+            Assert.Equal("0015", Result(Now.ToString("yy").Substring(0, 1) & "7000001", "T3"))
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+End Class
