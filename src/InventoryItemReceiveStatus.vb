@@ -340,9 +340,8 @@ Public Class InventoryItemReceiveStatus
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' An earlier USE on this form may have changed the database of Conn, so the
-            ' connection's own database is selected again first.
-            UseHomeDatabase()
+            ' There is no USE here. The query runs in whatever database Conn is set to, which an
+            ' earlier USE on this form may have changed.
             SqlText = "exec spInventoryReport1 '" & DTFrom & "','" & DTTo & "','ItemReceiveReport','',''"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
@@ -373,13 +372,6 @@ Public Class InventoryItemReceiveStatus
             Exit Sub
         End Try
         Me.Cursor = Cursors.Default
-    End Sub
-
-    Private Sub UseHomeDatabase()
-        Dim homeDb As Object = Nothing
-        If Conn.State = ConnectionState.Open AndAlso New OleDbConnectionStringBuilder(Conn.ConnectionString).TryGetValue("Initial Catalog", homeDb) AndAlso Convert.ToString(homeDb) <> "" Then
-            Conn.ChangeDatabase(Convert.ToString(homeDb))
-        End If
     End Sub
 
     ''' <summary>
@@ -447,7 +439,6 @@ Public Class InventoryItemReceiveStatus
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            UseHomeDatabase()
             SqlText = "select m.*,r.BATCH,r.ExpireDate,r.PRICE,r.PRODUCT_CODE,r.QUANTITY,r.VAT , (Select PARTY_NAME from PARTY Where PARTY_CODE=m.SUPPLIER) as SupplierName, (Select PRODUCT_NAME_DISPLAY from Product where Product.PRODUCT_CODE=r.PRODUCT_CODE) as ProductName, (Select top 1 COMPANY_TITLE from Company) as CompanyTitle from STOCK_IN_PRODUCT_RECEIVE_MASTER m inner join STOCK_IN_PRODUCT_RECEIVE r on m.CHALLAN_NUMBER=r.CHALLAN_NUMBER and m.SUPPLIER=r.SUPPLIER Where m.RECEIVE_DATE>='" & DTFrom & "' and m.RECEIVE_DATE <='" & DTTo & "';"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd

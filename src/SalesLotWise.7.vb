@@ -124,8 +124,6 @@ Partial Public Class SalesLotWise
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
-        Finally
-            cmd.Transaction = Nothing
         End Try
         Conn.Close()
         SearchInvoice.PrintReport(SalesDateTime, InvNumber, CheckBoxPadPrint.Checked, CheckBoxPOSPrint.Checked, "", Me.MdiParent, False, "")
