@@ -10,7 +10,14 @@ set +e
 # results is run once more.
 for try in 1 2; do
   rm -f /tmp/alnolia-tests.xml
-  MONO_IOMAP=all timeout 1800 xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml
+  MONO_IOMAP=all setsid timeout 1800 xvfb-run -a mono "$runner" "$out/AlnoLia.Tests.dll" -parallel none -noshadow -xml /tmp/alnolia-tests.xml &
+  run=$!
+  # It has also been seen to crash on its way out, after writing the results, and then hang with the
+  # output held open: once the results are written, the run has 30 s to end before its group is killed.
+  while kill -0 $run 2>/dev/null && [ ! -s /tmp/alnolia-tests.xml ]; do sleep 1; done
+  for i in $(seq 30); do kill -0 $run 2>/dev/null && sleep 1; done
+  kill -9 -- -$run 2>/dev/null
+  wait $run
   code=$?
   [ -s /tmp/alnolia-tests.xml ] && break
 done
