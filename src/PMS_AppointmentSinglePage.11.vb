@@ -441,10 +441,10 @@ Partial Public Class PMS_AppointmentSinglePage
             DoctorCode = DoctorInfo(0)("Doctor_Code")
             LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE=?", CStr(DoctorCode)))
             If DoctorInfo(0)("DoctorRoomNo") <> "" Then
-                ' The previous room text is kept, any occurrence of this doctor's room is removed
+                ' The previous room text is kept, this doctor's room is removed as a whole entry
                 ' from it, and the room is appended once at the end. Reselecting the doctor with
-                ' room "A1" over "A1" still gives "A1".
-                TextBoxRoomNumber.Text = CStr(OldRoomNumber.Replace(DoctorInfo(0)("DoctorRoomNo"), "").Trim + " " & DoctorInfo(0)("DoctorRoomNo")).Trim
+                ' room "A1" over "A1" still gives "A1"; room "1" over "12" gives "12 1".
+                TextBoxRoomNumber.Text = CStr((" " & OldRoomNumber & " ").Replace(" " & DoctorInfo(0)("DoctorRoomNo") & " ", " ").Trim + " " & DoctorInfo(0)("DoctorRoomNo")).Trim
             End If
 
 

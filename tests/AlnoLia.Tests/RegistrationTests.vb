@@ -397,6 +397,13 @@ Public Class RegistrationTests
                 PickService(form, "CBC # Charge: 500")
                 PickService(form, "X-Ray Chest # Charge: 800")
                 Assert.Equal("101 10", Part(Of TextBox)(form, "TextBoxRoomNumber").Text)
+                ' A consultant in room 1 goes to the end too, leaving rooms 101 and 10 whole.
+                Local(form).Tables.Add("DoctorSetupConsultancy").Columns.AddRange({New DataColumn("Doctor_Name"), New DataColumn("DOCTOR_CODE"), New DataColumn("Doctor_Fee"), New DataColumn("ServiceAvailableDays"), New DataColumn("DoctorRoomNo"), New DataColumn("Doctor_Department"), New DataColumn("AppointmentMaxLimitPerDay")})
+                Local(form).Tables("DoctorSetupConsultancy").Rows.Add("", "", "0", "", "", "", "0")
+                Local(form).Tables("DoctorSetupConsultancy").Rows.Add("Dr. Karim (Internal) # Charge: 700", "D01", "700", "1234567", "1", "Medicine", "20")
+                PopulateComboV2(Part(Of ComboBox)(form, "ComboBoxConsultency"), Local(form).Tables("DoctorSetupConsultancy"), "Doctor_Name", "DOCTOR_CODE")
+                Part(Of ComboBox)(form, "ComboBoxConsultency").SelectedIndex = 1
+                Assert.Equal("101 10 1", Part(Of TextBox)(form, "TextBoxRoomNumber").Text)
                 Assert.Empty(prompts.Messages)
             End Using
             form.Dispose()
