@@ -59,7 +59,7 @@ Partial Public Class PMS_DataImport
                     OBX = QBArray(IndexA).Split("|")
                     ' Only OBX lines with "BOTH" in field 2 are imported. The test name is the
                     ' first "^" component of field 4.
-                    If OBX(2) = "BOTH" Then
+                    If OBX.Length > 5 AndAlso OBX(2) = "BOTH" Then
                         TestName = OBX(4).Split("^")(0)
                         LISTestCode = TestName
                         result = OBX(5)
@@ -154,6 +154,7 @@ Partial Public Class PMS_DataImport
 
                 If InStr(QBArray(IndexA), "OBX|") > 0 Then
                     OBX = QBArray(IndexA).Split("|")
+                    If OBX.Length < 6 Then Continue For
                     TestName = OBX(3)
                     LISTestCode = TestName
                     ' The result is the second component of OBX-5, first repetition. Example:
@@ -370,6 +371,7 @@ Partial Public Class PMS_DataImport
 
                 If InStr(QBArray(IndexA), "OBX|") > 0 Then
                     OBX = QBArray(IndexA).Split("|")
+                    If OBX.Length < 6 Then Continue For
                     TestName = OBX(4)
                     LISTestCode = TestName
                     result = OBX(5)

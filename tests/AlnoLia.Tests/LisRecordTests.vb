@@ -48,7 +48,8 @@ Public Class LisRecordTests
             Assert.Equal("<0.5", Result("26000001", "T1"))
             Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr)
             Assert.Equal(">180", Result("26000001", "T2"))
-            Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr)
+            ' A short OBX line after it (fewer than six fields) is skipped, not the end of the message.
+            Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">30", Result("26000001", "T1"))
             Assert.Empty(prompts.Messages)
         End Using
