@@ -231,6 +231,7 @@ Partial Public Class PMS_DataImport
 
 
                     OBX = Lines(i).Split("|")
+                    If OBX.Length < 6 Then Continue For
 
                     ' The test name comes from OBX-4 here, unlike the SCIKEY handler, which uses
                     ' OBX-3. The result value is OBX-5.
@@ -300,8 +301,8 @@ Partial Public Class PMS_DataImport
             ' The last partial batch is written only if it holds rows.
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
-            ' Errors are only logged. A segment with too few fields throws, which skips the
-            ' remaining segments and the final save. Rows collected since the last batch are then
+            ' Errors are only logged. An OBR or QRD segment with too few fields throws, which skips
+            ' the remaining segments and the final save. Rows collected since the last batch are then
             ' not saved by this call.
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
         End Try
@@ -489,6 +490,7 @@ Partial Public Class PMS_DataImport
 
 
                     OBX = Lines(i).Split("|")
+                    If OBX.Length < 6 Then Continue For
 
                     ' This analyzer names the test in OBX-3, the whole coded field with its ^
                     ' components (e.g. "G210^G210^LIS"). Test_Name in LISTestCodeList must
@@ -610,6 +612,7 @@ Partial Public Class PMS_DataImport
 
 
                     OBX = Lines(i).Split("|")
+                    If OBX.Length < 6 Then Continue For
 
                     TestName = OBX(4)
                     LISTestCode = TestName

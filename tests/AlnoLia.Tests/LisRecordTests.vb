@@ -44,11 +44,11 @@ Public Class LisRecordTests
     Public Sub QualifiedHl7ResultsAreStoredAsSent()
         Using prompts As New Prompts(), form As PMS_DataImport = Console("0")
             ' A result below or above the measuring range is kept as the analyser's text, not 0.
+            ' A short OBX line (fewer than six fields) after a result is skipped, not the end of the message.
             Receive(form, "CobasPro", "HandleHL7Data_CobasPro", "MSH|^~\&|cobas pro" & vbCr & "SAC|||0126000001" & vbCr & "OBX|1|ST|1001^^99ROC||<0.5||||||F" & vbCr)
             Assert.Equal("<0.5", Result("26000001", "T1"))
-            Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr)
+            Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">180", Result("26000001", "T2"))
-            ' A short OBX line after it (fewer than six fields) is skipped, not the end of the message.
             Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">30", Result("26000001", "T1"))
             Assert.Empty(prompts.Messages)
