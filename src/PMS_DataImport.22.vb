@@ -62,8 +62,8 @@ Partial Public Class PMS_DataImport
 
         Command.CommandType = CommandType.Text
         Command.CommandText = SqlText
-        Conn.Open()
         Try
+            If Conn.State <> ConnectionState.Open Then Conn.Open()
             RecordFound = Command.ExecuteNonQuery
 
             Command.CommandText = "exec spUpdatePathologyDataWithImportedData ?;"

@@ -293,6 +293,8 @@ Public Class LisTests
                 exceptions(cell.Item2, cell.Item1).Value = cell.Item3
             Next
             Part(Of RadioButton)(form, "RadioButtonTextFile").Checked = True
+            ' A connection already open when the button is clicked does not stop the import.
+            RegisterMicrosoftVisualStudio.Conn.Open()
             Run(form, "ButtonImportException_Click", form, EventArgs.Empty)
             Assert.Equal(3L, TestDatabase.Scalar("select count(*) from DataImportData"))
             Assert.Equal("T1 9.9 admin, T2 9.9 admin", TestDatabase.Scalar("select group_concat(TestCode || ' ' || EstimatedValue || ' ' || TestBy, ', ') from (select * from TestResult order by TestCode)"))
