@@ -233,7 +233,7 @@ Partial Public Class Airline_Payment_Collection
         SqlText = "Declare @ReceiptNo varchar(12)=(select ? + right(Year(getdate()),2) + (select right('00000000'+cast(isnull(max(right(ReceiptNo,8)),0)+1 as varchar(10)),8) as ReceiptNo from [Airline_Payment_Collection] where ReceiveFromType=? and year(EntryOn)=Year(getdate()))); " &
             "INSERT INTO [Airline_Payment_Collection]([ReceiptNo],[ReceiveDate],[ReceiveFromType],[ReceiveFrom],[ReceiveFromContact],[Currency],[CashPayment],[OtherPayment],[OtherPaymentMethod],[OtherPaymentDetails],[Note],[EntryBy],[InvoiceNumber],[PNR],[FlightNumber],[ExcessWeight],[Station],[Sector],[TicketNo],[FlightDate],[Branch],[Location],[ORG],[DEST],[BankCardNo],[AuthorizationCode],[ReceiveFromID],[PSSRefNo]) VALUES(" &
             "@ReceiptNo,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,'','',?,?,?,?,?,?,?,?,?,'');" &
-            If(FromType = "Customer", " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Name=?;", "") & " Select @ReceiptNo as MoneyReceipt;"
+            If(FromType = "Customer", " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Code=?;", "") & " Select @ReceiptNo as MoneyReceipt;"
         Try
             cmd = New OleDbCommand(SqlText, Conn)
             For Each Value As Object In New Object() {Code, FromType, DateTimePickerReceiveDate.Value.Date, FromType, ComboBoxReceiveFrom.Text, TextBoxReceiveFromContact.Text, ComboboxCurrency.Text, Val(TextBoxCashPayment.Text), Val(TextBoxOtherPayment.Text), ComboBoxOtherPaymentMethod.Text,
@@ -245,7 +245,7 @@ Partial Public Class Airline_Payment_Collection
             Next
             If FromType = "Customer" Then
                 cmd.Parameters.AddWithValue("?", Val(TextBoxCashPayment.Text) + Val(TextBoxOtherPayment.Text))
-                cmd.Parameters.AddWithValue("?", ComboBoxReceiveFrom.Text)
+                cmd.Parameters.AddWithValue("?", If(ComboBoxReceiveFrom.SelectedValue, "").ToString)
             End If
             da.SelectCommand = cmd
             If ds.Tables("ReceiptNo") IsNot Nothing Then ds.Tables("ReceiptNo").Clear()

@@ -50,6 +50,27 @@ Public Class AirlineReceiptTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnOtherCustomerPaysOnAMoneyReceipt()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CurrentCredit) values ('C1', 'Acme Ltd', 5000), ('C2', 'Acme Ltd', 5000)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New Airline_Payment_Collection
+            Part(Of ComboBox)(form, "ComboBoxReceiptSample").Text = "Others Collection - OC"
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxCode").Text = "C1"
+            Part(Of ComboBox)(form, "ComboboxCurrency").Text = "BDT"
+            Part(Of TextBox)(form, "TextBoxCashPayment").Text = "3000"
+            Part(Of CheckBox)(form, "CheckBoxDisplayReport").Checked = True
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Customer Acme Ltd C1 3000", TestDatabase.Scalar("select ReceiveFromType || ' ' || ReceiveFrom || ' ' || ReceiveFromID || ' ' || CashPayment from Airline_Payment_Collection"))
+            ' Only the customer on the receipt pays, not another one of the same name.
+            Assert.Equal("C1 2000, C2 5000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        End Using
+    End Sub
+
     <Theory>
     <InlineData(GetType(Airline_Payment_Collection_IC), "IC")>
     <InlineData(GetType(Airline_Payment_Collection_MailParcel), "MP")>
