@@ -214,7 +214,7 @@ Public Class Airline_Payment_Collection_Edit
         da.Fill(ds, "ParcelStatus")
         With ds.Tables("ParcelStatus")
             If .Rows(0)("ReceiveFromType") = "MP" Then
-                cName = ds.Tables("ParcelStatus").Rows(0)("ReceiveFrom")
+                cName = ds.Tables("ParcelStatus").Rows(0)("ReceiveFromID")
                 cAmount = .Rows(0)("CashPayment") + .Rows(0)("OtherPayment")
             End If
         End With
@@ -222,7 +222,7 @@ Public Class Airline_Payment_Collection_Edit
         If ButtonVoid.Text = "Void" Then
             sqlStr = "UPDATE [Airline_Payment_Collection] SET [PaymentStatus] = 0, PaymentStatusUpdateFor='" & TextBoxPaymentStatusUpdateFor.Text & "', PaymentStatusUpdateBy='" & Username & "', PaymentStatusUpdateOn=getdate() WHERE  ReceiptNo = '" & TextBoxReceiptNumber.Text & "'; UPDATE AlnoLia_VOID_Requests set VoidOn=getdate(), VoidBy='" & Username & "' WHERE [Module]='Airline' and [RequestForm]='PaymentCollection' and ID = '" & TextBoxReceiptNumber.Text & "';"
             If cName <> "" Then
-                sqlStr = sqlStr & " Update Customer Set CurrentCredit=coalesce(CurrentCredit,0)+? Where Customer_Name=?;"
+                sqlStr = sqlStr & " Update Customer Set CurrentCredit=coalesce(CurrentCredit,0)+? Where Customer_Code=?;"
                 cmdS.Parameters.AddWithValue("@Amount", cAmount)
                 cmdS.Parameters.AddWithValue("@CustomerName", cName)
             End If
@@ -230,7 +230,7 @@ Public Class Airline_Payment_Collection_Edit
         If ButtonVoid.Text = "Unvoid" Then
             sqlStr = "UPDATE [Airline_Payment_Collection] SET PaymentStatus = 1, PaymentStatusUpdateFor='" & TextBoxPaymentStatusUpdateFor.Text & "', PaymentStatusUpdateBy='" & Username & "', PaymentStatusUpdateOn=getdate() WHERE  ReceiptNo = '" & TextBoxReceiptNumber.Text & "';UPDATE AlnoLia_VOID_Requests set VoidOn=NULL, VoidBy=NULL, RequestStatus=NULL, Remarks=NULL WHERE [Module]='Airline' and [RequestForm]='PaymentCollection' and ID = '" & TextBoxReceiptNumber.Text & "';"
             If cName <> "" Then
-                sqlStr = sqlStr & " Update Customer Set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Name=?;"
+                sqlStr = sqlStr & " Update Customer Set CurrentCredit=coalesce(CurrentCredit,0)-? Where Customer_Code=?;"
                 cmdS.Parameters.AddWithValue("@Amount", cAmount)
                 cmdS.Parameters.AddWithValue("@CustomerName", cName)
             End If

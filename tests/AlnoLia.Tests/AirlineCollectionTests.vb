@@ -35,4 +35,28 @@ Public Class AirlineCollectionTests
             Assert.Equal(receipt & " MR Sky Travels A01 INV-7 BDT 5000 0 1 admin", TestDatabase.Scalar("select ReceiptNo || ' ' || ReceiveFromType || ' ' || ReceiveFrom || ' ' || ReceiveFromID || ' ' || InvoiceNumber || ' ' || Currency || ' ' || CashPayment || ' ' || OtherPayment || ' ' || PaymentStatus || ' ' || EntryBy from Airline_Payment_Collection"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AMailParcelCustomersReceiptIsVoidedAndUnvoided()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CurrentCredit) values ('C1', 'Acme Ltd', 2000), ('C2', 'Acme Ltd', 5000)")
+        TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, ReceiveFromID, CashPayment, OtherPayment, PaymentStatus) values ('MP2600000001', '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00', 'MP', 'Acme Ltd', 'C1', 3000, 0, 1)")
+        ' Opened as Main's Edit > MP does.
+        Using prompts As New Prompts(DialogResult.Yes), form As New Airline_Payment_Collection_Edit
+            form.Text = "Edit MP"
+            form.Show()
+            Application.DoEvents()
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Dim pick As MethodInfo = form.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+            grid.CurrentCell = grid("ReceiptNo", 0)
+            pick.Invoke(form, {grid, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+            Part(Of Button)(form, "ButtonVoid").PerformClick()
+            ' Only the customer on the receipt owes again what it had paid, not another one of the same name.
+            Assert.Equal("C1 5000, C2 5000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
+            grid.CurrentCell = grid("ReceiptNo", 0)
+            pick.Invoke(form, {grid, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+            Part(Of Button)(form, "ButtonVoid").PerformClick()
+            Assert.Equal("C1 2000, C2 5000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
+        End Using
+    End Sub
 End Class
