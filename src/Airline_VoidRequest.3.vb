@@ -92,7 +92,7 @@ Partial Public Class Airline_VoidRequest
         ' As the edit screens do, a customer's credit gives back what the record had put on it: an MP
         ' receipt had lowered it, a corporate parcel had raised it.
         Dim Credit As String = ""
-        If TextBoxRequestForm.Text = "PaymentCollection" Then Credit = " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)+(select coalesce(CashPayment,0)+coalesce(OtherPayment,0) from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1) Where Customer_Name=(select ReceiveFrom from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1);"
+        If TextBoxRequestForm.Text = "PaymentCollection" Then Credit = " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)+(select coalesce(CashPayment,0)+coalesce(OtherPayment,0) from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1) Where Customer_Code=(select ReceiveFromID from Airline_Payment_Collection where ReceiptNo=? and ReceiveFromType='MP' and PaymentStatus=1);"
         If TextBoxRequestForm.Text = "MailParcel" Then Credit = " Update Customer set CurrentCredit=coalesce(CurrentCredit,0)-(select coalesce(NetBill,0) from Airline_Mail_Parcel where ParcelID=? and ParcelSenderType='Corporate' and Active=1) Where Customer_Name=(select ParcelSender from Airline_Mail_Parcel where ParcelID=? and ParcelSenderType='Corporate' and Active=1);"
         Dim Values As New List(Of Object)
         If Credit <> "" Then Values.AddRange({TextBoxReceiptNumber.Text, TextBoxReceiptNumber.Text})

@@ -9,8 +9,8 @@ Public Class AirlineVoidRequestTests
     <Fact>
     Public Sub ARequestedReceiptIsVoidedAndAParcelsRequestTurnedDown()
         TestDatabase.Fresh()
-        TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, CashPayment, PaymentStatus) values ('MR1', '2026-01-05 00:00:00', 'MP', 'Acme Ltd', 5000, 1)")
-        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CurrentCredit) values ('C1', 'Acme Ltd', 1000)")
+        TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, ReceiveFromID, CashPayment, PaymentStatus) values ('MR1', '2026-01-05 00:00:00', 'MP', 'Acme Ltd', 'C1', 5000, 1)")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CurrentCredit) values ('C1', 'Acme Ltd', 1000), ('C2', 'Acme Ltd', 1000)")
         TestDatabase.Scalar("insert into Airline_Mail_Parcel (ParcelID, ParcelDate, ParcelSender, NetBill, Active) values ('7', '2026-01-05 00:00:00', 'Rahim', 800, 1)")
         TestDatabase.Scalar("insert into AlnoLia_VOID_Requests (Module, RequestForm, ID, Date, RequestFor, EntryBy) values ('Airline', 'PaymentCollection', 'MR1', '2026-01-05 00:00:00', 'Double entry', 'karim'), ('Airline', 'MailParcel', '7', '2026-01-05 00:00:00', 'Wrong weight', 'karim')")
         Using prompts As New Prompts(DialogResult.Yes), form As New Airline_VoidRequest
@@ -25,8 +25,8 @@ Public Class AirlineVoidRequestTests
             Assert.Equal("MR1 Acme Ltd 5000", receipts("ReceiptNo", 0).Value & " " & receipts("ReceiveFrom", 0).Value & " " & receipts("CashPayment", 0).Value)
             Part(Of Button)(form, "ButtonVoid").PerformClick()
             Assert.Equal("0 Double entry admin", TestDatabase.Scalar("select PaymentStatus || ' ' || PaymentStatusUpdateFor || ' ' || PaymentStatusUpdateBy from Airline_Payment_Collection"))
-            ' The customer owes again what the voided receipt had paid.
-            Assert.Equal(6000L, TestDatabase.Scalar("select CurrentCredit from Customer"))
+            ' The customer on the receipt owes again what it had paid, not another one of the same name.
+            Assert.Equal("C1 6000, C2 1000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
             Assert.Equal({"MailParcel 7"}, pending.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("RequestForm").Value & " " & r.Cells("ID").Value).ToArray())
 
             pick.Invoke(form, {pending, New DataGridViewCellEventArgs(0, 0)})
