@@ -103,6 +103,7 @@ Partial Public Class StockInProductReturn
 
             Catch myerror As Exception
                 Conn.Close()
+                MessageBox.Show(myerror.Message, belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 UpdateInvoiceDueAmount(TextBoxInvoiceNumber.Text, TextBoxSaleDate.Text)
                 txtProductCode.Text = ""
                 TextBoxSaleDate.Text = ""
@@ -114,6 +115,7 @@ Partial Public Class StockInProductReturn
             End Try
 
             Conn.Close()
+            UpdateInvoiceDueAmount(TextBoxInvoiceNumber.Text, TextBoxSaleDate.Text)
             If Me.Text = "Product return in sale" Then
                 Try
                     ReturnProductName(NumberOfProductReturned) = txtProductCode.Text
