@@ -15,7 +15,7 @@ Partial Public Class StockInProductReturn
             ' A line's refund may not exceed quantity times unit price less its discount percent.
             ' For example, 3 × 100 at 10% gives 300 − 30 = 270.00. An amount below this cap is
             ' left as entered. Only too high an amount is lowered.
-            If (Val(DataGridView2.Item("RETURN_AMOUNT", e.RowIndex).Value) > Val(Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) - (Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_DISCOUNT_P", e.RowIndex).Value)) / 100)) Then
+            If (Val(Convert.ToString(DataGridView2.Item("RETURN_AMOUNT", e.RowIndex).Value).Replace(",", "")) > Val(Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) - (Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_DISCOUNT_P", e.RowIndex).Value)) / 100)) Then
                 ' The value is stored as N2 text, so amounts of 1,000 or more carry group commas.
                 ' The totals below strip these commas before parsing.
                 DataGridView2.Item("RETURN_AMOUNT", e.RowIndex).Value = Val(Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) - (Val(DataGridView2.Item("RETURN_QUNTITY", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_UNIT_PRICE", e.RowIndex).Value) * Val(DataGridView2.Item("RETURN_DISCOUNT_P", e.RowIndex).Value)) / 100).ToString("N2")
