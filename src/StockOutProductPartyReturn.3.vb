@@ -239,10 +239,9 @@ Partial Public Class StockOutProductPartyReturn
         With DataGridViewMaterialReceive
             ItemName = .Item(.Columns("ITEM_CODE").Index, RowIndex).Value
             price = .Item(.Columns("ITEM_PRICE").Index, RowIndex).Value
-            ' The return date and entry time are kept as display text, and deleteRecord matches
-            ' rows on that text.
-            ReceivedDate = .Item(.Columns("RETURN_DATE").Index, RowIndex).FormattedValue
-            EntryOn = .Item(.Columns("ENTRY_ON").Index, RowIndex).FormattedValue
+            ' The return date and entry time are kept as their stored values, not display text.
+            ReceivedDate = .Item(.Columns("RETURN_DATE").Index, RowIndex).Value
+            EntryOn = .Item(.Columns("ENTRY_ON").Index, RowIndex).Value
             qty = .Item(.Columns("QUANTITY").Index, RowIndex).Value
             ItemReceiveDate = .Item(.Columns("ReceiveDate").Index, RowIndex).Value
             ItemExpireDate = .Item(.Columns("ExpireDate").Index, RowIndex).Value
@@ -266,11 +265,23 @@ Partial Public Class StockOutProductPartyReturn
     Private Sub DataGridViewMaterialReceive_UserDeletingRow(ByVal sender As Object, ByVal e As DataGridViewRowCancelEventArgs) Handles DataGridViewMaterialReceive.UserDeletingRow
 
         If MessageBox.Show("Are you sure to delete this record?", belnelor, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+            With e.Row
+                ItemName = .Cells("ITEM_CODE").Value
+                price = .Cells("ITEM_PRICE").Value
+                ReceivedDate = .Cells("RETURN_DATE").Value
+                EntryOn = .Cells("ENTRY_ON").Value
+                qty = .Cells("QUANTITY").Value
+                ItemReceiveDate = .Cells("ReceiveDate").Value
+                ItemExpireDate = .Cells("ExpireDate").Value
+                ItemCostPrice = .Cells("CostPrice").Value
+                ItemBatch = .Cells("dgvBatch").Value
+            End With
             ' Whether the database delete runs is decided here and read in UserDeletedRow once the
             ' grid has removed the row.
             bDeleteRecords = True
         Else
             bDeleteRecords = False
+            e.Cancel = True
         End If
     End Sub
 #End Region
@@ -278,8 +289,7 @@ Partial Public Class StockOutProductPartyReturn
 #Region "Delete Stock Out By Product Code from Stock Out Product Party Return Table"
     Private Sub deleteRecord()
         ' Every DELETE parameter comes from the form fields set in
-        ' DataGridViewMaterialReceive_RowHeaderMouseClick, so they describe the row last clicked
-        ' by its header.
+        ' DataGridViewMaterialReceive_UserDeletingRow, so they describe the row being deleted.
         Dim cmd1 As OleDbCommand = New OleDbCommand(SqlText, Conn)
         Dim SqlStringDelete As String
         ' OLE DB ignores parameter names and binds each ? by position. The 14 values added below
