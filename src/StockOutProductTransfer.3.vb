@@ -73,10 +73,11 @@ Partial Public Class StockOutProductTransfer
             ' Constraints are relaxed because the joined columns repeat master and product values
             ' on every line, which could break keys inferred on the table.
             ds.EnforceConstraints = False
-            ' Clearing all tables also drops RECEIVINGPRODUCT, RequisitionList and the other
-            ' tables this form reads. FillProductList must run again before the product lookups
-            ' can find anything.
-            ds.Tables.Clear()
+            ' Only the previous report table is dropped, so RECEIVINGPRODUCT, RequisitionList and
+            ' the other tables this form reads stay available to the product lookups.
+            If Not ds.Tables("Report") Is Nothing Then
+                ds.Tables.Remove("Report")
+            End If
             da.Fill(ds, "Report")
         Catch ex As OleDbException
             ' The cursor is reset here because the Return skips the reset at the end of the
@@ -232,7 +233,7 @@ Partial Public Class StockOutProductTransfer
                 ' Only an exact code match fills the row, and only the first match is used. With
                 ' no match the row is left as it was.
                 If e.ColumnIndex = DataGridView1.Columns("ProductCodeSearch").Index Then
-                    foundRows = ds.Tables("RECEIVINGPRODUCT").Select("Product_Code='" & DataGridView1.Item(DataGridView1.Columns("ProductCodeSearch").Index, e.RowIndex).Value & "'")
+                    foundRows = ds.Tables("RECEIVINGPRODUCT").Select("Product_Code='" & Replace(Convert.ToString(DataGridView1.Item(DataGridView1.Columns("ProductCodeSearch").Index, e.RowIndex).Value), "'", "''") & "'")
                     If foundRows.Length > 0 Then
                         DataGridView1.Item("ProductCode", e.RowIndex).Value = foundRows(0).Item("Product_Code")
                         DataGridView1.Item("dgvProductName", e.RowIndex).Value = foundRows(0).Item("Product_Name")
@@ -300,8 +301,8 @@ Partial Public Class StockOutProductTransfer
                 ' the change handler runs.
                 DataGridView1.Item("Qty", DatagridProductNameRow).Value = 0
                 DataGridView1.Item("Batch", DatagridProductNameRow).Value = ""
-                DataGridView1.Item("BatchQuantity", DataGridView1.CurrentRow.Index).Value = ""
-                DataGridView1.Item("BatchReceiveDate", DataGridView1.CurrentRow.Index).Value = ""
+                DataGridView1.Item("BatchQuantity", DatagridProductNameRow).Value = ""
+                DataGridView1.Item("BatchReceiveDate", DatagridProductNameRow).Value = ""
 
             End If
             ComboBoxProductName.Visible = False
