@@ -115,6 +115,7 @@ Partial Public Class StockOutProductTransferDepartment
             Me.TextBoxChallanNo.Text = RegisterMicrosoftVisualStudio.ds.Tables("NeWChallanGen").Rows(0).Item(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+            Exit Sub
         End Try
 
         Me.DateTimePickerTransferDate.Value = Now
