@@ -102,6 +102,8 @@ Partial Public Class StockOutProductTransferDepartment
             ' RequisitionList, so product lookups need FillProductList again after printing.
             ds.EnforceConstraints = False
             ds.Tables.Clear()
+            FillProductList()
+            da.SelectCommand = cmd
 
             da.Fill(ds, "Report") ''table name
         Catch ex As OleDbException
@@ -344,8 +346,8 @@ Partial Public Class StockOutProductTransferDepartment
 
                 DataGridView1("Batch", DatagridProductNameRow).Value = ""
 
-                DataGridView1("BatchQuantity", DataGridView1.CurrentRow.Index).Value = ""
-                DataGridView1("BatchReceiveDate", DataGridView1.CurrentRow.Index).Value = ""
+                DataGridView1("BatchQuantity", DatagridProductNameRow).Value = ""
+                DataGridView1("BatchReceiveDate", DatagridProductNameRow).Value = ""
 
             End If
 
