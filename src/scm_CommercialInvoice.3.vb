@@ -228,17 +228,26 @@ Partial Public Class scm_CommercialInvoice
         cmd.Parameters.AddWithValue("?", TextBoxPartialShipment.Text)
         cmd.Parameters.AddWithValue("?", TextBoxTolarence.Text)
         cmd.Parameters.AddWithValue("?", TextBoxExporterBankSwiftCode.Text)
-        ' The header and the items run as separate statements with no transaction. If an item
-        ' insert fails, the header and any items already written stay in the database, and the
-        ' message box is the only report. Open also sits outside the Try, so a connection failure
-        ' is not caught here.
-        Conn.Open()
+        ' The header and the items run in one transaction. If any insert fails, everything
+        ' written so far is rolled back, and the message box is the only report.
+        Dim tx As OleDbTransaction = Nothing
         Try
+            Conn.Open()
+            tx = Conn.BeginTransaction()
+            cmd.Transaction = tx
             RowAffected = cmd.ExecuteNonQuery()
             For Each itemCmd As OleDbCommand In itemCommands
+                itemCmd.Transaction = tx
                 RowAffected += itemCmd.ExecuteNonQuery()
             Next
+            tx.Commit()
         Catch ex As Exception
+            If tx IsNot Nothing Then
+                Try
+                    tx.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show(ex.Message)
             ' The Try has no Finally, so the connection is closed here before leaving.
             Conn.Close()
