@@ -35,12 +35,15 @@ Partial Public Class scm_CommercialInvoice
             sqlComm.CommandType = CommandType.Text
             sqlComm.CommandText = sqlQuery
             Conn.Open()
+            Dim tran As OleDbTransaction = Conn.BeginTransaction()
+            sqlComm.Transaction = tran
             Try
                 rowAffected = sqlComm.ExecuteNonQuery()
                 For i As Integer = 0 To DataGridView1.Rows.Count - 2
                     If Val(DataGridView1.Item("Quantity", i).Value) > 0 Then
                         Using itemComm As New OleDbCommand(str2, Conn)
                             itemComm.CommandType = CommandType.Text
+                            itemComm.Transaction = tran
                             itemComm.Parameters.AddWithValue("?", CellText(DataGridView1.Item("PlanNo", i).Value))
                             itemComm.Parameters.AddWithValue("?", CellText(DataGridView1.Item("StyleNo", i).Value))
                             itemComm.Parameters.AddWithValue("?", CellText(DataGridView1.Item("BuyerProposedDeliveryDate", i).Value))
@@ -64,7 +67,12 @@ Partial Public Class scm_CommercialInvoice
                         End Using
                     End If
                 Next
+                tran.Commit()
             Catch ex As Exception
+                Try
+                    tran.Rollback()
+                Catch
+                End Try
                 MessageBox.Show(ex.Message)
                 Conn.Close()
                 Exit Sub
