@@ -5,9 +5,9 @@ Partial Public Class scm_CommercialInvoice
 
         Dim frm As New FormGeneralSearch
         gSearchValue = ""
-        ' Appending 23:59:59.999 makes the range take in the whole To day: with To set to 5 March,
-        ' entries up to the last millisecond of 5 March match.
-        SqlText = "select * from scm_CommercialInvoice Where EntryOn>='" & DTPFrom.Value.Date & "' and EntryOn<='" & CDate(DTPTo.Value.Date & " 23:59:59.999") & "'"
+        ' Bounding by the start of the day after To makes the range take in the whole To day: with
+        ' To set to 5 March, entries up to the last millisecond of 5 March match.
+        SqlText = "select * from scm_CommercialInvoice Where EntryOn>='" & DTPFrom.Value.Date & "' and EntryOn<'" & DTPTo.Value.Date.AddDays(1) & "'"
         frm.PassQuery(SqlText)
 
 
@@ -21,7 +21,7 @@ Partial Public Class scm_CommercialInvoice
             Exit Sub
         End If
 
-        If Not IsNothing(DataGridView1.CurrentRow.Index) Then
+        If Not IsNothing(DataGridView1.CurrentRow) Then
             DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
         End If
     End Sub
