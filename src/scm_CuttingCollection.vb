@@ -158,10 +158,9 @@ Public Class scm_CuttingCollection
 
             CrReport.Load(ResourcePath & "\Reports\CrystalReport_scm_CuttingDistribution.rpt")
             CrReport.SetDataSource(ds.Tables("Report"))
-            ' An empty result makes Rows(0) throw; the catch shows the message and no report
-            ' opens.
-            CrReport.SetParameterValue("DateFrom", ds.Tables("Report").Rows(0)("EntryOn"))
-            CrReport.SetParameterValue("DateTo", ds.Tables("Report").Rows(0)("EntryOn"))
+            ' The date parameters show the range passed in, not the entry dates of the rows.
+            CrReport.SetParameterValue("DateFrom", DateFrom)
+            CrReport.SetParameterValue("DateTo", DateTo)
             CrReport.SetParameterValue("UserName", UserName)
             CrReport.SetParameterValue("Company", companyTitle)
 
