@@ -3,6 +3,8 @@ Imports ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio
 Partial Public Class scm_CuttingDistribution
     Inherits System.Windows.Forms.Form
 
+    Private LoadingRow As Boolean = False
+
 
     Private Sub ShowScheduleStyleItems(ScheduleNo As String, DeptName As String, StyleNo As String, BPDDate As String)
         Try
@@ -283,6 +285,7 @@ Partial Public Class scm_CuttingDistribution
     ''' combo, whatever the style.
     ''' </summary>
     Private Sub ComboBoxItemBatch_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxItemBatch.SelectedIndexChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemBatch", i).Value = ComboBoxItemBatch.Text
@@ -291,6 +294,7 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     Private Sub ComboBoxItemUnit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxItemUnit.SelectedIndexChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemUnit", i).Value = ComboBoxItemUnit.Text
@@ -299,6 +303,7 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     Private Sub ComboBoxItemGrade_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxItemGrade.SelectedIndexChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemGrade", i).Value = ComboBoxItemGrade.Text
@@ -310,6 +315,7 @@ Partial Public Class scm_CuttingDistribution
     ''' Writes the raw text, whereas ShowScheduleStyleItems stores the Val of the same box.
     ''' </summary>
     Private Sub TextBoxItemSize_TextChanged(sender As Object, e As EventArgs) Handles TextBoxItemDistributionSize.TextChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemDistributionSize", i).Value = TextBoxItemDistributionSize.Text
@@ -318,6 +324,7 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     Private Sub TextBoxItemWeight_TextChanged(sender As Object, e As EventArgs) Handles TextBoxItemDistributionWeight.TextChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemDistributionWeight", i).Value = TextBoxItemDistributionWeight.Text
@@ -326,6 +333,7 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     Private Sub ComboBoxItemThikness_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxItemThikness.SelectedIndexChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("Thikness", i).Value = ComboBoxItemThikness.Text
@@ -334,6 +342,7 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     Private Sub TextBoxItemDistributionQuantity_TextChanged(sender As Object, e As EventArgs) Handles TextBoxItemDistributionQuantity.TextChanged
+        If LoadingRow Then Exit Sub
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Item("ItemName", i).Value = ComboBoxItemName.Text Then
                 DataGridView1.Item("ItemDistributionQuantity", i).Value = Val(TextBoxItemDistributionQuantity.Text)
@@ -371,12 +380,14 @@ Partial Public Class scm_CuttingDistribution
     End Sub
 
     ''' <summary>
-    ''' Loads the clicked row into the editors. Each assignment fires that editor's change handler,
-    ''' which writes values back to the grid, e.g. the style quantity recomputes quantities for the
-    ''' whole style.
+    ''' Loads the clicked row into the editors. The style editors' change handlers write values back
+    ''' to the grid, e.g. the style quantity recomputes quantities for the whole style; the item
+    ''' editors' handlers skip while LoadingRow is set, so other styles keep their item values.
     ''' </summary>
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
+        LoadingRow = True
+        Try
         ComboBoxStyleNo.Text = DataGridView1.Item("dgvStyleNo", e.RowIndex).Value & " # " & DataGridView1.Item("BuyerProposedDeliveryDate", e.RowIndex).Value
         ComboBoxItemName.Text = DataGridView1.Item("ItemName", e.RowIndex).Value
         TextBoxStyleQty.Text = DataGridView1.Item("dgvStyleQty", e.RowIndex).Value
@@ -392,6 +403,9 @@ Partial Public Class scm_CuttingDistribution
         ComboBoxItemBatch.Text = DataGridView1.Item("ItemBatch", e.RowIndex).Value
         TextBoxWagesRate.Text = DataGridView1.Item("WagesRate", e.RowIndex).Value
         ComboBoxItemUnit.Text = DataGridView1.Item("ItemUnit", e.RowIndex).Value
+        Finally
+            LoadingRow = False
+        End Try
     End Sub
 
     Private Sub ButtonStatus_Click(sender As Object, e As EventArgs)
