@@ -3,6 +3,7 @@ Partial Public Class scm_CuttingDistribution
     Inherits System.Windows.Forms.Form
 
     Private Sub ShowToken(ByVal DistributionID As String)
+        Dim crpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
 
             ' The NULL varbinary column gives the filled table a DistributionIDBarcode column, so
@@ -35,7 +36,7 @@ Partial Public Class scm_CuttingDistribution
             Next
             imageData = Nothing
 
-            Dim crpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument()
+            crpt = New CrystalDecisions.CrystalReports.Engine.ReportDocument()
             crpt.Load(ResourcePath + "\Reports\CrystalReport_scm_DistributionToken.rpt")
             crpt.SetDataSource(ds.Tables("Report"))
 
@@ -53,6 +54,10 @@ Partial Public Class scm_CuttingDistribution
             Report.Show()
 
         Catch ex As Exception
+            If crpt IsNot Nothing Then
+                crpt.Close()
+                crpt.Dispose()
+            End If
             MessageBox.Show(ex.Message)
         End Try
     End Sub
