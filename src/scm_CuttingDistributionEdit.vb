@@ -259,7 +259,6 @@ Public Class scm_CuttingDistributionEdit
 
         Conn.Close()
         MessageBox.Show("Record saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        TextBoxStatusUpdateFor.Text = ""
 
         FillRecords()
 
@@ -268,6 +267,7 @@ Public Class scm_CuttingDistributionEdit
         If Me.ButtonVoid.Text = "Send VOID Request" Then
             SendEmail_MailParcel()
         End If
+        TextBoxStatusUpdateFor.Text = ""
     End Sub
 
     Private Sub ButtonShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonShow.Click
@@ -309,14 +309,14 @@ Public Class scm_CuttingDistributionEdit
                 Exit Sub
             End If
 
-            Dim MailSMTPClient As New System.Net.Mail.SmtpClient
+            Dim MailSMTPClient As System.Net.Mail.SmtpClient
             ' The CType calls throw on a NULL column. The Catch then shows the exception and
             ' nothing is sent.
             Dim NetworkCredentialUserName As String = CType(ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialUserName"), String)
             Dim NetworkCredentialPassword As String = CType(ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialPassword"), String)
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPHost").ToString.Trim
-            ' When SMTPPort is NULL, the port defaults to 465.
-            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort"))
+            ' When SMTPPort is NULL, the port defaults to 587.
+            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort"))
             Dim MailFrom As String = CType(ds.Tables("EmailCommunicationTable").Rows(0).Item("MailFrom"), String)
             Dim MailSubject As String = CType(ds.Tables("EmailCommunicationTable").Rows(0).Item("MailSubject"), String)
             Dim MailBody As String = CType(ds.Tables("EmailCommunicationTable").Rows(0).Item("MailBody"), String)
@@ -340,14 +340,16 @@ Public Class scm_CuttingDistributionEdit
             MailBody = MailBody & vbCrLf & "ID:" & TextBoxID.Text & vbCrLf & "Date: " & TextBoxDate.Text & vbCrLf & "For: " & TextBoxStatusUpdateFor.Text & vbCrLf & "Request By: " & UserFullName & " (" & UserName & ")" & vbCrLf & "Designation: " & UserDesignation
             Dim EmailValidator As New RegexUtilities
             Dim MailToArray As String() = TextBoxEmailTo.Text.ToString().Split(",")
-            For Each MailTo As String In MailToArray
-                ' Check if e-mail address valid
-                If EmailValidator.IsValidEmail(MailTo.Trim()) Then
-                    Dim EmailMessage As New System.Net.Mail.MailMessage(MailFrom, MailTo.Trim(), MailSubject, MailBody)
-                    MailSMTPClient.Send(EmailMessage)
-                    EmailMessage.Dispose()
-                End If
-            Next
+            Using MailSMTPClient
+                For Each MailTo As String In MailToArray
+                    ' Check if e-mail address valid
+                    If EmailValidator.IsValidEmail(MailTo.Trim()) Then
+                        Using EmailMessage As New System.Net.Mail.MailMessage(MailFrom, MailTo.Trim(), MailSubject, MailBody)
+                            MailSMTPClient.Send(EmailMessage)
+                        End Using
+                    End If
+                Next
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -562,11 +564,12 @@ Public Class scm_CuttingDistributionEdit
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
         If e.RowIndex = -1 Then Exit Sub
-        ' A cell click sets the search column and the button mode but does not fill the ID and
-        ' date boxes. Only a row-header double-click does.
+        ' A cell click sets the search column, and the button mode only for the row already in the
+        ' ID box, but does not fill the ID and date boxes. Only a row-header double-click does.
         If e.ColumnIndex <> -1 Then
             GroupBoxSearch.Text = "Search by - " + DataGridView1.Columns(e.ColumnIndex).HeaderText
             col = e.ColumnIndex
+            If Convert.ToString(DataGridView1.Item("CuttingDistributionID", e.RowIndex).Value) <> TextBoxID.Text Then Exit Sub
             If Me.Text = "Prepare VOID Request" Then
                 ButtonVoid.Enabled = IIf(DataGridView1.Item("DistributionStatus", e.RowIndex).Value, True, False)
             Else
