@@ -267,8 +267,8 @@ Partial Public Class scm_DepartmentItemReceive
         PrintReport()
     End Sub
     Private Sub PrintReport()
-        ' Nothing is printed when the grid has no rows.
-        If DataGridView1.Rows.Count <= 0 Then Exit Sub
+        ' Nothing is printed when the grid has no rows besides the new-entry row.
+        If DataGridView1.Rows.Count <= 1 Then Exit Sub
         ' OLE DB parameters bind by position to the ?, so the "@InvoiceNo" name is not used for
         ' matching.
         SqlText = "Exec scm_spReports @ReportName='scmDepartmentItemReceive', @DateFrom='1/1/2000', @DateTo='1/1/2030', @Administrator=1, @EntryBy='', @InvoiceNo=?, @ID='', @ReceiptNumber='', @ReceiveFromType='IC', @Branch='', @Location='', @Currency='', @PaymentMethod=''"
