@@ -12,7 +12,7 @@ Partial Public Class scm_DepartmentItemReceive
         If DataGridView1.Rows.Count = 1 Then
             Exit Sub
         End If
-        If Not IsNothing(DataGridView1.CurrentRow.Index) Then
+        If DataGridView1.CurrentRow IsNot Nothing AndAlso Not DataGridView1.CurrentRow.IsNewRow Then
             DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
         End If
     End Sub
@@ -119,7 +119,7 @@ Partial Public Class scm_DepartmentItemReceive
                 ' ExecuteNonQuery.
                 MasterList = "Delete from [scm_DepartmentItemReceiveDraft] where CHALLAN_NUMBER=?;"
                 AddTextParameter(cmd, TextBoxInvoiceNumber.Text.Trim)
-                MasterList = MasterList & "UPDATE scm_DepartmentItemReceiveMasterDraft SET [RECEIVE_DATE]=?,[ORDER_REF_NUMBER]=?,[RECEIVED_BY]=?,[REMARKS]=?,[ENTRY_BY]=?,[TotalTradePrice]=?,[TotalSalePrice]=?,[TotalVAT]=?,[LessDiscountAmount]=?,[NetInvoiceAmount]=?,[AdjustmentAmount]=?,TotalVATModified=?,NetInvoiceAmountModified=?,GRN=?,TotalChallanCash='0' WHERE [CHALLAN_NUMBER]=?;"
+                MasterList = MasterList & "UPDATE scm_DepartmentItemReceiveMasterDraft SET [RECEIVE_DATE]=?,[ORDER_REF_NUMBER]=?,[RECEIVED_BY]=?,[REMARKS]=?,[ENTRY_BY]=?,[TotalTradePrice]=?,[TotalSalePrice]=?,[TotalVAT]=?,[LessDiscountAmount]=?,[NetInvoiceAmount]=?,[AdjustmentAmount]=?,TotalVATModified=?,NetInvoiceAmountModified=?,GRN=?,TotalChallanCash='0',[ReceiveFrom]=?,[InvoiceType]=?,[InvoiceDueDate]=?,[ReceiveAt]=? WHERE [CHALLAN_NUMBER]=?;"
                 AddTextParameter(cmd, CDate(DateTimePickerDeliveryDate.Value.Date & " " & DateTimePickerDeliveryTime.Value.ToLongTimeString()))
                 AddTextParameter(cmd, TextBoxOrderNo.Text)
                 AddTextParameter(cmd, TextBoxReceivedBy.Text)
@@ -134,6 +134,10 @@ Partial Public Class scm_DepartmentItemReceive
                 AddTextParameter(cmd, CDbl(TextBoxTotalVATModified.Text))
                 AddTextParameter(cmd, CDbl(TextBoxNetInvoiceAmountModified.Text))
                 AddTextParameter(cmd, TextBoxGRN.Text)
+                AddTextParameter(cmd, ComboBoxReceiveFrom.Text)
+                AddTextParameter(cmd, ComboBoxInvoiceType.Text)
+                AddTextParameter(cmd, DateTimePickerDueDate.Value.Date)
+                AddTextParameter(cmd, TextBoxReceiveAt.Text)
                 AddTextParameter(cmd, TextBoxInvoiceNumber.Text.Trim)
 
                 For I = 0 To DataGridView1.Rows.Count - 2
@@ -265,10 +269,11 @@ Partial Public Class scm_DepartmentItemReceive
     End Sub
 
     Private Sub ButtonDraftList_GotFocus(sender As Object, e As EventArgs) Handles ButtonDraftList.GotFocus
-        ' Appending "#" guarantees at least two parts, so index 1 exists even when nothing was
-        ' chosen. For example, "INV7#Store" becomes "INV7#Store#", giving invoice "INV7" and
-        ' source "Store", while "" becomes "#", giving two empty strings. The order matches the
-        ' first two selected columns, CHALLAN_NUMBER then ReceiveFrom.
+        ' With nothing chosen, the values already entered are kept. Appending "#" guarantees at
+        ' least two parts, so index 1 exists even when only one value was chosen. For example,
+        ' "INV7#Store" becomes "INV7#Store#", giving invoice "INV7" and source "Store". The order
+        ' matches the first two selected columns, CHALLAN_NUMBER then ReceiveFrom.
+        If gSearchValue = "" Then Exit Sub
         gSearchValue &= "#"
         ComboBoxReceiveFrom.Text = gSearchValue.Split("#")(1)
         TextBoxInvoiceNumber.Text = gSearchValue.Split("#")(0)
@@ -300,10 +305,9 @@ Partial Public Class scm_DepartmentItemReceive
             End If
             da.Fill(ds, "ExistingInvoiceRecords")
 
-            ' The grid is replaced only when the requisition has rows. An unknown number leaves
-            ' the current items in place.
+            ' The grid is cleared before the row check, so an unknown number leaves it empty.
+            DataGridView1.Rows.Clear()
             If (ds.Tables("ExistingInvoiceRecords").Rows.Count > 0) Then
-                DataGridView1.Rows.Clear()
 
                 With ds.Tables("ExistingInvoiceRecords")
 
@@ -333,6 +337,7 @@ Partial Public Class scm_DepartmentItemReceive
 
     Private Sub ButtonSearch_GotFocus(sender As Object, e As EventArgs) Handles ButtonSearch.GotFocus
         ' Same "#" padding as the draft list, so index 0 is safe on an empty value.
+        If gSearchValue = "" Then Exit Sub
         gSearchValue &= "#"
         TextBoxOrderNo.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""
