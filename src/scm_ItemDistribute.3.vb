@@ -159,6 +159,7 @@ Partial Public Class scm_ItemDistribute
         ' Runs on every change, including changes made in code. A requisition is looked up by
         ' number and department together, so a department is required first.
         If ComboBoxTransferTo.Text = "" Then
+            If TextBoxRequisitionNo.Text = "" Then Exit Sub
             MessageBox.Show("Select Transfer To", RegisterMicrosoftVisualStudio.belnelor)
             TextBoxRequisitionNo.Text = ""
             ComboBoxTransferTo.Focus()
@@ -380,8 +381,7 @@ Partial Public Class scm_ItemDistribute
 
         Catch ex As OleDbException
             Me.Cursor = Cursors.Default
-            MessageBox.Show(ex.Message)
-            Exit Sub
+            Throw
         End Try
 
 
