@@ -252,11 +252,21 @@ Partial Public Class scm_ItemReceive
              "Delete from [scm_ItemReceiveMasterDraft] where CHALLAN_NUMBER='" & TextBoxInvoiceNumber.Text.Trim & "' and SUPPLIER='" & SupplierCode & "';"
 
 
-        Conn.Open()
+        Dim tran As OleDb.OleDbTransaction = Nothing
         Try
+            Conn.Open()
+            tran = Conn.BeginTransaction()
+            cmd.Transaction = tran
             NoOfRowsAffected = cmd.ExecuteNonQuery()
+            tran.Commit()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If tran IsNot Nothing Then
+                Try
+                    tran.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show(ex.Message)
             Conn.Close()
             Exit Sub
