@@ -175,8 +175,8 @@ Partial Public Class scm_ItemReceive
                         TextBoxDisc_TrackFair.Text = .Rows(0).Item("Disc_TrackFair")
                         TextBoxDisc_Toggleing.Text = .Rows(0).Item("Disc_Toggleing")
 
-                        ' Unlike the final branch, this branch does not read RequisitionNo and
-                        ' MRRNo, so those boxes keep their earlier text.
+                        TextBoxRequisitionNo.Text = .Rows(0).Item("RequisitionNo")
+                        TextBoxMRRNo.Text = .Rows(0).Item("MRRNo")
                         TextBoxVerifiedBy.Text = .Rows(0).Item("VerifiedBy")
                         TextBoxApprovedBy.Text = .Rows(0).Item("ApprovedBy")
 
