@@ -21,12 +21,11 @@ Partial Public Class scm_ItemReceive
             ' uses the same table name.
             If ds.Tables("ExistingInvoiceRecords") IsNot Nothing Then ds.Tables("ExistingInvoiceRecords").Clear()
             da.Fill(ds, "ExistingInvoiceRecords")
+            ' The grid is cleared before the row check, so a number with no rows leaves it empty.
+            DataGridView1.Rows.Clear()
             If ds.Tables("ExistingInvoiceRecords").Rows.Count > 0 Then
 
 
-                ' The grid is cleared only when the requisition has rows. A number with no rows
-                ' leaves the previous items on screen.
-                DataGridView1.Rows.Clear()
                 With ds.Tables("ExistingInvoiceRecords")
 
                     Dim I As Integer = 0
@@ -64,8 +63,8 @@ Partial Public Class scm_ItemReceive
     End Sub
 
     Private Sub ButtonSearch_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSearch.GotFocus
-        ' Appending "#" makes Split always return at least two parts. An empty value becomes "#",
-        ' which splits into "" and "", so index 0 is always there.
+        If gSearchValue = "" Then Exit Sub
+        ' Appending "#" makes Split always return at least two parts, so index 0 is always there.
         gSearchValue += "#"
         ' Assigning the text raises TextBoxOrderNo_TextChanged, which loads the requisition items
         ' once frmshown is 1 and a supplier is set.
@@ -274,7 +273,7 @@ Partial Public Class scm_ItemReceive
             da.SelectCommand = cmd
             If ds.Tables("ExistingInvoiceRecords") IsNot Nothing Then ds.Tables("ExistingInvoiceRecords").Clear()
             da.Fill(ds, "ExistingInvoiceRecords")
-            ' Unlike LoadOrderItems, the grid is cleared before the row check, so an unknown or
+            ' As in LoadOrderItems, the grid is cleared before the row check, so an unknown or
             ' unapproved PO leaves the grid empty.
             DataGridView1.Rows.Clear()
             If ds.Tables("ExistingInvoiceRecords").Rows.Count > 0 Then
@@ -350,6 +349,7 @@ Partial Public Class scm_ItemReceive
     End Sub
 
     Private Sub ButtonInvoiceNumber_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInvoiceNumber.GotFocus
+        If gSearchValue = "" Then Exit Sub
         gSearchValue += "#"
         ' Same layout as ButtonLoadFinalInvoice_GotFocus: part 0 is the invoice number and part 1
         ' is the supplier name.
