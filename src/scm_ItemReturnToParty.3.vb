@@ -31,7 +31,7 @@ Partial Public Class scm_ItemReturnToParty
         ' throws.
         GroupBoxSearch.Text = "Search by - " & DataGridView1.Columns(0).HeaderText
         Me.WindowState = FormWindowState.Maximized
-        Me.txtProductCode.Focus()
+        Me.ActiveControl = Me.txtProductCode
     End Sub
 
 End Class
