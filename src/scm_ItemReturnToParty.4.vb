@@ -44,6 +44,7 @@ Partial Public Class scm_ItemReturnToParty
             bDeleteRecords = True
         Else
             bDeleteRecords = False
+            e.Cancel = True
         End If
     End Sub
 
@@ -66,15 +67,15 @@ Partial Public Class scm_ItemReturnToParty
         ' deleted return are added back to the chosen warehouse's columns. Only "Central",
         ' "Warehouse 2" and "Warehouse 3" add the UPDATE.
         If ComboBoxReturnFrom.Text = "Central" Then
-            vSqlString = vSqlString & "; update scm_Items set ItemStockInHand=ItemStockInHand+'" & qty & "', ItemStockInHandWeight=ItemStockInHandWeight+'" & item_weight & "',ItemStockInHandSize=ItemStockInHandSize+'" & item_size & "' Where ItemCode =?;"
+            vSqlString = vSqlString & "; IF @@ROWCOUNT > 0 update scm_Items set ItemStockInHand=ItemStockInHand+'" & qty & "', ItemStockInHandWeight=ItemStockInHandWeight+'" & item_weight & "',ItemStockInHandSize=ItemStockInHandSize+'" & item_size & "' Where ItemCode =?;"
             bUpdateStock = True
         End If
         If ComboBoxReturnFrom.Text = "Warehouse 2" Then
-            vSqlString = vSqlString & "; update scm_Items set ItemStockInHandWarehouse2=ItemStockInHandWarehouse2+'" & qty & "', ItemStockInHandWeightWarehouse2=ItemStockInHandWeightWarehouse2+'" & item_weight & "',ItemStockInHandSizeWarehouse2=ItemStockInHandSizeWarehouse2+'" & item_size & "' Where ItemCode =?;"
+            vSqlString = vSqlString & "; IF @@ROWCOUNT > 0 update scm_Items set ItemStockInHandWarehouse2=ItemStockInHandWarehouse2+'" & qty & "', ItemStockInHandWeightWarehouse2=ItemStockInHandWeightWarehouse2+'" & item_weight & "',ItemStockInHandSizeWarehouse2=ItemStockInHandSizeWarehouse2+'" & item_size & "' Where ItemCode =?;"
             bUpdateStock = True
         End If
         If ComboBoxReturnFrom.Text = "Warehouse 3" Then
-            vSqlString = vSqlString & "; update scm_Items set ItemStockInHandWarehouse3=ItemStockInHandWarehouse3+'" & qty & "', ItemStockInHandWeightWarehouse3=ItemStockInHandWeightWarehouse3+'" & item_weight & "',ItemStockInHandSizeWarehouse3=ItemStockInHandSizeWarehouse3+'" & item_size & "' Where ItemCode =?;"
+            vSqlString = vSqlString & "; IF @@ROWCOUNT > 0 update scm_Items set ItemStockInHandWarehouse3=ItemStockInHandWarehouse3+'" & qty & "', ItemStockInHandWeightWarehouse3=ItemStockInHandWeightWarehouse3+'" & item_weight & "',ItemStockInHandSizeWarehouse3=ItemStockInHandSizeWarehouse3+'" & item_size & "' Where ItemCode =?;"
             bUpdateStock = True
         End If
 
@@ -100,6 +101,10 @@ Partial Public Class scm_ItemReturnToParty
 
         End Try
         Conn.Close()
+        If RecordAffected < 1 Then
+            MessageBox.Show("No record was deleted.", mazedatech)
+            Return
+        End If
         MessageBox.Show("Record deleted.", mazedatech, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
     End Sub
 

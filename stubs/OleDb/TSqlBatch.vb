@@ -50,6 +50,8 @@ Namespace Global.System.Data.OleDb
                     Vars(tk.Text) = If(n < values.Count, values(n), DBNull.Value)
                     n += 1
                 End If
+                ' @@ROWCOUNT: the rows the last INSERT, UPDATE or DELETE touched.
+                If tk.Kind = "V"c AndAlso tk.Text = "@@rowcount" Then tk.Text = "@__rowcount"
             Next
             TSqlRewriter.DropDbo(t)
             ' A batch whose first word names a procedure calls it, as if EXEC stood before it.
@@ -110,6 +112,7 @@ Namespace Global.System.Data.OleDb
                 Using r As SqliteDataReader = c.ExecuteReader()
                     If r.FieldCount = 0 Then
                         If r.RecordsAffected >= 0 Then RowsAffected = Math.Max(RowsAffected, 0) + r.RecordsAffected
+                        Vars("@__rowcount") = Math.Max(r.RecordsAffected, 0)
                         Return Nothing
                     End If
                     Dim table As DataTable = Read(r)
