@@ -82,30 +82,30 @@ Partial Class scm_Items
             Exit Sub
         End If
         With ds.Tables("ItemDetails").Rows(0)
-            ComboBoxItemSubType.Text = .Item("ItemSubType")
-            ComboBoxItemColor.Text = .Item("ItemColor")
-            ComboBoxItemBrand.Text = .Item("ItemBrand")
-            ComboBoxItemModel.Text = .Item("ItemModel")
-            ComboBoxItemSize.Text = .Item("ItemSize")
-            ComboBoxItemLocation.Text = .Item("ItemLocation")
-            ComboBoxItemCount.Text = .Item("ItemCount")
-            ComboBoxItemAccountsGroup.Text = .Item("ItemAccountsGroup")
-            ComboBoxItemSourceType.Text = .Item("ItemSourceType")
-            TextBoxReOrderLevel1.Text = .Item("ReOrderLevel1")
-            TextBoxReOrderLevel2.Text = .Item("ReOrderLevel2")
-            ComboBoxItemGroup.Text = .Item("ItemGroup")
-            ComboBoxItemSubGroup.Text = .Item("ItemSubGroup")
-            TextBoxItemSerialNo.Text = .Item("ItemSerialNo")
-            ComboBoxItemManufacturer.Text = .Item("ItemManufacturer")
-            ComboBoxItemOrigin.Text = .Item("ItemOrigin")
-            TextBoxItemLength.Text = .Item("ItemLength")
-            ComboBoxItemLengthType.Text = .Item("ItemLengthType")
-            TextBoxItemWidth.Text = .Item("ItemWidth")
-            ComboBoxItemWidthType.Text = .Item("ItemWidthType")
-            TextBoxItemHeight.Text = .Item("ItemHeight")
-            ComboBoxItemHeightType.Text = .Item("ItemHeightType")
-            TextBoxItemWeight.Text = .Item("ItemWeight")
-            ComboBoxItemWeightType.Text = .Item("ItemWeightType")
+            ComboBoxItemSubType.Text = .Item("ItemSubType").ToString
+            ComboBoxItemColor.Text = .Item("ItemColor").ToString
+            ComboBoxItemBrand.Text = .Item("ItemBrand").ToString
+            ComboBoxItemModel.Text = .Item("ItemModel").ToString
+            ComboBoxItemSize.Text = .Item("ItemSize").ToString
+            ComboBoxItemLocation.Text = .Item("ItemLocation").ToString
+            ComboBoxItemCount.Text = .Item("ItemCount").ToString
+            ComboBoxItemAccountsGroup.Text = .Item("ItemAccountsGroup").ToString
+            ComboBoxItemSourceType.Text = .Item("ItemSourceType").ToString
+            TextBoxReOrderLevel1.Text = .Item("ReOrderLevel1").ToString
+            TextBoxReOrderLevel2.Text = .Item("ReOrderLevel2").ToString
+            ComboBoxItemGroup.Text = .Item("ItemGroup").ToString
+            ComboBoxItemSubGroup.Text = .Item("ItemSubGroup").ToString
+            TextBoxItemSerialNo.Text = .Item("ItemSerialNo").ToString
+            ComboBoxItemManufacturer.Text = .Item("ItemManufacturer").ToString
+            ComboBoxItemOrigin.Text = .Item("ItemOrigin").ToString
+            TextBoxItemLength.Text = .Item("ItemLength").ToString
+            ComboBoxItemLengthType.Text = .Item("ItemLengthType").ToString
+            TextBoxItemWidth.Text = .Item("ItemWidth").ToString
+            ComboBoxItemWidthType.Text = .Item("ItemWidthType").ToString
+            TextBoxItemHeight.Text = .Item("ItemHeight").ToString
+            ComboBoxItemHeightType.Text = .Item("ItemHeightType").ToString
+            TextBoxItemWeight.Text = .Item("ItemWeight").ToString
+            ComboBoxItemWeightType.Text = .Item("ItemWeightType").ToString
         End With
     End Sub
     Private Sub LoadDataFromGrid()
@@ -144,7 +144,7 @@ Partial Class scm_Items
             Me.ComboBoxItemChartofAccounts.Text = .Item("ItemChartofAccounts", r).Value
             Me.TextBoxItemBeginingPrice.Text = .Item("ItemBeginingPrice", r).Value
             '' ================================================== ITEM DETAILS FROM ITEM DETAILS TABLE================================================== 
-            LoadItemDetails(TextBoxItemCode.Text)
+            LoadItemDetails(.Item("ItemCode", r).Value.ToString)
         End With
 
     End Sub
@@ -225,6 +225,11 @@ Partial Class scm_Items
         Me.ComboBoxItemGrade.Text = ""
         Me.TextBoxItemTotalUnitCost.Text = ""
         Me.TextBoxItemBeginingPrice.Text = ""
+        Me.ComboBoxItemType.Text = ""
+        Me.ComboBoxItemWarehouse.Text = ""
+        Me.ComboBoxItemDepartment.Text = ""
+        Me.ComboBoxItemCostCalculationType.Text = ""
+        Me.ComboBoxItemChartofAccounts.Text = ""
         '' ================================================ ITEM DETAILS =====================================================
         Me.ComboBoxItemSubType.Text = "" 'ItemSubType
         Me.ComboBoxItemColor.Text = "" 'ItemColor
