@@ -250,9 +250,16 @@ Partial Public Class scm_PlanProduction
         objcmd.CommandText = InsertText & InsertItemText & InsertItemSummaryText & DescriptionText & "Delete from scm_PlanningItemSummary_Draft Where PlanNo='" & currentPlanNo & "';" & "Delete from [scm_PlanningItems_Draft] where PlanNo='" & currentPlanNo & "';" & "Delete from [scm_PlanningStyles_Draft] where PlanNo='" & currentPlanNo & "';" & "Delete from [scm_Planning_Draft] where PlanNo='" & currentPlanNo & "';"
 
         Conn.Open()
+        Dim tran As OleDb.OleDbTransaction = Conn.BeginTransaction()
+        objcmd.Transaction = tran
         Try
             RowEffected = objcmd.ExecuteNonQuery()
+            tran.Commit()
         Catch ex As Exception
+            Try
+                tran.Rollback()
+            Catch
+            End Try
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message)
             Conn.Close()
