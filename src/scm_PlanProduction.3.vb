@@ -12,6 +12,8 @@ Partial Public Class scm_PlanProduction
     ''' bands come a totals row and per-department summaries.
     ''' </summary>
     Public Sub GenerateExcelFile_ScmPlan(PlanNo As String, FileName As String)
+        Dim oApp As Object = Nothing
+        Dim oBook As Excel.Workbook = Nothing
         Try
             ' UNION joins the draft tables and the final tables and drops rows that are identical
             ' on both sides. Because both halves use select *, the two table pairs must have
@@ -45,8 +47,6 @@ Partial Public Class scm_PlanProduction
             ' Removing an existing file first keeps SaveAs from stopping on Excel's overwrite
             ' question.
             If System.IO.File.Exists(FileName) Then System.IO.File.Delete(FileName)
-            Dim oApp As Object
-            Dim oBook As Excel.Workbook
             Dim oSheet As Excel.Worksheet
 
             ' Starts a separate, late-bound Excel instance. oApp is typed Object, so its members
@@ -383,11 +383,12 @@ Partial Public Class scm_PlanProduction
                 sumNW += Val(ds.Tables("ExcelScmPlanning").Rows(i).Item("NetWeight"))
 
                 maxItemsCountInRow = 0
-                ' Band height is the largest item count of the three departments. For example, 3
-                ' cutting, 5 sewing and 2 finishing items give a 5-row band, and the shorter lists
-                ' leave blank cells below them.
+                ' Band height is the largest item count of the three departments, and at least the
+                ' style's own row. For example, 3 cutting, 5 sewing and 2 finishing items give a
+                ' 5-row band, and the shorter lists leave blank cells below them.
                 maxItemsCountInRow = IIf(cutItmCount > swgItmCount, cutItmCount, swgItmCount)
                 maxItemsCountInRow = IIf(maxItemsCountInRow > finItmCount, maxItemsCountInRow, finItmCount)
+                If maxItemsCountInRow < 1 Then maxItemsCountInRow = 1
 
                 ' The last digit of the zero-based style index picks the band colour, so the
                 ' shading repeats every ten styles. Indexes ending in 3 and 6 get the same blue.
@@ -585,8 +586,8 @@ Partial Public Class scm_PlanProduction
                 .ColorIndex = Excel.XlColorIndex.xlColorIndexAutomatic
             End With
 
-            ' Close, quit and release follow only a successful save. On any earlier error the
-            ' Catch shows the message and restores the cursor.
+            ' On success, close, quit and release follow the save. On any earlier error the
+            ' Catch shows the message, closes the workbook, quits Excel and restores the cursor.
             oBook.SaveAs(FileName)
 
             oBook.Close()
@@ -597,6 +598,13 @@ Partial Public Class scm_PlanProduction
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Try
+                If oBook IsNot Nothing Then oBook.Close(False)
+                oBook = Nothing
+                If oApp IsNot Nothing Then oApp.Quit()
+                oApp = Nothing
+            Catch
+            End Try
             Me.Cursor = Cursors.Default
         End Try
     End Sub

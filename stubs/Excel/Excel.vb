@@ -90,7 +90,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
             doc.Save(CStr(Filename))
         End Sub
 
-        Public Sub Close()
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
         End Sub
     End Class
 
