@@ -195,15 +195,15 @@ Partial Public Class scm_PlanProduction
         '********************************
         'establishing connection 
         '***********************************
-        Conn.Open()
-
         '********************************
         'handle any errors but closing connection
         '************************************
         Try
-
+            Conn.Open()
+            cmd.Transaction = Conn.BeginTransaction()
 
             retResults = cmd.ExecuteNonQuery()
+            cmd.Transaction.Commit()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
