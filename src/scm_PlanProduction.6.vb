@@ -33,15 +33,15 @@ Partial Public Class scm_PlanProduction
                         ' too. A line with fewer than eight fields throws here, and the catch
                         ' below ends the whole load, so later categories stay empty.
                         If Array(i).Split("#")(1) <> "" Then
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1      'Sl No
-                            .Item(1, i).Value = Array(i).Split("#")(1)    'Item
-                            .Item(2, i).Value = Array(i).Split("#")(2)
-                            .Item(3, i).Value = Array(i).Split("#")(3)
-                            .Item(4, i).Value = Array(i).Split("#")(4)
-                            .Item(5, i).Value = Array(i).Split("#")(5)
-                            .Item(6, i).Value = Array(i).Split("#")(6)
-                            .Item(7, i).Value = Array(i).Split("#")(7)
+                            Dim r As Integer = .Rows.Add()
+                            .Item(0, r).Value = .Rows.Count - 1      'Sl No
+                            .Item(1, r).Value = Array(i).Split("#")(1)    'Item
+                            .Item(2, r).Value = Array(i).Split("#")(2)
+                            .Item(3, r).Value = Array(i).Split("#")(3)
+                            .Item(4, r).Value = Array(i).Split("#")(4)
+                            .Item(5, r).Value = Array(i).Split("#")(5)
+                            .Item(6, r).Value = Array(i).Split("#")(6)
+                            .Item(7, r).Value = Array(i).Split("#")(7)
                         End If
                     End With
                 Next
@@ -55,15 +55,15 @@ Partial Public Class scm_PlanProduction
                     With DataGridViewSwing
 
                         If Array(i).Split("#")(1) <> "" Then
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1      'Sl No
-                            .Item(1, i).Value = Array(i).Split("#")(1)    'Item
-                            .Item(2, i).Value = Array(i).Split("#")(2)
-                            .Item(3, i).Value = Array(i).Split("#")(3)
-                            .Item(4, i).Value = Array(i).Split("#")(4)
-                            .Item(5, i).Value = Array(i).Split("#")(5)
-                            .Item(6, i).Value = Array(i).Split("#")(6)
-                            .Item(7, i).Value = Array(i).Split("#")(7)
+                            Dim r As Integer = .Rows.Add()
+                            .Item(0, r).Value = .Rows.Count - 1      'Sl No
+                            .Item(1, r).Value = Array(i).Split("#")(1)    'Item
+                            .Item(2, r).Value = Array(i).Split("#")(2)
+                            .Item(3, r).Value = Array(i).Split("#")(3)
+                            .Item(4, r).Value = Array(i).Split("#")(4)
+                            .Item(5, r).Value = Array(i).Split("#")(5)
+                            .Item(6, r).Value = Array(i).Split("#")(6)
+                            .Item(7, r).Value = Array(i).Split("#")(7)
                         End If
 
                     End With
@@ -77,15 +77,15 @@ Partial Public Class scm_PlanProduction
                     With DataGridViewFinishing
 
                         If Array(i).Split("#")(1) <> "" Then
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1      'Sl No
-                            .Item(1, i).Value = Array(i).Split("#")(1)    'Item
-                            .Item(2, i).Value = Array(i).Split("#")(2)
-                            .Item(3, i).Value = Array(i).Split("#")(3)
-                            .Item(4, i).Value = Array(i).Split("#")(4)
-                            .Item(5, i).Value = Array(i).Split("#")(5)
-                            .Item(6, i).Value = Array(i).Split("#")(6)
-                            .Item(7, i).Value = Array(i).Split("#")(7)
+                            Dim r As Integer = .Rows.Add()
+                            .Item(0, r).Value = .Rows.Count - 1      'Sl No
+                            .Item(1, r).Value = Array(i).Split("#")(1)    'Item
+                            .Item(2, r).Value = Array(i).Split("#")(2)
+                            .Item(3, r).Value = Array(i).Split("#")(3)
+                            .Item(4, r).Value = Array(i).Split("#")(4)
+                            .Item(5, r).Value = Array(i).Split("#")(5)
+                            .Item(6, r).Value = Array(i).Split("#")(6)
+                            .Item(7, r).Value = Array(i).Split("#")(7)
                         End If
 
                     End With
