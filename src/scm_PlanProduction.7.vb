@@ -22,6 +22,8 @@ Partial Public Class scm_PlanProduction
                 Me.DataGridViewFinishing.Item("OrderFinishing", e.RowIndex).Value = ""
                 Me.DataGridViewFinishing.Item("ProductionFinishing", e.RowIndex).Value = ""
                 Me.DataGridViewFinishing.Item("StockFinishing", e.RowIndex).Value = ""
+                Me.DataGridViewFinishing.Item("TotalRequiredFinishing", e.RowIndex).Value = ""
+                Me.DataGridViewFinishing.Item("ProductionRequiredFinishing", e.RowIndex).Value = ""
             Else
                 ' Quantities come from the current row of DataGridView1, not from e.RowIndex, so
                 ' this grid always describes the order line last selected. With no current row,
@@ -201,7 +203,7 @@ Partial Public Class scm_PlanProduction
                 DataGridView1.Item("dgvProductCode", i).Value = dt.Rows(i)("ProductCode")
                 DataGridView1.Item("dgvProductName", i).Value = dt.Rows(i)("ProductName")
                 DataGridView1.Item("RefPO", i).Value = dt.Rows(i)("RefPO")
-                DataGridView1.Item("FinishedGoodStock", DatagridStyleNoRow).Value = Val(RegisterMicrosoftVisualStudio.GetSingleData("scm_Styles", "StyleStockInHand", "select StyleStockInHand from scm_Styles Where StyleNo='" & QuoteSql(ComboBoxStyleNo.Text) & "' and ProductName='" & QuoteSql(ComboBoxProductName.Text) & "'"))
+                DataGridView1.Item("FinishedGoodStock", i).Value = Val(RegisterMicrosoftVisualStudio.GetSingleData("scm_Styles", "StyleStockInHand", "select StyleStockInHand from scm_Styles Where StyleNo='" & QuoteSql(dt.Rows(i)("StyleNo")) & "' and ProductName='" & QuoteSql(dt.Rows(i)("ProductName")) & "'"))
                 DataGridView1.Item("Qty", i).Value = dt.Rows(i)("OrderQuantity")
                 DataGridView1.Item("PONo", i).Value = dt.Rows(i)("POOrderNo")
                 DataGridView1.Item("BuyerProposedDeliveryDate", i).Value = CDate(dt.Rows(i)("BuyerProposedDeliveryDate"))
