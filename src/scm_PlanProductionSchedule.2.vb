@@ -88,6 +88,8 @@ Partial Public Class scm_PlanProductionSchedule
         cmdTemp.CommandType = CommandType.Text
 
         Conn.Open()
+        Dim tran As OleDbTransaction = Conn.BeginTransaction()
+        cmdTemp.Transaction = tran
         Try
             For Each statement As KeyValuePair(Of String, String()) In statements
                 cmdTemp.CommandText = statement.Key
@@ -99,7 +101,9 @@ Partial Public Class scm_PlanProductionSchedule
                 Next
                 i = cmdTemp.ExecuteNonQuery
             Next
+            tran.Commit()
         Catch ex As Exception
+            tran.Rollback()
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message)
             Conn.Close()
