@@ -42,17 +42,16 @@ Partial Public Class scm_PlanProductionSchedule
                     DataGridView1.Item("OrderNumber", i).Value = dt.Rows(X).Item("OrderNumber")
                     DataGridView1.Item("RefPO", i).Value = GetFirstValue("select top 1 RefPO  from scm_SalesOrder Where SalesOrderNumber=?", dt.Rows(X).Item("OrderNumber").ToString())
                     DataGridView1.Item("FileNo", i).Value = dt.Rows(X).Item("FileNo")
-                    ' CDate throws on a null date. The Catch shows the message, and rows already
-                    ' added stay in the grid.
-                    DataGridView1.Item("ShipmentDate", i).Value = CDate(dt.Rows(X).Item("ShipmentDate"))
+                    ' A null date is left empty in the grid so the rest of the row is still filled.
+                    DataGridView1.Item("ShipmentDate", i).Value = ToDateOrNull(dt.Rows(X).Item("ShipmentDate"))
                     DataGridView1.Item("StyleNo", i).Value = dt.Rows(X).Item("StyleNo")
                     DataGridView1.Item("dgvProductCode", i).Value = dt.Rows(X).Item("ProductCode")
                     DataGridView1.Item("dgvProductName", i).Value = dt.Rows(X).Item("ProductName")
                     DataGridView1.Item("Qty", i).Value = dt.Rows(X).Item("QTY")
                     DataGridView1.Item("FinishedGoodStock", i).Value = dt.Rows(X).Item("FinishedGoodStock")
                     DataGridView1.Item("ProductionQuantity", i).Value = dt.Rows(X).Item("ProductionQuantity")
-                    DataGridView1.Item("BuyerProposedDeliveryDate", i).Value = CDate(dt.Rows(X).Item("BuyerProposedDeliveryDate"))
-                    DataGridView1.Item("FactoryProposedDeliveryDate", i).Value = CDate(dt.Rows(X).Item("FactoryProposedDeliveryDate"))
+                    DataGridView1.Item("BuyerProposedDeliveryDate", i).Value = ToDateOrNull(dt.Rows(X).Item("BuyerProposedDeliveryDate"))
+                    DataGridView1.Item("FactoryProposedDeliveryDate", i).Value = ToDateOrNull(dt.Rows(X).Item("FactoryProposedDeliveryDate"))
                     DataGridView1.Item("CTN_DOZ", i).Value = dt.Rows(X).Item("StyleCTN")
                     DataGridView1.Item("CTN", i).Value = dt.Rows(X).Item("CTN")
                     DataGridView1.Item("PONo", i).Value = dt.Rows(X).Item("PONo")
@@ -89,6 +88,10 @@ Partial Public Class scm_PlanProductionSchedule
         End Try
 
     End Sub
+    Private Function ToDateOrNull(ByVal Value As Object) As Object
+        If Value Is Nothing OrElse IsDBNull(Value) Then Return Nothing
+        Return CDate(Value)
+    End Function
     ''' <summary>
     ''' Parameters bind to the ? placeholders in the order given; OLE DB ignores the "?" names.
     ''' Returns "" instead of DBNull when there is no row or the first column is null.
@@ -110,14 +113,15 @@ Partial Public Class scm_PlanProductionSchedule
         Try
 
             Dim st As String = ""
-            ' Only the date is concatenated into the SQL text, so the ? parameters bind by
-            ' position as ScheduleNo, PlanNo, StyleNo, DepartmentName. Any new placeholder must be
-            ' added in matching order. The date literal uses the current culture's date format.
-            SqlText = "select * from scm_PlanningScheduleItems Where ScheduleNo=? and PlanNo=? and StyleNo=? and BuyerProposedDeliveryDate='" & BPDDate & "' and DepartmentName=?"
+            ' The ? parameters bind by position as ScheduleNo, PlanNo, StyleNo,
+            ' BuyerProposedDeliveryDate, DepartmentName. Any new placeholder must be
+            ' added in matching order.
+            SqlText = "select * from scm_PlanningScheduleItems Where ScheduleNo=? and PlanNo=? and StyleNo=? and BuyerProposedDeliveryDate=? and DepartmentName=?"
             cmd = New OleDbCommand(SqlText, Conn)
             cmd.Parameters.AddWithValue("@ScheduleNo", If(ScheduleNo, ""))
             cmd.Parameters.AddWithValue("@PlanNo", If(PalnNo, ""))
             cmd.Parameters.AddWithValue("@StyleNo", If(Style, ""))
+            cmd.Parameters.AddWithValue("@BuyerProposedDeliveryDate", BPDDate)
             cmd.Parameters.AddWithValue("@DepartmentName", If(Department, ""))
             da.SelectCommand = cmd
             ' Cleared for the same reason, so items from the previous style or department are not
