@@ -9,6 +9,7 @@ Partial Public Class scm_PlanProductionSchedule
     ''' Any error is shown in a message box rather than thrown to the caller.
     ''' </summary>
     Public Sub GenerateExcelFile_ScmPlanSchedule(ByVal pScheduleNo As String, ByVal FileName As String)
+        Dim mExcelApplication As Object = Nothing
         Try
             ' Only @InvoiceNo is a placeholder; every other argument of the report procedure is
             ' fixed text. OleDb binds parameters by position, so the single AddWithValue below
@@ -38,7 +39,7 @@ Partial Public Class scm_PlanProductionSchedule
             End If
             ' Excel is created late-bound through COM, so calls on mExcelApplication are resolved
             ' at run time. This needs Excel installed on the machine running the form.
-            Dim mExcelApplication = CreateObject("Excel.Application")
+            mExcelApplication = CreateObject("Excel.Application")
             Dim mExcelWorkbook As Excel.Workbook
             Dim mExcelSheet As Excel.Worksheet
             Dim mExcelCellRange As Excel.Range
@@ -506,7 +507,7 @@ Partial Public Class scm_PlanProductionSchedule
                     ' match on schedule, style and buyer delivery date. The three AddWithValue
                     ' calls must stay in the same order as the "?" marks.
                     RegisterMicrosoftVisualStudio.da.SelectCommand = New OleDb.OleDbCommand(RegisterMicrosoftVisualStudio.SqlText, RegisterMicrosoftVisualStudio.Conn)
-                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", TextBoxScheduleNo.Text)
+                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", pScheduleNo & "")
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("StyleNo") & ""))
                     ' The delivery date is sent as text, and a null date becomes an empty string.
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("BuyerProposedDeliveryDate") & ""))
@@ -534,7 +535,7 @@ Partial Public Class scm_PlanProductionSchedule
                     'Sewing Dept
                     RegisterMicrosoftVisualStudio.SqlText = "select *,(select top 1 ItemUnit from scm_items Where ItemName=si.ItemName) as Unit From scm_PlanningScheduleItems si Where ScheduleNo=? and DepartmentName='Department 2' and StyleNo=? and BuyerProposedDeliveryDate=?"
                     RegisterMicrosoftVisualStudio.da.SelectCommand = New OleDb.OleDbCommand(RegisterMicrosoftVisualStudio.SqlText, RegisterMicrosoftVisualStudio.Conn)
-                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", TextBoxScheduleNo.Text)
+                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", pScheduleNo & "")
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("StyleNo") & ""))
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("BuyerProposedDeliveryDate") & ""))
                     ' The sewing items use their own table name. Because of that, the cutting rows
@@ -561,7 +562,7 @@ Partial Public Class scm_PlanProductionSchedule
                     'Finishing Dept
                     RegisterMicrosoftVisualStudio.SqlText = "select *,(select top 1 ItemUnit from scm_items Where ItemName=si.ItemName) as Unit From scm_PlanningScheduleItems si Where ScheduleNo=? and DepartmentName='Department 3' and StyleNo=? and BuyerProposedDeliveryDate=?"
                     RegisterMicrosoftVisualStudio.da.SelectCommand = New OleDb.OleDbCommand(RegisterMicrosoftVisualStudio.SqlText, RegisterMicrosoftVisualStudio.Conn)
-                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", TextBoxScheduleNo.Text)
+                    RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", pScheduleNo & "")
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("StyleNo") & ""))
                     RegisterMicrosoftVisualStudio.da.SelectCommand.Parameters.AddWithValue("?", CStr(.Rows(i)("BuyerProposedDeliveryDate") & ""))
                     ' The finishing items are cleared per product for the same reason as the
@@ -832,6 +833,14 @@ Partial Public Class scm_PlanProductionSchedule
             ' the wait cursor.
             MessageBox.Show(ex.Message)
             Cursor = Cursors.Default
+            If mExcelApplication IsNot Nothing Then
+                Try
+                    mExcelApplication.DisplayAlerts = False
+                    mExcelApplication.Quit()
+                Catch
+                End Try
+                mExcelApplication = Nothing
+            End If
         End Try
     End Sub
 End Class

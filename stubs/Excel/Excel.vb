@@ -27,6 +27,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
     <System.Runtime.InteropServices.ProgId("Excel.Application")>
     Public Class Application
         Friend ActiveWorkbook As Workbook
+        Public Property DisplayAlerts As Boolean = True
 
         Public ReadOnly Property Workbooks As Workbooks
             Get
