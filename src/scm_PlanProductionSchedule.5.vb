@@ -119,7 +119,7 @@ Partial Public Class scm_PlanProductionSchedule
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         ' Details reload only when the clicked row differs from the last one. CurrentRowNo starts
         ' at 0, so a first click on row 0 loads nothing here.
-        If Not CurrentRowNo = e.RowIndex Then
+        If e.RowIndex >= 0 AndAlso Not CurrentRowNo = e.RowIndex Then
             CurrentRowNo = e.RowIndex
             LabelStyleNo.Text = DataGridView1.Item("StyleNo", e.RowIndex).Value
 
