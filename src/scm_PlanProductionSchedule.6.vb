@@ -226,17 +226,17 @@ Partial Public Class scm_PlanProductionSchedule
                         ' Catch; pieces with an empty field 1 are skipped.
                         If ItemsArray(i).Split(("#"))(1) <> "" Then
 
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1
-                            .Item(1, i).Value = ItemsArray(i).Split(("#"))(1)
-                            .Item(2, i).Value = ItemsArray(i).Split(("#"))(2)
-                            .Item(3, i).Value = ItemsArray(i).Split(("#"))(3)
-                            .Item(4, i).Value = ItemsArray(i).Split(("#"))(4)
-                            .Item(5, i).Value = ItemsArray(i).Split(("#"))(5)
-                            .Item(6, i).Value = ItemsArray(i).Split(("#"))(6)
-                            .Item(7, i).Value = ItemsArray(i).Split(("#"))(7)
-                            .Item(8, i).Value = ItemsArray(i).Split(("#"))(8)
-                            .Item(9, i).Value = ItemsArray(i).Split(("#"))(9)
+                            Dim NewRow As Integer = .Rows.Add()
+                            .Item(0, NewRow).Value = .Rows.Count - 1
+                            .Item(1, NewRow).Value = ItemsArray(i).Split(("#"))(1)
+                            .Item(2, NewRow).Value = ItemsArray(i).Split(("#"))(2)
+                            .Item(3, NewRow).Value = ItemsArray(i).Split(("#"))(3)
+                            .Item(4, NewRow).Value = ItemsArray(i).Split(("#"))(4)
+                            .Item(5, NewRow).Value = ItemsArray(i).Split(("#"))(5)
+                            .Item(6, NewRow).Value = ItemsArray(i).Split(("#"))(6)
+                            .Item(7, NewRow).Value = ItemsArray(i).Split(("#"))(7)
+                            .Item(8, NewRow).Value = ItemsArray(i).Split(("#"))(8)
+                            .Item(9, NewRow).Value = ItemsArray(i).Split(("#"))(9)
                         End If
                     End With
                 Next
@@ -249,17 +249,17 @@ Partial Public Class scm_PlanProductionSchedule
                     With DataGridViewSwing
                         If ItemsArray(i).Split(("#"))(1) <> "" Then
 
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1
-                            .Item(1, i).Value = ItemsArray(i).Split(("#"))(1)
-                            .Item(2, i).Value = ItemsArray(i).Split(("#"))(2)
-                            .Item(3, i).Value = ItemsArray(i).Split(("#"))(3)
-                            .Item(4, i).Value = ItemsArray(i).Split(("#"))(4)
-                            .Item(5, i).Value = ItemsArray(i).Split(("#"))(5)
-                            .Item(6, i).Value = ItemsArray(i).Split(("#"))(6)
-                            .Item(7, i).Value = ItemsArray(i).Split(("#"))(7)
-                            .Item(8, i).Value = ItemsArray(i).Split(("#"))(8)
-                            .Item(9, i).Value = ItemsArray(i).Split(("#"))(9)
+                            Dim NewRow As Integer = .Rows.Add()
+                            .Item(0, NewRow).Value = .Rows.Count - 1
+                            .Item(1, NewRow).Value = ItemsArray(i).Split(("#"))(1)
+                            .Item(2, NewRow).Value = ItemsArray(i).Split(("#"))(2)
+                            .Item(3, NewRow).Value = ItemsArray(i).Split(("#"))(3)
+                            .Item(4, NewRow).Value = ItemsArray(i).Split(("#"))(4)
+                            .Item(5, NewRow).Value = ItemsArray(i).Split(("#"))(5)
+                            .Item(6, NewRow).Value = ItemsArray(i).Split(("#"))(6)
+                            .Item(7, NewRow).Value = ItemsArray(i).Split(("#"))(7)
+                            .Item(8, NewRow).Value = ItemsArray(i).Split(("#"))(8)
+                            .Item(9, NewRow).Value = ItemsArray(i).Split(("#"))(9)
                         End If
                     End With
                 Next
@@ -271,17 +271,17 @@ Partial Public Class scm_PlanProductionSchedule
                     With DataGridViewFinishing
                         If ItemsArray(i).Split(("#"))(1) <> "" Then
 
-                            .Rows.Add()
-                            .Item(0, i).Value = .Rows.Count - 1
-                            .Item(1, i).Value = ItemsArray(i).Split(("#"))(1)
-                            .Item(2, i).Value = ItemsArray(i).Split(("#"))(2)
-                            .Item(3, i).Value = ItemsArray(i).Split(("#"))(3)
-                            .Item(4, i).Value = ItemsArray(i).Split(("#"))(4)
-                            .Item(5, i).Value = ItemsArray(i).Split(("#"))(5)
-                            .Item(6, i).Value = ItemsArray(i).Split(("#"))(6)
-                            .Item(7, i).Value = ItemsArray(i).Split(("#"))(7)
-                            .Item(8, i).Value = ItemsArray(i).Split(("#"))(8)
-                            .Item(9, i).Value = ItemsArray(i).Split(("#"))(9)
+                            Dim NewRow As Integer = .Rows.Add()
+                            .Item(0, NewRow).Value = .Rows.Count - 1
+                            .Item(1, NewRow).Value = ItemsArray(i).Split(("#"))(1)
+                            .Item(2, NewRow).Value = ItemsArray(i).Split(("#"))(2)
+                            .Item(3, NewRow).Value = ItemsArray(i).Split(("#"))(3)
+                            .Item(4, NewRow).Value = ItemsArray(i).Split(("#"))(4)
+                            .Item(5, NewRow).Value = ItemsArray(i).Split(("#"))(5)
+                            .Item(6, NewRow).Value = ItemsArray(i).Split(("#"))(6)
+                            .Item(7, NewRow).Value = ItemsArray(i).Split(("#"))(7)
+                            .Item(8, NewRow).Value = ItemsArray(i).Split(("#"))(8)
+                            .Item(9, NewRow).Value = ItemsArray(i).Split(("#"))(9)
                         End If
                     End With
                 Next
