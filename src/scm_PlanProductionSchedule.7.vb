@@ -3,22 +3,28 @@ Imports ClassLibraryMicrosoftVisualStudio
 Partial Public Class scm_PlanProductionSchedule
     Inherits System.Windows.Forms.Form
 
+    Private materialUpdating As Boolean
+
     ''' <summary>
     ''' Recalculates one cutting material row from the selected plan and the style's bill of
     ''' materials, then stores all cutting rows back into that plan.
     ''' </summary>
     Private Sub DataGridViewCutting_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewCutting.CellValueChanged
+        If materialUpdating Then Exit Sub
+        materialUpdating = True
         Try
             ' While frmshown is 0 the form is filling grids itself, so edits raised then are
             ' ignored and nothing is recomputed or saved.
             If frmshown = 0 Then Exit Sub
-            ' An empty item name blanks the quantities and stock, but the required columns keep
-            ' their earlier values.
+            ' An empty item name blanks the quantities, stock and required columns.
             If DataGridViewCutting("ItemNameCutting", e.RowIndex).Value = "" Then
                 DataGridViewCutting("OrderCutting", e.RowIndex).Value = ""
                 DataGridViewCutting("ProductionCutting", e.RowIndex).Value = ""
                 DataGridViewCutting("ScheduleCutting", e.RowIndex).Value = ""
                 DataGridViewCutting("StockCutting", e.RowIndex).Value = ""
+                DataGridViewCutting("TotalRequiredCutting", e.RowIndex).Value = ""
+                DataGridViewCutting("ProductionRequiredCutting", e.RowIndex).Value = ""
+                DataGridViewCutting("ScheduleRequiredCutting", e.RowIndex).Value = ""
             Else
                 ' Single quotes are doubled so the name can sit inside the quoted SQL literal, so
                 ' O'Neil becomes O''Neil.
@@ -68,6 +74,8 @@ Partial Public Class scm_PlanProductionSchedule
             ' Errors are only shown, and the rest of the recalculation and save for this edit is
             ' skipped.
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+        Finally
+            materialUpdating = False
         End Try
     End Sub
 
@@ -76,6 +84,8 @@ Partial Public Class scm_PlanProductionSchedule
     ''' saved to SwingItems.
     ''' </summary>
     Private Sub DataGridViewSwing_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewSwing.CellValueChanged
+        If materialUpdating Then Exit Sub
+        materialUpdating = True
         Try
             If frmshown = 0 Then Exit Sub
             If DataGridViewSwing("ItemNameSwing", e.RowIndex).Value = "" Then
@@ -83,6 +93,9 @@ Partial Public Class scm_PlanProductionSchedule
                 DataGridViewSwing("ProductionSwing", e.RowIndex).Value = ""
                 DataGridViewSwing("ScheduleSwing", e.RowIndex).Value = ""
                 DataGridViewSwing("StockSwing", e.RowIndex).Value = ""
+                DataGridViewSwing("TotalRequiredSwing", e.RowIndex).Value = ""
+                DataGridViewSwing("ProductionRequiredSwing", e.RowIndex).Value = ""
+                DataGridViewSwing("ScheduleRequiredSwing", e.RowIndex).Value = ""
             Else
                 Dim itemName As String = Replace(DataGridViewSwing("ItemNameSwing", e.RowIndex).Value & "", "'", "''")
                 Dim styleNo As String = Replace(LabelStyleNo.Text, "'", "''")
@@ -113,6 +126,8 @@ Partial Public Class scm_PlanProductionSchedule
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+        Finally
+            materialUpdating = False
         End Try
     End Sub
 
@@ -121,6 +136,8 @@ Partial Public Class scm_PlanProductionSchedule
     ''' saved to FinishingItems.
     ''' </summary>
     Private Sub DataGridViewFinishing_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewFinishing.CellValueChanged
+        If materialUpdating Then Exit Sub
+        materialUpdating = True
         Try
             If frmshown = 0 Then Exit Sub
             If DataGridViewFinishing("ItemNameFinishing", e.RowIndex).Value = "" Then
@@ -128,6 +145,9 @@ Partial Public Class scm_PlanProductionSchedule
                 DataGridViewFinishing("ProductionFinishing", e.RowIndex).Value = ""
                 DataGridViewFinishing("ScheduleFinishing", e.RowIndex).Value = ""
                 DataGridViewFinishing("StockFinishing", e.RowIndex).Value = ""
+                DataGridViewFinishing("TotalRequiredFinishing", e.RowIndex).Value = ""
+                DataGridViewFinishing("ProductionRequiredFinishing", e.RowIndex).Value = ""
+                DataGridViewFinishing("ScheduleRequiredFinishing", e.RowIndex).Value = ""
             Else
                 Dim itemName As String = Replace(DataGridViewFinishing("ItemNameFinishing", e.RowIndex).Value & "", "'", "''")
                 Dim styleNo As String = Replace(LabelStyleNo.Text, "'", "''")
@@ -158,6 +178,8 @@ Partial Public Class scm_PlanProductionSchedule
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+        Finally
+            materialUpdating = False
         End Try
     End Sub
 
