@@ -47,7 +47,7 @@ Partial Public Class scm_PurchaseOrder
                     ' empty names give grid rows 0 to 2 numbered 1 to 3.
                     Dim Row As Integer = 0
                     For cnt As Integer = 0 To ds.Tables("ExitsingRecords").Rows.Count - 1
-                        If .Rows(cnt).Item("ItemName") <> "" Then
+                        If Convert.ToString(.Rows(cnt).Item("ItemName")) <> "" Then
                             DataGridView2.Rows.Add()
                             DataGridView2.Item("SN1", Row).Value = Row + 1
                             ' The stored value is the source and selection number joined by "#",
