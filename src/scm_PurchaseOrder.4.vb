@@ -155,7 +155,7 @@ Partial Public Class scm_PurchaseOrder
         If DataGridView1.Rows.Count = 1 Then
             Return
         End If
-        If Not IsNothing(DataGridView1.CurrentRow.Index) Then
+        If DataGridView1.CurrentRow IsNot Nothing AndAlso Not DataGridView1.CurrentRow.IsNewRow Then
             DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
 
         End If
@@ -187,9 +187,9 @@ Partial Public Class scm_PurchaseOrder
 
             'First check if this product already exists.
             For RowCounter As Integer = 0 To Me.DataGridView1.Rows.Count - 1
-                ' An item name already present on any other row ends the call without adding, so
+                ' An item name already present on any row ends the call without adding, so
                 ' each name appears once.
-                If Not RowCounter = DatagridProductNameRow And Me.DataGridView1.Item("ItemName", RowCounter).Value = ProductName Then
+                If Me.DataGridView1.Item("ItemName", RowCounter).Value = ProductName Then
                     Return
                 End If
             Next
