@@ -200,7 +200,7 @@ Partial Public Class scm_SalesOrder
             For counter1 = 0 To DataGridView1.Rows.Count - 1
                 For counter2 = counter1 + 1 To DataGridView1.Rows.Count - 1
                     ' Rows with an empty style are not matched against later rows.
-                    If DataGridView1.Item("StyleNo", counter1).Value <> "" And DataGridView1.Item("StyleNo", counter2).Value = DataGridView1.Item("StyleNo", counter1).Value And CDate(DataGridView1.Item("BuyerProposedDeliveryDate", counter2).Value).Date = CDate(DataGridView1.Item("BuyerProposedDeliveryDate", counter1).Value).Date Then
+                    If DataGridView1.Item("StyleNo", counter1).Value <> "" AndAlso DataGridView1.Item("StyleNo", counter2).Value = DataGridView1.Item("StyleNo", counter1).Value AndAlso CDate(DataGridView1.Item("BuyerProposedDeliveryDate", counter2).Value).Date = CDate(DataGridView1.Item("BuyerProposedDeliveryDate", counter1).Value).Date Then
                         MessageBox.Show("Duplicate Style No: " & DataGridView1.Item("StyleNo", counter1).Value & " and Date: " & CDate(DataGridView1.Item("BuyerProposedDeliveryDate", counter1).Value).Date, belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                         NotValidData = True
                         Exit Function
