@@ -94,9 +94,12 @@ Partial Public Class scm_SalesOrder
         cmdDelete.CommandText = UpdateQuery & SalesOrderItemsInsert
         Conn.Open()
         Try
+            cmdDelete.Transaction = Conn.BeginTransaction()
             TransactionSuccess = cmdDelete.ExecuteNonQuery
+            cmdDelete.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If cmdDelete.Transaction IsNot Nothing Then cmdDelete.Transaction.Rollback()
             ' There is no Finally block, so the connection is closed here before leaving on an
             ' error.
             Conn.Close()
@@ -241,13 +244,13 @@ Partial Public Class scm_SalesOrder
             TextBoxTradeTerms.Text = ""
         Else
             ' When several customers share the name, only the first row returned is used.
-            TextBoxSalesOrderTo.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("Customer_Name")
-            TextBoxSalesOrderToAddress.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("ContactPersonAddress")
-            TextBoxSalesOrderToEmail.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("CUSTOMER_EMAIL")
-            TextBoxSalesOrderToContactPerson.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("ContactPerson")
-            TextBoxSalesOrderToContactNo.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("CUSTOMER_MOBILE")
-            TextBoxSalesOrderTermsAndCondition.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("TermsAndConditions")
-            TextBoxTradeTerms.Text = ds.Tables("SalesOrderCustomer").Rows(0).Item("TradeTerms")
+            TextBoxSalesOrderTo.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("Customer_Name"))
+            TextBoxSalesOrderToAddress.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("ContactPersonAddress"))
+            TextBoxSalesOrderToEmail.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("CUSTOMER_EMAIL"))
+            TextBoxSalesOrderToContactPerson.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("ContactPerson"))
+            TextBoxSalesOrderToContactNo.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("CUSTOMER_MOBILE"))
+            TextBoxSalesOrderTermsAndCondition.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("TermsAndConditions"))
+            TextBoxTradeTerms.Text = Convert.ToString(ds.Tables("SalesOrderCustomer").Rows(0).Item("TradeTerms"))
         End If
     End Sub
 
@@ -281,9 +284,9 @@ Partial Public Class scm_SalesOrder
         ' Cleared first, so if the search picks nothing, the focus handler receives an empty
         ' value.
         gSearchValue = ""
-        ' Covers the whole of the DTPTo day up to 23:59:59.999. Both dates are put into the SQL as
-        ' text.
-        FormSearch.PassQuery("select [QuotationNumber],[QuotationTo],[QuotationDate],[QuotationPreparedBy],[QuotationPreparedByDesignation],[QuotationPreparedByDepartment],[QuotationStatus],[QuotationApprovedBy],[QuotationNote],[EntryOn],[EntryBy],[QuotationToAddress],[QuotationToEmail],[QuotationToContactPerson],[QuotationToContactNo],[QuotationValidTill],[QuotationTermsAndCondition],[QuotationSubTotal],[QuotationVAT],[QuotationTax],[QuotationOtherCost],[QuotationTotalCost],[QuotationDiscount],[QuotationNetPayable],[QuotationBranch],[QuotationLocation] from [scm_Quotation] where [QuotationDate]>='" & DTPFrom.Value.Date & "' and [QuotationDate]<='" & CDate(DTPTo.Value.Date & " 23:59:59.999") & "'")
+        ' Covers the whole of the DTPTo day by comparing below the start of the next day. Both
+        ' dates are put into the SQL as text.
+        FormSearch.PassQuery("select [QuotationNumber],[QuotationTo],[QuotationDate],[QuotationPreparedBy],[QuotationPreparedByDesignation],[QuotationPreparedByDepartment],[QuotationStatus],[QuotationApprovedBy],[QuotationNote],[EntryOn],[EntryBy],[QuotationToAddress],[QuotationToEmail],[QuotationToContactPerson],[QuotationToContactNo],[QuotationValidTill],[QuotationTermsAndCondition],[QuotationSubTotal],[QuotationVAT],[QuotationTax],[QuotationOtherCost],[QuotationTotalCost],[QuotationDiscount],[QuotationNetPayable],[QuotationBranch],[QuotationLocation] from [scm_Quotation] where [QuotationDate]>='" & DTPFrom.Value.Date & "' and [QuotationDate]<'" & DTPTo.Value.Date.AddDays(1) & "'")
     End Sub
 
     Private Sub ButtonQuotation_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonQuotation.GotFocus
