@@ -106,9 +106,9 @@ Partial Public Class scm_SalesOrder
         da.Fill(ds, "AccountDetails")
 
         If ds.Tables("AccountDetails").Rows.Count > 0 Then
-            TextBoxBankBranch.Text = ds.Tables("AccountDetails").Rows(0)("Branch")
-            TextBoxBankSwiftCode.Text = ds.Tables("AccountDetails").Rows(0)("SwiftCode")
-            TextBoxBankAddress.Text = ds.Tables("AccountDetails").Rows(0)("Address")
+            TextBoxBankBranch.Text = ds.Tables("AccountDetails").Rows(0)("Branch").ToString()
+            TextBoxBankSwiftCode.Text = ds.Tables("AccountDetails").Rows(0)("SwiftCode").ToString()
+            TextBoxBankAddress.Text = ds.Tables("AccountDetails").Rows(0)("Address").ToString()
         Else
             TextBoxBankBranch.Text = ""
             TextBoxBankSwiftCode.Text = ""
