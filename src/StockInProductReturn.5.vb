@@ -12,6 +12,7 @@ Partial Public Class StockInProductReturn
             ReturnQuantity = DataGridViewMaterialReceive.Item(DataGridViewMaterialReceive.Columns("ReturnQty").Index, e.Row.Index).Value
         Else
             bDeleteRecords = False
+            e.Cancel = True
         End If
     End Sub
     Private Sub deleteRecord(ReturnQty As Double)
@@ -114,7 +115,7 @@ Partial Public Class StockInProductReturn
             dgv = DataGridView1
         End If
         For i As Integer = 0 To dgv.Rows.Count - 1
-            dgv.Rows(i).Visible = IIf(dgv.Item(col, i).Value.ToString.ToUpper Like str, True, False)
+            dgv.Rows(i).Visible = IIf(Convert.ToString(dgv.Item(col, i).Value).ToUpper Like str, True, False)
         Next
     End Sub
 
