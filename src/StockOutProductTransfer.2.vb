@@ -170,6 +170,7 @@ Partial Public Class StockOutProductTransfer
             TextBoxChallanNo.Text = ds.Tables("NeWChallanGen").Rows(0).Item(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message, belnelor)
+            Exit Sub
         End Try
         DateTimePickerTransferDate.Value = Now
         DateTimePickerTransferTime.Value = Now
