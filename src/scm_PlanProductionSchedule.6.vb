@@ -35,9 +35,9 @@ Partial Public Class scm_PlanProductionSchedule
                     ' text; the first matching sales order supplies RefPO.
                     DataGridView1.Item("RefPO", CurrRow).Value = GetSingleData("scm_SalesOrder", "RefPO", "select top 1 RefPO  from scm_SalesOrder Where SalesOrderNumber='" & Replace(.Rows(i)("OrderNumber").ToString, "'", "''") & "'")
                     DataGridView1.Item("FileNo", CurrRow).Value = .Rows(i)("FileNo")
-                    ' CDate throws on a null date, which ends the load in the Catch with the rows
-                    ' added so far left in the grid.
-                    DataGridView1.Item("ShipmentDate", CurrRow).Value = CDate(.Rows(i)("ShipmentDate"))
+                    ' A null shipment date is left empty in the grid so the rest of the row is
+                    ' still filled.
+                    DataGridView1.Item("ShipmentDate", CurrRow).Value = ToDateOrNull(.Rows(i)("ShipmentDate"))
                     DataGridView1.Item("StyleNo", CurrRow).Value = .Rows(i)("StyleNo")
                     DataGridView1.Item("Qty", CurrRow).Value = .Rows(i)("QTY")
                     DataGridView1.Item("FinishedGoodStock", CurrRow).Value = .Rows(i)("FinishedGoodStock")
