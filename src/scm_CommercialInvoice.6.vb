@@ -21,7 +21,7 @@ Partial Public Class scm_CommercialInvoice
             Exit Sub
         End If
 
-        If Not IsNothing(DataGridView1.CurrentRow) Then
+        If Not IsNothing(DataGridView1.CurrentRow) AndAlso Not DataGridView1.CurrentRow.IsNewRow Then
             DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
         End If
     End Sub
