@@ -124,9 +124,12 @@ Partial Public Class scm_SalesOrder
         Cmd1.CommandText = SqlMasterText & SqlDetailsText
         Conn.Open()
         Try
+            Cmd1.Transaction = Conn.BeginTransaction()
             rowsaffected = Cmd1.ExecuteNonQuery()
+            Cmd1.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If Cmd1.Transaction IsNot Nothing Then Cmd1.Transaction.Rollback()
             Conn.Close()
             Exit Sub
         End Try
