@@ -159,6 +159,7 @@ Partial Public Class scm_ItemReceive
     End Sub
 
     Private Sub ButtonDraftList_GotFocus(sender As Object, e As EventArgs) Handles ButtonDraftList.GotFocus
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         ComboBoxSupplier.Text = gSearchValue.Split("#"c)(1)
         TextBoxInvoiceNo.Text = gSearchValue.Split("#"c)(0)
