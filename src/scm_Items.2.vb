@@ -191,7 +191,7 @@ Partial Public Class scm_Items
         LoadDataP(SqlText)
 
         WindowState = FormWindowState.Maximized
-        TextBoxItemCode.Focus()
+        ActiveControl = TextBoxItemCode
         ' Needs at least two grid columns, or Columns(1) throws.
         GroupBoxSearch.Text = "Search by" & " - " & DataGridView1.Columns(1).HeaderText
         ' Index 1 needs at least two entries in the type list, or this throws
