@@ -157,7 +157,7 @@ Partial Public Class Airline_Agency
             If Setting("SMTPHost").ToString.Trim = "mail.belnelor.com" Then
                 SmtpServer = New SmtpClient(Setting("SMTPHost").ToString.Trim)
             Else
-                SmtpServer = New SmtpClient With {.EnableSsl = True, .UseDefaultCredentials = False, .Host = Setting("SMTPHost").ToString.Trim, .Port = IIf(IsDBNull(Setting("SMTPPort")), 465, Setting("SMTPPort")), .DeliveryMethod = SmtpDeliveryMethod.Network}
+                SmtpServer = New SmtpClient With {.EnableSsl = True, .UseDefaultCredentials = False, .Host = Setting("SMTPHost").ToString.Trim, .Port = IIf(IsDBNull(Setting("SMTPPort")), 587, Setting("SMTPPort")), .DeliveryMethod = SmtpDeliveryMethod.Network}
             End If
             SmtpServer.Credentials = New Net.NetworkCredential(Setting("NetworkCredentialUserName").ToString, Setting("NetworkCredentialPassword").ToString)
             Dim MailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom").ToString
