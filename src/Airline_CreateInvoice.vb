@@ -367,7 +367,7 @@ Partial Public Class Airline_CreateInvoice
             If Setting("SMTPHost").ToString.Trim = "mail.belnelor.com" Then
                 SmtpServer = New SmtpClient(Setting("SMTPHost").ToString.Trim)
             Else
-                SmtpServer = New SmtpClient With {.EnableSsl = True, .UseDefaultCredentials = False, .Host = Setting("SMTPHost").ToString.Trim, .Port = IIf(IsDBNull(Setting("SMTPPort")), 465, Setting("SMTPPort")), .DeliveryMethod = SmtpDeliveryMethod.Network}
+                SmtpServer = New SmtpClient With {.EnableSsl = True, .UseDefaultCredentials = False, .Host = Setting("SMTPHost").ToString.Trim, .Port = IIf(IsDBNull(Setting("SMTPPort")), 587, Setting("SMTPPort")), .DeliveryMethod = SmtpDeliveryMethod.Network}
             End If
             SmtpServer.Credentials = New Net.NetworkCredential(Setting("NetworkCredentialUserName").ToString, Setting("NetworkCredentialPassword").ToString)
             Dim FileName As String = "D:\Belnelor\ERPReports\OperationReports\Invoice " & TextBoxInvoiceNumber.Text.Trim & ".pdf"
