@@ -289,8 +289,8 @@ Public Class Airline_CollectionBankDeposit_Edit
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
-            ' A null SMTPPort falls back to 465, which only the SSL branch below uses.
-            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+            ' A null SMTPPort falls back to 587, which only the SSL branch below uses.
+            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
             Dim MailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
             Dim MailSubject As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
             Dim MailBody As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailBody")
