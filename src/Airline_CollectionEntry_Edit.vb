@@ -264,9 +264,9 @@ Public Class Airline_CollectionEntry_Edit
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
-            ' A NULL port falls back to 465. IIf evaluates both arms, but reading the DBNull does
+            ' A NULL port falls back to 587. IIf evaluates both arms, but reading the DBNull does
             ' not throw, and only the chosen value is converted.
-            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
             Dim MailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
             Dim MailSubject As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
             Dim MailBody As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailBody")
