@@ -256,9 +256,9 @@ Public Class Airline_CollectionFundDepositEdit
             Dim strNetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialUserName")
             Dim strNetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("NetworkCredentialPassword")
             Dim strSMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPHost").ToString.Trim
-            ' A null SMTPPort falls back to 465. The port is applied only in the non-default
+            ' A null SMTPPort falls back to 587. The port is applied only in the non-default
             ' branch below.
-            Dim strSMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort"))
+            Dim strSMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0).Item("SMTPPort"))
             Dim strMailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("MailFrom")
             Dim strMailSubject As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("MailSubject")
             Dim strMailBody As String = ds.Tables("EmailCommunicationTable").Rows(0).Item("MailBody")
