@@ -280,8 +280,8 @@ Public Class Airline_CollectionFundTransfer_Edit
             Dim networkcredentialusername As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim networkcredentialpw As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim smtphost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString().Trim()
-            ' Port 465 is used when no port is stored.
-            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+            ' Port 587 is used when no port is stored.
+            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
 
             Dim mailfrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
             Dim mailsubject As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
