@@ -372,7 +372,7 @@ Public Class Airline_MailParcel_Edit
 
     ''' <summary>
     ''' A row for 'Airline Mail Parcel Void' must exist in EmailCommunication. The port falls back
-    ''' to 465 when it is NULL.
+    ''' to 587 when it is NULL.
     ''' </summary>
     Private Sub SendEmail_MailParcel()
         Dim SmtpMail As Net.Mail.SmtpClient = Nothing
@@ -394,7 +394,7 @@ Public Class Airline_MailParcel_Edit
             Dim NetworkCredentialUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim NetworkCredentialPassword As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim SMTPHost As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString().Trim()
-            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+            Dim SMTPPort As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")), 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
             Dim MailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
             Dim MailSubject As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
             Dim MailBody As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailBody")
