@@ -307,7 +307,7 @@ Public Class Airline_Payment_Collection_Edit
             Dim SmtpUserName As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialUserName")
             Dim Password As String = ds.Tables("EmailCommunicationTable").Rows(0)("NetworkCredentialPassword")
             Dim HostAddress As String = ds.Tables("EmailCommunicationTable").Rows(0)("SMTPHost").ToString.Trim
-            Dim Port As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")) = True, 465, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
+            Dim Port As Integer = IIf(IsDBNull(ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort")) = True, 587, ds.Tables("EmailCommunicationTable").Rows(0)("SMTPPort"))
             Dim MailFrom As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailFrom")
             Dim MailSubject As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailSubject")
             Dim MailBody As String = ds.Tables("EmailCommunicationTable").Rows(0)("MailBody")
