@@ -154,7 +154,7 @@ Partial Public Class PMS_ReportDeliveryOnApproval
     ''' <summary>Each ticked report as a PDF, mailed to the patient's address.</summary>
     Private Sub ButtonReportMail_Click(sender As Object, e As EventArgs) Handles ButtonReportMail.Click
         Try
-            SqlText = "select top 1 SMTPHost, coalesce(SMTPPort,465) as SMTPPort, MailFrom, NetworkCredentialUserName, NetworkCredentialPassword from EmailCommunication order by case when EmailFor='Diagnostic Report' then 0 else 1 end"
+            SqlText = "select top 1 SMTPHost, coalesce(SMTPPort,587) as SMTPPort, MailFrom, NetworkCredentialUserName, NetworkCredentialPassword from EmailCommunication order by case when EmailFor='Diagnostic Report' then 0 else 1 end"
             cmd = New OleDbCommand(SqlText, Conn)
             da.SelectCommand = cmd
             If ds.Tables("ReportMailSetting") IsNot Nothing Then ds.Tables("ReportMailSetting").Clear()
