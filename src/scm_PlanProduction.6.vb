@@ -189,12 +189,13 @@ Partial Public Class scm_PlanProduction
     Private Sub DataGridViewCutting_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewCutting.CellValueChanged
         Try
             If frmshown = 0 Then Exit Sub
-            ' A blank item clears order, production and stock. The two required columns keep their
-            ' old values.
+            ' A blank item clears order, production, stock and the two required columns.
             If DataGridViewCutting.Item("ItemNameCutting", e.RowIndex).Value = "" Then
                 DataGridViewCutting.Item("OrderCutting", e.RowIndex).Value = ""
                 DataGridViewCutting.Item("ProductionCutting", e.RowIndex).Value = ""
                 DataGridViewCutting.Item("StockCutting", e.RowIndex).Value = ""
+                DataGridViewCutting.Item("TotalRequiredCutting", e.RowIndex).Value = ""
+                DataGridViewCutting.Item("ProductionRequiredCutting", e.RowIndex).Value = ""
             Else
                 ' Order and production quantities come from the order row selected in
                 ' DataGridView1, not from the edited grid.
@@ -248,6 +249,8 @@ Partial Public Class scm_PlanProduction
                 DataGridViewSwing.Item("OrderSwing", e.RowIndex).Value = ""
                 DataGridViewSwing.Item("ProductionSwing", e.RowIndex).Value = ""
                 DataGridViewSwing.Item("StockSwing", e.RowIndex).Value = ""
+                DataGridViewSwing.Item("TotalRequiredSwing", e.RowIndex).Value = ""
+                DataGridViewSwing.Item("ProductionRequiredSwing", e.RowIndex).Value = ""
             Else
                 DataGridViewSwing.Item("OrderSwing", e.RowIndex).Value = Val(DataGridView1.Item("Qty", DataGridView1.CurrentRow.Index).Value)
                 DataGridViewSwing.Item("ProductionSwing", e.RowIndex).Value = Val(DataGridView1.Item("ProductionQuantity", DataGridView1.CurrentRow.Index).Value)
