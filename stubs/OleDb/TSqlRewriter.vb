@@ -50,7 +50,7 @@ Namespace Global.System.Data.OleDb
         Private Shared ReadOnly Keywords As New HashSet(Of String)(Words("SELECT FROM WHERE AND OR NOT AS ON IN IS LIKE BETWEEN WHEN THEN ELSE END JOIN INNER LEFT RIGHT OUTER CROSS FULL UNION ALL EXCEPT INTERSECT ORDER GROUP BY HAVING DISTINCT TOP LIMIT SET VALUES INTO INSERT UPDATE DELETE EXEC EXECUTE DECLARE EXISTS ASC DESC COLLATE ESCAPE OVER PARTITION IF USE WITH OFFSET"))
         Private Shared ReadOnly StatementStarts As New HashSet(Of String)(Words("INSERT UPDATE DELETE EXEC EXECUTE DECLARE USE IF ELSE SELECT SET PRINT RETURN BEGIN"))
         Private Shared ReadOnly UsDate As New Regex("^\s*\d{1,2}/\d{1,2}/\d{4}(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?(\s*[AP]M)?)?\s*$", RegexOptions.IgnoreCase)
-        Private Shared ReadOnly IsoDate As New Regex("^\d{4}-\d{2}-\d{2}([ T]\d{2}:\d{2}(:\d{2}(\.\d+)?)?)?$")
+        Private Shared ReadOnly IsoDate As New Regex("^\d{4}-\d{2}-\d{2}([ T]\d{2}:\d{2}(:\d{2}(\.\d+)?)?( [AP]M)?)?$", RegexOptions.IgnoreCase)
         Friend Const IsoFormat As String = "yyyy-MM-dd HH:mm:ss"
 
         ' The scalar functions that read tables become sub-queries; __a0.. are the arguments.
