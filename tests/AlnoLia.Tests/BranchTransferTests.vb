@@ -93,4 +93,25 @@ Public Class BranchTransferTests
         Assert.Equal("R-2 2 True", TestDatabase.Scalar("select m.RequisitionNumber || ' ' || t.QUANTITY from STOCK_OUT_PRODUCT_TRANSFER_MASTER m join STOCK_OUT_PRODUCT_TRANSFER t on t.CHALLAN_NUMBER = m.CHALLAN_NUMBER") & " " & TestDatabase.Scalar("select IsTransfered from InventoryRequisitionMasterDepartment").ToString())
         Assert.Equal(2L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
     End Sub
+
+    <Fact>
+    Public Sub AfterAChallanIsPrintedTheNextItemIsStillFoundByItsCode()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        TestDatabase.Scalar("insert into Company (COMPANY_BRANCH, COMPANY_NAME) values ('Head Office', 'AlnoLia'); insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 50, 30, 0, 1, 6)")
+        TestDatabase.Scalar("insert into STOCK_OUT_PRODUCT_TRANSFER_MASTER (CHALLAN_NUMBER, TRANSFER_TO, TRANSFER_FROM, TRANSFER_DATE, ENTRY_BY) values ('20261200001', 'Kitchen', 'Store', '2026-12-01 10:00:00', 'admin'); insert into STOCK_OUT_PRODUCT_TRANSFER (CHALLAN_NUMBER, PRODUCT_CODE, QUANTITY, PRICE, UNIT_COST) values ('20261200001', 'P001', 2, 50, 30)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransfer
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxChallanNo").Text = "20261200001"
+            Part(Of Button)(form, "ButtonPrintBill").PerformClick()
+            Application.OpenForms.OfType(Of Report)().Single().Close()
+            Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = False
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.Rows.Add()
+            grid("ProductCodeSearch", 0).Value = "P001"
+            Assert.Equal("Green Tea", grid("dgvProductName", 0).Value)
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
 End Class

@@ -97,4 +97,25 @@ Public Class DepartmentTransferTests
         End Using
         IO.File.Delete(file)
     End Sub
+
+    <Fact>
+    Public Sub AfterAChallanIsPrintedTheNextItemIsStillFoundByItsCode()
+        TestDatabase.Fresh()
+        Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 50, 30, 0, 1, 6)")
+        TestDatabase.Scalar("insert into STOCK_OUT_PRODUCT_TRANSFER_MASTER (CHALLAN_NUMBER, TRANSFER_TO, TRANSFER_FROM, TRANSFER_DATE, ENTRY_BY) values ('20261200001', 'Kitchen', 'Store', '2026-12-01 10:00:00', 'admin'); insert into STOCK_OUT_PRODUCT_TRANSFER (CHALLAN_NUMBER, PRODUCT_CODE, QUANTITY, PRICE, UNIT_COST) values ('20261200001', 'P001', 2, 50, 30)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransferDepartment
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxChallanNo").Text = "20261200001"
+            Part(Of Button)(form, "ButtonPrintBill").PerformClick()
+            Application.OpenForms.OfType(Of Report)().Single().Close()
+            Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = False
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            grid.Rows.Add()
+            grid("ProductCodeSearch", 0).Value = "P001"
+            Assert.Equal("Green Tea", grid("dgvProductName", 0).Value)
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
 End Class

@@ -105,6 +105,37 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
+    Public Sub AReturnToTheSupplierPickedByTheKeyboardIsDeletedOnlyWhenConfirmed()
+        TestDatabase.Fresh()
+        Dim entryOn As String = Now.ToString("yyyy-MM-dd HH:mm:ss")
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_STOCK_IN_HAND) values ('P001', 'Green Tea', 4)")
+        TestDatabase.Scalar("insert into STOCK_OUT_PRODUCT_PARTY_RETURN (CHALLAN_NUMBER, SUPPLIER, PRODUCT_CODE, ENTRY_ON, PRICE, QUANTITY, RETURN_DATE, ENTRY_BY, ReceiveDate, ExpireDate, CostPrice, BATCH) values ('INV-1', 'Tea Traders', 'P001', '" & entryOn & "', 30, 2, '" & Now.ToString("yyyy-MM-dd") & " 00:00:00', 'admin', '2026-12-01 10:00:00', '2028-01-01 00:00:00', 30, '1')")
+        For Each answer As DialogResult In {DialogResult.No, DialogResult.Yes}
+            Using prompts As New Prompts(answer), form As New StockOutProductPartyReturn
+                form.Show()
+                Part(Of DateTimePicker)(form, "DTPFrom").Value = Now.Date.AddDays(-1)
+                Part(Of DateTimePicker)(form, "DateTimePickerTimeFrom").Value = Now.Date
+                Part(Of DateTimePicker)(form, "DTPTo").Value = Now.Date
+                Part(Of DateTimePicker)(form, "DateTimePickerTimeTo").Value = Now.Date.AddSeconds(86399)
+                Part(Of Button)(form, "ButtonShow").PerformClick()
+                Dim returns As DataGridView = Part(Of DataGridView)(form, "DataGridViewMaterialReceive")
+                ' The row is picked by the keyboard, not by a click on its header, and the Delete key
+                ' raises what Windows raises for it (Mono's grid raises neither event).
+                returns.CurrentCell = returns("QUANTITY", 0)
+                Dim deleting As New DataGridViewRowCancelEventArgs(returns.Rows(0))
+                Run(returns, "OnUserDeletingRow", deleting)
+                If Not deleting.Cancel Then
+                    returns.Rows.RemoveAt(0)
+                    Run(returns, "OnUserDeletedRow", New DataGridViewRowEventArgs(deleting.Row))
+                End If
+                Assert.Equal(If(answer = DialogResult.No, 1, 0), returns.Rows.Count)
+            End Using
+            Assert.Equal(If(answer = DialogResult.No, "1 4", "0 6"), TestDatabase.Scalar("select (select count(*) from STOCK_OUT_PRODUCT_PARTY_RETURN) || ' ' || PRODUCT_STOCK_IN_HAND from PRODUCT"))
+        Next
+        Assert.Equal(2L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code = 'P001' and BATCH = '1' and Price = 30"))
+    End Sub
+
+    <Fact>
     Public Sub ACustomerPaysTwoCreditInvoicesUnderOneReceipt()
         TestDatabase.Fresh()
         Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())

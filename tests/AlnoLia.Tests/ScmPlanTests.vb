@@ -62,4 +62,71 @@ Public Class ScmPlanTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ASavedScheduleIsReopenedAndItsMaterialsEdited()
+        TestDatabase.Fresh()
+        ScmReceiveTests.TwoItems()
+        TestDatabase.Scalar("insert into scm_Styles (StyleNo, ProductName, StyleStockInHand, StyleCTN) values ('ST-7', 'Jeans', 20, 12), ('ST-8', 'Shirt', 0, 12)")
+        TestDatabase.Scalar("insert into scm_StyleItems (StyleNo, ItemType, ItemCode, Item, RequiredQty) values ('ST-7', 'Raw', 'I001', 'Cotton Yarn', 1.5), ('ST-7', 'Raw', 'I002', 'Zipper', 1), ('ST-8', 'Raw', 'I002', 'Zipper', 1)")
+        TestDatabase.Scalar("insert into scm_Planning (PlanNo, BuyerName, ShipmentDate, OrderNumber) values ('PL-1', 'Buyer A', '2027-01-20 00:00:00', 'SO-1')")
+        TestDatabase.Scalar("insert into scm_PlanningStyles (PlanNo, ProductCode, StyleNo, BuyerProposedDeliveryDate, QTY, FinishedGoodStock, ProductionQuantity, CTN, CBM, GrossWeight, NetWeight) values ('PL-1', 'P1', 'ST-7', '2027-01-10 00:00:00', 120, 20, 100, 10, 1, 100, 90), ('PL-1', 'P1', 'ST-8', '2027-01-10 00:00:00', 50, 0, 50, 5, 1, 50, 45)")
+        TestDatabase.Scalar("insert into scm_PlanningSchedule (ScheduleNo, PlanNo, StyleNo, BuyerProposedDeliveryDate, ProductionQuantityPrevious, ScheduleQty, ProductionStartDate, ProductionEndDate, ScheduleStatus, ShipmentQty) values ('S1', 'PL-1', 'ST-7', '2027-01-10 00:00:00', 0, 60, '2026-12-01 00:00:00', '2026-12-10 00:00:00', 1, 0), ('S1', 'PL-1', 'ST-8', '2027-01-10 00:00:00', 0, 30, '2026-12-01 00:00:00', '2026-12-10 00:00:00', 1, 0)")
+        TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, PlanNo, StyleNo, BuyerProposedDeliveryDate, ItemName, DepartmentName, OrderQty, ProductionQty, ScheduleQty, StockQty, NeedQty, TotalRequired, ProductionRequired, ScheduleRequiredQty, SN) values ('S1', 'PL-1', 'ST-7', '2027-01-10 00:00:00', 'Cotton Yarn', 'Department 1', 120, 100, 60, 0, 90, 180, 150, 90, 0), ('S1', 'PL-1', 'ST-7', '2027-01-10 00:00:00', 'Zipper', 'Department 1', 120, 100, 60, 0, 60, 120, 100, 60, 1)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_PlanProductionSchedule
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxScheduleNo").Text = "S1"
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Dim cutting As DataGridView = Part(Of DataGridView)(form, "DataGridViewCutting")
+            Assert.Equal("Cotton Yarn Zipper", cutting("ItemNameCutting", 0).Value & " " & cutting("ItemNameCutting", 1).Value)
+            Dim cellClick As MethodInfo = form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+            ' A click on a column header comes with row index -1.
+            cellClick.Invoke(form, {grid, New DataGridViewCellEventArgs(0, -1)})
+            ' An edit of a material row recomputes it and goes back into the schedule line.
+            TestDatabase.Scalar("update scm_Items set ItemStockInHand = 40 where ItemName = 'Cotton Yarn'")
+            cutting("ProductionCutting", 0).Value = "100"
+            Assert.Contains("#Cotton Yarn#120#100#60#40#50#180#150#90#", CStr(grid("CuttingItems", 0).Value))
+            ' A line with no item name before a named one: the named one fills the first row.
+            grid("CuttingItems", 1).Value = "1##########" & vbCrLf & "2#Zipper#50#50#30#0#30#50#50#30#" & vbCrLf
+            grid.CurrentCell = grid("SN", 1)
+            cellClick.Invoke(form, {grid, New DataGridViewCellEventArgs(0, 1)})
+            Assert.Equal("Zipper", cutting("ItemNameCutting", 0).Value)
+            Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOrdersStylesKeepTheirOwnStockAndWorkbookRow()
+        TestDatabase.Fresh()
+        ScmReceiveTests.TwoItems()
+        TestDatabase.Scalar("insert into scm_Products (ProductCode, ProductName) values ('P1', 'Jeans')")
+        TestDatabase.Scalar("insert into scm_Styles (StyleNo, ProductName, StyleStockInHand, StyleCTN) values ('ST-7', 'Jeans', 20, 12), ('ST-8', 'Jeans', 5, 12)")
+        TestDatabase.Scalar("insert into scm_StyleItems (StyleNo, ItemType, ItemCode, Item, RequiredQty) values ('ST-7', 'Raw', 'I001', 'Cotton Yarn', 1.5), ('ST-7', 'Raw', 'I002', 'Zipper', 1)")
+        TestDatabase.Scalar("insert into scm_SalesOrder (SalesOrderNumber, SalesOrderTo, RefPO) values ('SO-1', 'Buyer A', 'PO-9')")
+        ' ST-8 has no items of its own.
+        TestDatabase.Scalar("insert into scm_SalesOrderItems (SalesOrderNumber, ProductName, StyleNo, OrderQuantity, POOrderNo, BuyerProposedDeliveryDate, FactoryProposedDeliveryDate, SN) values " &
+                            "('SO-1', 'Jeans', 'ST-8', 50, 'PO-9', '" & Date.Today.AddMonths(2).ToString("yyyy-MM-dd") & " 00:00:00', '" & Date.Today.AddMonths(1).ToString("yyyy-MM-dd") & " 00:00:00', 1), " &
+                            "('SO-1', 'Jeans', 'ST-7', 120, 'PO-9', '" & Date.Today.AddMonths(2).ToString("yyyy-MM-dd") & " 00:00:00', '" & Date.Today.AddMonths(1).ToString("yyyy-MM-dd") & " 00:00:00', 2)")
+        IO.Directory.CreateDirectory("C:/Users/Public/Documents")
+        Using prompts As New Prompts(DialogResult.Yes)
+            Using form As New scm_PlanProduction
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxPlanNumber").Text = "PL-2"
+                Part(Of TextBox)(form, "TextBoxOrderNo").Text = "SO-1"
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                ' Each line shows the finished goods in stock of its own style.
+                Assert.Equal("ST-7 20; ST-8 5", String.Join("; ", {0, 1}.Select(Function(i) grid("StyleNo", i).Value & " " & grid("FinishedGoodStock", i).Value).OrderBy(Function(t) t)))
+                ' The style without items keeps its own row in the workbook.
+                Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+                Assert.Equal("Draft saved properly.", prompts.Messages.Last())
+                Dim plan As String = Part(Of TextBox)(form, "TextBoxPlanNumber").Text
+                Part(Of Button)(form, "ButtonPrintPreview").PerformClick()
+                Dim book As String = IO.File.ReadAllText("C:/Users/Public/Documents/Plan_" & plan & ".xlsx")
+                Assert.Contains(">ST-8<", book)
+                Assert.Contains(">ST-7<", book)
+            End Using
+        End Using
+    End Sub
 End Class

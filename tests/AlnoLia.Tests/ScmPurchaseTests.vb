@@ -113,6 +113,16 @@ Public Class ScmPurchaseTests
                 Assert.Equal(0, Part(Of DataGridView)(form, "DataGridView2").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Select Supplier", prompts.Messages.Last())
+                ' An item code looked up twice gives one line, and Remove on the blank new row keeps it.
+                Dim code As TextBox = Part(Of TextBox)(form, "TextBoxItemCodeS")
+                For Each lookup As String In {"I002", "I002"}
+                    code.Text = lookup
+                    form.GetType().GetMethod("TextBoxItemCodes_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {code, New KeyEventArgs(Keys.Enter)})
+                Next
+                Dim items As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                items.CurrentCell = items("ItemName", items.Rows.Count - 1)
+                form.GetType().GetMethod("LabelRemoveItem_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                Assert.Equal({"Zipper"}, items.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("ItemName").Value)).ToArray())
             End Using
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_PurchaseOrderMaster"))

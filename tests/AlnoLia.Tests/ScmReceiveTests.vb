@@ -89,6 +89,31 @@ Public Class ScmReceiveTests
         Assert.Equal("44 6", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
     End Sub
 
+    <Fact>
+    Public Sub AnEditedDepartmentDraftKeepsItsNewSourceAndInvoiceType()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("insert into scm_ItemRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate) values ('RQ-1', 'Department 1', '2026-12-01')")
+        TestDatabase.Scalar("insert into scm_ItemRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('RQ-1', 1, 'I001', 6, 0, 0)")
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_DepartmentItemReceive
+            Part(Of TextBox)(form, "TextBoxReceiveAt").Text = "Department 1"
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Central"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "DR-1"
+            Part(Of TextBox)(form, "TextBoxOrderNo").Text = "RQ-1"
+            Part(Of CheckBox)(form, "CheckBoxAutoVatP").Checked = True
+            Part(Of TextBox)(form, "TextBoxVATPercent").Text = "5"
+            Part(Of ComboBox)(form, "ComboBoxInvoiceType").Text = "Cash"
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Warehouse 2"
+            Part(Of ComboBox)(form, "ComboBoxInvoiceType").Text = "Credit"
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Assert.Equal({"Are you sure to save as Draft? Next time you can edit.", "Draft saved properly.", "Do you want to edit the draft?", "Draft saved properly."}, prompts.Messages.ToArray())
+        End Using
+        Assert.Equal("Warehouse 2 Credit", TestDatabase.Scalar("select ReceiveFrom || ' ' || InvoiceType from scm_DepartmentItemReceiveMasterDraft where CHALLAN_NUMBER = 'DR-1'"))
+    End Sub
+
     Private Shared Sub Handle(ByVal form As Object, ByVal name As String, ByVal e As EventArgs)
         form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, e})
     End Sub
@@ -179,6 +204,7 @@ Public Class ScmReceiveTests
         TestDatabase.Fresh()
         TwoItems()
         TestDatabase.Scalar("update scm_Items set ItemType = 'Accessories' where ItemCode = 'I002'")
+        TestDatabase.Scalar("update scm_Items set ItemType = 'Fabric', ItemThickness = '30s' where ItemCode = 'I001'")
         TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, BuyerProposedDeliveryDate, ItemName, DepartmentName, ScheduleRequiredQty, ScheduleQty, ProductionQty, OrderQty, SN) values ('PS-1', 'ST-7', '2026-12-31 00:00:00', 'Cotton Yarn', 'Department 1', 120, 100, 100, 100, 1)")
         Using prompts As New Prompts(DialogResult.OK), form As New scm_CuttingDistribution
             form.Show()
@@ -200,6 +226,29 @@ Public Class ScmReceiveTests
             Assert.Equal("ST-7 I002 Zipper 40", grid("dgvStyleNo", 1).Value & " " & grid("ItemID", 1).Value & " " & grid("ItemName", 1).Value & " " & grid("ItemDistributionQuantity", 1).Value)
             Dim summary As DataGridView = Part(Of DataGridView)(form, "DataGridView3")
             Assert.Equal({"Cotton Yarn 120", "Zipper 40"}, summary.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("SummaryItem").Value & " " & r.Cells("TotalQuantity").Value).ToArray())
+            ' The same item under a second style keeps its own quantity when a row of the first style is clicked.
+            TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, BuyerProposedDeliveryDate, ItemName, DepartmentName, ScheduleRequiredQty, ScheduleQty, ProductionQty, OrderQty, SN) values ('PS-1', 'ST-8', '2026-12-31 00:00:00', 'Cotton Yarn', 'Department 1', 80, 100, 100, 100, 2)")
+            Part(Of ComboBox)(form, "ComboBoxStyleNo").Text = "ST-8 # 2026-12-31 00:00:00"
+            Handle(form, "ComboBoxStyleNo_SelectedIndexChanged", EventArgs.Empty)
+            Handle(form, "DataGridView1_CellContentClick", New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal({"ST-7 Cotton Yarn 120", "ST-7 Zipper 40", "ST-8 Cotton Yarn 80"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("dgvStyleNo").Value & " " & r.Cells("ItemName").Value & " " & r.Cells("ItemDistributionQuantity").Value).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACuttingDistributionIsVoidedOnlyAsTheRowInTheIdBoxAsks()
+        TestDatabase.Fresh()
+        TestDatabase.Scalar("insert into scm_CuttingDistribution (CuttingDistributionID, EntryOn, DistributionStatus, EmployeeID, ScheduleNo) values ('CD-1', datetime('now','localtime'), 1, 'E1', 'PS-1'), ('CD-2', datetime('now','localtime'), 0, 'E2', 'PS-1')")
+        Using prompts As New Prompts(DialogResult.Yes), form As scm_CuttingDistributionEdit = Opened(Of scm_CuttingDistributionEdit)(Sub(f) f.Text = "Cutting Distribution Edit")
+            Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+            Assert.Equal({"CD-1", "CD-2"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("CuttingDistributionID").Value)).ToArray())
+            ' The active CD-1 is picked by its row header; a click on a cell of the voided CD-2 then leaves the button to CD-1.
+            grid.CurrentCell = grid(0, 0)
+            Handle(form, "DataGridView1_RowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Handle(form, "DataGridView1_CellContentClick", New DataGridViewCellEventArgs(1, 1))
+            Part(Of TextBox)(form, "TextBoxStatusUpdateFor").Text = "Wrong style"
+            Part(Of Button)(form, "ButtonVoid").PerformClick()
+            Assert.Equal("CD-1 0 Wrong style, CD-2 0 ", TestDatabase.Scalar("select group_concat(CuttingDistributionID || ' ' || DistributionStatus || ' ' || coalesce(DistributionStatusUpdateFor, ''), ', ') from (select * from scm_CuttingDistribution order by CuttingDistributionID)"))
         End Using
     End Sub
 
@@ -266,6 +315,38 @@ Public Class ScmReceiveTests
             End Using
         End Using
         Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_ItemReturnToParty"))
+    End Sub
+
+    <Fact>
+    Public Sub AReturnToThePartyIsDeletedOnlyOnYes_AndNoStockComesBackForARecordNoLongerThere()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("update scm_Items set ItemStockInHand = 5 where ItemCode = 'I001'")
+        TestDatabase.Scalar("insert into scm_ItemReceive (PRODUCT_CODE, CHALLAN_NUMBER, SUPPLIER, RECEIVE_DATE, QUANTITY, Weight, Size, PRICE, VAT, BATCH, ExpireDate, WarehouseNo) values ('I001', 'CH-1', 'S01', '" & Date.Today.ToString("yyyy-MM-dd") & " 09:00:00', 5, 0, 0, 40, 0, 'B1', '2030-01-01', '')")
+        Using prompts As New Prompts(DialogResult.Yes), form As scm_ItemReturnToParty = Opened(Of scm_ItemReturnToParty)(Sub(f) Part(Of ComboBox)(f, "ComboBoxReturnFrom").Text = "Central")
+            Part(Of Button)(form, "ButtonShowReceive").PerformClick()
+            form.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+            Part(Of DataGridView)(form, "DataGridView2")("RETURN_QUANTITY", 0).Value = "2"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Dim listed As DataGridView = Part(Of DataGridView)(form, "DataGridViewMaterialReceive")
+            listed.CurrentCell = listed(0, 0)
+            Handle(form, "DataGridViewMaterialReceive_RowHeaderMouseClick", New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            ' Answered No: the row stays in the list, as the record stays.
+            prompts.Dispose()
+            Using no As New Prompts(DialogResult.No)
+                Dim asked As New DataGridViewRowCancelEventArgs(listed.Rows(0))
+                Handle(form, "DataGridViewMaterialReceive_UserDeletingRow", asked)
+                Assert.True(asked.Cancel)
+            End Using
+            ' Answered Yes for a return that another user has deleted meanwhile: no stock comes back.
+            TestDatabase.Scalar("delete from scm_ItemReturnToParty")
+            Using yes As New Prompts(DialogResult.Yes)
+                Handle(form, "DataGridViewMaterialReceive_UserDeletingRow", New DataGridViewRowCancelEventArgs(listed.Rows(0)))
+                Handle(form, "DataGridViewMaterialReceive_UserDeletedRow", New DataGridViewRowEventArgs(listed.Rows(0)))
+                Assert.Equal("No record was deleted.", yes.Messages.Last())
+            End Using
+        End Using
+        Assert.Equal(3L, TestDatabase.Scalar("select ItemStockInHand from scm_Items where ItemCode = 'I001'"))
     End Sub
 
     <Fact>

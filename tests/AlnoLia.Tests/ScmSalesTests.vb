@@ -17,6 +17,10 @@ Public Class ScmSalesTests
             Using form As New scm_SalesOrder
                 form.Show()
                 Application.DoEvents()
+                ' A customer with no mail, contact or terms on file still fills the buyer.
+                Dim customer As ComboBox = Part(Of ComboBox)(form, "ComboBoxCustomer")
+                customer.SelectedIndex = customer.FindStringExact("Nordic Wear")
+                Assert.Equal("Nordic Wear", Part(Of TextBox)(form, "TextBoxSalesOrderTo").Text)
                 Part(Of TextBox)(form, "TextBoxSalesOrderTo").Text = "Nordic Wear"
                 Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
                 grid.Rows.Add()
@@ -59,6 +63,21 @@ Public Class ScmSalesTests
                 Part(Of TextBox)(form, "TextBoxContractNo").Text = contract
                 Assert.Equal("Approved TRBKBD 240", Part(Of ComboBox)(form, "ComboBoxContractStatus").Text & " " & Part(Of TextBox)(form, "TextBoxBankSwiftCode").Text & " " & Part(Of DataGridView)(form, "DataGridView1")("Qty", 0).Value)
             End Using
+            ' A line of another style with no buyer date is checked and saved beside the first.
+            Using form As New scm_SalesOrder
+                form.Show()
+                Application.DoEvents()
+                Part(Of TextBox)(form, "TextBoxSalesOrderNumber").Text = order
+                Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                grid.Rows.Add()
+                grid("dgvProductName", 1).Value = "Shirts"
+                grid("StyleNo", 1).Value = "ST-8"
+                grid("StockQuantity", 1).Value = "0"
+                grid("Qty", 1).Value = "10"
+                grid("BuyerProposedDeliveryDate", 1).Value = DBNull.Value
+                Part(Of Button)(form, "ButtonUpdate").PerformClick()
+            End Using
+            Assert.Equal("ST-7 240, ST-8 10", TestDatabase.Scalar("select group_concat(StyleNo || ' ' || OrderQuantity, ', ') from (select StyleNo, OrderQuantity from scm_SalesOrderItems where SalesOrderNumber = '" & order & "' order by StyleNo)"))
         End Using
     End Sub
 
