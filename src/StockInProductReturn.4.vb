@@ -325,8 +325,10 @@ Partial Public Class StockInProductReturn
         displaydata()
     End Sub
     Private Sub DataGridViewMaterialReceive_RowHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewMaterialReceive.RowHeaderMouseClick
-
-        Dim R As Integer = DataGridViewMaterialReceive.CurrentRow.Index
+        ReadRecordToDelete(DataGridViewMaterialReceive.CurrentRow.Index)
+    End Sub
+    ' Reads the values deleteRecord matches the return on from row R.
+    Private Sub ReadRecordToDelete(ByVal R As Integer)
         With DataGridViewMaterialReceive
             ItemName = .Item(.Columns.Item("PRODUCT_CODE").Index, R).Value
             saleDate = .Item(.Columns.Item("SALE_DATE").Index, R).FormattedValue

@@ -9,18 +9,7 @@ Partial Public Class StockInProductReturn
     Private Sub DataGridViewMaterialReceive_UserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles DataGridViewMaterialReceive.UserDeletingRow
         If MessageBox.Show("Are you sure to delete this record?", ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.belnelor, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
             bDeleteRecords = True
-            With e.Row
-                ItemName = .Cells("PRODUCT_CODE").Value
-                saleDate = .Cells("SALE_DATE").FormattedValue
-                price = .Cells("SALE_PRICE").Value
-                ReturnDate = .Cells("RETURN_DATE").FormattedValue
-                EntryOn = .Cells("ENTRY_ON").FormattedValue
-                ReturnQuantity = .Cells("ReturnQty").Value
-                ReturnAmt = .Cells("SaleReturnAmount").Value
-                ReturnAmtCash = .Cells("SaleReturnAmountCash").Value
-                InvoiceNumber = .Cells("SaleInvoiceNo").Value
-                ItemBatch = .Cells("BatchNo").Value
-            End With
+            ReadRecordToDelete(e.Row.Index)
         Else
             bDeleteRecords = False
             e.Cancel = True

@@ -235,7 +235,10 @@ Partial Public Class StockOutProductPartyReturn
         dgv = DataGridViewMaterialReceive
     End Sub
     Private Sub DataGridViewMaterialReceive_RowHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewMaterialReceive.RowHeaderMouseClick
-        Dim RowIndex As Integer = DataGridViewMaterialReceive.CurrentRow.Index
+        ReadRecordToDelete(DataGridViewMaterialReceive.CurrentRow.Index)
+    End Sub
+    ' Reads the values deleteRecord matches the return on from the row at RowIndex.
+    Private Sub ReadRecordToDelete(ByVal RowIndex As Integer)
         With DataGridViewMaterialReceive
             ItemName = .Item(.Columns("ITEM_CODE").Index, RowIndex).Value
             price = .Item(.Columns("ITEM_PRICE").Index, RowIndex).Value
@@ -265,17 +268,7 @@ Partial Public Class StockOutProductPartyReturn
     Private Sub DataGridViewMaterialReceive_UserDeletingRow(ByVal sender As Object, ByVal e As DataGridViewRowCancelEventArgs) Handles DataGridViewMaterialReceive.UserDeletingRow
 
         If MessageBox.Show("Are you sure to delete this record?", belnelor, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-            With e.Row
-                ItemName = .Cells("ITEM_CODE").Value
-                price = .Cells("ITEM_PRICE").Value
-                ReceivedDate = .Cells("RETURN_DATE").Value
-                EntryOn = .Cells("ENTRY_ON").Value
-                qty = .Cells("QUANTITY").Value
-                ItemReceiveDate = .Cells("ReceiveDate").Value
-                ItemExpireDate = .Cells("ExpireDate").Value
-                ItemCostPrice = .Cells("CostPrice").Value
-                ItemBatch = .Cells("dgvBatch").Value
-            End With
+            ReadRecordToDelete(e.Row.Index)
             ' Whether the database delete runs is decided here and read in UserDeletedRow once the
             ' grid has removed the row.
             bDeleteRecords = True
