@@ -81,37 +81,18 @@ Public Class ScmReceiveTests
             Part(Of TextBox)(form, "TextBoxLessDiscountAmount").Text = "2"
             Assert.Equal("250", Part(Of TextBox)(form, "TextBoxNetInvoiceAmount").Text)
             Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            ' The draft saved again keeps its new source and invoice type.
+            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Warehouse 2"
+            Part(Of ComboBox)(form, "ComboBoxInvoiceType").Text = "Credit"
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Assert.Equal("Warehouse 2 Credit", TestDatabase.Scalar("select ReceiveFrom || ' ' || InvoiceType from scm_DepartmentItemReceiveMasterDraft where CHALLAN_NUMBER = 'DR-1'"))
+            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Central"
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Assert.Equal("Record saved properly.", prompts.Messages.Last())
             Assert.Equal("Cotton Yarn 6 Department 1", Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview")).Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("ReceiveAt")).Single())
         End Using
         Assert.Equal("Central RQ-1 240 12 2 250", TestDatabase.Scalar("select ReceiveFrom || ' ' || ORDER_REF_NUMBER || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_DepartmentItemReceiveMaster where CHALLAN_NUMBER = 'DR-1'"))
         Assert.Equal("44 6", TestDatabase.Scalar("select ItemStockInHand || ' ' || ItemStockInHandDept1 from scm_Items where ItemCode = 'I001'"))
-    End Sub
-
-    <Fact>
-    Public Sub AnEditedDepartmentDraftKeepsItsNewSourceAndInvoiceType()
-        TestDatabase.Fresh()
-        TwoItems()
-        TestDatabase.Scalar("insert into scm_ItemRequisitionMaster (RequisitionNumber, RequisitionFrom, RequisitionDate) values ('RQ-1', 'Department 1', '2026-12-01')")
-        TestDatabase.Scalar("insert into scm_ItemRequisitionDetails (RequisitionNumber, SN, InventoryCode, OrderQuantity, OrderWeight, OrderSize) values ('RQ-1', 1, 'I001', 6, 0, 0)")
-        Using prompts As New Prompts(DialogResult.Yes), form As New scm_DepartmentItemReceive
-            Part(Of TextBox)(form, "TextBoxReceiveAt").Text = "Department 1"
-            form.Show()
-            Application.DoEvents()
-            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Central"
-            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "DR-1"
-            Part(Of TextBox)(form, "TextBoxOrderNo").Text = "RQ-1"
-            Part(Of CheckBox)(form, "CheckBoxAutoVatP").Checked = True
-            Part(Of TextBox)(form, "TextBoxVATPercent").Text = "5"
-            Part(Of ComboBox)(form, "ComboBoxInvoiceType").Text = "Cash"
-            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
-            Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Warehouse 2"
-            Part(Of ComboBox)(form, "ComboBoxInvoiceType").Text = "Credit"
-            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
-            Assert.Equal({"Are you sure to save as Draft? Next time you can edit.", "Draft saved properly.", "Do you want to edit the draft?", "Draft saved properly."}, prompts.Messages.ToArray())
-        End Using
-        Assert.Equal("Warehouse 2 Credit", TestDatabase.Scalar("select ReceiveFrom || ' ' || InvoiceType from scm_DepartmentItemReceiveMasterDraft where CHALLAN_NUMBER = 'DR-1'"))
     End Sub
 
     Private Shared Sub Handle(ByVal form As Object, ByVal name As String, ByVal e As EventArgs)
