@@ -1,4 +1,0 @@
-Partial Class Airline_CreateInvoice
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class Hotel_Reservation
-    Inherits System.Windows.Forms.Form
-
-End Class

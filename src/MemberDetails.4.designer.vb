@@ -1,4 +1,0 @@
-Partial Class MemberDetails
-    Inherits System.Windows.Forms.Form
-
-End Class

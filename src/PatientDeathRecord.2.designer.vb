@@ -1,4 +1,0 @@
-Partial Class PatientDeathRecord
-    Inherits System.Windows.Forms.Form
-
-End Class

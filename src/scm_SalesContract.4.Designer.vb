@@ -1,4 +1,0 @@
-Partial Class scm_SalesContract
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class scm_Styles
-    Inherits System.Windows.Forms.Form
-
-End Class
