@@ -48,7 +48,7 @@ Public Class DatabaseTests
         SqlText = "INSERT INTO Airline_Branch (Branch, Location) VALUES (?, ?)"
         Execute("Head Office", "Dhaka")
         Execute("Port Branch", "Chittagong")
-        ' Airline_InvoiceCollectionSettlement.2.vb:25: the latest job area picks the branch.
+        ' Airline_InvoiceCollectionSettlement.SaveAndTransactionRecords.vb:25: the latest job area picks the branch.
         SqlText = "select Branch,Location from Airline_Branch Where Location=(Select top 1 JobArea from EmployeeData Where EmployeeID=? order by JoiningDateTime Desc)"
         Assert.Equal({"Port Branch"}, Column(Fill("Branch", UserName), "Branch"))
 
@@ -67,11 +67,11 @@ Public Class DatabaseTests
         TestDatabase.Fresh()
         SqlText = "INSERT INTO BankAccounts (BankName, AccountNumber) VALUES (?, ?)"
         Execute("City", "0012")
-        ' Members.2.vb:107: text + text, the digits kept as typed.
+        ' Members.LoadAndDisposed.vb:107: text + text, the digits kept as typed.
         SqlText = "Select '' as SalaryPayment Union select BankName+' # '+AccountNumber from bankAccounts"
         Assert.Equal({"", "City # 0012"}, Column(Fill("SalaryPayment"), "SalaryPayment"))
 
-        ' Airline_MailParcel_Payment.4.vb:35: numbers added, then joined to text.
+        ' Airline_MailParcel_Payment.SaveAndMoneyReceipt.vb:35: numbers added, then joined to text.
         Dim year As String = Now.ToString("yy")
         SqlText = "INSERT INTO Airline_PaymentAdjustment (ReceiptNumber) VALUES (?)"
         Execute("MP" & year & "00000041")
@@ -127,13 +127,13 @@ Public Class DatabaseTests
         TestDatabase.Fresh()
         SqlText = "INSERT INTO PARTY (PARTY_CODE, PARTY_NAME) VALUES (?, ?)"
         Execute("P1", "ACME Traders")
-        ' scm_PurchaseOrder.5.vb:57, the supplier as typed into the combo.
+        ' scm_PurchaseOrder.EmailAndTotalPrice.vb:57, the supplier as typed into the combo.
         SqlText = "select top 1 * from PARTY Where PARTY_NAME=?"
         Assert.Equal({"P1"}, Column(Fill("SupplierDetails", "acme traders"), "PARTY_CODE"))
 
         SqlText = "INSERT INTO Customer (CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_ADDRESS_1, CUSTOMER_ADDRESS_2, CUSTOMER_ADDRESS_CITY) VALUES (?, ?, ?, ?, ?)"
         Execute("C001", "Karim Store", "12 Lake Road", "Banani", "Dhaka")
-        ' SalesLotWise.6.vb:289: table named in lower case, name + code compared with the combo text.
+        ' SalesLotWise.DiscountsAndChallan.vb:289: table named in lower case, name + code compared with the combo text.
         SqlText = "select  CUSTOMER_CODE, CUSTOMER_NAME, CUSTOMER_ADDRESS_1 + ' ' + CUSTOMER_ADDRESS_2 + ' ' + CUSTOMER_ADDRESS_CITY as CUSTOMER_ADDRESS from customer where CUSTOMER_NAME + ' ' + CUSTOMER_CODE =?"
         Dim table As DataTable = Fill("SelectedCustomer", "KARIM STORE c001")
         Assert.Equal({"12 Lake Road Banani Dhaka"}, Column(table, "customer_address"))
@@ -150,7 +150,7 @@ Public Class DatabaseTests
         SqlText = "select TrackNumber, PaymentOn, PaymentAmount, EntryBy,sum(PaymentAmount)over() as TotalPayment from RegistrationPayments where PaymentOn>=? and PaymentOn<=getdate()"
         Dim table As DataTable = Fill("RegistrationPayments", Date.Today.AddDays(-1))
         Assert.Equal({"T2"}, Column(table, "TrackNumber"))
-        ' SalesLotWise.5.vb:24: no sale yet gives 0.
+        ' SalesLotWise.PrintReportAndUpdateStock.vb:24: no sale yet gives 0.
         Assert.Equal("0", GetSingleData("Sales", "INVOICE_NUMBER", "SELECT isnull(Max(INVOICE_NUMBER),0) as INVOICE_NUMBER FROM SALES"))
     End Sub
 
@@ -161,7 +161,7 @@ Public Class DatabaseTests
         Execute("7", New Date(2026, 3, 5, 14, 30, 15), "admin")
         Execute("8", New Date(2026, 3, 5, 16, 2, 0), "admin")
         Execute("9", New Date(2025, 12, 31, 23, 0, 0), "admin")
-        ' SalesLotWise.5.vb:125 and :129: the last sale of the picker's year, then its invoice.
+        ' SalesLotWise.PrintReportAndUpdateStock.vb:125 and :129: the last sale of the picker's year, then its invoice.
         Dim saleDate As Date = New Date(2026, 6, 1)
         Dim lastEntryOn As String = GetSingleData("Sales", "MaxEntryOn", "select convert(varchar(30),max(Sales_Date),121) as MaxEntryOn  from SALES where YEAR(SALES_DATE)=YEAR('" & saleDate.Date & "')")
         Assert.Equal("2026-03-05 16:02:00.000", lastEntryOn)
@@ -173,7 +173,7 @@ Public Class DatabaseTests
         TestDatabase.Fresh()
         SqlText = "INSERT INTO Customer (CUSTOMER_CODE, CUSTOMER_NAME, Bank1Name, Bank1Branch, Bank1GuranteeAmount, Bank1GuaranteeExpireDate, Bank2Name, Bank2Branch, Bank2GuranteeAmount, Bank2GuaranteeExpireDate) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
         Execute("C001", "Karim Store", "City", "Banani", 5000, Date.Today.AddDays(-10), "Prime", "Gulshan", 2000, Date.Today.AddDays(30))
-        ' Customer.5.vb:51 (CustomerBankGuaranteeExpireReport).
+        ' Customer.LedgerAndGuaranteeExpiry.vb:51 (CustomerBankGuaranteeExpireReport).
         SqlText = "select 'Customer' as PType, Customer_Code as Code, Customer_Name as Name, CUSTOMER_ADDRESS_DIVISION as Zone, TotalCreditLimit, Bank1GuranteeAmount as ExpiredAmount, 'Bank Guarantee 1, ' + Bank1Name + ', ' + Bank1Branch as ExpireDetails, Bank1GuaranteeExpireDate as GuaranteeExpireDate, DATEDIFF(day,getdate(),Bank1GuaranteeExpireDate) as DaysRemain from Customer Where Bank1GuranteeAmount>0 " &
                   "Union select 'Customer' as PType,Customer_Code as Agency_Code, Customer_Name as AGENCY_NAME, CUSTOMER_ADDRESS_DIVISION as Zone, TotalCreditLimit, Bank2GuranteeAmount, 'Bank Guarantee 2, ' + Bank2Name + ', ' + Bank2Branch as ExpireDetails, Bank2GuaranteeExpireDate, DATEDIFF(day,getdate(),Bank2GuaranteeExpireDate) from Customer Where Bank2GuranteeAmount>0 " &
                   "UNION select 'Customer' as PType, Customer_Code as Agency_Code, Customer_Name as AGENCY_NAME, CUSTOMER_ADDRESS_DIVISION as Zone, TotalCreditLimit, Bank3GuranteeAmount, 'Bank Guarantee 3, ' + Bank3Name + ', ' + Bank3Branch as ExpireDetails, Bank3GuaranteeExpireDate, DATEDIFF(day,getdate(),Bank3GuaranteeExpireDate) from Customer Where Bank3GuranteeAmount>0 " &
@@ -197,7 +197,7 @@ Public Class DatabaseTests
 
         SqlText = "INSERT INTO Members (LoginName, MemberDocuments) VALUES (?, ?)"
         Execute("rana", "cv.pdf;nid.pdf;")
-        ' Members.4.vb:232: the markers of both statements, in order.
+        ' Members.SearchAndFileTransfer.vb:232: the markers of both statements, in order.
         SqlText = "Update Members set MemberDocuments=replace(coalesce(MemberDocuments,''),? + ';','') where LoginName=?; Select MemberDocuments from Members Where LoginName=?;"
         Assert.Equal({"nid.pdf;"}, Column(Fill("FileUploaded", "cv.pdf", "rana", "rana"), "MemberDocuments"))
     End Sub
@@ -230,7 +230,7 @@ Public Class DatabaseTests
         Execute("22000004", "DR2", 7, "2")
         Execute("22000005", "DR2", 3, "1")
         Execute("22000004", "DR3", 4, "1")
-        ' scm_ItemReceive.8.vb:72 (ItemLedgerReport): the ledger of item 22000004 in Department 1 for
+        ' scm_ItemReceive.ItemLedgerReports.vb:72 (ItemLedgerReport): the ledger of item 22000004 in Department 1 for
         ' March, read before the handler clears it; lot 1 brings its February receipt along.
         Dim ledger As DataTable = Nothing
         ds.Tables.Add("StockInReport")
@@ -250,7 +250,7 @@ Public Class DatabaseTests
     Public Sub AProcedureNamedFirstInTheBatchRunsWithoutExec()
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into ServiceSetup (ServiceCode, ServiceType, ServiceTitle, ServiceFee) values ('S2', 'Radiology', 'X-Ray', 700), ('S1', 'Pathology', 'CBC', 500)")
-        ' FilterPatientManagement.2.vb:57 (Patient Services) calls spServiceSetup without exec.
+        ' FilterPatientManagement.ReportOperation.vb:57 (Patient Services) calls spServiceSetup without exec.
         SqlText = "spServiceSetup"
         Assert.Equal({"CBC", "X-Ray"}, Column(Fill("Reports"), "ServiceTitle"))
     End Sub
@@ -260,7 +260,7 @@ Public Class DatabaseTests
         TestDatabase.Fresh()
         SqlText = "INSERT INTO CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType) VALUES (?, ?)"
         Execute("C001", "Monthly")
-        ' CustomerInvoiceSetting.3.vb:83-122: delete and inserts in one transaction, rolled back on error.
+        ' CustomerInvoiceSetting.LoadAndSaveSetting.vb:83-122: delete and inserts in one transaction, rolled back on error.
         Conn.Open()
         Dim tran = Conn.BeginTransaction()
         SqlText = "Delete from CustomerInvoiceSetting where InvoiceForCustomer=? and InvoiceType=?"
@@ -275,12 +275,12 @@ Public Class DatabaseTests
     <Fact>
     Public Sub FailuresRaiseOleDbException()
         TestDatabase.Fresh()
-        ' FormUsers.3.vb:114: a user name that exists already.
+        ' FormUsers.ShowReportsAndSave.vb:114: a user name that exists already.
         SqlText = "exec insertdbusers ?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?"
         Dim duplicate As DbException = Assert.ThrowsAny(Of DbException)(Function() Execute("admin", "Normal User", "x", 0, "admin", "", "", "False", CStr(Date.Today), "0", "", "", "", "", "", "", "", "", "False"))
         Assert.Equal("System.Data.OleDb.OleDbException", duplicate.GetType().FullName)
         Assert.Same(Conn.GetType().Assembly, duplicate.GetType().Assembly)
-        ' Main.2.vb:68: the licence check has no body here, so it fails.
+        ' Main.DisposedAndLicenseCheck.vb:68: the licence check has no body here, so it fails.
         SqlText = "exec spCheckLicenseSecurity"
         Dim licence As DbException = Assert.ThrowsAny(Of DbException)(Function() Fill("LicenseSecurity"))
         Assert.Equal(duplicate.GetType(), licence.GetType())

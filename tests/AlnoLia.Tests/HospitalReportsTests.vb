@@ -4,7 +4,7 @@ Imports System.Reflection
 ''' Hospital report screen (FilterPatientManagement). Its Load lists the reports; ReportOperation runs
 ''' the licence check (FilterExit) before it builds a report's query and ends the program when the
 ''' check fails, as it does here. So the form's own handlers are called up to that check, and each
-''' report's query is the command text ReportOperation builds for it (FilterPatientManagement.2.vb,
+''' report's query is the command text ReportOperation builds for it (FilterPatientManagement.ReportOperation.vb,
 ''' line given), run the way it runs it, on visits registered through InsertRegistration.
 ''' </summary>
 Public Class HospitalReportsTests
@@ -41,7 +41,7 @@ Public Class HospitalReportsTests
 
     ''' <summary>
     ''' A visit saved through the program's registration path, InsertRegistration, as
-    ''' PMS_AppointmentSinglePage.7.vb:107 sends it: items are (job type, code, amount).
+    ''' PMS_AppointmentSinglePage.SaveRecordAndPrint.vb:107 sends it: items are (job type, code, amount).
     ''' </summary>
     Private Shared Function Register(ByVal name As String, ByVal sex As String, ByVal age As String, ByVal paid As Decimal, ByVal discount As Decimal,
                                      ByVal items As (Job As String, Code As String, Amount As Decimal)(), Optional ByVal careOf As String = "",
