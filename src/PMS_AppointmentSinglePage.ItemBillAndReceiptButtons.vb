@@ -52,7 +52,7 @@ Partial Public Class PMS_AppointmentSinglePage
         da.Fill(datasetLocal, "NewCode")
         Dim NewCode As String = ""
         If Not IsDBNull(datasetLocal.Tables("NewCode").Rows(0).Item(0)) Then NewCode = CStr(datasetLocal.Tables("NewCode").Rows(0).Item(0))
-        If NewCode = "" Then NewCode = CStr(100)
+        If NewCode = "" Then NewCode = "100"
         SqlText = "INSERT INTO " & tblName & " " & _
                        "([DOCTOR_CODE]," & _
                         "[DOCTOR_NAME]," & _
@@ -121,7 +121,7 @@ Partial Public Class PMS_AppointmentSinglePage
         da.Fill(datasetLocal, "NewCode")
         Dim NewCode As String = ""
         If Not IsDBNull(datasetLocal.Tables("NewCode").Rows(0).Item(0)) Then NewCode = CStr(datasetLocal.Tables("NewCode").Rows(0).Item(0))
-        If NewCode = "" Then NewCode = CStr(100)
+        If NewCode = "" Then NewCode = "100"
         SqlText = "INSERT INTO " & tblName & " " & _
                        "([CAREOF_CODE]," & _
                         "[CAREOF_NAME]," & _
@@ -439,7 +439,7 @@ Partial Public Class PMS_AppointmentSinglePage
             ComboBoxDepartment.Text = DoctorInfo(0)("Doctor_Department")
 
             DoctorCode = DoctorInfo(0)("Doctor_Code")
-            LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE=?", CStr(DoctorCode)))
+            LabelMaxTestPerDay.Text = Val(GetSingleData("DoctorSetup", "AppointmentMaxLimitPerDay", "select coalesce(AppointmentMaxLimitPerDay,0) as AppointmentMaxLimitPerDay from DoctorSetup where DOCTOR_CODE=?", DoctorCode))
             If DoctorInfo(0)("DoctorRoomNo") <> "" Then
                 ' The previous room text is kept, this doctor's room is removed as a whole entry
                 ' from it, and the room is appended once at the end. Reselecting the doctor with

@@ -83,8 +83,8 @@ Partial Public Class PMS_DataImport
         Try
             SqlText = "INSERT INTO DataImportDataChart (DataFrom, EntryOn, EntryBy, SampleID, TrackNumber, TestName, ChartValue) VALUES (?, getdate(), ?, ?, ?, ?, ?)"
             cmd = New OleDbCommand(SqlText, Conn)
-            cmd.Parameters.AddWithValue("@DataFrom", CStr(MachineName))
-            cmd.Parameters.AddWithValue("@EntryBy", CStr(UserName))
+            cmd.Parameters.AddWithValue("@DataFrom", MachineName)
+            cmd.Parameters.AddWithValue("@EntryBy", UserName)
             cmd.Parameters.AddWithValue("@SampleID", SampleID)
             cmd.Parameters.AddWithValue("@TrackNumber", If(TrackNumber = "", Me.TrackNumber, TrackNumber))
             cmd.Parameters.AddWithValue("@TestName", TestName)

@@ -79,7 +79,7 @@ Partial Public Class Product
             .AddWithValue("?", ComboBoxProductDepartment.Text)
             .AddWithValue("?", Val(TextBoxCalculatedCost.Text))
             .AddWithValue("?", Val(TextBoxCalculatedPrice.Text))
-            .AddWithValue("?", CStr(UserName))
+            .AddWithValue("?", UserName)
             .AddWithValue("?", txtProductCode.Text)
             ' A new product starts with its beginning stock in hand.
             If isNew Then .AddWithValue("?", Val(TextBoxBeginingStock.Text))
