@@ -220,8 +220,7 @@ Partial Class scm_SalesContract
         If NotValidData() Then Exit Sub
         If MessageBox.Show("Do you want to save the sales contract?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.No Then Exit Sub
         Dim Number As String = GetSingleData("scm_SalesContract", "ContractNo", "select 'SC' + right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000' + cast(count(ContractNo)+1 as varchar(5)),5) as ContractNo from scm_SalesContract where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
-        Dim Columns As String = ContractColumns
-        Dim Command As New OleDbCommand("INSERT INTO scm_SalesContract (ContractNo, " & Columns & ", EntryBy, EntryOn) VALUES (?," & String.Join(",", Enumerable.Repeat("?", ContractFields().Length)) & ",?,getdate())", Conn)
+        Dim Command As New OleDbCommand("INSERT INTO scm_SalesContract (ContractNo, " & ContractColumns & ", EntryBy, EntryOn) VALUES (?," & String.Join(",", Enumerable.Repeat("?", ContractFields().Length)) & ",?,getdate())", Conn)
         Command.Parameters.AddWithValue("?", Number)
         AddContractValues(Command)
         Command.Parameters.AddWithValue("?", UserName)
@@ -239,8 +238,7 @@ Partial Class scm_SalesContract
         End If
         If NotValidData() Then Exit Sub
         If MessageBox.Show("Do you want to update the sales contract?", belnelor, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.No Then Exit Sub
-        Dim Columns As String = ContractColumns
-        Dim Command As New OleDbCommand("UPDATE scm_SalesContract SET " & String.Join(", ", Columns.Split(","c).Select(Function(c) c.Trim & "=?")) & ", UpdateBy=?, UpdateOn=getdate() WHERE ContractNo=?", Conn)
+        Dim Command As New OleDbCommand("UPDATE scm_SalesContract SET " & String.Join(", ", ContractColumns.Split(","c).Select(Function(c) c.Trim & "=?")) & ", UpdateBy=?, UpdateOn=getdate() WHERE ContractNo=?", Conn)
         AddContractValues(Command)
         Command.Parameters.AddWithValue("?", UserName)
         Command.Parameters.AddWithValue("?", TextBoxContractNo.Text)
