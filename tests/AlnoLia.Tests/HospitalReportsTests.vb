@@ -161,16 +161,16 @@ Public Class HospitalReportsTests
         Dim v = Payments()
         ' :30 Registration Payments, detailed and (Summary ticked) per receiver.
         Assert.Equal({v.Rahima & " 500 admin", v.Karim & " 600 admin", v.Karim & " 200 cashier", v.Rahima & " -100 admin"},
-                     Rows(Report("exec spPatientPayment '{F}','{T}'," & CBool(False)), "TrackNumber", "PaymentAmount", "EntryBy"))
-        Assert.Equal({"admin 3 1000", "cashier 1 200"}, Rows(Report("exec spPatientPayment '{F}','{T}'," & CBool(True)), "EntryBy", "NumberOfPayment", "PaymentAmount"))
+                     Rows(Report("exec spPatientPayment '{F}','{T}',False"), "TrackNumber", "PaymentAmount", "EntryBy"))
+        Assert.Equal({"admin 3 1000", "cashier 1 200"}, Rows(Report("exec spPatientPayment '{F}','{T}',True"), "EntryBy", "NumberOfPayment", "PaymentAmount"))
         ' :123 payments and refunds of every user; :124 a user other than the administrator sees his own.
         Assert.Equal({"500 0", "600 0", "0 100", "200 0"}, Rows(Report("exec spPatientPaymentAndRefund '{F}','{T}'"), "Payment", "Refund"))
         Assert.Equal({v.Karim & " 200 Card"}, Rows(Report("exec spPatientPaymentAndRefund '{F}','{T}','cashier'"), "TrackNumber", "Payment", "PaymentType"))
         ' :127 PMS Refund (PMS_spRecords).
         Assert.Equal({"Rahima Begum 100"}, Rows(Report("Exec PMS_spRecords @RecordName='PMS_PatientRefund', @DateFrom='{F}', @DateTo='{T}', @Administrator=1, @EntryBy='Asd', @TrackNo='', @ID='', @ReceiptNumber=''"), "PatientName", "RefundAmount"))
         ' :104 charge collection book, detailed and summary; :106 distribution book.
-        Assert.Equal({"Bed Charge Accommodation Surgery 1000", "Paracetamol Medicine Surgery 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}'," & CBool(False)), "ChargeItem", "ChargeType", "Department", "Amount"))
-        Assert.Equal({"Bed Charge 1 1000", "Paracetamol 1 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}'," & CBool(True)), "ChargeItem", "NumberOfCharge", "Amount"))
+        Assert.Equal({"Bed Charge Accommodation Surgery 1000", "Paracetamol Medicine Surgery 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}',False"), "ChargeItem", "ChargeType", "Department", "Amount"))
+        Assert.Equal({"Bed Charge 1 1000", "Paracetamol 1 200"}, Rows(Report("exec spPatientChargeCollection '{F}','{T}',True"), "ChargeItem", "NumberOfCharge", "Amount"))
         Assert.Equal({"Karim Mia D01 Doctor RF X-Ray Chest 50"}, Rows(Report("exec spPatientChargeDistribution '{F}','{T}'"), "PatientName", "ChargeItem", "ChargeType", "Department", "Amount"))
         ' :91 discounts; :77 accommodation payments; :462 the accommodation invoices of Registration Payments.
         Assert.Equal({v.Karim & " 1000 100 900"}, Rows(Report("exec spPatientDiscount @DateFrom='" & DayFrom & "',@DateTo='" & DayTo & "'"), "TrackNumber", "TotalRegistrationCharge", "DiscountAmount", "NetBill"))
