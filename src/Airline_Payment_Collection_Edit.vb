@@ -369,8 +369,9 @@ Public Class Airline_Payment_Collection_Edit
             Dim ReportDoc As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             ReportDoc.Load(ResourcePath & "\Reports\CrystalReport_Airline_VOID_PaymentCollection.rpt")
             ReportDoc.SetDataSource(ds.Tables("Report"))
-            SqlText = "Declare @MoneyReceiptBarCode as varbinary(max)=Null;SELECT *,@MoneyReceiptBarCode as ReceiptNoBarCode, (select top 1 MemberName from Members Where LoginName=EntryBy) as MemberName  FROM [Airline_Payment_Collection] cross join (select top 1 * from Company) as c Where PaymentStatus=0 and PaymentStatusUpdateOn>='" & CDate(DTPFrom.Value.Date & " 00:00:00") & "' AND [PaymentStatusUpdateOn] <= '" & CDate(DTPTo.Value.Date & " 23:59:59") & "'"
+            SqlText = "Declare @MoneyReceiptBarCode as varbinary(max)=Null;SELECT *,@MoneyReceiptBarCode as ReceiptNoBarCode, (select top 1 MemberName from Members Where LoginName=EntryBy) as MemberName  FROM [Airline_Payment_Collection] cross join (select top 1 * from Company) as c Where PaymentStatus=0 and left(ReceiptNo,2)=? and PaymentStatusUpdateOn>='" & CDate(DTPFrom.Value.Date & " 00:00:00") & "' AND [PaymentStatusUpdateOn] <= '" & CDate(DTPTo.Value.Date & " 23:59:59") & "'"
             cmd = New OleDbCommand(SqlText, Conn)
+            cmd.Parameters.AddWithValue("@ReceiptSampleID", ReceiptSampleID)
             da.SelectCommand = cmd
             If ds.Tables("SubReport") IsNot Nothing Then
                 ds.Tables("SubReport").Clear()

@@ -41,6 +41,8 @@ Public Class AirlineCollectionTests
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME, CurrentCredit) values ('C1', 'Acme Ltd', 2000), ('C2', 'Acme Ltd', 5000)")
         TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, ReceiveFromID, CashPayment, OtherPayment, PaymentStatus) values ('MP2600000001', '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00', 'MP', 'Acme Ltd', 'C1', 3000, 0, 1)")
+        ' A money receipt (MR) voided the same day belongs to the MR variant's report.
+        TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, CashPayment, OtherPayment, PaymentStatus, PaymentStatusUpdateOn) values ('MR2600000001', '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00', 'MR', 'Sky Travels', 100, 0, 0, '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00')")
         ' Opened as Main's Edit > MP does.
         Using prompts As New Prompts(DialogResult.Yes), form As New Airline_Payment_Collection_Edit
             form.Text = "Edit MP"
@@ -53,6 +55,9 @@ Public Class AirlineCollectionTests
             Part(Of Button)(form, "ButtonVoid").PerformClick()
             ' Only the customer on the receipt owes again what it had paid, not another one of the same name.
             Assert.Equal("C1 5000, C2 5000", TestDatabase.Scalar("select group_concat(CUSTOMER_CODE || ' ' || CurrentCredit, ', ') from Customer"))
+            Part(Of Button)(form, "ButtonVOIDReport").PerformClick()
+            Assert.Equal({"MP2600000001"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Subreports("SubReportMoneyReceipt").Tables(0), "ReceiptNo"))
+            Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
             grid.CurrentCell = grid("ReceiptNo", 0)
             pick.Invoke(form, {grid, New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
             Part(Of Button)(form, "ButtonVoid").PerformClick()
