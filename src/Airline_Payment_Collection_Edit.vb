@@ -507,7 +507,8 @@ Public Class Airline_Payment_Collection_Edit
             Exit Sub
         End If
 
-        sqlStr = "Update [EmailCommunication] set MailTo='" & TextBoxEmailTo.Text & "' Where EmailFor='Airline Payment Collection Void'"
+        sqlStr = "Update [EmailCommunication] set MailTo='" & TextBoxEmailTo.Text & "' Where EmailFor=?"
+        cmd.Parameters.AddWithValue("@EmailFor", "Airline " & IIf(ReceiptSampleID = "EC", "EBT", ReceiptSampleID) & " Payment Collection Void")
         cmd.CommandType = CommandType.Text
         cmd.CommandText = sqlStr
         Conn.Open()

@@ -43,11 +43,17 @@ Public Class AirlineCollectionTests
         TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, ReceiveFromID, CashPayment, OtherPayment, PaymentStatus) values ('MP2600000001', '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00', 'MP', 'Acme Ltd', 'C1', 3000, 0, 1)")
         ' A money receipt (MR) voided the same day belongs to the MR variant's report.
         TestDatabase.Scalar("insert into Airline_Payment_Collection (ReceiptNo, ReceiveDate, ReceiveFromType, ReceiveFrom, CashPayment, OtherPayment, PaymentStatus, PaymentStatusUpdateOn) values ('MR2600000001', '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00', 'MR', 'Sky Travels', 100, 0, 0, '" & Format(Date.Today, "yyyy-MM-dd") & " 00:00:00')")
+        TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailTo) values ('Airline MP Payment Collection Void', 'old@acme.com')")
         ' Opened as Main's Edit > MP does.
         Using prompts As New Prompts(DialogResult.Yes), form As New Airline_Payment_Collection_Edit
             form.Text = "Edit MP"
             form.Show()
             Application.DoEvents()
+            ' The recipients saved here are the ones the MP variant loads and mails to.
+            Assert.Equal("old@acme.com", Part(Of TextBox)(form, "TextBoxEmailTo").Text)
+            Part(Of TextBox)(form, "TextBoxEmailTo").Text = "void@acme.com"
+            Part(Of Button)(form, "ButtonEmailSave").PerformClick()
+            Assert.Equal("void@acme.com", TestDatabase.Scalar("select MailTo from EmailCommunication where EmailFor='Airline MP Payment Collection Void'"))
             Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
             Dim pick As MethodInfo = form.GetType().GetMethod("DataGridView1_RowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
             grid.CurrentCell = grid("ReceiptNo", 0)
