@@ -68,6 +68,14 @@ Public Class AirlineMailParcelTests
             Application.DoEvents()
             Assert.Equal("MailParcel 1 Wrong flight admin", TestDatabase.Scalar("select RequestForm || ' ' || ID || ' ' || RequestFor || ' ' || EntryBy from AlnoLia_VOID_Requests"))
             list.Close()
+
+            ' A clerk's parcel records list only the clerk's own parcels, on the item pages too.
+            TestDatabase.Scalar("insert into Airline_Mail_Parcel (ParcelID, ParcelDate, EntryBy) values ('2', datetime('now', 'localtime'), 'clerk')")
+            TestDatabase.Scalar("insert into Airline_Mail_Parcel_Items (ParcelID, Item, Weight, Quantity) values ('2', 'P1', 1, 1)")
+            UserName = "clerk"
+            UserType = "User"
+            Part(Of Button)(form, "ButtonMailParcelReport").PerformClick()
+            Assert.Equal({"2 P1"}, AirlineAgencyTests.Rows(AirlineAgencyTests.LastReport().Subreports("SubReportParcel").Tables(0), "ParcelID", "Item"))
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         End Using
     End Sub
