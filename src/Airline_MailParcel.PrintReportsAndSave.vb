@@ -380,6 +380,14 @@ Partial Public Class Airline_MailParcel
                 Me.Cursor = Cursors.Default
                 MessageBox.Show(ex.Message)
             End Try
+        Else
+            Try
+                PrintDocument1.DefaultPageSettings.Margins = New Drawing.Printing.Margins(10, 10, 10, 10)
+                PrintDocument1.OriginAtMargins = True
+                PrintDocument1.Print()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 

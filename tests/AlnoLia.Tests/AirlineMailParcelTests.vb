@@ -57,6 +57,14 @@ Public Class AirlineMailParcelTests
             Part(Of Button)(form, "ButtonMailParcelinExcel").PerformClick()
             Assert.Contains("BG101", IO.File.ReadAllText("D:/Belnelor/ERPReports/OperationReports/Mail Parcel.xls"))
 
+            ' Without the display box the sticker goes straight to the printer.
+            TestDatabase.Scalar("insert into AlnoLiaForms (AirlineMailParcelForm) values ('{\rtf1\ansi Sticker of parcel <ParcelID> on <FlightNo>}')")
+            Part(Of CheckBox)(form, "CheckBoxDisplayReport").Checked = False
+            Part(Of TextBox)(form, "TextBoxParcelID").Text = "1"
+            Dim started As DateTime = Now
+            Part(Of Button)(form, "ButtonStiker").PerformClick()
+            Assert.Contains("Sticker of parcel 1 on BG101", PrintingTests.PrintedText(started, "Sticker of parcel"))
+
             ' Void request: the parcel list opens in request mode; the parcel is picked and sent.
             Part(Of Button)(form, "ButtonPrepareVoidRequest").PerformClick()
             Dim list As Airline_MailParcel_Edit = Application.OpenForms.OfType(Of Airline_MailParcel_Edit)().Single()
