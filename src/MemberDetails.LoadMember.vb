@@ -107,9 +107,10 @@ Partial Public Class MemberDetails
                     CheckBoxIsDead.Checked = .Rows(0).Item("isDead")
                     ' The same stored value goes to both pickers; which part each one shows
                     ' depends on its format. A value outside a picker's MinDate to MaxDate range
-                    ' raises an exception, which ends the load at this point.
-                    DeathDate.Value = .Rows(0).Item("DeathDateTime")
-                    DeathTime.Value = .Rows(0).Item("DeathDateTime")
+                    ' raises an exception, which ends the load at this point. With no death date
+                    ' (a living member) both pickers keep their current values.
+                    If Not IsDBNull(.Rows(0).Item("DeathDateTime")) Then DeathDate.Value = .Rows(0).Item("DeathDateTime")
+                    If Not IsDBNull(.Rows(0).Item("DeathDateTime")) Then DeathTime.Value = .Rows(0).Item("DeathDateTime")
                     TextBoxDeathReason.Text = .Rows(0).Item("DeathReason")
                     CheckBoxIsHospitalized.Checked = .Rows(0).Item("isHospitalized")
                     TextBoxDeathPlace.Text = .Rows(0).Item("DeathPlace")
