@@ -24,7 +24,7 @@ Partial Public Class MemberDetails
 
             ' Only WeightKg and the columns ending in 1 are wrapped in coalesce. Those come back
             ' as 0 or an empty string instead of NULL; every other column is passed to its field
-            ' exactly as stored.
+            ' as stored, a NULL as an empty text, an unticked box or an unchanged picker.
             SqlText = "SELECT [MemberID],[FathersName],[MothersName],[HeightFeet],[HeightInch]," & _
                 "coalesce(WeightKg,0) as WeightKg," & _
                       "[IdentificationSymbol],[BloodGroup],[Gender],[BirthPlace],[BirthCertificateNo]," & _
@@ -70,55 +70,55 @@ Partial Public Class MemberDetails
                 ' With no matching member, the fields keep their current contents. With several
                 ' matching rows, only the first is shown.
                 If .Rows.Count > 0 Then
-                    TextBoxFathersName.Text = .Rows(0).Item("FathersName")
-                    TextBoxMothersName.Text = .Rows(0).Item("MothersName")
-                    ComboBoxHeightFT.Text = .Rows(0).Item("HeightFeet")
-                    ComboBoxHeightInch.Text = .Rows(0).Item("HeightInch")
+                    TextBoxFathersName.Text = .Rows(0).Item("FathersName") & ""
+                    TextBoxMothersName.Text = .Rows(0).Item("MothersName") & ""
+                    ComboBoxHeightFT.Text = .Rows(0).Item("HeightFeet") & ""
+                    ComboBoxHeightInch.Text = .Rows(0).Item("HeightInch") & ""
                     TextBoxWeightKg.Text = .Rows(0).Item("WeightKg")
-                    TextBoxIdentificationSymbol.Text = .Rows(0).Item("IdentificationSymbol")
-                    ComboBoxBloodGroup.Text = .Rows(0).Item("BloodGroup")
-                    ComboBoxGender.Text = .Rows(0).Item("Gender")
-                    TextBoxBirthPlace.Text = .Rows(0).Item("BirthPlace")
-                    TextBoxBirthCertificateNo.Text = .Rows(0).Item("BirthCertificateNo")
-                    ComboBoxReligion.Text = .Rows(0).Item("Religion")
-                    TextBoxSpouseName.Text = .Rows(0).Item("SpouseName")
-                    TextBoxNationality.Text = .Rows(0).Item("Nationality")
-                    TextBoxNationalID.Text = .Rows(0).Item("NationalID")
-                    TextBoxPassportNo.Text = .Rows(0).Item("PassportNo")
-                    TextBoxTaxID.Text = .Rows(0).Item("TaxID")
-                    TextBoxDrivingLicenseNo.Text = .Rows(0).Item("DrivingLicenseNo")
-                    TextBoxNominatedByName.Text = .Rows(0).Item("NominatedByName")
-                    TextBoxNominatedByRelation.Text = .Rows(0).Item("NominatedByRelation")
-                    TextBoxNominatedByAddress.Text = .Rows(0).Item("NominatedByAddress")
-                    TextBoxNominatedByPhone.Text = .Rows(0).Item("NominatedByPhone")
-                    TextBoxReferredByName.Text = .Rows(0).Item("ReferredByName")
-                    TextBoxReferredByAddress.Text = .Rows(0).Item("ReferredByAddress")
-                    TextBoxReferredByPhone.Text = .Rows(0).Item("ReferredByPhone")
-                    TextBoxNomineeName.Text = .Rows(0).Item("NomineeName")
-                    TextBoxNomineeFathersName.Text = .Rows(0).Item("NomineeFathersName")
-                    TextBoxNomineeAddress.Text = .Rows(0).Item("NomineeAddress")
-                    TextBoxNomineePhone.Text = .Rows(0).Item("NomineePhone")
-                    TextBoxNote.Text = .Rows(0).Item("Note")
-                    TextBoxEmergencyContact.Text = .Rows(0).Item("EmergencyContact")
-                    TextBoxArmLicenseNumber.Text = .Rows(0).Item("ArmLicenseNumber")
-                    TextBoxAnnualIncome.Text = .Rows(0).Item("AnnualIncome")
+                    TextBoxIdentificationSymbol.Text = .Rows(0).Item("IdentificationSymbol") & ""
+                    ComboBoxBloodGroup.Text = .Rows(0).Item("BloodGroup") & ""
+                    ComboBoxGender.Text = .Rows(0).Item("Gender") & ""
+                    TextBoxBirthPlace.Text = .Rows(0).Item("BirthPlace") & ""
+                    TextBoxBirthCertificateNo.Text = .Rows(0).Item("BirthCertificateNo") & ""
+                    ComboBoxReligion.Text = .Rows(0).Item("Religion") & ""
+                    TextBoxSpouseName.Text = .Rows(0).Item("SpouseName") & ""
+                    TextBoxNationality.Text = .Rows(0).Item("Nationality") & ""
+                    TextBoxNationalID.Text = .Rows(0).Item("NationalID") & ""
+                    TextBoxPassportNo.Text = .Rows(0).Item("PassportNo") & ""
+                    TextBoxTaxID.Text = .Rows(0).Item("TaxID") & ""
+                    TextBoxDrivingLicenseNo.Text = .Rows(0).Item("DrivingLicenseNo") & ""
+                    TextBoxNominatedByName.Text = .Rows(0).Item("NominatedByName") & ""
+                    TextBoxNominatedByRelation.Text = .Rows(0).Item("NominatedByRelation") & ""
+                    TextBoxNominatedByAddress.Text = .Rows(0).Item("NominatedByAddress") & ""
+                    TextBoxNominatedByPhone.Text = .Rows(0).Item("NominatedByPhone") & ""
+                    TextBoxReferredByName.Text = .Rows(0).Item("ReferredByName") & ""
+                    TextBoxReferredByAddress.Text = .Rows(0).Item("ReferredByAddress") & ""
+                    TextBoxReferredByPhone.Text = .Rows(0).Item("ReferredByPhone") & ""
+                    TextBoxNomineeName.Text = .Rows(0).Item("NomineeName") & ""
+                    TextBoxNomineeFathersName.Text = .Rows(0).Item("NomineeFathersName") & ""
+                    TextBoxNomineeAddress.Text = .Rows(0).Item("NomineeAddress") & ""
+                    TextBoxNomineePhone.Text = .Rows(0).Item("NomineePhone") & ""
+                    TextBoxNote.Text = .Rows(0).Item("Note") & ""
+                    TextBoxEmergencyContact.Text = .Rows(0).Item("EmergencyContact") & ""
+                    TextBoxArmLicenseNumber.Text = .Rows(0).Item("ArmLicenseNumber") & ""
+                    TextBoxAnnualIncome.Text = .Rows(0).Item("AnnualIncome") & ""
                     ' isDead, isHospitalized and the three disease flags are converted to Boolean
-                    ' on assignment to Checked.
-                    CheckBoxIsDead.Checked = .Rows(0).Item("isDead")
+                    ' on assignment to Checked; a NULL flag leaves its box unticked.
+                    CheckBoxIsDead.Checked = Not IsDBNull(.Rows(0).Item("isDead")) AndAlso .Rows(0).Item("isDead")
                     ' The same stored value goes to both pickers; which part each one shows
                     ' depends on its format. A value outside a picker's MinDate to MaxDate range
                     ' raises an exception, which ends the load at this point. With no death date
                     ' (a living member) both pickers keep their current values.
                     If Not IsDBNull(.Rows(0).Item("DeathDateTime")) Then DeathDate.Value = .Rows(0).Item("DeathDateTime")
                     If Not IsDBNull(.Rows(0).Item("DeathDateTime")) Then DeathTime.Value = .Rows(0).Item("DeathDateTime")
-                    TextBoxDeathReason.Text = .Rows(0).Item("DeathReason")
-                    CheckBoxIsHospitalized.Checked = .Rows(0).Item("isHospitalized")
-                    TextBoxDeathPlace.Text = .Rows(0).Item("DeathPlace")
-                    TextBoxOccupation.Text = .Rows(0).Item("Occupation")
-                    CheckBoxHIV.Checked = .Rows(0).Item("HIV")
-                    CheckBoxHepatitisB.Checked = .Rows(0).Item("HepatitisB")
-                    CheckBoxHepatitisC.Checked = .Rows(0).Item("HepatitisC")
-                    TextBoxOtherDiseases.Text = .Rows(0).Item("OtherDiseases")
+                    TextBoxDeathReason.Text = .Rows(0).Item("DeathReason") & ""
+                    CheckBoxIsHospitalized.Checked = Not IsDBNull(.Rows(0).Item("isHospitalized")) AndAlso .Rows(0).Item("isHospitalized")
+                    TextBoxDeathPlace.Text = .Rows(0).Item("DeathPlace") & ""
+                    TextBoxOccupation.Text = .Rows(0).Item("Occupation") & ""
+                    CheckBoxHIV.Checked = Not IsDBNull(.Rows(0).Item("HIV")) AndAlso .Rows(0).Item("HIV")
+                    CheckBoxHepatitisB.Checked = Not IsDBNull(.Rows(0).Item("HepatitisB")) AndAlso .Rows(0).Item("HepatitisB")
+                    CheckBoxHepatitisC.Checked = Not IsDBNull(.Rows(0).Item("HepatitisC")) AndAlso .Rows(0).Item("HepatitisC")
+                    TextBoxOtherDiseases.Text = .Rows(0).Item("OtherDiseases") & ""
 
                     ' These columns are coalesced in the query, so a NULL in any of them arrives
                     ' here as an empty string.
