@@ -220,7 +220,7 @@ Partial Public Class MemberDetails
                 ' then the WHERE value.
                 SqlText = "Update Members Set IsApproved=1, " _
                           & "ApprovedBy=" & AddQueryValue(values, TextBoxApprovedBy.Text) & "," _
-                          & "ApprovedByDetails=" & AddQueryValue(values, TextBoxAuthorizationByDetails.Text) & "," _
+                          & "ApprovedByDetails=" & AddQueryValue(values, TextBoxApprovedByDetails.Text) & "," _
                           & "ApprovedOn=getdate()," _
                           & "ApproveEntryBy=" & AddQueryValue(values, UserName) & " Where LoginName=" & AddQueryValue(values, LabelMemberID.Text)
                 cmd = New OleDbCommand(SqlText, Conn)
