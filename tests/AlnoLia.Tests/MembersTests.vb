@@ -66,16 +66,24 @@ Public Class MembersTests
             Part(Of TextBox)(details, "TextBoxFathersName").Text = "Abdul Karim"
             Part(Of ComboBox)(details, "ComboBoxBloodGroup").Text = "B+"
             Part(Of TextBox)(details, "TextBoxNationalID").Text = "1990123"
+            Part(Of TextBox)(details, "TextBoxOccupation").Text = "Teacher"
             Part(Of Button)(details, "ButtonSavePersonal").PerformClick()
             details.Close()
             Assert.Equal("Abdul Karim B+ 1990123", TestDatabase.Scalar("select FathersName || ' ' || BloodGroup || ' ' || NationalID from MemberDetails where MemberID = '1'"))
+            ' A living member's row with no death date, spouse or flags on file.
+            TestDatabase.Scalar("update MemberDetails set isDead = null, DeathDateTime = null, SpouseName = null, isHospitalized = null")
             ' Opened again, the details come back.
             Part(Of Button)(form, "ButtonShowMemberDetials").PerformClick()
             details = Application.OpenForms.OfType(Of MemberDetails)().Single()
-            Assert.Equal("Abdul Karim", Part(Of TextBox)(details, "TextBoxFathersName").Text)
+            Assert.Equal("Abdul Karim  Teacher False", Part(Of TextBox)(details, "TextBoxFathersName").Text & " " & Part(Of TextBox)(details, "TextBoxSpouseName").Text & " " & Part(Of TextBox)(details, "TextBoxOccupation").Text & " " & Part(Of CheckBox)(details, "CheckBoxIsDead").Checked)
+            ' Approved with the approver's own details (the approve box is hidden, so its handler is called).
+            Part(Of TextBox)(details, "TextBoxApprovedBy").Text = "Rahim"
+            Part(Of TextBox)(details, "TextBoxApprovedByDetails").Text = "Board meeting 3"
+            details.GetType().GetMethod("ButtonApprove_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(details, {details, EventArgs.Empty})
+            Assert.Equal("1 Rahim Board meeting 3", TestDatabase.Scalar("select IsApproved || ' ' || ApprovedBy || ' ' || ApprovedByDetails from Members where LoginName = '1'"))
             details.Close()
             Application.DoEvents()
-            Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to save?", "Saved"}, prompts.Messages.ToArray())
+            Assert.Equal({"Do you want to save?", "Saved", "Do you want to update?", "Updated", "Do you want to save?", "Saved", "Are you sure to approve?"}, prompts.Messages.ToArray())
         End Using
     End Sub
 
