@@ -143,8 +143,8 @@ Partial Public Class Main
             If MainClose() = True Then End
             ' Access is tested with IndexOf, a case-sensitive substring search under the culture
             ' set above. A key that sits inside a longer key is also granted by the longer one, so
-            ' "MenuItemSettingPMSTest" matches a string holding only
-            ' "MenuItemSettingPMSTestReport". New keys should not be substrings of existing ones.
+            ' "MenuItemSettingPMSTest" is looked up between # separators: a string holding only
+            ' "MenuItemSettingPMSTestReport" must not match it. New keys should not be substrings of existing ones.
             ' UserModuleAccess must not be Nothing from here on.
             MenuItemSettingPMSDefaultSetting.Visible = IIf(UserModuleAccess.IndexOf("PMSDefaultSetting") = -1, False, True)
             MenuItemSettingInventoryDefaultSetting.Visible = IIf(UserModuleAccess.IndexOf("InventoryDefaultSetting") = -1, False, True)
@@ -287,7 +287,7 @@ Partial Public Class Main
                     MenuItemSettingStaffOrProfessionals.Visible = IIf(UserModuleAccess.IndexOf("MenuItemSettingPMSDoctor") = -1, False, True)
                     MenuItemSettingPMSCareOf.Visible = IIf(UserModuleAccess.IndexOf("MenuItemSettingPMSCareOf") = -1, False, True)
                     MenuItemSettingPMSTestReport.Visible = IIf(UserModuleAccess.IndexOf("MenuItemSettingPMSTestReport") = -1, False, True)
-                    MenuItemSettingPMSTest.Visible = IIf(UserModuleAccess.IndexOf("MenuItemSettingPMSTest") = -1, False, True)
+                    MenuItemSettingPMSTest.Visible = IIf(("#" & UserModuleAccess & "#").IndexOf("#MenuItemSettingPMSTest#") = -1, False, True)
                     ' The service setup menu is tied to the CanAddServiceFromRegistration key.
                     MenuItemSettingPMSService.Visible = IIf(UserModuleAccess.IndexOf("CanAddServiceFromRegistration") = -1, False, True)
                     MenuItemSettingAccommodation.Visible = IIf(UserModuleAccess.IndexOf("MenuItemSettingAccommodation") = -1, False, True)
