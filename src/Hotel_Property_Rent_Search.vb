@@ -259,6 +259,10 @@ Public Class Hotel_Property_Rent_Search
         End Try
 
         Conn.Close()
+        If RecordCount = 0 Then
+            MessageBox.Show("No record was deleted.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
 
         MessageBox.Show("Record Deleted.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
 

@@ -78,6 +78,9 @@ Public Class HotelTests
             Part(Of Button)(search, "ButtonDelete").PerformClick()
             Application.DoEvents()
             Assert.Equal({"Are you sure to delete record?", "Record Deleted."}, prompts.Messages.ToArray())
+            ' A second click finds nothing left to delete and says so.
+            Part(Of Button)(search, "ButtonDelete").PerformClick()
+            Assert.Equal({"Are you sure to delete record?", "No record was deleted."}, prompts.Messages.Skip(2).ToArray())
         End Using
         Assert.Equal("0 1 Entered twice 1 1", TestDatabase.Scalar("select (select count(*) from Hotel_Property_Rent) || ' ' || count(*) || ' ' || max(DeleteFor) || ' ' || (select count(*) from Hotel_Property_Rent_Payment_Deleted) || ' ' || (select count(*) from Hotel_Property_Rent_Payment_Details_Deleted) from Hotel_Property_Rent_Deleted"))
     End Sub
