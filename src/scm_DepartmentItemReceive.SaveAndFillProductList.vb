@@ -118,10 +118,13 @@ Partial Public Class scm_DepartmentItemReceive
 
         Conn.Open()
         Try
+            cmd.Transaction = Conn.BeginTransaction()
             Result = cmd.ExecuteNonQuery
+            cmd.Transaction.Commit()
         Catch ex As Exception
             Cursor = Cursors.Default
             MessageBox.Show(ex.Message)
+            If cmd.Transaction IsNot Nothing Then cmd.Transaction.Rollback()
             Conn.Close()
             Exit Sub
         End Try
