@@ -118,6 +118,7 @@ Partial Public Class scm_ItemReceive
                         DataGridView1.Item("Stock", i).Value = .Rows(j).Item("ItemStockInHand")
                         DataGridView1.Item("Batch", i).Value = .Rows(j).Item("BATCH")
                         DataGridView1.Item("ExpireDate", i).Value = .Rows(j).Item("ExpireDate")
+                        DataGridView1.Item("UnitSalePrice", i).Value = "" & .Rows(j).Item("ItemSalesPrice")
                         ' Line total is quantity times unit price, for example 12 × 4.50 = 54. Val
                         ' reads the leading number of the text and gives 0 when there is none.
                         DataGridView1.Item("TotalPrice", i).Value = Val(.Rows(j).Item("QUANTITY")) * Val(DataGridView1.Item("UnitPrice", i).Value)
@@ -217,6 +218,7 @@ Partial Public Class scm_ItemReceive
                             DataGridView1.Item("Stock", i).Value = .Rows(j).Item("ItemStockInHand")
                             DataGridView1.Item("Batch", i).Value = .Rows(j).Item("BATCH")
                             DataGridView1.Item("ExpireDate", i).Value = .Rows(j).Item("ExpireDate")
+                            DataGridView1.Item("UnitSalePrice", i).Value = "" & .Rows(j).Item("ItemSalesPrice")
                             DataGridView1.Item("TotalPrice", i).Value = Val(.Rows(j).Item("QUANTITY")) * Val(DataGridView1.Item("UnitPrice", i).Value)
                             DataGridView1.Item("TotalSalePrice", i).Value = Val(.Rows(j).Item("QUANTITY")) * Val(DataGridView1.Item("UnitSalePrice", i).Value)
                             i = i + 1
