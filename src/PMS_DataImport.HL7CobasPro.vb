@@ -199,14 +199,15 @@ Partial Public Class PMS_DataImport
                 End If
 
             Next
-            ' This sits inside the Try, so after an exception BufferData is not cleared and any
-            ' remaining rows are not saved.
             BufferData = ""
             If dtLISResult.Rows.Count > 0 Then
                 SaveLISImportedData()
             End If
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            ' Rows read before the error are still saved, and the failed message is not read again.
+            BufferData = ""
+            If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         End Try
     End Sub
 End Class
