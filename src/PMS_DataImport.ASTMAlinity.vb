@@ -249,16 +249,16 @@ Partial Public Class PMS_DataImport
                         End If
                     End If
                 Next
-                ' The buffer is cleared only when a message ending in EOT was parsed through to
-                ' the end.
+                ' The buffer is cleared once a message ending in EOT has been parsed.
                 BufferData = ""
             End If
             lines = Nothing
             value = Nothing
         Catch ex As Exception
             ' Any error, such as a record with too few fields, is logged and the rest of the
-            ' message is skipped, and BufferData is not cleared.
+            ' message is skipped; the message is cleared so it is not read again with the next one.
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 
