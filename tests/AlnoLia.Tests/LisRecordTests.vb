@@ -47,10 +47,18 @@ Public Class LisRecordTests
             ' A short OBX line (fewer than six fields) after a result is skipped, not the end of the message.
             Receive(form, "CobasPro", "HandleHL7Data_CobasPro", "MSH|^~\&|cobas pro" & vbCr & "SAC|||0126000001" & vbCr & "OBX|1|ST|1001^^99ROC||<0.5||||||F" & vbCr)
             Assert.Equal("<0.5", Result("26000001", "T1"))
+            ' As the HL7 line hands them on: a message cut short after a result keeps the result and is not read again before the next.
+            Dim hl7 As MethodInfo = form.GetType().GetMethod("OnlineReceived", Flags, Nothing, {GetType(HL7Control), GetType(String)}, Nothing)
+            hl7.Invoke(form, {Nothing, "MSH|^~\&|cobas pro" & vbCr & "SAC|||0126000001" & vbCr & "OBX|1|ST|1001^^99ROC||5.5||||||F" & vbCr & "QPD|IHE" & vbCr})
+            hl7.Invoke(form, {Nothing, "MSH|^~\&|cobas pro" & vbCr & "SAC|||0126000001" & vbCr & "OBX|1|ST|1001^^99ROC||6.5||||||F" & vbCr})
+            Assert.Equal("5.5 6.5", TestDatabase.Scalar("select coalesce(group_concat(Field5, ' '), '') from DataImportData where Field5 in ('5.5', '6.5')"))
             Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">180", Result("26000001", "T2"))
             Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">30", Result("26000001", "T1"))
+            ' Alinity's ASTM line: a message whose order record is cut short is not kept to be read again.
+            form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1" & vbCr & Chr(4))
+            Assert.Equal("", form.BufferData)
             Assert.Empty(prompts.Messages)
         End Using
     End Sub

@@ -58,6 +58,14 @@ Public Class ScmReceiveTests
             Dim master As DataTable = Printed("StockInReport", Part(Of Button)(form, "ButtonSummaryInvoice"))
             Assert.Equal({"CH-1 Cotton Yarn 320", "CH-1 Zipper 100"}, master.Rows.Cast(Of DataRow).Select(Function(r) r("CHALLAN_NUMBER") & " " & r("ItemName") & " " & r("TotalPrice")).ToArray())
         End Using
+        ' The saved receipt shown again prices its lines at the items' sale price.
+        Using prompts As New Prompts(DialogResult.Yes), form As New scm_ItemReceive
+            form.Show()
+            Application.DoEvents()
+            Part(Of ComboBox)(form, "ComboBoxSupplier").Text = "Yarn Mills"
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "CH-1"
+            Assert.Equal({"480", "160"}, Part(Of DataGridView)(form, "DataGridView1").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("TotalSalePrice").Value)).ToArray())
+        End Using
         Assert.Equal("PO-1 420 42 30 432", TestDatabase.Scalar("select PurchaseOrderNo || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_ItemReceiveMaster where CHALLAN_NUMBER = 'CH-1'"))
         Assert.Equal("8 20", TestDatabase.Scalar("select group_concat(ItemStockInHand, ' ') from (select ItemStockInHand from scm_Items order by ItemCode)"))
     End Sub
@@ -87,6 +95,11 @@ Public Class ScmReceiveTests
             Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
             Assert.Equal("Warehouse 2 Credit", TestDatabase.Scalar("select ReceiveFrom || ' ' || InvoiceType from scm_DepartmentItemReceiveMasterDraft where CHALLAN_NUMBER = 'DR-1'"))
             Part(Of ComboBox)(form, "ComboBoxReceiveFrom").Text = "Central"
+            ' A save whose lines fail keeps nothing of it, so it can be saved again.
+            TestDatabase.Scalar("create trigger LinesFail before insert on scm_DepartmentItemReceive begin select raise(abort, 'The lines could not be saved'); end")
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_DepartmentItemReceiveMaster"))
+            TestDatabase.Scalar("drop trigger LinesFail")
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Assert.Equal("Record saved properly.", prompts.Messages.Last())
             Assert.Equal("Cotton Yarn 6 Department 1", Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview")).Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("ReceiveAt")).Single())
