@@ -18,7 +18,7 @@ Partial Public Class PMS_AppointmentSinglePage
         Cursor = Cursors.WaitCursor
         Try
             ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.cmd = New OleDbCommand(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.SqlText, ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.Conn)
-            ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.cmd.Parameters.AddWithValue("@TrackNumber", TextBoxTrackNumber.Text)
+            ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.cmd.Parameters.AddWithValue("@TrackNumber", TrackNo)
             ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.da.SelectCommand = ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.cmd
             ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.EnforceConstraints = False
             ' Fill adds rows to a table that already exists in the shared DataSet instead of
