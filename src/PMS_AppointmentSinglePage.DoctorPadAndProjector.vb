@@ -70,62 +70,61 @@ Partial Public Class PMS_AppointmentSinglePage
 
             ' These replacements work on the raw RTF, not the visible text. A token is only found
             ' if the template stores it as one unbroken run, with no formatting codes inside the
-            ' angle brackets. Apart from ReferredBy, each column is cast straight to String, so a
-            ' DBNull in any of them throws an InvalidCastException. The Catch below does not
-            ' handle that exception type.
+            ' angle brackets. Apart from the dates and NetBill, a DBNull column, such as an empty
+            ' phone or a doctor code with no DoctorSetup row, prints as an empty string.
             With DoctorPad.RichTextBoxForms
-                .Rtf = .Rtf.Replace("<PatientID>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientID"), String))
-                .Rtf = .Rtf.Replace("<TrackNumber>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TrackNumber"), String))
+                .Rtf = .Rtf.Replace("<PatientID>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientID").ToString, String))
+                .Rtf = .Rtf.Replace("<TrackNumber>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TrackNumber").ToString, String))
                 .Rtf = .Rtf.Replace("<TrackDate>", Format(CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TrackDate"), Date), "dd/MM/yyyy"))
 
-                .Rtf = .Rtf.Replace("<Doctor_Code>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Doctor_Code"), String))
-                .Rtf = .Rtf.Replace("<RefName>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("RefName"), String))
+                .Rtf = .Rtf.Replace("<Doctor_Code>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Doctor_Code").ToString, String))
+                .Rtf = .Rtf.Replace("<RefName>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("RefName").ToString, String))
 
                 ' ReferredBy may be DBNull, and it then prints as an empty string.
                 .Rtf = .Rtf.Replace("<ReferredBy>", CType(IIf(IsDBNull(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("ReferredBy")) = True, "", ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("ReferredBy")), String))
-                .Rtf = .Rtf.Replace("<PatientName>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientName"), String))
+                .Rtf = .Rtf.Replace("<PatientName>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientName").ToString, String))
 
                 ' The literal "Ward: Bed: Cabin:" is removed from the first address line, because
                 ' ward, bed and cabin have their own tokens.
                 .Rtf = .Rtf.Replace("<PatientAddressLine1>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientAddressLine1").ToString.Replace("Ward: Bed: Cabin:", ""), String))
-                .Rtf = .Rtf.Replace("<PatientAddressLine2>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientAddressLine2"), String))
-                .Rtf = .Rtf.Replace("<PatientCity>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCity"), String))
-                .Rtf = .Rtf.Replace("<PatientPoliceStation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPoliceStation"), String))
-                .Rtf = .Rtf.Replace("<PatientUnion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientUnion"), String))
-                .Rtf = .Rtf.Replace("<PatientZipCode>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientZipCode"), String))
-                .Rtf = .Rtf.Replace("<PatientCountry>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCountry"), String))
-                .Rtf = .Rtf.Replace("<PatientPhone1>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPhone1"), String))
-                .Rtf = .Rtf.Replace("<PatientPhone2>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPhone2"), String))
-                .Rtf = .Rtf.Replace("<PatientStatus>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientStatus"), String))
-                .Rtf = .Rtf.Replace("<PatientSex>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientSex"), String))
+                .Rtf = .Rtf.Replace("<PatientAddressLine2>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientAddressLine2").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientCity>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCity").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientPoliceStation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPoliceStation").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientUnion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientUnion").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientZipCode>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientZipCode").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientCountry>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCountry").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientPhone1>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPhone1").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientPhone2>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientPhone2").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientStatus>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientStatus").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientSex>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientSex").ToString, String))
                 .Rtf = .Rtf.Replace("<PatientBirthDate>", Format(CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientBirthDate"), Date), "dd/MM/yyyy"))
-                .Rtf = .Rtf.Replace("<PatientTrackAge>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientRegistrationAge"), String))
-                .Rtf = .Rtf.Replace("<PatientOccupation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientOccupation"), String))
-                .Rtf = .Rtf.Replace("<PatientOtherAddress>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientOtherAddress"), String))
-                .Rtf = .Rtf.Replace("<PatientEducation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientEducation"), String))
-                .Rtf = .Rtf.Replace("<NID>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("NID"), String))
-                .Rtf = .Rtf.Replace("<PatientReligion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientReligion"), String))
-                .Rtf = .Rtf.Replace("<PatientFather>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientFather"), String))
-                .Rtf = .Rtf.Replace("<PatientSpouse>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientSpouse"), String))
+                .Rtf = .Rtf.Replace("<PatientTrackAge>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientRegistrationAge").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientOccupation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientOccupation").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientOtherAddress>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientOtherAddress").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientEducation>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientEducation").ToString, String))
+                .Rtf = .Rtf.Replace("<NID>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("NID").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientReligion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientReligion").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientFather>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientFather").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientSpouse>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientSpouse").ToString, String))
 
                 .Rtf = .Rtf.Replace("<AppointmentDate>", Format(CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("AppointmentDate"), Date), "dd/MM/yyyy"))
-                .Rtf = .Rtf.Replace("<TotalRegistrationCharge>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TotalRegistrationCharge"), String))
-                .Rtf = .Rtf.Replace("<TotalPayment>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TotalPayment"), String))
-                .Rtf = .Rtf.Replace("<DiscountAmount>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("DiscountAmount"), String))
+                .Rtf = .Rtf.Replace("<TotalRegistrationCharge>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TotalRegistrationCharge").ToString, String))
+                .Rtf = .Rtf.Replace("<TotalPayment>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("TotalPayment").ToString, String))
+                .Rtf = .Rtf.Replace("<DiscountAmount>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("DiscountAmount").ToString, String))
                 ' NetBill comes from the query as TotalRegistrationCharge minus DiscountAmount.
                 ' For example, 500 - 500 = 0 prints "Full Free", while 500 - 100 prints 400.
                 .Rtf = .Rtf.Replace("<NetBill>", CType(IIf(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("NetBill") = 0, "Full Free", ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("NetBill")), String))
 
-                .Rtf = .Rtf.Replace("<PatientUnion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientUnion"), String))
-                .Rtf = .Rtf.Replace("<Ward>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Ward"), String))
-                .Rtf = .Rtf.Replace("<Bed>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Bed"), String))
-                .Rtf = .Rtf.Replace("<Cabin>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Cabin"), String))
-                .Rtf = .Rtf.Replace("<Cabin>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Cabin"), String))
-                .Rtf = .Rtf.Replace("<ItemNote>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("ItemNote"), String))
-                .Rtf = .Rtf.Replace("<RoomNo>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("RoomNo"), String))
-                .Rtf = .Rtf.Replace("<PatientType>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientType"), String))
-                .Rtf = .Rtf.Replace("<PatientCategory>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCategory"), String))
-                .Rtf = .Rtf.Replace("<EntryBy>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("EntryBy"), String))
+                .Rtf = .Rtf.Replace("<PatientUnion>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientUnion").ToString, String))
+                .Rtf = .Rtf.Replace("<Ward>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Ward").ToString, String))
+                .Rtf = .Rtf.Replace("<Bed>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Bed").ToString, String))
+                .Rtf = .Rtf.Replace("<Cabin>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Cabin").ToString, String))
+                .Rtf = .Rtf.Replace("<Cabin>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("Cabin").ToString, String))
+                .Rtf = .Rtf.Replace("<ItemNote>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("ItemNote").ToString, String))
+                .Rtf = .Rtf.Replace("<RoomNo>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("RoomNo").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientType>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientType").ToString, String))
+                .Rtf = .Rtf.Replace("<PatientCategory>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PatientCategory").ToString, String))
+                .Rtf = .Rtf.Replace("<EntryBy>", CType(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("EntryBy").ToString, String))
             End With
             If IsDBNull(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PrescriptionFooter")) = False Then
                 Dim FooterImage As Image = ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ConvertBytesToImage(ClassLibraryMicrosoftVisualStudio.RegisterMicrosoftVisualStudio.ds.Tables("PatientRegistrationDoctor").Rows(0)("PrescriptionFooter"))
