@@ -112,7 +112,7 @@ Public Class PMS_TrackProgress
     End Sub
 
     Private Sub ShowTrackReportGenerateProgress()
-        SqlText = "select (select Name from TestReports where TestReports.Code=GeneratedReports.ReportCode) as ReportName, TrackNumber as ReportTrackNumber,(select PatientName from Patient Where Patient.PatientId=GeneratedReports.PatientID) as PatientName,ReportDeliveryStatus, count(ReportDeliveryStatus)Over() as TotalNumberofReport, count(ReportDeliveryStatus)Over(partition by ReportDeliveryStatus) as TotalNumberofUnDeliveredReport from GeneratedReports where entryon>=? and entryon<=getdate()"
+        SqlText = "select (select Name from TestReports where TestReports.Code=GeneratedReports.ReportCode) as ReportName, TrackNumber as ReportTrackNumber,(select PatientName from Patient Where Patient.PatientId=GeneratedReports.PatientID) as PatientName,ReportDeliveryStatus, count(*)Over() as TotalNumberofReport, sum(case when coalesce(ReportDeliveryStatus,'0') in ('0','') then 1 else 0 end)Over() as TotalNumberofUnDeliveredReport from GeneratedReports where entryon>=? and entryon<=getdate()"
 
         cmd = New OleDb.OleDbCommand(SqlText, Conn)
         cmd.Parameters.AddWithValue("@FromDate", CDate(DTPFrom.Value.Date & " " & DateTimePickerTimeFrom.Value.ToLongTimeString))
@@ -143,8 +143,8 @@ Public Class PMS_TrackProgress
         If DT.Rows.Count > 0 Then
             LabelTotalNumberofReport.Text = DT.Rows(0)("TotalNumberofReport")
             LabelUndeliveredReport.Text = DT.Rows(0)("TotalNumberofUnDeliveredReport")
-            ' The undelivered figure counts only rows that share row 0's ReportDeliveryStatus, and
-            ' delivered is the rest. Example: 10 reports with 4 in row 0's group shows 4 and 6.
+            ' A report is undelivered while its ReportDeliveryStatus is NULL, '0' or '', and
+            ' delivered is the rest. Example: 10 reports with 4 not yet delivered shows 4 and 6.
             LabelDeliveredReport.Text = CInt(DT.Rows(0)("TotalNumberofReport")) - CInt(DT.Rows(0)("TotalNumberofUnDeliveredReport"))
         End If
 
