@@ -118,9 +118,9 @@ Public Class PatientCaseCollectionForward
         da.SelectCommand = cmd
         If ds.Tables("PatientManagementCharges") IsNot Nothing Then ds.Tables("PatientManagementCharges").Clear()
         da.Fill(ds, "PatientManagementCharges")
-        ' When nothing matches, the grid keeps the rows from the previous Show.
+        ' When nothing matches, the grid is left empty.
+        DataGridView1.Rows.Clear()
         If ds.Tables("PatientManagementCharges").Rows.Count > 0 Then
-            DataGridView1.Rows.Clear()
             With ds.Tables("PatientManagementCharges")
                 Dim m As Integer = 0
                 For i As Integer = 0 To .Rows.Count - 1
