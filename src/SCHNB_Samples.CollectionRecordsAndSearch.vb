@@ -206,7 +206,7 @@ Partial Public Class SCHNB_Samples
         ComboBoxPatienMonth.Text = Mid(YMD, 4, 2)
         ComboBoxAgeDay.Text = Mid(YMD, 6, 2)
 
-        DateTimePickerSampleCollectionDate.Value = DateTimePickerBirthDate.Value
+        If DateTimePickerSampleCollectionDate.Value < DateTimePickerBirthDate.Value Then DateTimePickerSampleCollectionDate.Value = DateTimePickerBirthDate.Value
     End Sub
 
     Private Sub DataGridView2_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellValueChanged
