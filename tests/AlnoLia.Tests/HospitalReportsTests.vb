@@ -325,4 +325,38 @@ Public Class HospitalReportsTests
         End Using
         EMailModule = False
     End Sub
+
+    <Fact>
+    Public Sub TheDoctorPadIsFilledForTheTrackItIsAskedForWithEmptyFieldsLeftBlank()
+        Dim v = Visits()
+        ' The desk sends the birth date worked out from the age.
+        TestDatabase.Scalar("update Patient set PatientBirthDate = '2018-01-01 00:00:00' where PatientName = 'Karim Mia'")
+        ' The pad also reads the visit's patient type and category, which the schema does not hold yet.
+        TestDatabase.Scalar("alter table Registration add PatientType TEXT; alter table Registration add PatientCategory TEXT")
+        TestDatabase.Scalar("insert into AlnoLiaForms (DoctorPad) values ('{\rtf1\ansi <PatientName> <TrackNumber> <Doctor_Code> [<PatientPhone1>]\par}')")
+        Using prompts As New Prompts(), desk As New PMS_AppointmentSinglePage
+            Part(Of CheckBox)(desk, "CheckBoxShowReport").Checked = True
+            Part(Of CheckBox)(desk, "CheckBoxMoneyReceiptPrint").Checked = False
+            ' The box holds Rahima's track; the pad is asked for Karim's consultation, whose patient has no first phone.
+            Part(Of TextBox)(desk, "TextBoxTrackNumber").Text = v.Rahima
+            desk.ShowDoctorPad(v.Karim)
+            Dim pads As List(Of FormForms) = Application.OpenForms.OfType(Of FormForms)().ToList()
+            pads.ForEach(Sub(f) f.Close())
+            Assert.Empty(prompts.Messages)
+            Assert.Equal("Karim Mia " & v.Karim & " D01 []", Part(Of RichTextBox)(pads.Single(), "RichTextBoxForms").Text.Trim())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrackProgressCountsTheDaysReportsByTheirDeliveryStatus()
+        Seed()
+        TestDatabase.Scalar("insert into GeneratedReports (ReportCode, TrackNumber, ReportDeliveryStatus) values ('R1', 'T1', '1'), ('R1', 'T2', NULL), ('R1', 'T3', '0')")
+        Using form As New PMS_TrackProgress
+            Part(Of DateTimePicker)(form, "DTPFrom").Value = Today
+            Part(Of DateTimePicker)(form, "DateTimePickerTimeFrom").Value = Today
+            Part(Of CheckBox)(form, "CheckBoxTrackReportGenerate").Checked = True
+            Handler(form, "ButtonRefresh_Click")
+            Assert.Equal("3 2 1", Part(Of Label)(form, "LabelTotalNumberofReport").Text & " " & Part(Of Label)(form, "LabelUndeliveredReport").Text & " " & Part(Of Label)(form, "LabelDeliveredReport").Text)
+        End Using
+    End Sub
 End Class

@@ -208,6 +208,7 @@ Public Class PathologyTests
             Part(Of ComboBox)(form, "ComboBoxDistrict").Text = "Dhaka"
             Part(Of TextBox)(form, "TextBoxSampleCollectionFrom").Text = "City Hospital"
             Part(Of DateTimePicker)(form, "DateTimePickerSampleCollectionDate").Value = New Date(2026, 12, 10, 9, 30, 0)
+            Part(Of DateTimePicker)(form, "DateTimePickerBirthDate").Value = New Date(2026, 12, 8)
             Part(Of DataGridView)(form, "DataGridView2")("Result", 0).Value = "24.5"
             Assert.Equal("Positive", Part(Of ComboBox)(form, "ComboBoxResult").Text)
             Part(Of Button)(form, "btnSave").PerformClick()

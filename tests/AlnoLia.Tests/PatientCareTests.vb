@@ -159,6 +159,19 @@ Partial Public Class PatientCareTests
             Assert.Equal({"This patient is in the case already", "Do you want to save?", "Saved", "Do you want to transfer 1 case(s)?", "Transferred"}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("1 Pending 2", TestDatabase.Scalar("select IsTransfered || ' ' || ReceiveStatus || ' ' || (select count(*) from PatientCaseRecordsPatients) from PatientCaseRecords"))
+        ' The day's transfer is listed for collection; a range with no transfer lists nothing.
+        Using prompts As New Prompts(DialogResult.Yes), desk As New PatientCaseCollectionForward
+            desk.Show()
+            Part(Of DateTimePicker)(desk, "DTPFrom").Value = Today
+            Part(Of DateTimePicker)(desk, "DTPTo").Value = Today
+            Click(desk, "ButtonShow")
+            Dim cases As DataGridView = Part(Of DataGridView)(desk, "DataGridView1")
+            Assert.Equal("C-101", cases("CaseNo", 0).Value)
+            Part(Of DateTimePicker)(desk, "DTPFrom").Value = Today.AddYears(-1)
+            Part(Of DateTimePicker)(desk, "DTPTo").Value = Today.AddYears(-1)
+            Click(desk, "ButtonShow")
+            Assert.Equal(0, cases.Rows.Count)
+        End Using
     End Sub
 End Class
 
