@@ -2224,7 +2224,9 @@ CREATE TABLE Registration (
     PatientRegistrationType TEXT COLLATE NOCASE,
     MarketingBy TEXT COLLATE NOCASE,
     Department TEXT COLLATE NOCASE,
-    ReportDeliveryDateTime DATETIME
+    ReportDeliveryDateTime DATETIME,
+    PatientType TEXT COLLATE NOCASE,
+    PatientCategory TEXT COLLATE NOCASE
 );
 
 CREATE TABLE RegistrationEvening (

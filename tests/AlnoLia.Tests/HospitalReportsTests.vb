@@ -50,7 +50,7 @@ Public Class HospitalReportsTests
             String.Join(",", items.Select(Function(i) "('@TrackNumber','" & i.Job & "','" & i.Code & "'," & i.Amount & ",0,'" & Day & " 00:00:00','10:00 AM','0','0','')"))
         Dim billSql As String = "INSERT INTO RegistrationPaymentOnServiceType (TrackNumber, ServiceType, ServiceQuantity, Bill, Discount, Payment, PaymentOn, EntryBy, CareOf, PaymentType) VALUES " &
             String.Join(",", items.Select(Function(i) "('@TrackNumber','" & If(i.Job = "C", "Consultancy", CStr(TestDatabase.Scalar("select ServiceType from ServiceSetup where ServiceCode='" & i.Code & "'"))) & "',1," & i.Amount & ",0,0,'@EntryOn','admin','" & careOf & "','Cash')"))
-        SqlText = "exec InsertRegistration @PatientId='', @EntryBy='admin', @TotalRegistrationCharge=?, @PaymentAmount=?, @ReferredBy=?, @DiscountAmount=?, @CareOf=?, @ItemSql=?, @ServiceTypeBillSql=?, @PatientTrackAge=?, @PatientName=?, @HealthCard=?, @District='Dhaka', @Sex=?, @PaymentType='Cash', @RegistrationType='OPD'"
+        SqlText = "exec InsertRegistration @PatientId='', @EntryBy='admin', @TotalRegistrationCharge=?, @PaymentAmount=?, @ReferredBy=?, @DiscountAmount=?, @CareOf=?, @ItemSql=?, @ServiceTypeBillSql=?, @PatientTrackAge=?, @PatientName=?, @HealthCard=?, @District='Dhaka', @Sex=?, @PaymentType='Cash', @RegistrationType='OPD', @PatientType='New'"
         cmd = Conn.CreateCommand()
         cmd.CommandText = SqlText
         For Each value As Object In {items.Sum(Function(i) i.Amount), paid, referredBy, discount, careOf, itemSql, billSql, age, name, healthCard, sex}
@@ -331,9 +331,7 @@ Public Class HospitalReportsTests
         Dim v = Visits()
         ' The desk sends the birth date worked out from the age.
         TestDatabase.Scalar("update Patient set PatientBirthDate = '2018-01-01 00:00:00' where PatientName = 'Karim Mia'")
-        ' The pad also reads the visit's patient type and category, which the schema does not hold yet.
-        TestDatabase.Scalar("alter table Registration add PatientType TEXT; alter table Registration add PatientCategory TEXT")
-        TestDatabase.Scalar("insert into AlnoLiaForms (DoctorPad) values ('{\rtf1\ansi <PatientName> <TrackNumber> <Doctor_Code> [<PatientPhone1>]\par}')")
+        TestDatabase.Scalar("insert into AlnoLiaForms (DoctorPad) values ('{\rtf1\ansi <PatientName> <TrackNumber> <Doctor_Code> [<PatientPhone1>] <PatientType>\par}')")
         Using prompts As New Prompts(), desk As New PMS_AppointmentSinglePage
             Part(Of CheckBox)(desk, "CheckBoxShowReport").Checked = True
             Part(Of CheckBox)(desk, "CheckBoxMoneyReceiptPrint").Checked = False
@@ -343,7 +341,7 @@ Public Class HospitalReportsTests
             Dim pads As List(Of FormForms) = Application.OpenForms.OfType(Of FormForms)().ToList()
             pads.ForEach(Sub(f) f.Close())
             Assert.Empty(prompts.Messages)
-            Assert.Equal("Karim Mia " & v.Karim & " D01 []", Part(Of RichTextBox)(pads.Single(), "RichTextBoxForms").Text.Trim())
+            Assert.Equal("Karim Mia " & v.Karim & " D01 [] New", Part(Of RichTextBox)(pads.Single(), "RichTextBoxForms").Text.Trim())
         End Using
     End Sub
 
