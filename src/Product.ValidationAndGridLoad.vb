@@ -53,7 +53,6 @@ Partial Public Class Product
         End If
         If TextBoxProfit.Text = "infinity" Then
             TextBoxProfit.Text = 0
-            Exit Function
         End If
         If Not IsNumeric(TextBoxSalesPrice.Text) Then
             MessageBox.Show("Provide sales price", RegisterMicrosoftVisualStudio.belnelor, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
