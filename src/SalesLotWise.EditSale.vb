@@ -74,7 +74,7 @@ Partial Public Class SalesLotWise
                     End If
                 End With
                 TotalInventoryCost = TotalInventoryCost + DataGridView1.Item("QTY", x).Value * CDbl(DataGridView1.Item("ItemUnitCost", x).Value)
-                Qry = Qry & ",  ('" & EscapeSqlString(InvNumber) & "','" & EscapeSqlString(SalesDateTime) & "','" & EscapeSqlString(DataGridView1.Item("ITEM_CODE", x).Value) & "','" & Val(DataGridView1.Item("QTY", x).Value) & "','" & CDbl(DataGridView1.Item("AMOUNT", x).Value) & "','" & CDbl(DataGridView1.Item("ItemUnitCost", x).Value) & "','" & DataGridView1.Item("ReceiveDate", x).Value & "','" & DataGridView1.Item("ExpireDate", x).Value & "','" & Val(DataGridView1.Item("ExpireDate", x).Value) & "')"
+                Qry = Qry & ",  ('" & EscapeSqlString(InvNumber) & "','" & EscapeSqlString(SalesDateTime) & "','" & EscapeSqlString(DataGridView1.Item("ITEM_CODE", x).Value) & "','" & Val(DataGridView1.Item("QTY", x).Value) & "','" & CDbl(DataGridView1.Item("AMOUNT", x).Value) & "','" & CDbl(DataGridView1.Item("ItemUnitCost", x).Value) & "','" & DataGridView1.Item("ReceiveDate", x).Value & "','" & DataGridView1.Item("ExpireDate", x).Value & "','" & Val(DataGridView1.Item("VAT", x).Value) & "')"
 
                 Revert = Revert + " update Product set PRODUCT_STOCK_IN_HAND=PRODUCT_STOCK_IN_HAND-" & Val(DataGridView1.Item("QTY", x).Value) & " Where PRODUCT_CODE ='" & EscapeSqlString(DataGridView1.Item("ITEM_CODE", x).Value) & "';"
 

@@ -147,7 +147,7 @@ Public Class SalesTests
                 Application.DoEvents()
             End Using
             Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
-            Assert.Equal("1 100", TestDatabase.Scalar("select QTY || ' ' || AMT from SALES_ITEMS"))
+            Assert.Equal("1 100 0", TestDatabase.Scalar("select QTY || ' ' || AMT || ' ' || VAT from SALES_ITEMS"))
             Assert.Equal(4L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
             Assert.Equal(4L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN"))
             ' The void takes the sale out of the stock records: the unit goes back.
