@@ -65,9 +65,12 @@ Partial Public Class StockInProductReceiveMulty
         cm.CommandText = qry & qryDetails & qryDetailsModified
         Conn.Open()
         Try
+            cm.Transaction = Conn.BeginTransaction()
             i = cm.ExecuteNonQuery
+            cm.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If cm.Transaction IsNot Nothing Then cm.Transaction.Rollback()
             Conn.Close()
             Return
         End Try
