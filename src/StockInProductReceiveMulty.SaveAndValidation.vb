@@ -87,11 +87,14 @@ Partial Public Class StockInProductReceiveMulty
         Conn.Open()
         Try
             SQL_Main.CommandTimeout = 0
+            SQL_Main.Transaction = Conn.BeginTransaction()
             AffectedRows = SQL_Main.ExecuteNonQuery()
+            SQL_Main.Transaction.Commit()
         Catch ex As Exception
             Cursor = Cursors.Default
             frmWait.SendToBack()
             MessageBox.Show(ex.Message)
+            If SQL_Main.Transaction IsNot Nothing Then SQL_Main.Transaction.Rollback()
             Conn.Close()
             Exit Sub
         End Try
