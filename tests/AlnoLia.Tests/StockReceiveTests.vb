@@ -70,6 +70,14 @@ Public Class StockReceiveTests
             Assert.Equal("148", Part(Of TextBox)(form, "TextBoxNetInvoiceAmount").Text)
             Part(Of ComboBox)(form, "ComboBoxInvoiceType").SelectedItem = "Cash"
             Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            ' A database error midway through editing the draft or saving it into stock leaves both as they were.
+            TestDatabase.Scalar("create trigger Refuse before insert on STOCK_IN_PRODUCT_RECEIVE_DRAFT begin select raise(abort, 'refused'); end")
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Assert.Equal(1L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_DRAFT"))
+            TestDatabase.Scalar("drop trigger Refuse; create trigger Refuse before insert on STOCK_IN_PRODUCT_RECEIVE_REMAIN begin select raise(abort, 'refused'); end")
+            Part(Of Button)(form, "ButtonSave").PerformClick()
+            Assert.Equal("2 0", TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_MASTER) from PRODUCT"))
+            TestDatabase.Scalar("drop trigger Refuse")
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Part(Of Button)(form, "ButtonPrintPreview").PerformClick()
             Dim viewer As Report = Application.OpenForms.OfType(Of Report)().Single()
