@@ -60,6 +60,9 @@ Public Class PMS_Medicine
         ' it executes.
         Dim cmd As New OleDbCommand(SqlText, Conn)
         Dim treatments As String = ""
+        ' Every "(" is removed from the name, as it is stored. The list rebuilt on close shows
+        ' each entry as "name (generic)".
+        Dim medicineName As String = TextBoxMedicineName.Text.Replace("(", "")
 
 
         If NotValidData() Then Exit Sub
@@ -72,7 +75,7 @@ Public Class PMS_Medicine
                 treatments = treatments & "# " & DataGridViewTreatments("Treatment", i).Value
             End If
         Next
-        If NoRecordExists("Medicine", "MedicineName", TextBoxMedicineName.Text, "", "") Then
+        If NoRecordExists("Medicine", "MedicineName", medicineName, "", "") Then
 
             '' Record does not exist, insert the record
             If MessageBox.Show("do you want enter new medicine?", mazedatech, MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.No Then
@@ -80,9 +83,7 @@ Public Class PMS_Medicine
             End If
             ' The parameters below are positional and follow this column list one for one.
             SqlQuery = "INSERT INTO Medicine ([MedicineName],[MedicineType],[Dose],[Route],[Guidance],[Duration],[Company],[Active],[GenericName],[Treatments]) VALUES (?,?,?,?,?,?,?,?,?,?)"
-            ' Every "(" is removed from a new name. The list rebuilt on close shows each entry as
-            ' "name (generic)".
-            cmd.Parameters.AddWithValue("@MedicineName", TextBoxMedicineName.Text.Replace("(", ""))
+            cmd.Parameters.AddWithValue("@MedicineName", medicineName)
             cmd.Parameters.AddWithValue("@MedicineType", TextBoxType.Text)
             cmd.Parameters.AddWithValue("@Dose", TextBoxDose.Text)
             cmd.Parameters.AddWithValue("@Route", TextBoxRoute.Text)
@@ -111,7 +112,7 @@ Public Class PMS_Medicine
             cmd.Parameters.AddWithValue("@Dose", TextBoxDose.Text)
             cmd.Parameters.AddWithValue("@GenericName", TextBoxGenericName.Text)
             cmd.Parameters.AddWithValue("@Treatments", Mid(treatments, 2).Trim)
-            cmd.Parameters.AddWithValue("@MedicineName", TextBoxMedicineName.Text)
+            cmd.Parameters.AddWithValue("@MedicineName", medicineName)
         End If
         cmd.CommandType = CommandType.Text
         cmd.CommandText = SqlQuery
@@ -129,7 +130,7 @@ Public Class PMS_Medicine
         Conn.Close()
         MessageBox.Show("Record saved properly.", mazedatech, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
         ' Reloads only the saved medicine, matched on its trimmed name.
-        SqlText = "SELECT [MedicineName],[MedicineType],[Dose],[Route],[Guidance],[Duration],[Company],[Active],[GenericName] FROM [Medicine] WHERE MedicineName = '" & Trim(TextBoxMedicineName.Text).Replace("'", "''") & "'"
+        SqlText = "SELECT [MedicineName],[MedicineType],[Dose],[Route],[Guidance],[Duration],[Company],[Active],[GenericName] FROM [Medicine] WHERE MedicineName = '" & Trim(medicineName).Replace("'", "''") & "'"
         LoadDataP(SqlText)
 
 

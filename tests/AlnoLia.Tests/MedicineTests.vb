@@ -31,6 +31,16 @@ Public Class MedicineTests
             Assert.Equal("Name exists, do you want to overwrite?", prompts.Messages(2))
             Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Medicine"))
             Assert.Equal("10 ml", TestDatabase.Scalar("select Dose from Medicine"))
+
+            ' A name with "(" is stored without it; saving it again finds that row and shows it.
+            Part(Of TextBox)(form, "TextBoxMedicineName").Text = "Napa (Tablet"
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Name exists, do you want to overwrite?", prompts.Messages(6))
+            Assert.Equal(1L, TestDatabase.Scalar("select count(*) from Medicine where MedicineName = 'Napa Tablet'"))
+            Assert.Equal("Napa Tablet", Part(Of DataGridView)(form, "DataGridView1")("MedicineName", 0).Value)
         End Using
     End Sub
 End Class
