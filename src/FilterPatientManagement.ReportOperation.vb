@@ -72,6 +72,9 @@ Partial Public Class FilterPatientManagement
 
         If Text = "Patient Registration" Or Text = "Registration Discount Report" Then SqlText = "exec spPatientRegistration '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
         If Text = "Registration Summary" Then SqlText = "exec spPatientRegistration '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
+        ' The day's registrations as Registration Summary lists them; the range goes in as the two
+        ' ? values added before the fill.
+        If Text = "Daily Registration Report" Then SqlText = "exec spPatientRegistration ?,?"
         If Text = "Patient Registration Edit" Then SqlText = "exec spPatientRegistration '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "','7'"
         If Text = "Patient Accommodation Details" Then SqlText = "exec spPatientAccommodationRecords @DateFrom='" & CStr(FromDatetime) & "',@DateTo='" & CStr(ToDateTime) & "',@TrackNumber='',@ReportOption=0"
         If Text = "Patient Accommodation Payments" Then SqlText = "exec spAccommodationPayments @DateFrom='" & CStr(FromDatetime) & "',@DateTo='" & CStr(ToDateTime) & "'"
@@ -160,6 +163,7 @@ Partial Public Class FilterPatientManagement
         Try
 
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
+            If Text = "Daily Registration Report" Then cmd.Parameters.AddWithValue("@DateFrom", FromDatetime) : cmd.Parameters.AddWithValue("@DateTo", ToDateTime)
             da.SelectCommand = cmd
             ' Val reads the leading number and ignores the rest, so "30s" gives 30 seconds. Text
             ' with no leading digits gives 0, which ADO.NET treats as no time limit at all; a
