@@ -109,6 +109,12 @@ Partial Public Class FilterPatientManagement
         If Text = "Charge Distribution Book" Then SqlText = "exec spPatientChargeDistribution '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
         If Text = "Charge Collection Department Wise" Then SqlText = "exec spPatientChargeCollection '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
         If Text = "PMS Health Card With CareOf" Or Text = "PMS Health Card With CareOf by Card Type" Then SqlText = "exec spPatientHealthCardWithCareOf '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
+        ' The three Fund In reports read the range's rows of their own table, as the Income
+        ' Statement's Fund In sub-reports do; the range goes in as the two ? values added before
+        ' the fill.
+        If Text = "PMS CareOf Fund In" Then SqlText = "SELECT [FundFor],[FundReceiveDate],[FundBy],[Address],[CashAmount],[ChequeAmount],[ChequeDetails],[Note],[EntryBy],[EntryOn] FROM [PatientFundInCareOf] where FundReceiveDate>=? and FundReceiveDate<=?"
+        If Text = "PMS Patient Fund In" Then SqlText = "SELECT [FundFor],[FundReceiveDate],[FundBy]+' ('+(select PatientName from Patient Where Patient.PatientID=[PatientFundInPatient].[FundBy])+')' as [FundBy],[Address],[CashAmount],[ChequeAmount],[ChequeDetails],[Note],[EntryBy],[EntryOn] FROM [PatientFundInPatient] where FundReceiveDate>=? and FundReceiveDate<=?"
+        If Text = "PMS Miscellaneous Fund In" Then SqlText = "SELECT [FundFor],[FundReceiveDate],[FundBy],[Address],[CashAmount],[ChequeAmount],[ChequeDetails],[Note],[EntryBy],[EntryOn] FROM [PatientFundInMiscellaneous] where FundReceiveDate>=? and FundReceiveDate<=?"
         If Text = "PMS Service Type Wise Registration" Then SqlText = "exec spPatientServiceTypeServices '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
         If Text = "PMS Diagnostic Report Records" Then SqlText = "exec spPatientGenerateReport '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "'"
         If Text = "PMS Service Type Wise Registration Payment" Then SqlText = "exec spPatientRegistrationPaymentOnServiceType '" & CStr(FromDatetime) & "','" & CStr(ToDateTime) & "','',1"
@@ -163,7 +169,7 @@ Partial Public Class FilterPatientManagement
         Try
 
             cmd = New OleDb.OleDbCommand(SqlText, Conn)
-            If Text = "Daily Registration Report" Then cmd.Parameters.AddWithValue("@DateFrom", FromDatetime) : cmd.Parameters.AddWithValue("@DateTo", ToDateTime)
+            If Text = "Daily Registration Report" Or Text = "PMS CareOf Fund In" Or Text = "PMS Patient Fund In" Or Text = "PMS Miscellaneous Fund In" Then cmd.Parameters.AddWithValue("@DateFrom", FromDatetime) : cmd.Parameters.AddWithValue("@DateTo", ToDateTime)
             da.SelectCommand = cmd
             ' Val reads the leading number and ignores the rest, so "30s" gives 30 seconds. Text
             ' with no leading digits gives 0, which ADO.NET treats as no time limit at all; a
