@@ -62,7 +62,8 @@ Public Class DrawRichTextBoxToBitmap
         Dim Fmt As FORMATRANGE
         With Fmt
             .chrg.cpMin = 0
-            .chrg.cpMax = RTB.TextLength - 1
+            ' cpMax is the position just after the last character drawn.
+            .chrg.cpMax = RTB.TextLength
             .hdc = g.GetHdc
             .hdcTarget = .hdc
             With .rc
@@ -98,7 +99,8 @@ Public Class DrawRichTextBoxToBitmap
         Dim Fmt As FORMATRANGE
         With Fmt
             .chrg.cpMin = 0
-            .chrg.cpMax = RTB.TextLength - 1
+            ' cpMax is the position just after the last character drawn.
+            .chrg.cpMax = RTB.TextLength
             .hdc = g.GetHdc
             .hdcTarget = .hdc
             With .rc
