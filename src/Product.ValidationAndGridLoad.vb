@@ -190,30 +190,30 @@ Partial Public Class Product
     Private Sub LoadDataFromGrid()
         'to load data from the grid to detail table
         Dim i As Integer = DataGridView1.CurrentRow.Index
-        ' The Try also covers the grid reads, so a DBNull grid cell is reported through the same
-        ' message box.
+        ' The Try also covers the grid reads. A NULL optional column (size, color, model, ...)
+        ' reads as "" through & "", as products saved by ProductIngredience leave them NULL.
         Try
             With DataGridView1
-                TextBoxProductName.Text = .Item("PRODUCT_NAME", i).Value
-                TextBoxProductNameDisplay.Text = .Item("PRODUCT_NAME_DISPLAY", i).Value
-                TextBoxSalesPrice.Text = .Item("PRODUCT_SALES_PRICE", i).Value
-                cboSalesUnit.Text = .Item("PRODUCT_SALES_UNIT", i).Value
-                ComboBoxSize.Text = .Item("PRODUCT_SIZE", i).Value
-                ComboBoxGroup.Text = .Item("PRODUCT_GROUP", i).Value
-                ComboBoxSubGroup.Text = .Item("PRODUCT_SUB_GROUP", i).Value
-                ComboBoxStyle.Text = .Item("PRODUCT_STYLE", i).Value
-                cboCategory.Text = .Item("PRODUCT_CATEGORY", i).Value
-                ComboBoxColor.Text = .Item("PRODUCT_COLOR", i).Value
-                ComboBoxBrand.Text = .Item("PRODUCT_BRAND", i).Value
-                ComboBoxModel.Text = .Item("PRODUCT_MODEL", i).Value
+                TextBoxProductName.Text = .Item("PRODUCT_NAME", i).Value & ""
+                TextBoxProductNameDisplay.Text = .Item("PRODUCT_NAME_DISPLAY", i).Value & ""
+                TextBoxSalesPrice.Text = .Item("PRODUCT_SALES_PRICE", i).Value & ""
+                cboSalesUnit.Text = .Item("PRODUCT_SALES_UNIT", i).Value & ""
+                ComboBoxSize.Text = .Item("PRODUCT_SIZE", i).Value & ""
+                ComboBoxGroup.Text = .Item("PRODUCT_GROUP", i).Value & ""
+                ComboBoxSubGroup.Text = .Item("PRODUCT_SUB_GROUP", i).Value & ""
+                ComboBoxStyle.Text = .Item("PRODUCT_STYLE", i).Value & ""
+                cboCategory.Text = .Item("PRODUCT_CATEGORY", i).Value & ""
+                ComboBoxColor.Text = .Item("PRODUCT_COLOR", i).Value & ""
+                ComboBoxBrand.Text = .Item("PRODUCT_BRAND", i).Value & ""
+                ComboBoxModel.Text = .Item("PRODUCT_MODEL", i).Value & ""
                 ' A row being added to the list (SelectionChanged) holds no date yet; a stored one is shown.
                 If IsDate(.Item("PRODUCT_EXPIRY_DATE", i).Value) Then DateTimePickerExpiryDate.Value = CDate(.Item("PRODUCT_EXPIRY_DATE", i).Value)
-                TextBoxSerialNumber.Text = .Item("PRODUCT_SERIAL_NUMBER", i).Value
-                ComboBoxProductDepartment.Text = .Item("ProductDepartment", i).Value
+                TextBoxSerialNumber.Text = .Item("PRODUCT_SERIAL_NUMBER", i).Value & ""
+                ComboBoxProductDepartment.Text = .Item("ProductDepartment", i).Value & ""
             End With
-            ' Every column that can be NULL must be wrapped in coalesce. Assigning DBNull to a
-            ' Text or Checked property below throws, and the Catch then abandons all the fields
-            ' not yet filled.
+            ' Every column that can be NULL is read with & "" or wrapped in coalesce. Assigning
+            ' DBNull to a Text or Checked property below throws, and the Catch then abandons all
+            ' the fields not yet filled.
             SqlText = "SELECT Top 1 PRODUCT_CODE ,PRODUCT_DESCRIPTION, PRODUCT_CATEGORY," &
                                         " PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_PROFIT, PRODUCT_ACTIVE," &
                                         " PRODUCT_REMARKS, PRODUCT_SAVINGS," &
@@ -248,36 +248,36 @@ Partial Public Class Product
             End If
             ' Top 1 means that if codes are duplicated, only the first row returned is shown.
             With ds.Tables("PRODUCT_DETAILS").Rows(0)
-                TextBoxDescription.Text = .Item("PRODUCT_DESCRIPTION")
-                ComboBoxSupplier.Text = .Item("PRODUCT_SUPPLIER")
-                TextBoxUnitCost.Text = .Item("PRODUCT_UNIT_COST")
-                TextBoxVAT.Text = .Item("PRODUCT_VAT")
-                TextBoxProfit.Text = .Item("PRODUCT_PROFIT")
+                TextBoxDescription.Text = .Item("PRODUCT_DESCRIPTION") & ""
+                ComboBoxSupplier.Text = .Item("PRODUCT_SUPPLIER") & ""
+                TextBoxUnitCost.Text = .Item("PRODUCT_UNIT_COST") & ""
+                TextBoxVAT.Text = .Item("PRODUCT_VAT") & ""
+                TextBoxProfit.Text = .Item("PRODUCT_PROFIT") & ""
                 CheckBoxActive.Checked = .Item("PRODUCT_ACTIVE")
-                TextBoxRemarks.Text = .Item("PRODUCT_REMARKS")
-                TextBoxMealSaving.Text = .Item("PRODUCT_SAVINGS")
-                TextBoxManufacturer.Text = .Item("PRODUCT_MANUFACTURER")
-                TextBoxOrigin.Text = .Item("PRODUCT_ORIGIN")
-                TextBoxWarranty.Text = .Item("PRODUCT_WARRANTY")
-                TextBoxValidity.Text = .Item("PRODUCT_VALIDITY")
-                TextBoxLength.Text = .Item("PRODUCT_LENGTH")
-                TextBoxWidth.Text = .Item("PRODUCT_WIDTH")
-                TextBoxHeight.Text = .Item("PRODUCT_HIGHT")
-                TextBoxWeight.Text = .Item("PRODUCT_WEIGHT")
-                TextBoxBatchNumber.Text = .Item("PRODUCT_BATCH_NUMBER")
-                TextBoxDiscountAmount.Text = .Item("PRODUCT_DISCOUNT_AMOUNT")
-                TextBoxDiscountPercent.Text = .Item("PRODUCT_DISCOUNT_PERCENT")
-                TextBoxAuthor.Text = .Item("PRODUCT_AUTHOR")
-                TextBoxRedLevel.Text = .Item("PRODICT_RED_LEVEL")
+                TextBoxRemarks.Text = .Item("PRODUCT_REMARKS") & ""
+                TextBoxMealSaving.Text = .Item("PRODUCT_SAVINGS") & ""
+                TextBoxManufacturer.Text = .Item("PRODUCT_MANUFACTURER") & ""
+                TextBoxOrigin.Text = .Item("PRODUCT_ORIGIN") & ""
+                TextBoxWarranty.Text = .Item("PRODUCT_WARRANTY") & ""
+                TextBoxValidity.Text = .Item("PRODUCT_VALIDITY") & ""
+                TextBoxLength.Text = .Item("PRODUCT_LENGTH") & ""
+                TextBoxWidth.Text = .Item("PRODUCT_WIDTH") & ""
+                TextBoxHeight.Text = .Item("PRODUCT_HIGHT") & ""
+                TextBoxWeight.Text = .Item("PRODUCT_WEIGHT") & ""
+                TextBoxBatchNumber.Text = .Item("PRODUCT_BATCH_NUMBER") & ""
+                TextBoxDiscountAmount.Text = .Item("PRODUCT_DISCOUNT_AMOUNT") & ""
+                TextBoxDiscountPercent.Text = .Item("PRODUCT_DISCOUNT_PERCENT") & ""
+                TextBoxAuthor.Text = .Item("PRODUCT_AUTHOR") & ""
+                TextBoxRedLevel.Text = .Item("PRODICT_RED_LEVEL") & ""
                 TextBoxReorderLevel.Text = Val(.Item("PRODUCT_REORDER_LEVEL") & "")
-                TextBoxStock.Text = .Item("PRODUCT_STOCK_IN_HAND")
-                TextBoxBeginingStock.Text = .Item("PRODUCT_BEGINING_STOCK")
+                TextBoxStock.Text = .Item("PRODUCT_STOCK_IN_HAND") & ""
+                TextBoxBeginingStock.Text = .Item("PRODUCT_BEGINING_STOCK") & ""
                 TextBoxBeginingStockCostPrice.Text = .Item("BeginingStockCostPrice")
                 TextBoxBeginingStockSalesPrice.Text = .Item("BeginingStockSalesPrice")
                 TextBoxProductLabel.Text = .Item("ProductLabel")
                 ' A product saved without a manufacturing date keeps the picker's date.
                 If Not IsDBNull(.Item("PRODUCT_MANUFACTURING_DATE")) Then DateTimePickerManufacture.Value = .Item("PRODUCT_MANUFACTURING_DATE")
-                TextBoxMotherProduct.Text = .Item("MOTHER_PRODUCT")
+                TextBoxMotherProduct.Text = .Item("MOTHER_PRODUCT") & ""
                 TextBoxProductQuantity1.Text = Val(.Item("ProductQuantity1"))
                 ' The box shows the line total, quantity times the stored unit price: a quantity
                 ' of 12 at 2.5 shows 30. Null tiers come back as 0 from coalesce and show 0.
