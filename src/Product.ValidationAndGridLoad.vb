@@ -184,8 +184,8 @@ Partial Public Class Product
         End If
     End Sub
     ''' <summary>
-    ''' Header fields come from the grid's current row, but the detail query uses
-    ''' txtProductCode.Text. Both must refer to the same product, or the screen mixes two products.
+    ''' Header fields and the detail query both come from the grid's current row, so the screen
+    ''' shows one product even when the list's first or selected row is not txtProductCode's.
     ''' </summary>
     Private Sub LoadDataFromGrid()
         'to load data from the grid to detail table
@@ -234,7 +234,7 @@ Partial Public Class Product
             da.SelectCommand = New OleDbCommand(SqlText, Conn)
             ' OLE DB binds "?" placeholders by position, not by name, so the "@PRODUCT_CODE" name
             ' is ignored and the parameters must be added in the same order as the placeholders.
-            da.SelectCommand.Parameters.AddWithValue("@PRODUCT_CODE", txtProductCode.Text)
+            da.SelectCommand.Parameters.AddWithValue("@PRODUCT_CODE", DataGridView1.Item("PRODUCT_CODE", i).Value & "")
             ' Clearing the cached table stops Fill from adding this product's row next to the
             ' previous one, which would make Rows(0) stale.
             If ds.Tables("PRODUCT_DETAILS") IsNot Nothing Then

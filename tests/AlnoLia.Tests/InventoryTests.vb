@@ -61,6 +61,9 @@ Public Class InventoryTests
             TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_DESCRIPTION, PRODUCT_CATEGORY, PRODUCT_SALES_UNIT, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_PROFIT, PRODUCT_SALES_PRICE, PRODUCT_ACTIVE, PRODUCT_REMARKS) values ('P050', 'Sugar', 'White sugar', 'Grocery', 'Kg', 40, 0, 10, 44, 1, '')")
             Part(Of TextBox)(form, "txtProductCode").Text = "P050"
             Assert.Equal("Sugar White sugar 40", Part(Of TextBox)(form, "TextBoxProductName").Text & " " & Part(Of TextBox)(form, "TextBoxDescription").Text & " " & Part(Of TextBox)(form, "TextBoxUnitCost").Text)
+            ' Listing all products shows the first one, Black Tea, with its own cost.
+            Part(Of Button)(form, "ButtonShowAllProduct").PerformClick()
+            Assert.Equal("Black Tea 80", Part(Of TextBox)(form, "TextBoxProductName").Text & " " & Part(Of TextBox)(form, "TextBoxUnitCost").Text)
         End Using
         Assert.Equal("Black Tea Box Beverage Ispahani Tea Traders Tea 80 90 10 10 admin", TestDatabase.Scalar("select PRODUCT_NAME || ' ' || PRODUCT_SALES_UNIT || ' ' || PRODUCT_CATEGORY || ' ' || PRODUCT_BRAND || ' ' || PRODUCT_SUPPLIER || ' ' || PRODUCT_GROUP || ' ' || PRODUCT_UNIT_COST || ' ' || PRODUCT_SALES_PRICE || ' ' || PRODUCT_DISCOUNT_AMOUNT || ' ' || PRODUCT_DISCOUNT_PERCENT || ' ' || PRODUCT_ENTRY_BY from PRODUCT where PRODUCT_CODE = 'P100'"))
         Assert.Equal("Tea", TestDatabase.Scalar("select NAME from PRODUCT_GROUP where CODE = '101'"))
