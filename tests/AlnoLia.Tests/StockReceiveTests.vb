@@ -25,9 +25,14 @@ Public Class StockReceiveTests
             Part(Of ComboBox)(form, "ComboBoxInvoiceType").SelectedItem = "Cash"
             Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
             Assert.Equal(1L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_DRAFT"))
+            ' The draft edited to credit, due mid-January, keeps that.
+            Part(Of ComboBox)(form, "ComboBoxInvoiceType").SelectedItem = "Credit"
+            Part(Of DateTimePicker)(form, "DateTimePickerDueDate").Value = New Date(2027, 1, 15)
+            Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
+            Assert.Equal("Credit 2027-01-15", TestDatabase.Scalar("select InvoiceType || ' ' || date(InvoiceDueDate) from STOCK_IN_PRODUCT_RECEIVE_MASTER_DRAFT"))
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Application.DoEvents()
-            Assert.Equal({"Are you sure to save as Draft? Next time you can edit.", "Draft saved properly.", "Are you sure to parmanet save? In future you can not edit this."}, prompts.Messages.ToArray())
+            Assert.Equal({"Are you sure to save as Draft? Next time you can edit.", "Draft saved properly.", "Do you want to edit the draft?", "Draft saved properly.", "Are you sure to parmanet save? In future you can not edit this."}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("S01 5 30 1 150", TestDatabase.Scalar("select m.SUPPLIER || ' ' || r.QUANTITY || ' ' || r.PRICE || ' ' || r.BATCH || ' ' || m.TotalTradePrice from STOCK_IN_PRODUCT_RECEIVE r join STOCK_IN_PRODUCT_RECEIVE_MASTER m on m.CHALLAN_NUMBER = r.CHALLAN_NUMBER where r.PRODUCT_CODE = 'P001' and r.CHALLAN_NUMBER = 'INV-7'"))
         Assert.Equal(15L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
