@@ -124,11 +124,12 @@ Partial Public Class StockOutProductTransfer
 
                         ' Prices the line from the oldest stock: it takes the top N rows of
                         ' remaining stock by receive date, then expiry, where N is the quantity
-                        ' rounded up, and divides their summed Price by N. For example, a quantity
-                        ' of 2.5 gives N = 3, and rows priced 10, 10 and 12 give 32 / 3 = 10.67.
+                        ' rounded up, and divides their summed Price by the number of rows taken.
+                        ' For example, a quantity of 2.5 gives N = 3, and rows priced 10, 10 and
+                        ' 12 give 32 / 3 = 10.67; with only rows 10 and 12 left, 22 / 2 = 11.
                         SqlText = "select getdate() as CurrentDate, " & _
                                 "cast(cast(sum(Price) as float)/" & _
-                                "cast(" & Math.Ceiling(Val(DataGridView1("Qty", j).Value)) & " as float) as float) as Price," & _
+                                "cast(count(*) as float) as float) as Price," & _
                                 "Min(Receive_Date) as Receive_Date, " & _
                                 "Min([ExpireDate]) as [ExpireDate] from " & _
                                 "(select top " & Math.Ceiling(Val(DataGridView1("Qty", j).Value)) & " Price, Receive_Date, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=? order by RECEIVE_DATE,[ExpireDate])t"

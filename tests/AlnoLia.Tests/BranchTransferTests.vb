@@ -78,6 +78,8 @@ Public Class BranchTransferTests
         Next
         TestDatabase.Scalar("insert into Company (COMPANY_BRANCH) values ('Head Office'); insert into Branches (BRANCH_TITLE) values ('Uttara')")
         TestDatabase.Scalar("insert into InventoryRequisitionMasterDepartment (RequisitionNumber, RequisitionFrom, RequisitionDate, AuthorizationApproveDate) values ('R-2', 'Uttara', '2026-12-01', '2026-12-02'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-2', 'Uttara', 1, 'P001', 2)")
+        ' Milk is asked for 3 with only 2 units (at 40) left, so 2 are sent, each still costing 40.
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P002', 'Milk', 60, 35, 0, 1, 2); insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P002', '1', 40, '2026-01-01', '2028-01-01'), ('P002', '1', 40, '2026-01-01', '2028-01-01'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-2', 'Uttara', 2, 'P002', 3)")
         Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransfer
             form.Show()
             Application.DoEvents()
@@ -85,13 +87,15 @@ Public Class BranchTransferTests
             Part(Of CheckBox)(form, "CheckBoxRequisitionNo").Checked = True
             Part(Of TextBox)(form, "TextBoxRequisitionNo").Text = "R-2"
             Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
-            Assert.Equal("P001 Green Tea 2 60", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            Assert.Equal("P001 Green Tea 2 60", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & grid("TotalCostPrice", 0).Value)
+            grid("Qty", 1).Value = 2
+            Assert.Equal("40 80 140", grid("UnitPrice", 1).Value & " " & grid("TotalCostPrice", 1).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
             Part(Of Button)(form, "btnSave").PerformClick()
             Application.DoEvents()
             Assert.Equal({"Are you sure to transfer?", "Record saved properly."}, prompts.Messages.ToArray())
         End Using
         Assert.Equal("R-2 2 True", TestDatabase.Scalar("select m.RequisitionNumber || ' ' || t.QUANTITY from STOCK_OUT_PRODUCT_TRANSFER_MASTER m join STOCK_OUT_PRODUCT_TRANSFER t on t.CHALLAN_NUMBER = m.CHALLAN_NUMBER") & " " & TestDatabase.Scalar("select IsTransfered from InventoryRequisitionMasterDepartment").ToString())
-        Assert.Equal(2L, TestDatabase.Scalar("select PRODUCT_STOCK_IN_HAND from PRODUCT"))
+        Assert.Equal("2 0 40 140", TestDatabase.Scalar("select group_concat(PRODUCT_STOCK_IN_HAND, ' ') || ' ' || (select UNIT_COST from STOCK_OUT_PRODUCT_TRANSFER where PRODUCT_CODE = 'P002') || ' ' || (select TotalCostPrice from STOCK_OUT_PRODUCT_TRANSFER_MASTER) from PRODUCT"))
     End Sub
 
     <Fact>
