@@ -162,16 +162,22 @@ Partial Public Class StockOutProductTransfer
             SqlText = StockMasterSQL & StockChildSQL & "Select @ChallanNo As ChalanNo;"
             TransferCmd.CommandText = SqlText
             TransferCmd.Connection = Conn
+            Conn.Open()
+            TransferCmd.Transaction = Conn.BeginTransaction()
             da.SelectCommand = TransferCmd
             If ds.Tables("NeWChallanGen") IsNot Nothing Then ds.Tables("NeWChallanGen").Clear()
             ' Fill is used so that the same round trip both runs the writes and returns the new
             ' slip number.
             da.Fill(ds, "NeWChallanGen")
             TextBoxChallanNo.Text = ds.Tables("NeWChallanGen").Rows(0).Item(0)
+            TransferCmd.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message, belnelor)
+            If TransferCmd.Transaction IsNot Nothing Then TransferCmd.Transaction.Rollback()
+            Conn.Close()
             Exit Sub
         End Try
+        Conn.Close()
         DateTimePickerTransferDate.Value = Now
         DateTimePickerTransferTime.Value = Now
         LoadRequisitionList()
