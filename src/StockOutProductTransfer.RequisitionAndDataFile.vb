@@ -216,8 +216,9 @@ Partial Public Class StockOutProductTransfer
                     DataGridView2("dgvRECEIVE_DATE", i).Value = CDate(ds.Tables("LoadRecords").Rows(i)("RECEIVE_DATE")).ToShortDateString
                     DataGridView2("dgvID", i).Value = ds.Tables("LoadRecords").Rows(i)("ID")
                     If Not IsNothing(BatchList) Then
-                        ' Issue quantities are restored only when the batch list holds a comma.
-                        If BatchList.Contains(",") Then
+                        ' Issue quantities are restored only when the line holds batch
+                        ' quantities; an automatic batch alone has none.
+                        If BatchQuantity <> "" Then
                             For j = 0 To BatchList.Split(",").Length - 1
                                 ' The three lists are parallel, so position j in each refers to
                                 ' the same batch. The receive date is compared as a short date

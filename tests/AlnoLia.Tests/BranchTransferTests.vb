@@ -61,6 +61,9 @@ Public Class BranchTransferTests
             Assert.Equal("A 2, B 2", String.Join(", ", lots.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("dgvBATCH").Value & " " & r.Cells("dgvQTY").Value)))
             lots("dgvIssueQuantity", 1).Value = 1
             Assert.Equal("B 1 1", grid("Batch", 0).Value & " " & grid("BatchQuantity", 0).Value & " " & grid("Qty", 0).Value)
+            ' Clicking the line again shows the quantity issued from its one lot.
+            form.GetType().GetMethod("DataGridView1_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {grid, New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, 0)})
+            Assert.Equal(" 1", lots("dgvIssueQuantity", 0).Value & " " & lots("dgvIssueQuantity", 1).Value)
             Part(Of Button)(form, "btnSave").PerformClick()
             Application.DoEvents()
             Assert.Equal({"Are you sure to transfer?", "Record saved properly."}, prompts.Messages.ToArray())
