@@ -179,8 +179,7 @@ Partial Public Class StockOutProductTransferDepartment
                 DataGridView1("UnitVAT", j).Value = item("PRODUCT_VAT")
                 DataGridView1("Stock", j).Value = item("PRODUCT_STOCK_IN_HAND")
                 DataGridView1("Batch", j).Value = getAutoBatch(item("InventoryCode"))
-                cmd = New OleDbCommand("select cast(sum(Price) as float)/? as Price, Min([ExpireDate]) as [ExpireDate] from (select top (?) Price, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=? order by RECEIVE_DATE,[ExpireDate]) t", Conn)
-                cmd.Parameters.AddWithValue("@qty", Math.Ceiling(Val(item("OrderQuantity") & "")))
+                cmd = New OleDbCommand("select cast(sum(Price) as float)/count(*) as Price, Min([ExpireDate]) as [ExpireDate] from (select top (?) Price, [ExpireDate] from STOCK_IN_PRODUCT_RECEIVE_REMAIN where Product_Code=? order by RECEIVE_DATE,[ExpireDate]) t", Conn)
                 cmd.Parameters.AddWithValue("@top", CLng(Math.Ceiling(Val(item("OrderQuantity") & ""))))
                 cmd.Parameters.AddWithValue("@ProductCode", item("InventoryCode"))
                 Dim lots As New DataTable

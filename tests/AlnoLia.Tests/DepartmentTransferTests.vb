@@ -49,6 +49,8 @@ Public Class DepartmentTransferTests
         Next
         TestDatabase.Scalar("insert into Department (Name, Active) values ('Store', 1), ('Kitchen', 1)")
         TestDatabase.Scalar("insert into InventoryRequisitionMasterDepartment (RequisitionNumber, RequisitionFrom, RequisitionDate, RequisitionPreparedBy, AuthorizationApproveDate) values ('R-1', 'Kitchen', '2026-12-01', 'chef', '2026-12-02'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-1', 'Kitchen', 1, 'P001', 2)")
+        ' Milk is asked for 3 with only 2 units (at 40) left, so 2 are sent, each still costing 40.
+        TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_SALES_PRICE, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_ACTIVE, PRODUCT_STOCK_IN_HAND) values ('P002', 'Milk', 60, 35, 0, 1, 2); insert into STOCK_IN_PRODUCT_RECEIVE_REMAIN (Product_Code, BATCH, Price, Receive_Date, ExpireDate) values ('P002', '1', 40, '2026-01-01', '2028-01-01'), ('P002', '1', 40, '2026-01-01', '2028-01-01'); insert into InventoryRequisitionDetailsDepartment (RequisitionNumber, RequisitionFrom, SN, InventoryCode, OrderQuantity) values ('R-1', 'Kitchen', 2, 'P002', 3)")
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "transfer-" & Guid.NewGuid().ToString("N") & ".xml")
         Using prompts As New Prompts(DialogResult.Yes), form As New StockOutProductTransferDepartment
             ModUpdateDatabase.GetDepartmentList(Part(Of ComboBox)(form, "ComboBoxTransferFrom"), UserType)
@@ -58,7 +60,9 @@ Public Class DepartmentTransferTests
             Part(Of ComboBox)(form, "ComboBoxDepartment").Text = "Kitchen"
             Part(Of TextBox)(form, "TextBoxRequisitionNo").Text = "R-1"
             Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
-            Assert.Equal("P001 2 2 60", grid("ProductCode", 0).Value & " " & grid("Requisition", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            Assert.Equal("P001 2 2 60", grid("ProductCode", 0).Value & " " & grid("Requisition", 0).Value & " " & grid("Qty", 0).Value & " " & grid("TotalCostPrice", 0).Value)
+            grid("Qty", 1).Value = 2
+            Assert.Equal("40 80 140", grid("UnitPrice", 1).Value & " " & grid("TotalCostPrice", 1).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
             Part(Of TextBox)(form, "TextBoxFile").Text = file
             Part(Of Button)(form, "btnSave").PerformClick()
             Application.DoEvents()
@@ -71,6 +75,7 @@ Public Class DepartmentTransferTests
         End Using
         Assert.Equal(True, TestDatabase.Scalar("select IsTransfered from InventoryRequisitionMasterDepartment"))
         Assert.Equal(3L, TestDatabase.Scalar("select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN"))
+        Assert.Equal("40 140", TestDatabase.Scalar("select (select UNIT_COST from STOCK_OUT_PRODUCT_TRANSFER where PRODUCT_CODE = 'P002') || ' ' || TotalCostPrice from STOCK_OUT_PRODUCT_TRANSFER_MASTER"))
 
         ' The kitchen takes the lines from the data file and sees the transfer in its list.
         Using prompts As New Prompts(DialogResult.Yes), receive As New StockInProductTransferDepartment
@@ -80,12 +85,12 @@ Public Class DepartmentTransferTests
             Part(Of ComboBox)(receive, "ComboBoxDepartment").Text = "Kitchen"
             receive.GetType().GetMethod("ImportDataFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {file})
             Dim grid As DataGridView = Part(Of DataGridView)(receive, "DataGridView1")
-            Assert.Equal("P001 Green Tea 2 100", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
+            Assert.Equal("P001 Green Tea 2 220", grid("ProductCode", 0).Value & " " & grid("dgvProductName", 0).Value & " " & grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
             ' One more unit found on receipt is scanned in.
             Dim code As TextBox = Part(Of TextBox)(receive, "TextBoxItemCode")
             code.Text = "P001"
             receive.GetType().GetMethod("TextBoxItemCode_KeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(receive, {code, New KeyEventArgs(Keys.Enter)})
-            Assert.Equal("3 150", grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
+            Assert.Equal("3 270", grid("Qty", 0).Value & " " & Part(Of TextBox)(receive, "TextBoxTotalSalesPrice").Text)
             Dim sent As DataGridView = Part(Of DataGridView)(receive, "DataGridViewMaterialReceive")
             Assert.Equal("Store R-1", sent("TRANSFER_FROM", 0).Value & " " & sent("RequisitionNo", 0).Value)
             Part(Of TextBox)(receive, "TextBoxChallanNo").Text = sent("CHALLAN_NUMBER", 0).Value
