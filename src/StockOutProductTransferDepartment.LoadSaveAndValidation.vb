@@ -108,15 +108,21 @@ Partial Public Class StockOutProductTransferDepartment
             For Each SqlParam As Object In SqlParams
                 RegisterMicrosoftVisualStudio.cmd.Parameters.AddWithValue("?", If(SqlParam, CObj("")))
             Next
+            RegisterMicrosoftVisualStudio.Conn.Open()
+            RegisterMicrosoftVisualStudio.cmd.Transaction = RegisterMicrosoftVisualStudio.Conn.BeginTransaction()
             RegisterMicrosoftVisualStudio.da.SelectCommand = RegisterMicrosoftVisualStudio.cmd
             If RegisterMicrosoftVisualStudio.ds.Tables("NeWChallanGen") IsNot Nothing Then RegisterMicrosoftVisualStudio.ds.Tables("NeWChallanGen").Clear()
             RegisterMicrosoftVisualStudio.da.Fill(RegisterMicrosoftVisualStudio.ds, "NeWChallanGen")
 
             Me.TextBoxChallanNo.Text = RegisterMicrosoftVisualStudio.ds.Tables("NeWChallanGen").Rows(0).Item(0)
+            RegisterMicrosoftVisualStudio.cmd.Transaction.Commit()
         Catch ex As Exception
             MessageBox.Show(ex.Message, RegisterMicrosoftVisualStudio.belnelor)
+            If RegisterMicrosoftVisualStudio.cmd.Transaction IsNot Nothing Then RegisterMicrosoftVisualStudio.cmd.Transaction.Rollback()
+            RegisterMicrosoftVisualStudio.Conn.Close()
             Exit Sub
         End Try
+        RegisterMicrosoftVisualStudio.Conn.Close()
 
         Me.DateTimePickerTransferDate.Value = Now
         Me.DateTimePickerTransferTime.Value = Now

@@ -63,6 +63,12 @@ Public Class DepartmentTransferTests
             Assert.Equal("P001 2 2 60", grid("ProductCode", 0).Value & " " & grid("Requisition", 0).Value & " " & grid("Qty", 0).Value & " " & grid("TotalCostPrice", 0).Value)
             grid("Qty", 1).Value = 2
             Assert.Equal("40 80 140", grid("UnitPrice", 1).Value & " " & grid("TotalCostPrice", 1).Value & " " & Part(Of TextBox)(form, "TextBoxTotalCostPrice").Text)
+            ' A database error on the second line leaves the requisition, the stock and the slips as they were.
+            TestDatabase.Scalar("create trigger Refuse before insert on STOCK_OUT_PRODUCT_TRANSFER when new.PRODUCT_CODE = 'P002' begin select raise(abort, 'refused'); end")
+            Part(Of Button)(form, "btnSave").PerformClick()
+            Assert.Equal("5 2 7 0 ", TestDatabase.Scalar("select group_concat(PRODUCT_STOCK_IN_HAND, ' ') || ' ' || (select count(*) from STOCK_IN_PRODUCT_RECEIVE_REMAIN) || ' ' || (select count(*) from STOCK_OUT_PRODUCT_TRANSFER_MASTER) || ' ' || coalesce((select IsTransfered from InventoryRequisitionMasterDepartment), '') from PRODUCT"))
+            TestDatabase.Scalar("drop trigger Refuse")
+            prompts.Messages.Clear()
             Part(Of TextBox)(form, "TextBoxFile").Text = file
             Part(Of Button)(form, "btnSave").PerformClick()
             Application.DoEvents()
