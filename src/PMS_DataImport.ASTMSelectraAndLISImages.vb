@@ -212,9 +212,11 @@ Partial Public Class PMS_DataImport
                         End If
                         SaveLISImportedData()
                     Else
-                        If CheckBoxImportImage.Checked = True Then
+                        ' A record naming no test (fewer than five components) keeps its ".PNG" image under the
+                        ' image's file name, not an earlier record's test name; with no track it is not stored.
+                        If CheckBoxImportImage.Checked = True AndAlso TrackNumber <> "" AndAlso StrArray(I).Split("|")(3).Contains(".PNG") Then
                             Dim LISImagePath As String = GetLISImagePath(TextBoxImageFile.Text, StrArray(I).Split("|")(3).Replace("&R&", "\"))
-                            If LISImagePath IsNot Nothing Then Call SaveLISTestImage(TrackNumber, LISImagePath, TestName, "LIS_IMAGE")
+                            If LISImagePath IsNot Nothing Then Call SaveLISTestImage(TrackNumber, LISImagePath, Path.GetFileNameWithoutExtension(LISImagePath), "LIS_IMAGE")
                         End If
                     End If
 

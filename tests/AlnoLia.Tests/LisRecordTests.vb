@@ -17,7 +17,7 @@ Public Class LisRecordTests
         TestDatabase.Scalar("update DefaultSettingPMS set LISBarcode8Bit = '" & barcode8Bit & "'")
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('26000001', 'P1', '2026-12-14'), ('" & Now.ToString("yy").Substring(0, 1) & "7000001', 'P1', '2026-12-14')")
         TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_NAME, TEST_TITLE, TEST_DEPARTMENTS, TEST_NAME_SEQUENCE) values ('T1', 'GLU', 'Glucose', 'Biochemistry', '1'), ('T2', 'NA', 'Sodium', 'Biochemistry', '1'), ('T3', 'ESR', 'ESR', 'Haematology', '1')")
-        TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ALINITY', 'GLU', 'GLU', 1), ('CobasPro', '1001', 'GLU', 1), ('MINDRAY', 'NA', 'NA', 1), ('Laura XL', 'GLU', 'GLU', 1), ('URISED', 'NA', 'NA', 1), ('CUBE30TOUCH', 'ESR', 'ESR', 1)")
+        TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ALINITY', 'GLU', 'GLU', 1), ('CobasPro', '1001', 'GLU', 1), ('MINDRAY', 'NA', 'NA', 1), ('Laura XL', 'GLU', 'GLU', 1), ('URISED', 'NA', 'NA', 1), ('CUBE30TOUCH', 'ESR', 'ESR', 1), ('Selectra', 'GLU', 'GLU', 1)")
         Dim form As New PMS_DataImport
         form.GetType().GetMethod("PMS_DataImport_Load", Flags).Invoke(form, {form, EventArgs.Empty})
         Return form
@@ -72,6 +72,20 @@ Public Class LisRecordTests
             ' URISED: a sediment (S2) record with fewer than 15 fields is read, not dropped.
             Receive(form, "URISED", "AnalyzeBufferDataURISED", "S2|1||0126000001||Urine|NA^140^^^^140^" & vbCr)
             Assert.Equal("140", Result("26000001", "T2"))
+            ' Selectra with image import: an image record naming no test is kept under its file name beside
+            ' the test's image; a sample without a barcode (no track) keeps none; a short value is no image.
+            Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "alnolia-images-" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+            IO.Directory.CreateDirectory(folder)
+            For Each picture As String In {"GLU.PNG", "ERR.PNG"}
+                Using image As New Bitmap(3, 2)
+                    image.Save(folder & picture, Drawing.Imaging.ImageFormat.Png)
+                End Using
+            Next
+            TestDatabase.Scalar("update LISAssayList set ImportImage = 1 where MachineName = 'Selectra'")
+            Part(Of TextBox)(form, "TextBoxImageFile").Text = folder
+            Receive(form, "Selectra", "Handle_TCPIP_ASTM_Selectra_Data", "1H|\^&" & vbCr & "2O|1|||^^^GLU" & vbCr & "3R|1|^^^^GLU|GLU.PNG" & vbCr & "4O|2|0126000001||^^^GLU" & vbCr & "5R|1|^^^^GLU|GLU.PNG" & vbCr & "6R|2|^^^|ERR.PNG" & vbCr & "7R|3|^^^|5.4" & vbCr & "0L|1" & vbCr)
+            Assert.Equal("26000001 ERR, 26000001 GLU", TestDatabase.Scalar("select group_concat(TrackNumber || ' ' || ImageName, ', ') from (select * from TrackImages order by ImageName)"))
+            IO.Directory.Delete(folder, True)
             Assert.Empty(prompts.Messages)
         End Using
         ' Cube 30 Touch with 8-character barcodes: the first digit of the year and the first 7 characters are the track.
