@@ -165,7 +165,8 @@ Partial Public Class PMS_DataImport
                         ' An R line is only taken after an O line in the same message has set
                         ' TrackNumber, so the O record must come first; only results flagged "F"
                         ' are imported.
-                        If lines(j).Split("|"c)(2).Split("^").Length >= 7 And TrackNumber <> "" Then    ' split sub-component pointer (^)
+                        ' A record with fewer than four fields (no value) is passed over, not the end of the message.
+                        If lines(j).Split("|"c).Length > 3 AndAlso lines(j).Split("|"c)(2).Split("^").Length >= 7 And TrackNumber <> "" Then    ' split sub-component pointer (^)
                             If lines(j).Split("|"c)(2).Split("^")(6) = "F" Then
                                 TestName = lines(j).Split("|"c)(2).Split("^")(4)
                                 ' A value containing ".PNG" is treated as an image file path and
@@ -180,8 +181,8 @@ Partial Public Class PMS_DataImport
                                     Dim dr0() As DataRow
                                     ' Sample ID "02" uses the sequence 2 test code mapping and
                                     ' every other sample uses sequence 1; IIf evaluates both
-                                    ' Select calls.
-                                    dr0 = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' And TEST_NAME_SEQUENCE=2"), ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' AND TEST_NAME_SEQUENCE=1"))
+                                    ' Select calls. Quotes are doubled for the Select filter.
+                                    dr0 = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName.Replace("'", "''") & "' And TEST_NAME_SEQUENCE=2"), ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName.Replace("'", "''") & "' AND TEST_NAME_SEQUENCE=1"))
                                     If dr0 IsNot Nothing Then
                                         For i As Integer = 0 To dr0.GetUpperBound(0)
                                             TestCode = dr0(i)("Test_Code")
@@ -215,7 +216,7 @@ Partial Public Class PMS_DataImport
                     If value = "R" And LISDataFormat = "Format 2" Then
 
                         Dim TestValue As String = ""
-                        If lines(j).Split("|"c)(2).Split("^").Length >= 6 And TrackNumber <> "" Then    ' split sub-component pointer (^)
+                        If lines(j).Split("|"c).Length > 3 AndAlso lines(j).Split("|"c)(2).Split("^").Length >= 6 And TrackNumber <> "" Then    ' split sub-component pointer (^)
                             If lines(j).Split("|"c)(2).Split("^")(5) = "F" Then
                                 TestName = lines(j).Split("|"c)(2).Split("^")(4)
                                 If Not lines(j).Split("|"c)(3).Contains(".PNG") Then
@@ -224,7 +225,7 @@ Partial Public Class PMS_DataImport
                                     LISMachineTestTime = getLISMachineTestTime(lines(j), 12)
                                     If TestValue <> "" Then UpdateText(TextBoxLISData, "Track:" & IIf(Len(TrackNumber) = 8, TrackNumber, LISTrackNumber) & " " & TestName & " : " & TestValue & vbCrLf, True)
                                     Dim dr0() As DataRow
-                                    dr0 = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' And TEST_NAME_SEQUENCE=2"), ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName & "' AND TEST_NAME_SEQUENCE=1"))
+                                    dr0 = IIf(SampleID = "02", ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName.Replace("'", "''") & "' And TEST_NAME_SEQUENCE=2"), ds.Tables("LISTestCodeList").Select("Test_Name='" & TestName.Replace("'", "''") & "' AND TEST_NAME_SEQUENCE=1"))
                                     If dr0 IsNot Nothing Then
                                         For i As Integer = 0 To dr0.GetUpperBound(0)
                                             TestCode = dr0(i)("Test_Code")
@@ -255,7 +256,7 @@ Partial Public Class PMS_DataImport
             lines = Nothing
             value = Nothing
         Catch ex As Exception
-            ' Any error, such as a record with too few fields, is logged and the rest of the
+            ' Any error, such as an order record with too few fields, is logged and the rest of the
             ' message is skipped; the message is cleared so it is not read again with the next one.
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
             BufferData = ""

@@ -54,11 +54,16 @@ Public Class LisRecordTests
             Assert.Equal("5.5 6.5", TestDatabase.Scalar("select coalesce(group_concat(Field5, ' '), '') from DataImportData where Field5 in ('5.5', '6.5')"))
             Receive(form, "MINDRAY", "HandleHL7Data_MINDRAY", "MSH|^~\&|Mindray" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||NA|>180|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">180", Result("26000001", "T2"))
+            TestDatabase.Scalar("update LISAssayList set LISFormat = 'Format 1' where MachineName = 'ALINITY'")
             Receive(form, "ALINITY", "HandleHL7Data_Alinity", "MSH|^~\&|Alinity" & vbCr & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|>30|mmol/L" & vbCr & "OBX|2|TX||NOTE" & vbCr)
             Assert.Equal(">30", Result("26000001", "T1"))
             ' Alinity's ASTM line: a message whose order record is cut short is not kept to be read again.
             form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1" & vbCr & Chr(4))
             Assert.Equal("", form.BufferData)
+            ' A result named with a quote, or sent without a value, does not cost the results after it.
+            form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1|0126000001|0126000001" & vbCr & "3R|1|^^^7^HB'S^UNDILUTED^F|0.2" & vbCr & "4R|2|^^^1^GLU^UNDILUTED^F|5.2" & vbCr & "5L|1" & vbCr & Chr(4))
+            form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1|0126000001|0126000001" & vbCr & "3R|1|^^^7^NA^UNDILUTED^F" & vbCr & "4R|2|^^^1^GLU^UNDILUTED^F|5.3" & vbCr & "5L|1" & vbCr & Chr(4))
+            Assert.Equal("5.2 5.3", TestDatabase.Scalar("select coalesce(group_concat(Field5, ' '), '') from DataImportData where Field5 in ('5.2', '5.3')"))
             Assert.Empty(prompts.Messages)
         End Using
     End Sub
