@@ -224,15 +224,16 @@ Partial Public Class PMS_DataImport
 
             Next
 
-            ' BufferData is cleared only after a full parse; after an exception it keeps its
-            ' content.
+            ' BufferData is cleared once the buffer has been parsed.
             BufferData = ""
             StrArray = Nothing
             frameType = Nothing
 
         Catch ex As Exception
-            ' Any error, e.g. a record with too few fields, stops the rest of this message.
+            ' Any error, e.g. a record with too few fields, stops the rest of this message; the
+            ' message is cleared so it is not read again with the next one.
             UpdateText(TextBoxLISData, "HandleData: " + ex.Message & ControlChars.CrLf, True)
+            BufferData = ""
         End Try
     End Sub
 

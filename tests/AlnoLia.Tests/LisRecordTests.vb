@@ -90,6 +90,10 @@ Public Class LisRecordTests
             Part(Of TextBox)(form, "TextBoxImageFile").Text = folder
             Receive(form, "Selectra", "Handle_TCPIP_ASTM_Selectra_Data", "1H|\^&" & vbCr & "2O|1|||^^^GLU" & vbCr & "3R|1|^^^^GLU|GLU.PNG" & vbCr & "4O|2|0126000001||^^^GLU" & vbCr & "5R|1|^^^^GLU|GLU.PNG" & vbCr & "6R|2|^^^|ERR.PNG" & vbCr & "7R|3|^^^|5.4" & vbCr & "0L|1" & vbCr)
             Assert.Equal("26000001 ERR, 26000001 GLU", TestDatabase.Scalar("select group_concat(TrackNumber || ' ' || ImageName, ', ') from (select * from TrackImages order by ImageName)"))
+            ' A Selectra message whose order record is cut short is not read again ahead of the next one.
+            form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1" & vbCr & "3L|1" & vbCr)
+            form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1|0126000001||^^^GLU" & vbCr & "3R|1|^^^^GLU|4.4" & vbCr & "4L|1" & vbCr)
+            Assert.Equal("4.4", Result("26000001", "T1"))
             IO.Directory.Delete(folder, True)
             Assert.Empty(prompts.Messages)
         End Using
