@@ -229,12 +229,13 @@ Partial Public Class PMS_DataImport
                     End If
                 End If ' EndIF Receive Result
             Next i
-            ' BufferData is cleared only after a full pass; an exception leaves it as it was.
+            ' BufferData is cleared once the buffer has been parsed.
             BufferData = "" ' After processing the Received Data, Reset BufferData = ""
             TempRL = Nothing
             RL = Nothing
         Catch ex As Exception
             UpdateText(Me.TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 End Class

@@ -201,13 +201,13 @@ Partial Public Class PMS_DataImport
                     End If
                 End If
             Next
-            ' Reached only when the whole buffer parses; after an exception BufferData keeps its
-            ' content.
+            ' BufferData is cleared once the buffer has been parsed.
             BufferData = ""
             Lines = Nothing
             strHeader = Nothing
         Catch ex As Exception
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
     ''' <summary>
@@ -398,6 +398,7 @@ Partial Public Class PMS_DataImport
             strHeader = Nothing
         Catch ex As Exception
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 

@@ -410,6 +410,7 @@ Partial Public Class PMS_DataImport
             StrASTM = Nothing
         Catch ex As Exception
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
 
     End Sub

@@ -348,7 +348,7 @@ Partial Public Class PMS_DataImport
                         End If
                     Next
 
-                    ' Only CH2 lines clear BufferData; after an S2 line it keeps its contents.
+                    ' A CH2 line clears BufferData; after an S2 line it keeps its contents.
                     If IsCHStarted = "CH2" Then
 
                         BufferData = ""
@@ -364,6 +364,7 @@ Partial Public Class PMS_DataImport
         Catch ex As Exception
             ' Rows already added stay in dtLISResult; lines after the failing one are not read.
             UpdateText(TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
 
     End Sub

@@ -166,7 +166,7 @@ Partial Public Class PMS_DataImport
 
                     Next
 
-                    ' BufferData is cleared only after an S2 record.
+                    ' Of the records, only an S2 record clears BufferData.
                     If strLine = "S2" Then
                         BufferData = ""
                     End If
@@ -179,6 +179,7 @@ Partial Public Class PMS_DataImport
         Catch ex As Exception
             ' Any exception stops the rest of the message and is logged in the text box.
             UpdateText(Me.TextBoxLISData, "HandleData: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 

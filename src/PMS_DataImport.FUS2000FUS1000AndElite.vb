@@ -108,6 +108,7 @@ Partial Public Class PMS_DataImport
             tmp = Nothing
             ' Rows added before the error are not saved by this handler.
             MessageBox.Show(ex.Message)
+            BufferData = ""
         End Try
 
     End Sub
@@ -326,6 +327,7 @@ Partial Public Class PMS_DataImport
         Catch ex As Exception
             ' Errors are written to the data box here, with no message box.
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 #End Region

@@ -301,10 +301,11 @@ Partial Public Class PMS_DataImport
             ' The last partial batch is written only if it holds rows.
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
-            ' Errors are only logged. An OBR or QRD segment with too few fields throws, which skips
-            ' the remaining segments and the final save. Rows collected since the last batch are then
-            ' not saved by this call.
+            ' Errors are logged and the message is cleared, so it is not read again with the next one.
+            ' An OBR or QRD segment with too few fields throws, which skips the remaining segments and
+            ' the final save. Rows collected since the last batch are then not saved by this call.
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
 
 
@@ -544,6 +545,7 @@ Partial Public Class PMS_DataImport
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
 
 
@@ -660,6 +662,7 @@ Partial Public Class PMS_DataImport
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
 
 

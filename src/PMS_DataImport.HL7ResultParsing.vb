@@ -215,6 +215,7 @@ Partial Public Class PMS_DataImport
             End If
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 
@@ -296,6 +297,7 @@ Partial Public Class PMS_DataImport
 
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 
@@ -379,6 +381,7 @@ Partial Public Class PMS_DataImport
 
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 

@@ -510,6 +510,7 @@ Partial Public Class PMS_DataImport
             ' An error stops the rest of the buffer, and rows not yet saved are lost when the next
             ' call clears the table.
             UpdateText(TextBoxLISData, "Error: " & ex.Message & vbCrLf, True)
+            BufferData = ""
         End Try
     End Sub
 #End Region

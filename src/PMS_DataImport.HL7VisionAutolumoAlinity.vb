@@ -114,6 +114,7 @@ Partial Public Class PMS_DataImport
             ' An exception skips the final save, so rows collected since the last batch save are
             ' not stored; the next call clears them.
             UpdateText(TextBoxLISData, "Error: " + ex.Message + ControlChars.NewLine, True)
+            BufferData = ""
         End Try
 
     End Sub
@@ -199,6 +200,7 @@ Partial Public Class PMS_DataImport
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " + ex.Message + ControlChars.NewLine, True)
+            BufferData = ""
         End Try
 
     End Sub
@@ -418,6 +420,7 @@ Partial Public Class PMS_DataImport
             If dtLISResult.Rows.Count > 0 Then SaveLISImportedData()
         Catch ex As Exception
             UpdateText(TextBoxLISData, "Error: " + ex.Message + ControlChars.NewLine, True)
+            BufferData = ""
         End Try
 
 

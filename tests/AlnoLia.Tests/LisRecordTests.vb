@@ -18,6 +18,7 @@ Public Class LisRecordTests
         TestDatabase.Scalar("insert into Registration (TrackNumber, PatientID, TrackDate) values ('26000001', 'P1', '2026-12-14'), ('" & Now.ToString("yy").Substring(0, 1) & "7000001', 'P1', '2026-12-14')")
         TestDatabase.Scalar("insert into TestSetup (TEST_CODE, TEST_NAME, TEST_TITLE, TEST_DEPARTMENTS, TEST_NAME_SEQUENCE) values ('T1', 'GLU', 'Glucose', 'Biochemistry', '1'), ('T2', 'NA', 'Sodium', 'Biochemistry', '1'), ('T3', 'ESR', 'ESR', 'Haematology', '1')")
         TestDatabase.Scalar("insert into LISAssayList (MachineName, AssayCode, AssayName, AssayActive) values ('ALINITY', 'GLU', 'GLU', 1), ('CobasPro', '1001', 'GLU', 1), ('MINDRAY', 'NA', 'NA', 1), ('Laura XL', 'GLU', 'GLU', 1), ('URISED', 'NA', 'NA', 1), ('CUBE30TOUCH', 'ESR', 'ESR', 1), ('Selectra', 'GLU', 'GLU', 1)")
+        TestDatabase.Scalar("insert into LISAssayList (MachineName, LISFormat, AssayActive) values ('Premier', '', 1), ('Sysmex', 'Format 1', 1), ('SCIKEY', '', 1), ('Hemaray', '', 1), ('diarad', '', 1), ('Chemray', '', 1), ('URIT US-500', '', 1), ('Vision', '', 1), ('AUTOLUMO', '', 1), ('FUS-1000', '', 1)")
         Dim form As New PMS_DataImport
         form.GetType().GetMethod("PMS_DataImport_Load", Flags).Invoke(form, {form, EventArgs.Empty})
         Return form
@@ -65,6 +66,56 @@ Public Class LisRecordTests
             form.OnlineReceived(Nothing, "1H|\^&" & vbCr & "2O|1|0126000001|0126000001" & vbCr & "3R|1|^^^7^NA^UNDILUTED^F" & vbCr & "4R|2|^^^1^GLU^UNDILUTED^F|5.3" & vbCr & "5L|1" & vbCr & Chr(4))
             Assert.Equal("5.2 5.3", TestDatabase.Scalar("select coalesce(group_concat(Field5, ' '), '') from DataImportData where Field5 in ('5.2', '5.3')"))
             Assert.Empty(prompts.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMessageThatFailsToParseIsNotReadAgainWithTheNext()
+        Using prompts As New Prompts(), form As PMS_DataImport = Console("0")
+            Receive(form, "URISED", "AnalyzeBufferDataURISED", "")
+            ' Once the LIS has run: each analyser's line (ASTM or HL7 over TCP, else the parser that a serial
+            ' port's blocks are appended for) gets a message with a record cut short, then one whose result
+            ' (5.01, 5.02, ...) must be stored. Laura XL has no HL7 parser of its own: the generic one reads it.
+            Dim astm As String = "1H|\^&" & vbCr & "2O|1" & vbCr & "3L|1" & vbCr, msh As String = "MSH|^~\&|LAB" & vbCr, urine As String = "S2|1||0126000001" & vbCr
+            Dim lines(,) As String = {
+                {"Premier", "ASTM", astm, "1H|\^&" & vbCr & "2O|1||0126000001" & vbCr & "3R|1|^^^GLU|5.01" & vbCr & "4L|1" & vbCr},
+                {"MINDRAY", "ASTM", astm, "1H|\^&" & vbCr & "2O|1||0126000001" & vbCr & "3R|1|^GLU^^F|5.02" & vbCr & "4L|1" & vbCr},
+                {"Sysmex", "ASTM", astm, "1H|\^&" & vbCr & "2O|1||^^0126000001" & vbCr & "3R|1|^^^^GLU|5.03" & vbCr & "4L|1" & vbCr},
+                {"Laura XL", "ASTM", astm, "1H|\^&" & vbCr & "2O|1|0126000001" & vbCr & "3R|1|^^^GLU|5.04" & vbCr & "4L|1" & vbCr},
+                {"MINDRAY", "HL7", msh & "PID|1" & vbCr & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.05" & vbCr},
+                {"SCIKEY", "HL7", msh & "PID|1" & vbCr, msh & "PID|1||0126000001" & vbCr & "OBX|1|NM|GLU||5.06" & vbCr},
+                {"Hemaray", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.07" & vbCr},
+                {"diarad", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM|G^GLU||5.08" & vbCr},
+                {"Chemray", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.09" & vbCr},
+                {"Laura XL", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.10" & vbCr},
+                {"URIT US-500", "HL7", msh & "PID|1" & vbCr, msh & "PID|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.11" & vbCr},
+                {"Vision", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|BOTH||GLU|5.12" & vbCr},
+                {"AUTOLUMO", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1|0126000001" & vbCr & "OBX|1|NM|GLU||R^5.13" & vbCr},
+                {"ALINITY", "HL7", msh & "OBR|1" & vbCr, msh & "OBR|1||0126000001" & vbCr & "OBX|1|NM||GLU|5.14" & vbCr},
+                {"FUS-1000", "HL7", msh & "PID|1" & vbCr, msh & "PID|1|||0126000001" & vbCr & "OBX|1|NM|GLU||5.15||||||F" & vbCr},
+                {"URISED", "AnalyzeBufferDataURISED", urine, "S2|1||0126000001||Urine|NA^5.16^^^^5.16^" & vbCr},
+                {"URISED", "AnalyzeBufferDataURISEDMini", urine, "S2|1||0126000001||Urine|NA^5.17^^^^5.17^" & vbCr},
+                {"URISED", "HandleFUS2000HL7SerialData", "FUS" & vbCr & "Sample ID:" & vbCr & "-" & vbCr & vbCr, "FUS" & vbCr & "Sample ID:" & vbTab & "0126000001" & vbCr & "GLU" & vbTab & vbTab & "5.18" & vbTab & vbTab & vbCr & vbCr}}
+            Dim hl7 As MethodInfo = form.GetType().GetMethod("OnlineReceived", Flags, Nothing, {GetType(HL7Control), GetType(String)}, Nothing)
+            Dim lost As New List(Of String)
+            For i As Integer = 0 To lines.GetUpperBound(0)
+                Part(Of ComboBox)(form, "ComboBoxTestFileMachineName").Text = lines(i, 0)
+                form.BufferData = ""
+                For Each message As String In {lines(i, 2), lines(i, 3)}
+                    If lines(i, 1) = "ASTM" Then
+                        form.OnlineReceived(Nothing, message)
+                    ElseIf lines(i, 1) = "HL7" Then
+                        hl7.Invoke(form, {Nothing, message})
+                    Else
+                        form.BufferData &= message
+                        form.GetType().GetMethod(lines(i, 1), Flags).Invoke(form, {form.BufferData})
+                    End If
+                Next
+                If CInt(TestDatabase.Scalar("select count(*) from DataImportData where Field5 = '5." & (i + 1).ToString("00") & "'")) = 0 Then lost.Add(lines(i, 0) & " " & lines(i, 1))
+            Next
+            Assert.Equal("", String.Join(", ", lost))
+            ' Only the FUS 2000 parser shows its error, once.
+            Assert.Single(prompts.Messages)
         End Using
     End Sub
 
