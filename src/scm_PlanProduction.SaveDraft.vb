@@ -217,7 +217,9 @@ Partial Public Class scm_PlanProduction
         'close connection
         '**************************************
         Conn.Close()
-        DateTimePickerShipment.Value = Now
+        ' Reset only when a new plan number is shown below, which reloads its shipment date; an
+        ' edited draft stays on the form with its own date.
+        If TextBoxPlanNumber.Text <> PlanNo Then DateTimePickerShipment.Value = Now
         LabelSaveAs.Text = "Draft"
         MessageBox.Show("Draft saved properly.", belnelor, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
         ComboBoxBuyer.Focus()

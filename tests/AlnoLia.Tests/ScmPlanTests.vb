@@ -34,6 +34,9 @@ Public Class ScmPlanTests
                 ' A plan is saved for good only once it is saved as a draft.
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Before final save you need to save as draft.", prompts.Messages.Last())
+                Part(Of DateTimePicker)(form, "DateTimePickerShipment").Value = delivery
+                ' Saved twice as a draft, the second time as an edit: the shipment date stays.
+                Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
                 Part(Of Button)(form, "ButtonSaveDraft").PerformClick()
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Record saved properly.", prompts.Messages.Last())
@@ -42,6 +45,7 @@ Public Class ScmPlanTests
                 Assert.True(IO.File.Exists("C:/Users/Public/Documents/Plan_" & plan & ".xlsx"))
             End Using
             Assert.Equal("ST-7 120 100", TestDatabase.Scalar("select StyleNo || ' ' || QTY || ' ' || ProductionQuantity from scm_PlanningStyles where PlanNo = '" & plan & "'"))
+            Assert.Equal(delivery.ToString("yyyy-MM-dd"), TestDatabase.Scalar("select date(ShipmentDate) from scm_Planning where PlanNo = '" & plan & "'"))
             Using form As New scm_PlanProductionSchedule
                 form.Show()
                 Application.DoEvents()
