@@ -64,11 +64,14 @@ Public Class ScmSalesTests
                 Assert.Equal("Approved TRBKBD 240", Part(Of ComboBox)(form, "ComboBoxContractStatus").Text & " " & Part(Of TextBox)(form, "TextBoxBankSwiftCode").Text & " " & Part(Of DataGridView)(form, "DataGridView1")("Qty", 0).Value)
             End Using
             ' A line of another style with no buyer date is checked and saved beside the first.
+            ' The order, with no checker or sales person on file, is shown with its lines.
+            TestDatabase.Scalar("update scm_SalesOrder set CheckedBy = null, SalesParson = null where SalesOrderNumber = '" & order & "'")
             Using form As New scm_SalesOrder
                 form.Show()
                 Application.DoEvents()
                 Part(Of TextBox)(form, "TextBoxSalesOrderNumber").Text = order
                 Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
+                Assert.Equal("ST-7 240", grid("StyleNo", 0).Value & " " & grid("Qty", 0).Value)
                 grid.Rows.Add()
                 grid("dgvProductName", 1).Value = "Shirts"
                 grid("StyleNo", 1).Value = "ST-8"
