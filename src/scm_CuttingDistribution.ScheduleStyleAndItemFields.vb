@@ -150,9 +150,9 @@ Partial Public Class scm_CuttingDistribution
         ' Setting the wages rate fires TextBoxWagesRate_TextChanged, which copies the rate into
         ' every grid row of this style.
         TextBoxWagesRate.Text = GetScalarText("select top 1 WagesRate from scm_Styles Where StyleNo=?", ComboBoxStyleNo.Text.Split("#")(0).Trim)
-        ' Completed quantity is summed by StyleNo only, across all schedules and delivery dates;
-        ' setting it recomputes the outstanding quantity.
-        TextBoxCompleteQty.Text = GetScalarText("select sum(StyleQtyReceive) as StyleQtyReceive from scm_CuttingDistributionItems Where StyleNo=?", ComboBoxStyleNo.Text.Split("#")(0).Trim)
+        ' Completed quantity is summed for this schedule, style and delivery date, as the schedule
+        ' quantity above is; setting it recomputes the outstanding quantity.
+        TextBoxCompleteQty.Text = GetScalarText("select sum(StyleQtyReceive) as StyleQtyReceive from scm_CuttingDistributionItems i inner join scm_CuttingDistribution d on d.CuttingDistributionID=i.CuttingDistributionID Where d.ScheduleNo=? and i.StyleNo=? and i.BuyerProposedDeliveryDate=?", TextBoxScheduleNo.Text, ComboBoxStyleNo.Text.Split("#")(0).Trim, CDate(ComboBoxStyleNo.Text.Split("#")(1).Trim))
 
 
     End Sub

@@ -200,12 +200,16 @@ Public Class ScmReceiveTests
         TestDatabase.Scalar("update scm_Items set ItemType = 'Accessories' where ItemCode = 'I002'")
         TestDatabase.Scalar("update scm_Items set ItemType = 'Fabric', ItemThickness = '30s' where ItemCode = 'I001'")
         TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, BuyerProposedDeliveryDate, ItemName, DepartmentName, ScheduleRequiredQty, ScheduleQty, ProductionQty, OrderQty, SN) values ('PS-1', 'ST-7', '2026-12-31 00:00:00', 'Cotton Yarn', 'Department 1', 120, 100, 100, 100, 1)")
+        ' 30 of the style are done in this schedule, 50 in another.
+        TestDatabase.Scalar("insert into scm_CuttingDistribution (CuttingDistributionID, DistributionStatus, ScheduleNo) values ('CD-1', 1, 'PS-1'), ('CD-0', 1, 'PS-0')")
+        TestDatabase.Scalar("insert into scm_CuttingDistributionItems (CuttingDistributionId, StyleNo, BuyerProposedDeliveryDate, ItemID, StyleQtyReceive) values ('CD-1', 'ST-7', '2026-12-31 00:00:00', 'I001', 30), ('CD-0', 'ST-7', '2026-11-30 00:00:00', 'I001', 50)")
         Using prompts As New Prompts(DialogResult.OK), form As New scm_CuttingDistribution
             form.Show()
             Application.DoEvents()
             Part(Of TextBox)(form, "TextBoxScheduleNo").Text = "PS-1"
             ' The style picked from the schedule's styles brings its items.
             Handle(form, "ComboBoxStyleNo_SelectedIndexChanged", EventArgs.Empty)
+            Assert.Equal("100 30 70", Part(Of TextBox)(form, "TextBoxScheduleQty").Text & " " & Part(Of TextBox)(form, "TextBoxCompleteQty").Text & " " & Part(Of TextBox)(form, "TextBoxOutstandingQty").Text)
             Dim grid As DataGridView = Part(Of DataGridView)(form, "DataGridView1")
             Assert.Equal("ST-7 Cotton Yarn 120", grid("dgvStyleNo", 0).Value & " " & grid("ItemName", 0).Value & " " & grid("ItemDistributionQuantity", 0).Value)
             Part(Of ComboBox)(form, "ComboBoxItemType").Text = "Accessories"
