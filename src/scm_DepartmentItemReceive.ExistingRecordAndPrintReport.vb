@@ -7,9 +7,10 @@ Partial Public Class scm_DepartmentItemReceive
     Inherits System.Windows.Forms.Form
 
     Private Function getGRN() As String
-        ' Builds a yyMM prefix from the server clock, then this month's row count plus one padded
-        ' to five digits; with 41 receipts already entered this month the suffix is 00042.
-        Return GetSingleData("scm_DepartmentItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(challan_Number)+1 as varchar(5)),5) as GRNNo  from scm_DepartmentItemReceiveMaster where year(Entry_ON)=year(getDate()) and month(Entry_On)=month(getDate())")
+        ' Builds a yyMM prefix from the server clock, then the highest number after this month's
+        ' prefix, in receipts and in other challans' drafts, plus one padded to five digits; with
+        ' 00041 the highest so far the suffix is 00042.
+        Return GetSingleData("scm_DepartmentItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(coalesce(max(cast(right(GRN,5) as Numeric(18,0))),0)+1 as varchar(5)),5) as GRNNo  from (select GRN from scm_DepartmentItemReceiveMaster union all select GRN from scm_DepartmentItemReceiveMasterDraft where CHALLAN_NUMBER<>?) t where left(GRN,4)=right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)", TextBoxInvoiceNumber.Text.Trim)
     End Function
     ''' <summary>
     ''' Returns True when input is invalid; only the first problem found is reported, and focus or

@@ -100,8 +100,13 @@ Public Class ScmReceiveTests
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Assert.Equal(0L, TestDatabase.Scalar("select count(*) from scm_DepartmentItemReceiveMaster"))
             TestDatabase.Scalar("drop trigger LinesFail")
+            ' This month's first receipt was deleted; the second is kept, a third is another challan's draft.
+            Dim month As String = Date.Now.ToString("yyMM")
+            TestDatabase.Scalar("insert into scm_DepartmentItemReceiveMaster (CHALLAN_NUMBER, GRN, Entry_On) values ('DR-0', '" & month & "00002', datetime('now','localtime'))")
+            TestDatabase.Scalar("insert into scm_DepartmentItemReceiveMasterDraft (CHALLAN_NUMBER, GRN, Entry_On) values ('DR-9', '" & month & "00003', datetime('now','localtime'))")
             Part(Of Button)(form, "ButtonSave").PerformClick()
             Assert.Equal("Record saved properly.", prompts.Messages.Last())
+            Assert.Equal(month & "00004", TestDatabase.Scalar("select GRN from scm_DepartmentItemReceiveMaster where CHALLAN_NUMBER = 'DR-1'"))
             Assert.Equal("Cotton Yarn 6 Department 1", Printed("StockInReport", Part(Of Button)(form, "ButtonPrintPreview")).Rows.Cast(Of DataRow).Select(Function(r) r("ItemName") & " " & r("QUANTITY") & " " & r("ReceiveAt")).Single())
         End Using
         Assert.Equal("Central RQ-1 240 12 2 250", TestDatabase.Scalar("select ReceiveFrom || ' ' || ORDER_REF_NUMBER || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_DepartmentItemReceiveMaster where CHALLAN_NUMBER = 'DR-1'"))
