@@ -304,7 +304,7 @@ Partial Public Class scm_ItemReceive
         Return text.Replace("'", "''")
     End Function
     Private Function getGRN() As String
-        Return GetSingleData("scm_ItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(challan_Number)+1 as varchar(5)),5) as GRNNo " &
+        Return GetSingleData("scm_ItemReceiveMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(coalesce(max(cast(right(GRN,5) as Numeric(18,0))),0)+1 as varchar(5)),5) as GRNNo " &
 " from scm_ItemReceiveMaster where year(Entry_ON)=year(getDate()) and month(Entry_On)=month(getDate())")
     End Function
     ''' <summary>

@@ -255,11 +255,11 @@ Partial Public Class scm_PurchaseOrder
         End If
     End Sub
     ''' <summary>
-    ''' The next purchase order number: two-digit year, two-digit month and a five-digit count of
-    ''' this month's orders plus one, as scm_SalesOrder numbers its orders.
+    ''' The next purchase order number: two-digit year, two-digit month and five digits, one more
+    ''' than the highest of this month's orders, as scm_SalesOrder numbers its orders.
     ''' </summary>
     Private Function getGRN() As String
-        Return GetSingleData("scm_PurchaseOrderMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(PurchaseOrderNumber)+1 as varchar(5)),5) as GRNNo  from scm_PurchaseOrderMaster where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
+        Return GetSingleData("scm_PurchaseOrderMaster", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(coalesce(max(cast(right(PurchaseOrderNumber,5) as Numeric(18,0))),0)+1 as varchar(5)),5) as GRNNo  from scm_PurchaseOrderMaster where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
     End Function
 
     ''' <summary>

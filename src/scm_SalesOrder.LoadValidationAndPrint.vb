@@ -134,11 +134,11 @@ Partial Public Class scm_SalesOrder
     End Sub
 
     ''' <summary>
-    ''' Builds the next number as two-digit year, two-digit month and a five-digit count of this
-    ''' month's orders plus one; with 11 orders already entered this month it ends in 00012.
+    ''' Builds the next number as two-digit year, two-digit month and five digits, one more than
+    ''' the highest of this month's orders; with 00011 the highest so far it ends in 00012.
     ''' </summary>
     Private Function getGRN() As String
-        Return GetSingleData("scm_SalesOrder", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(count(SalesOrderNumber)+1 as varchar(5)),5) as GRNNo  from scm_SalesOrder where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
+        Return GetSingleData("scm_SalesOrder", "GRNNo", "select right(cast(year(getdate()) as char(4)),2)+ right('0' + cast(month(getdate()) as varchar(2)),2)+ right('00000000' + cast(coalesce(max(cast(right(SalesOrderNumber,5) as Numeric(18,0))),0)+1 as varchar(5)),5) as GRNNo  from scm_SalesOrder where year(EntryOn)=year(getDate()) and month(EntryOn)=month(getDate())")
     End Function
 
 

@@ -12,7 +12,10 @@ Public Class ScmPurchaseTests
         ScmReceiveTests.TwoItems()
         TestDatabase.Scalar("update PARTY set PARTY_EMAIL = 'sales@yarnmills.example', PARTY_TELEPHONE = '555', ContactPerson = 'Rina', TermsAndConditions = '30 days'")
         TestDatabase.Scalar("insert into scm_PlanningScheduleItems (ScheduleNo, StyleNo, ItemName, DepartmentName, ScheduleRequiredQty, SN) values ('PS-1', 'ST-7', 'Cotton Yarn', 'Department 1', 6, 1), ('PS-1', 'ST-8', 'Cotton Yarn', 'Department 2', 4, 2)")
-        Dim requisition, selection As String
+        Dim requisition, selection, order As String
+        ' This month's first order was deleted; the second is kept.
+        Dim month As String = Date.Now.ToString("yyMM")
+        TestDatabase.Scalar("insert into scm_PurchaseOrderMaster (PurchaseOrderNumber, EntryOn) values ('" & month & "00002', datetime('now','localtime'))")
         Using peer As New SmtpPeer, prompts As New Prompts(DialogResult.Yes)
             TestDatabase.Scalar("insert into EmailCommunication (EmailFor, MailFrom, SMTPHost, SMTPPort, MailSubject, MailBody) values ('scm Purchase Order', 'buyer@example.com', '127.0.0.1', " & peer.Port & ", 'Purchase order', 'Please supply.')")
             ' The schedule's needs of each item, over its styles, are what the requisition asks for.
@@ -66,7 +69,8 @@ Public Class ScmPurchaseTests
                 Part(Of TextBox)(form, "TextBoxVAT").Text = "45.6"
                 Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonSave"))
                 Assert.Equal("Yarn Mills Cotton Yarn 12 456 501.6 555", printed.Rows.Cast(Of DataRow).Select(Function(r) r("Supplier") & " " & r("ItemName") & " " & r("OrderQuantity") & " " & r("ItemTotalPrice") & " " & r("NetPrice") & " " & r("PARTY_TELEPHONE")).Single())
-                Dim order As String = Part(Of TextBox)(form, "TextBoxPurchaseOrderNumber").Text
+                order = Part(Of TextBox)(form, "TextBoxPurchaseOrderNumber").Text
+                Assert.Equal(month & "00003", order)
                 Assert.Equal("sales@yarnmills.example", Part(Of TextBox)(form, "TextBoxEmailTo").Text)
                 IO.Directory.CreateDirectory("D:/Belnelor/ERPReports/SCM_PurchaseOrder")
                 Part(Of CheckBox)(form, "CheckBoxFileAttach").Checked = True
@@ -80,7 +84,7 @@ Public Class ScmPurchaseTests
                 Assert.Equal("Yarn Mills Cotton Yarn 12 0 12", status.Rows.Cast(Of DataRow).Select(Function(r) r("Supplier") & " " & r("ItemName") & " " & r("OrderQuantity") & " " & r("ReceivedQuantity") & " " & r("RemainQuantity")).Single())
             End Using
         End Using
-        Assert.Equal("Approved Yarn Mills 456 501.6", TestDatabase.Scalar("select PurchaseOrderStatus || ' ' || Supplier || ' ' || ItemPrice || ' ' || NetPrice from scm_PurchaseOrderMaster"))
+        Assert.Equal("Approved Yarn Mills 456 501.6", TestDatabase.Scalar("select PurchaseOrderStatus || ' ' || Supplier || ' ' || ItemPrice || ' ' || NetPrice from scm_PurchaseOrderMaster where PurchaseOrderNumber = '" & order & "'"))
     End Sub
 
     <Fact>

@@ -31,6 +31,9 @@ Public Class ScmReceiveTests
         TwoItems()
         TestDatabase.Scalar("insert into scm_PurchaseOrderMaster (PurchaseOrderNumber, PurchaseOrderStatus, Supplier) values ('PO-1', 'Approved', 'S01')")
         TestDatabase.Scalar("insert into scm_PurchaseOrderDetails (PurchaseOrderNumber, InventoryCode, OrderQuantity, OrderWeight, OrderSize, SN) values ('PO-1', 'I001', 10, 0, 0, 1), ('PO-1', 'I002', 20, 0, 0, 2)")
+        ' This month's first receipt was deleted; the second is kept.
+        Dim month As String = Date.Now.ToString("yyMM")
+        TestDatabase.Scalar("insert into scm_ItemReceiveMaster (CHALLAN_NUMBER, GRN, Entry_On) values ('CH-0', '" & month & "00002', datetime('now','localtime'))")
         Using prompts As New Prompts(DialogResult.Yes), form As New scm_ItemReceive
             Part(Of TextBox)(form, "TextBoxReceiveAt").Text = "Central"
             Part(Of Control)(form, "ButtonSave").Visible = True
@@ -66,6 +69,7 @@ Public Class ScmReceiveTests
             Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "CH-1"
             Assert.Equal({"480", "160"}, Part(Of DataGridView)(form, "DataGridView1").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("TotalSalePrice").Value)).ToArray())
         End Using
+        Assert.Equal(month & "00003", TestDatabase.Scalar("select GRN from scm_ItemReceiveMaster where CHALLAN_NUMBER = 'CH-1'"))
         Assert.Equal("PO-1 420 42 30 432", TestDatabase.Scalar("select PurchaseOrderNo || ' ' || TotalTradePrice || ' ' || TotalVAT || ' ' || LessDiscountAmount || ' ' || NetInvoiceAmount from scm_ItemReceiveMaster where CHALLAN_NUMBER = 'CH-1'"))
         Assert.Equal("8 20", TestDatabase.Scalar("select group_concat(ItemStockInHand, ' ') from (select ItemStockInHand from scm_Items order by ItemCode)"))
     End Sub

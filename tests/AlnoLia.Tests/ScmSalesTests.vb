@@ -13,6 +13,9 @@ Public Class ScmSalesTests
         TestDatabase.Scalar("insert into BankAccounts (AccountNumber, BankName, Active, Branch, Address, SwiftCode) values ('ACC-9', 'Trade Bank', 1, 'Main', 'Dhaka', 'TRBKBD')")
         TestDatabase.Scalar("insert into scm_Styles (StyleNo, ProductName, Unit, MRP, StyleActive) values ('ST-7', 'Jeans', 'PCS', 12.5, 1)")
         Dim order As String
+        ' This month's first order was deleted; the second is kept.
+        Dim month As String = Date.Now.ToString("yyMM")
+        TestDatabase.Scalar("insert into scm_SalesOrder (SalesOrderNumber, EntryOn) values ('" & month & "00002', datetime('now','localtime'))")
         Using prompts As New Prompts(DialogResult.Yes)
             Using form As New scm_SalesOrder
                 form.Show()
@@ -32,6 +35,7 @@ Public Class ScmSalesTests
                 Assert.Equal("2500", CStr(grid("Total", 0).Value))
                 Dim printed As DataTable = ScmReceiveTests.Printed("Report", Part(Of Button)(form, "ButtonSave"))
                 order = Part(Of TextBox)(form, "TextBoxSalesOrderNumber").Text
+                Assert.Equal(month & "00003", order)
                 Assert.Equal("Nordic Wear ST-7 Jeans 200 2500", printed.Rows.Cast(Of DataRow).Select(Function(r) r("SalesOrderTo") & " " & r("StyleNo") & " " & r("ProductName") & " " & r("OrderQuantity") & " " & r("Total")).Single())
                 grid("Qty", 0).Value = "240"
                 Part(Of Button)(form, "ButtonUpdate").PerformClick()
