@@ -268,8 +268,9 @@ Partial Public Class scm_CommercialInvoice
     End Sub
 
     Private Sub ButtonSearch_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSearch.GotFocus
-        ' Appending "#" makes Split always return at least one element. "A12#X" gives "A12", and
-        ' an empty value gives "".
+        ' Without a pick from the search the invoice number is left as it is.
+        If gSearchValue = "" Then Exit Sub
+        ' Appending "#" makes Split always return at least one element. "A12#X" gives "A12".
         gSearchValue = gSearchValue & "#"
         TextBoxInvoiceNumber.Text = gSearchValue.Split("#"c)(0)
         ' Cleared so a later focus does not pick up the same search result again.

@@ -130,6 +130,7 @@ Partial Public Class scm_CommercialInvoice
         FormGeneralSearchDailog.PassQuery(SqlText)
     End Sub
     Private Sub ButtonProductionScheduleNo_GotFocus(sender As Object, e As EventArgs) Handles ButtonProductionScheduleNo.GotFocus
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         TextBoxProductionScheduleNo.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""

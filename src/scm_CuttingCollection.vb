@@ -193,8 +193,10 @@ Public Class scm_CuttingCollection
     End Sub
 
     Private Sub ButtonDistributionID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonDistributionID.GotFocus
-        ' Appending "#" makes Split return at least one part, so an empty search value gives ""
-        ' instead of an error. Only the text before the first "#" is used.
+        ' Without a pick from the search the distribution ID is left as it is.
+        If gSearchValue = "" Then Exit Sub
+        ' Appending "#" makes Split return at least one part. Only the text before the first "#"
+        ' is used.
         gSearchValue &= "#"
         TextBoxDistributionID.Text = gSearchValue.Split("#"c)(0)
         gSearchValue = ""

@@ -116,9 +116,10 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub ButtonDraftList_GotFocus(sender As Object, e As System.EventArgs) Handles ButtonDraftList.GotFocus
-        ' Appending "#" makes the split give at least two fields, so index 1 never fails. An empty
-        ' value becomes "#" and sets both boxes to "". The value is then cleared because this runs
-        ' on every focus, not just after a search.
+        ' Without a pick from the search both boxes are left as they are. Appending "#" makes the
+        ' split give at least two fields, so index 1 never fails. The value is then cleared
+        ' because this runs on every focus, not just after a search.
+        If RegisterMicrosoftVisualStudio.gSearchValue = "" Then Exit Sub
         RegisterMicrosoftVisualStudio.gSearchValue = RegisterMicrosoftVisualStudio.gSearchValue & "#"
         Me.ComboBoxBuyer.Text = RegisterMicrosoftVisualStudio.gSearchValue.Split(CChar("#"))(1)
         Me.TextBoxPlanNumber.Text = RegisterMicrosoftVisualStudio.gSearchValue.Split(CChar("#"))(0)
@@ -133,8 +134,9 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub ButtonPlanNumber_GotFocus(sender As Object, e As System.EventArgs) Handles ButtonPlanNumber.GotFocus
-        ' Same pattern as ButtonDraftList_GotFocus: the trailing "#" keeps index 1 valid on an
-        ' empty value.
+        ' Same pattern as ButtonDraftList_GotFocus: nothing changes without a pick, and the
+        ' trailing "#" keeps index 1 valid.
+        If RegisterMicrosoftVisualStudio.gSearchValue = "" Then Exit Sub
         RegisterMicrosoftVisualStudio.gSearchValue = RegisterMicrosoftVisualStudio.gSearchValue & "#"
         Me.ComboBoxBuyer.Text = RegisterMicrosoftVisualStudio.gSearchValue.Split(CChar("#"))(1)
         Me.TextBoxPlanNumber.Text = RegisterMicrosoftVisualStudio.gSearchValue.Split(CChar("#"))(0)
@@ -158,6 +160,7 @@ Partial Public Class scm_PlanProduction
     End Sub
 
     Private Sub ButtonOrderNumber_GotFocus(sender As Object, e As System.EventArgs) Handles ButtonOrderNumber.GotFocus
+        If RegisterMicrosoftVisualStudio.gSearchValue = "" Then Exit Sub
         RegisterMicrosoftVisualStudio.gSearchValue = RegisterMicrosoftVisualStudio.gSearchValue & "#"
         Me.ComboBoxBuyer.Text = RegisterMicrosoftVisualStudio.gSearchValue.Split(CChar("#"))(1)
         ' Setting the order number raises TextChanged, which loads that order's lines.

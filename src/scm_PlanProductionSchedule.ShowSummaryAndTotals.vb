@@ -132,8 +132,9 @@ Partial Public Class scm_PlanProductionSchedule
 
     Private Sub ButtonPlanNumber_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPlanNumber.GotFocus
 
-        ' gSearchValue carries a "#"-separated pick from the search form. The added "#" makes
-        ' Split yield at least one element, even when the value is empty.
+        ' gSearchValue carries a "#"-separated pick from the search form; without one the plan
+        ' number is left as it is. The added "#" makes Split yield at least one element.
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         TextBoxPlanNumber.Text = gSearchValue.Split("#")(0)
         ' Cleared so a later focus does not apply the same pick again.
@@ -164,6 +165,7 @@ Partial Public Class scm_PlanProductionSchedule
     End Sub
 
     Private Sub ButtonPlanSchedule_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPlanSchedule.GotFocus
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         TextBoxScheduleNo.Text = gSearchValue.Split("#")(0)
         gSearchValue = ""

@@ -243,9 +243,10 @@ Partial Public Class scm_PurchaseOrder
         f.PassQuery("select [PurchaseOrderNumber],[PurchaseOrderDate],[PurchaseOrderPreparedBy],[PurchaseOrderStatus],[PurchaseOrderApprovedBy] from [scm_PurchaseOrderMaster] where [PurchaseOrderDate]>='" & Me.DTPFrom.Value.Date & "' and [PurchaseOrderDate]<='" & CDate(Me.DTPTo.Value.Date & " 23:59:59.999") & "'")
     End Sub
     Private Sub ButtonSearch_GotFocus(sender As Object, e As System.EventArgs) Handles ButtonSearch.GotFocus
-        ' The appended "#" guarantees Split returns at least one element, so element 0 exists even
-        ' when nothing was picked: "" gives "", and "1024#x" gives "1024". The value is then
+        ' Without a pick from the search the order number is left as it is. The appended "#"
+        ' guarantees Split returns at least one element: "1024#x" gives "1024". The value is then
         ' cleared so a later focus on the button does not reload the same number.
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         TextBoxPurchaseOrderNumber.Text = gSearchValue.Split("#"c)(0)
         gSearchValue = ""

@@ -307,8 +307,9 @@ Partial Public Class scm_PurchaseOrder
         ShowExistingRecords(TextBoxSupplierSelectionNo.Text)
     End Sub
     Private Sub ButtonSearch1_GotFocus(sender As Object, e As EventArgs) Handles ButtonSearch1.GotFocus
-        ' Appending "#" makes Split always return at least one element, even when gSearchValue is
-        ' empty; the first field is the selection number.
+        ' Without a pick from the search the selection number is left as it is. Appending "#"
+        ' makes Split always return at least one element; the first field is the selection number.
+        If gSearchValue = "" Then Exit Sub
         gSearchValue = gSearchValue & "#"
         TextBoxSupplierSelectionNo.Text = gSearchValue.Split("#"c)(0)
         ' Cleared so a later focus without a new search does not load it again.

@@ -31,6 +31,12 @@ Public Class ScmPlanTests
                 grid("Qty", 0).Value = "120"
                 Assert.Equal("Jeans 20 100 100", grid("dgvProductName", 0).Value & " " & grid("FinishedGoodStock", 0).Value & " " & grid("ProductionQuantity", 0).Value & " " & Part(Of TextBox)(form, "TextBoxTotalProduction").Text)
                 Assert.Contains("#Cotton Yarn#120#100#0#150#180#150#", CStr(grid("CuttingItems", 0).Value))
+                ' A search button that gets focus without a pick keeps the plan being entered.
+                gSearchValue = ""
+                For Each handler As String In {"ButtonDraftList_GotFocus", "ButtonPlanNumber_GotFocus", "ButtonOrderNumber_GotFocus"}
+                    form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                Next
+                Assert.Equal("PL-1 Buyer A ST-7", Part(Of TextBox)(form, "TextBoxPlanNumber").Text & " " & Part(Of ComboBox)(form, "ComboBoxBuyer").Text & " " & grid("StyleNo", 0).Value)
                 ' A plan is saved for good only once it is saved as a draft.
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Before final save you need to save as draft.", prompts.Messages.Last())
@@ -59,6 +65,10 @@ Public Class ScmPlanTests
                 Part(Of Button)(form, "ButtonSave").PerformClick()
                 Assert.Equal("Record saved properly.", prompts.Messages.Last())
                 Dim schedule As String = Part(Of TextBox)(form, "TextBoxScheduleNo").Text
+                For Each handler As String In {"ButtonPlanNumber_GotFocus", "ButtonPlanSchedule_GotFocus"}
+                    form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                Next
+                Assert.Equal(plan & " " & schedule & " 60", Part(Of TextBox)(form, "TextBoxPlanNumber").Text & " " & Part(Of TextBox)(form, "TextBoxScheduleNo").Text & " " & grid("ScheduleQty", 0).Value)
                 Assert.Equal(plan & " ST-7 60", TestDatabase.Scalar("select PlanNo || ' ' || StyleNo || ' ' || ScheduleQty from scm_PlanningSchedule where ScheduleNo = '" & schedule & "'"))
                 Assert.Equal("Cotton Yarn Department 1 90; Zipper Department 2 60", TestDatabase.Scalar("select group_concat(ItemName || ' ' || DepartmentName || ' ' || ScheduleRequiredQty, '; ') from (select * from scm_PlanningScheduleItems where ScheduleNo = '" & schedule & "' order by ItemName)"))
                 Part(Of Button)(form, "ButtonPrintPreview").PerformClick()

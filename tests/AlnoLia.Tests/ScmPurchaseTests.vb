@@ -71,6 +71,11 @@ Public Class ScmPurchaseTests
                 Assert.Equal("Yarn Mills Cotton Yarn 12 456 501.6 555", printed.Rows.Cast(Of DataRow).Select(Function(r) r("Supplier") & " " & r("ItemName") & " " & r("OrderQuantity") & " " & r("ItemTotalPrice") & " " & r("NetPrice") & " " & r("PARTY_TELEPHONE")).Single())
                 order = Part(Of TextBox)(form, "TextBoxPurchaseOrderNumber").Text
                 Assert.Equal(month & "00003", order)
+                ' The search buttons, focused without a pick, keep the order and its selection.
+                For Each handler As String In {"ButtonSearch_GotFocus", "ButtonSearch1_GotFocus"}
+                    form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+                Next
+                Assert.Equal(order & " " & selection, Part(Of TextBox)(form, "TextBoxPurchaseOrderNumber").Text & " " & Part(Of TextBox)(form, "TextBoxSupplierSelectionNo").Text)
                 Assert.Equal("sales@yarnmills.example", Part(Of TextBox)(form, "TextBoxEmailTo").Text)
                 IO.Directory.CreateDirectory("D:/Belnelor/ERPReports/SCM_PurchaseOrder")
                 Part(Of CheckBox)(form, "CheckBoxFileAttach").Checked = True

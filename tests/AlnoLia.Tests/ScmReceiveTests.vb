@@ -243,6 +243,22 @@ Public Class ScmReceiveTests
     End Sub
 
     <Fact>
+    Public Sub ACollectionKeepsItsDistributionWhenTheSearchButtonGetsFocusWithoutAPick()
+        TestDatabase.Fresh()
+        TwoItems()
+        TestDatabase.Scalar("insert into scm_CuttingDistribution (CuttingDistributionID, DistributionStatus, EmployeeID, ScheduleNo) values ('CD-1', 1, 'E1', 'PS-1')")
+        TestDatabase.Scalar("insert into scm_CuttingDistributionItems (CuttingDistributionId, StyleNo, ItemID, StyleQty) values ('CD-1', 'ST-7', 'I001', 100)")
+        Using prompts As New Prompts(DialogResult.OK), form As New scm_CuttingCollection
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxDistributionID").Text = "CD-1"
+            gSearchValue = ""
+            Handle(form, "ButtonDistributionID_GotFocus", EventArgs.Empty)
+            Assert.Equal("CD-1 ST-7 Cotton Yarn", Part(Of TextBox)(form, "TextBoxDistributionID").Text & " " & Part(Of DataGridView)(form, "DataGridView1")("dgvStyleNo", 0).Value & " " & Part(Of DataGridView)(form, "DataGridView1")("ItemName", 0).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACuttingDistributionIsVoidedOnlyAsTheRowInTheIdBoxAsks()
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into scm_CuttingDistribution (CuttingDistributionID, EntryOn, DistributionStatus, EmployeeID, ScheduleNo) values ('CD-1', datetime('now','localtime'), 1, 'E1', 'PS-1'), ('CD-2', datetime('now','localtime'), 0, 'E2', 'PS-1')")

@@ -89,6 +89,23 @@ Public Class ScmSalesTests
     End Sub
 
     <Fact>
+    Public Sub ACommercialInvoiceBeingEnteredIsKeptWhenASearchButtonGetsFocusWithoutAPick()
+        TestDatabase.Fresh()
+        Using prompts As New Prompts(DialogResult.OK), form As New scm_CommercialInvoice
+            form.Show()
+            Application.DoEvents()
+            Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text = "CI-9"
+            Part(Of TextBox)(form, "TextBoxProductionScheduleNo").Text = "PS-1"
+            Part(Of TextBox)(form, "TextBoxInvoiceNote").Text = "Fragile"
+            gSearchValue = ""
+            For Each handler As String In {"ButtonSearch_GotFocus", "ButtonProductionScheduleNo_GotFocus"}
+                form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Next
+            Assert.Equal("CI-9 PS-1 Fragile", Part(Of TextBox)(form, "TextBoxInvoiceNumber").Text & " " & Part(Of TextBox)(form, "TextBoxProductionScheduleNo").Text & " " & Part(Of TextBox)(form, "TextBoxInvoiceNote").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACommercialInvoiceReportsItsStyleLinesInOrder()
         TestDatabase.Fresh()
         TestDatabase.Scalar("insert into scm_CommercialInvoice (InvoiceNo, BuyerName, InvoiceTotal) values ('CI-1', 'Nordic Wear', 3000)")
