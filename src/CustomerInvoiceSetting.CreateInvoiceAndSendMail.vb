@@ -220,15 +220,18 @@ Partial Public Class CustomerInvoiceSetting
 
     Private Sub ButtonCreateInvoiceAll_Click(sender As Object, e As EventArgs) Handles ButtonCreateInvoiceAll.Click
         Timer1.Enabled = True
-        ' Each result is discarded, so one failed customer does not stop the rest and is not
-        ' reported.
+        ' One failed customer does not stop the rest; each failure is listed with its error
+        ' once all are done.
+        Dim pNotCreated As String = ""
         For i = 0 To DataGridView1.Rows.Count - 1
 
             If DataGridView1.Item("InvoiceActive", i).Value Then
-                NewInvoice(DateTimePickerInvoiceDate.Value.Date & " " & DateTimePickerInvoiceTime.Value.ToLongTimeString, DataGridView1.Item("InvoiceForCustomer", i).Value, DataGridView1.Item("InvoiceType", i).Value, Me.DataGridView1.Item("InvoiceToEmail", Me.DataGridView1.CurrentRow.Index).Value, Me.DataGridView1.Item("InvoiceSubject", Me.DataGridView1.CurrentRow.Index).Value)
+                Dim pError As String = NewInvoice(DateTimePickerInvoiceDate.Value.Date & " " & DateTimePickerInvoiceTime.Value.ToLongTimeString, DataGridView1.Item("InvoiceForCustomer", i).Value, DataGridView1.Item("InvoiceType", i).Value, Me.DataGridView1.Item("InvoiceToEmail", Me.DataGridView1.CurrentRow.Index).Value, Me.DataGridView1.Item("InvoiceSubject", Me.DataGridView1.CurrentRow.Index).Value)
+                If pError <> "" Then pNotCreated = pNotCreated & DataGridView1.Item("InvoiceForCustomer", i).Value & " " & DataGridView1.Item("InvoiceType", i).Value & ": " & pError & vbCrLf
             End If
 
         Next
+        If pNotCreated <> "" Then MessageBox.Show("Invoice Not Created." & vbCrLf & pNotCreated, belnelor)
     End Sub
 
     Private Function SendEmail() As String

@@ -374,7 +374,8 @@ Public Class InventoryTests
         TestDatabase.Fresh()
         Application.OpenForms.OfType(Of Report)().ToList().ForEach(Sub(f) f.Close())
         TestDatabase.Scalar("insert into EmailCommunication (EmailFor, NetworkCredentialUserName, NetworkCredentialPassword, SMTPHost, MailFrom, MailSubject, MailBody, SMTPPort) values ('Inventory Customer Invoice', 'u', 'p', '127.0.0.1', 'a@example.com', 'Invoice', 'Body', 25)")
-        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME) values ('101', 'Rahim Traders'); insert into CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType, InvoiceItem, InvoiceItemQty, InvoiceItemUnitPrice, InvoiceItemTotalPrice, InvoiceActive, InvoiceToEmail, InvoiceSubject) values ('101', 'Monthly', 'Maintenance', 1, 500, 500, 1, '', 'Bill'), ('101', 'Yearly', 'Audit', 1, 900, 900, 1, '', 'Bill')")
+        TestDatabase.Scalar("insert into Customer (CUSTOMER_CODE, CUSTOMER_NAME) values ('101', 'Rahim Traders'); insert into CustomerInvoiceSetting (InvoiceForCustomer, InvoiceType, InvoiceItem, InvoiceItemQty, InvoiceItemUnitPrice, InvoiceItemTotalPrice, InvoiceActive, InvoiceToEmail, InvoiceSubject) values ('101', 'Monthly', 'Maintenance', 1, 500, 500, 1, '', 'Bill'), ('101', 'Yearly', 'Audit', 1, 900, 900, 1, '', 'Bill'), ('102', 'Monthly', 'Audit', 1, 900, 900, 1, '', 'Bill')")
+        TestDatabase.Scalar("create trigger OnHold before insert on CustomerInvoice when new.InvoiceForCustomer = '102' begin select raise(abort, 'Customer on hold'); end")
         TestDatabase.Scalar("insert into CustomerInvoice (InvoiceNumber, InvoiceDate, InvoiceForCustomer, InvoiceType, EntryBy, InvoiceSubject, InvoiceBody, InvoiceHeader) values ('CI-1', '2026-12-01 00:00:00', '101', 'Monthly', 'admin', 'Bill for <MonthName>', '', '')")
         Using prompts As New Prompts(DialogResult.Yes), form As New CustomerInvoiceSetting
             form.Show()
@@ -387,6 +388,8 @@ Public Class InventoryTests
             Part(Of DateTimePicker)(form, "DateTimePickerInvoiceDate").Value = New Date(2026, 12, 1)
             Part(Of DateTimePicker)(form, "DateTimePickerInvoiceTime").Value = New Date(2026, 12, 1, 14, 5, 9)
             Part(Of Button)(form, "ButtonCreateInvoiceAll").PerformClick()
+            ' The customer on hold gets none, and the user is told so with the reason.
+            Assert.Matches("^Invoice Not Created\.\r\n102 Monthly: [\s\S]*Customer on hold\r\n$", prompts.Messages.Last())
         End Using
         Assert.Equal("2 2026-12-01 14:05:09", TestDatabase.Scalar("select count(distinct InvoiceNumber) || ' ' || max(InvoiceDate) from CustomerInvoice where InvoiceNumber <> 'CI-1'"))
     End Sub
