@@ -142,10 +142,11 @@ Partial Public Class Product
                 ' The extra 2 lines are always reserved, whatever boxes are ticked.
                 intcount = intcount + 2
 
-                ' The strip height reserves one font size plus one Y gap per counted line. For
-                ' example, 5 tagged boxes plus 2 make 7 lines, and with font 10, gap 2 and logo
-                ' height 30 that gives 7*10 + 7*2 + 30 = 114.
-                Dim intHeight As Integer = (intcount * intFontSize) + (intcount * Val(ComboBoxY.Text)) + IIf(CheckBoxLogo.Checked = True, ComboBoxLogoHeight.Text, 0)
+                ' The strip height reserves one line of the drawn font plus one Y gap per counted
+                ' line, the logo height and the barcode, as the drawing below advances. For
+                ' example, 5 tagged boxes plus 2 make 7 lines, and with a 16-pixel line, gap 2,
+                ' logo height 30 and a 40-pixel barcode that gives 7*16 + 7*2 + 30 + 40 = 196.
+                Dim intHeight As Integer = (intcount * New Font("Arial Narrow", intFontSize).Height) + (intcount * Val(ComboBoxY.Text)) + IIf(CheckBoxLogo.Checked = True, ComboBoxLogoHeight.Text, 0) + FaceBox.Height
                 ' The width is columns times (label width + X gap). For example, 3 columns of 120
                 ' with a gap of 5 give 3*(120 + 5) = 375.
                 Dim intWidth As Integer = (Val(ComboBoxColumns.Text) * intWeight) + (Val(ComboBoxColumns.Text) * Val(ComboBoxX.Text))

@@ -397,6 +397,8 @@ Partial Class Product
         Me.Item.HeaderText = "Item"
         Me.GroupBoxBarcodePrint.Name = "GroupBoxBarcodePrint"
         Me.GroupBoxBarcodePrint.Text = "Barcode Print"
+        ' The label lines that the strip height counts (Tag 1) sit in this group.
+        Me.GroupBoxBarcodePrint.Size = New System.Drawing.Size(340, 156)
         Me.LayoutPanel.Controls.Add(Me.GroupBoxBarcodePrint)
         Me.CheckBoxVat.Name = "CheckBoxVat"
         Me.CheckBoxVat.Text = "Vat"
@@ -406,22 +408,34 @@ Partial Class Product
         Me.LayoutPanel.Controls.Add(Me.CheckBoxPrice)
         Me.CheckBoxColor.Name = "CheckBoxColor"
         Me.CheckBoxColor.Text = "Color"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxColor)
+        Me.CheckBoxColor.Tag = "1"
+        Me.CheckBoxColor.Location = New System.Drawing.Point(6, 72)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxColor)
         Me.CheckBoxSize.Name = "CheckBoxSize"
         Me.CheckBoxSize.Text = "Size"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxSize)
+        Me.CheckBoxSize.Tag = "1"
+        Me.CheckBoxSize.Location = New System.Drawing.Point(226, 46)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxSize)
         Me.CheckBoxStyle.Name = "CheckBoxStyle"
         Me.CheckBoxStyle.Text = "Style"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxStyle)
+        Me.CheckBoxStyle.Tag = "1"
+        Me.CheckBoxStyle.Location = New System.Drawing.Point(116, 46)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxStyle)
         Me.CheckBoxSubGroup.Name = "CheckBoxSubGroup"
         Me.CheckBoxSubGroup.Text = "Sub Group"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxSubGroup)
+        Me.CheckBoxSubGroup.Tag = "1"
+        Me.CheckBoxSubGroup.Location = New System.Drawing.Point(6, 46)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxSubGroup)
         Me.CheckBoxGroup.Name = "CheckBoxGroup"
         Me.CheckBoxGroup.Text = "Group"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxGroup)
+        Me.CheckBoxGroup.Tag = "1"
+        Me.CheckBoxGroup.Location = New System.Drawing.Point(226, 20)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxGroup)
         Me.CheckBoxCompanyName.Name = "CheckBoxCompanyName"
         Me.CheckBoxCompanyName.Text = "Company Name"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxCompanyName)
+        Me.CheckBoxCompanyName.Tag = "1"
+        Me.CheckBoxCompanyName.Location = New System.Drawing.Point(6, 20)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxCompanyName)
         Me.CheckBoxLogo.Name = "CheckBoxLogo"
         Me.CheckBoxLogo.Text = "Logo"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxLogo)
@@ -450,19 +464,29 @@ Partial Class Product
         Me.LayoutPanel.Controls.Add(Me.ButtonBarcodeOption)
         Me.CheckBoxModel.Name = "CheckBoxModel"
         Me.CheckBoxModel.Text = "Model"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxModel)
+        Me.CheckBoxModel.Tag = "1"
+        Me.CheckBoxModel.Location = New System.Drawing.Point(116, 98)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxModel)
         Me.CheckBoxExpireDate.Name = "CheckBoxExpireDate"
         Me.CheckBoxExpireDate.Text = "Expire Date"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxExpireDate)
+        Me.CheckBoxExpireDate.Tag = "1"
+        Me.CheckBoxExpireDate.Location = New System.Drawing.Point(6, 124)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxExpireDate)
         Me.CheckBoxSerialNo.Name = "CheckBoxSerialNo"
         Me.CheckBoxSerialNo.Text = "Serial No"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxSerialNo)
+        Me.CheckBoxSerialNo.Tag = "1"
+        Me.CheckBoxSerialNo.Location = New System.Drawing.Point(226, 98)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxSerialNo)
         Me.CheckBoxBrand.Name = "CheckBoxBrand"
         Me.CheckBoxBrand.Text = "Brand"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxBrand)
+        Me.CheckBoxBrand.Tag = "1"
+        Me.CheckBoxBrand.Location = New System.Drawing.Point(6, 98)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxBrand)
         Me.CheckBoxCategory.Name = "CheckBoxCategory"
         Me.CheckBoxCategory.Text = "Category"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxCategory)
+        Me.CheckBoxCategory.Tag = "1"
+        Me.CheckBoxCategory.Location = New System.Drawing.Point(226, 72)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxCategory)
         Me.CheckBoxModelHead.Name = "CheckBoxModelHead"
         Me.CheckBoxModelHead.Text = "Model Head"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxModelHead)
@@ -551,7 +575,9 @@ Partial Class Product
         Me.LayoutPanel.Controls.Add(Me.ComboBoxFontSize)
         Me.CheckBoxUnit.Name = "CheckBoxUnit"
         Me.CheckBoxUnit.Text = "Unit"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxUnit)
+        Me.CheckBoxUnit.Tag = "1"
+        Me.CheckBoxUnit.Location = New System.Drawing.Point(116, 72)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxUnit)
         Me.CheckBoxUnitHead.Name = "CheckBoxUnitHead"
         Me.CheckBoxUnitHead.Text = "Unit Head"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxUnitHead)
@@ -735,7 +761,9 @@ Partial Class Product
         Me.LayoutPanel.Controls.Add(Me.Label10)
         Me.CheckBoxName.Name = "CheckBoxName"
         Me.CheckBoxName.Text = "Name"
-        Me.LayoutPanel.Controls.Add(Me.CheckBoxName)
+        Me.CheckBoxName.Tag = "1"
+        Me.CheckBoxName.Location = New System.Drawing.Point(116, 20)
+        Me.GroupBoxBarcodePrint.Controls.Add(Me.CheckBoxName)
         Me.CheckBoxVatable.Name = "CheckBoxVatable"
         Me.CheckBoxVatable.Text = "Vatable"
         Me.LayoutPanel.Controls.Add(Me.CheckBoxVatable)

@@ -51,11 +51,20 @@ Public Class InventoryTests
             For Each box In {"ComboBoxFontSize", "ComboBoxWeidth", "ComboBoxColumns", "ComboBoxX", "ComboBoxY", "ComboBoxLogoHeight"}
                 Part(Of ComboBox)(form, box).Text = New Dictionary(Of String, String) From {{"ComboBoxFontSize", "10"}, {"ComboBoxWeidth", "120"}, {"ComboBoxColumns", "2"}, {"ComboBoxX", "5"}, {"ComboBoxY", "2"}, {"ComboBoxLogoHeight", "10"}}(box)
             Next
+            For Each box In {"CheckBoxName", "CheckBoxGroup", "CheckBoxBrand", "CheckBoxExpireDate", "CheckBoxCode", "CheckBoxPrice", "CheckBoxLogo"}
+                Part(Of CheckBox)(form, box).Checked = True
+            Next
             Part(Of Button)(form, "ButtonBarcodePrint").PerformClick()
             Dim shown As Report = Application.OpenForms.OfType(Of Report)().Single()
             Dim labels As DataTable = DirectCast(Part(Of Object)(shown, "CrystalReportViewer1").ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tables.Single()
             shown.Close()
             Assert.Equal(2, labels.Rows.Count)
+            ' Every ticked line fits on the strip: the barcode, then the code and price below it, and a blank bottom edge.
+            Using strip As New Bitmap(New IO.MemoryStream(DirectCast(labels.Rows(0)("imagebarcode"), Byte())))
+                Dim rows As List(Of String) = Enumerable.Range(0, strip.Height).Select(Function(y) String.Concat(Enumerable.Range(0, strip.Width).Select(Function(x) If(strip.GetPixel(x, y).GetBrightness() < 0.5, "1", "0")))).ToList()
+                Dim barsEnd As Integer = Enumerable.Range(30, Math.Max(0, rows.Count - 30)).LastOrDefault(Function(y) rows(y).Count(Function(c) c = "1"c) > 20 AndAlso Enumerable.Range(y - 30, 30).All(Function(k) rows(k) = rows(y)))
+                Assert.True(barsEnd > 0 AndAlso rows.Skip(barsEnd + 1).Count(Function(r) r.Contains("1")) > 10 AndAlso Not rows.Last().Contains("1"), "The strip cuts off its lower lines.")
+            End Using
 
             ' A product saved by ProductIngredience has no size, color, supplier and the like; its code still shows it.
             TestDatabase.Scalar("insert into PRODUCT (PRODUCT_CODE, PRODUCT_NAME, PRODUCT_DESCRIPTION, PRODUCT_CATEGORY, PRODUCT_SALES_UNIT, PRODUCT_UNIT_COST, PRODUCT_VAT, PRODUCT_PROFIT, PRODUCT_SALES_PRICE, PRODUCT_ACTIVE, PRODUCT_REMARKS) values ('P050', 'Sugar', 'White sugar', 'Grocery', 'Kg', 40, 0, 10, 44, 1, '')")
